@@ -1,0 +1,67 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+
+''' <summary>
+''' Viewer-facing cache wrapper for Crp_TituloUrbanoUnificado; each call to CreateReport builds a
+''' fresh report instance.
+''' </summary>
+<System.Drawing.ToolboxBitmapAttribute(GetType(ExportOptions), "report.bmp")> _
+Public Class CachedCrp_TituloUrbanoUnificado
+	Inherits System.ComponentModel.Component
+	Implements ICachedReport
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+        ' The default is to return Nothing, in which case the ViewerCore will generate a key
+        ' Add your own code here if Nothing is not sufficient.
+        Dim key As String = Nothing
+
+        Return key
+    End Function
+
+
+    ''' <summary>
+    ''' Always True, whatever is assigned.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+            'do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Logon info is never shared between cached reports; the setter discards its value.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+            'do nothing
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As TimeSpan)
+            'do nothing
+        End Set
+    End Property
+
+    Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+
+        Dim report As ReportDocument = New Crp_TituloUrbanoUnificado
+        ' The report joins this component's container; Site is Nothing when the wrapper is
+        ' unsited.
+        report.Site = Me.Site
+        Return report
+    End Function
+End Class

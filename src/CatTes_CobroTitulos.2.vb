@@ -1,0 +1,4 @@
+Partial Public Class CatTes_CobroTitulos
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,6 @@
+Option Explicit On
+
+Partial Public Class CatTes_TituloUrbano
+    Inherits System.Windows.Forms.Form
+
+End Class

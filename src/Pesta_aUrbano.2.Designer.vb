@@ -1,0 +1,59 @@
+Partial Public Class PestañaUrbano
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_ALEdifCompar As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_EC As System.Windows.Forms.Label
+    Friend WithEvents txt_ALEdifPrivado As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_EP As System.Windows.Forms.Label
+    Friend WithEvents lbl_TC As System.Windows.Forms.Label
+    Friend WithEvents txt_ALTerrPrivado As System.Windows.Forms.TextBox
+    Friend WithEvents txt_ALTerrCompar As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_TP As System.Windows.Forms.Label
+    Friend WithEvents lbl_General As System.Windows.Forms.Label
+    Friend WithEvents btn_ModiCedula As System.Windows.Forms.Button
+    Friend WithEvents btn_Mod_CedRL As System.Windows.Forms.Button
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+
+    Friend WithEvents GroupBox40 As System.Windows.Forms.GroupBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents grp_edInstalaciones As System.Windows.Forms.GroupBox
+    Friend WithEvents grp_representanteL As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_ModificarClave As System.Windows.Forms.Button
+    Friend WithEvents lbl_fecha As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents lbl_claveCatastralVisible As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ClaveAnterior As System.Windows.Forms.Label
+    Friend WithEvents lbl_nombreCA As System.Windows.Forms.Label
+    Friend WithEvents lbl_ManzPolig As System.Windows.Forms.Label
+    Friend WithEvents lbl_UnidadOI As System.Windows.Forms.Label
+    Friend WithEvents txt_AreaTotal As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_alertaCiudadano As System.Windows.Forms.Label
+    Friend WithEvents GradientPanelXP1 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP2 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP3 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP4 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP5 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP6 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP7 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP8 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents GradientPanelXP9 As Lybra.Forms.Controls.GradientPanelXP
+    Friend WithEvents grp_trasladodominio As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_correcion As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents grp_prop As System.Windows.Forms.GroupBox
+    Friend WithEvents txt_porcAReparar As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_porc As System.Windows.Forms.Label
+    Friend WithEvents rbt_SupPropietario As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_SupCart As System.Windows.Forms.RadioButton
+    Friend WithEvents grp_ph As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_PH As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Copropietario As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_porcEdif As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_ph As System.Windows.Forms.Label
+    Friend WithEvents grp_datoSupTer As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_supEscritura As System.Windows.Forms.RadioButton
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+End Class
