@@ -2,7 +2,7 @@ Imports ADODB
 Imports LybraVb.Classconexion
 Imports ManipulaDatos
 Imports System.Data.OleDb
-Imports ClasExcel = Excel
+Imports ClasExcel = Microsoft.Office.Interop.Excel
 Public Class Clas_RepTesoreria
 
     Private ObjBdd As New Bdd_Tesoreria

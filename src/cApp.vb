@@ -132,6 +132,23 @@ Public Class cApp
     End Property
 
     ''' <summary>
+    ''' Default member, as the VB6 object had: obj(False) is obj.Path(False).
+    ''' </summary>
+    Default Public ReadOnly Property Item(ByVal conBackSlash As Boolean) As String
+        Get
+            Return Me.Path(conBackSlash)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Returns the folder of the executable; the same as Path when the type given at construction
+    ''' is one of the program's own.
+    ''' </summary>
+    Public Function PathExe(ByVal conBackSlash As Boolean) As String
+        Return Me.Path(conBackSlash)
+    End Function
+
+    ''' <summary>
     ''' Returns True if there is a another process with the same process name as the current one
     ''' </summary>
     Public ReadOnly Property PrevInstance() As Boolean
