@@ -1,5 +1,8 @@
 Imports ManipulaDatos
 
+' Las pruebas comparten las variables globales del Modulo: una a la vez.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Inicio del sistema: el ingreso de usuario y el acceso a datos sobre la base de pruebas.
 Public Class InicioTests
 
