@@ -295,3 +295,222 @@ CREATE TABLE FORESTALES (
     For_EdadHasta int NULL,
     For_Valor numeric(18, 4) NULL
 );
+
+-- Propietarios: personas naturales (CIUDADANO) y jurídicas (INSTITUCION) de cada predio.
+CREATE TABLE CIUDADANO (
+    Ciu_Cedula varchar(10) NOT NULL PRIMARY KEY,
+    Ciu_Apellidos varchar(100) NULL,
+    Ciu_Nombres varchar(100) NULL
+);
+
+CREATE TABLE TIPO_ORGANIZACION (
+    TipOr_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    TipOr_CodigoPadre varchar(10) NULL,
+    TipOr_Descripcion varchar(100) NULL
+);
+
+CREATE TABLE INSTITUCION (
+    Ins_Ruc varchar(13) NOT NULL PRIMARY KEY,
+    Ins_Nombre varchar(150) NULL,
+    TipOr_Codigo varchar(10) NULL
+);
+
+-- Una fila por RUC y cédula del predio (ceros en la clave que no aplica).
+CREATE TABLE PROPIETARIO (
+    Ins_Ruc varchar(13) NOT NULL,
+    Ciu_Cedula varchar(10) NOT NULL,
+    Pro_CiudadDomicilio varchar(100) NULL,
+    Pro_DireccionDomicilio varchar(150) NULL,
+    Pro_Telefono varchar(30) NULL,
+    Pro_Email varchar(100) NULL,
+    PRIMARY KEY (Ins_Ruc, Ciu_Cedula)
+);
+
+CREATE TABLE LOCALIZACION_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL PRIMARY KEY,
+    LocPr_CartaTopografica varchar(50) NULL,
+    LocPr_FotoAerea varchar(50) NULL,
+    LocPr_Otros varchar(100) NULL,
+    LocPr_CoordEste numeric(18, 4) NULL,
+    LocPr_CoordNorte numeric(18, 4) NULL,
+    LocPr_ColindNorte varchar(150) NULL,
+    LocPr_ColindSur varchar(150) NULL,
+    LocPr_ColindEste varchar(150) NULL,
+    LocPr_ColindOeste varchar(150) NULL
+);
+
+-- TraDo_Tipo 'T' traslado de dominio, 'E' motivo sin escritura.
+CREATE TABLE TRAS_DOMINIO (
+    TraDo_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    TraDo_CodigoFicha varchar(10) NULL,
+    TraDo_Descripcion varchar(100) NULL,
+    TraDo_Estado varchar(1) NULL,
+    TraDo_Tipo varchar(1) NULL
+);
+
+CREATE TABLE TRAS_DOMINIO_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TraDo_Codigo varchar(10) NOT NULL
+);
+
+-- Descripción del terreno por grupos (DesTe_CodigoPadre); DesTe_TipoPredio 'U' o 'R'.
+CREATE TABLE DESC_TERRENO (
+    DesTe_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    DesTe_CodigoPadre varchar(10) NULL,
+    DesTe_CodigoFicha varchar(10) NULL,
+    DesTe_Descripcion varchar(100) NULL,
+    DesTe_Coeficiente numeric(18, 4) NULL,
+    DesTe_Estado varchar(1) NULL,
+    DesTe_TipoPredio varchar(1) NULL
+);
+
+CREATE TABLE DESC_TERRENO_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    DesTe_Codigo varchar(10) NOT NULL
+);
+
+-- Infraestructura y servicios por grupos (InfSe_CodigoPadre); InfSe_TipoPredio 'U' o 'R'.
+CREATE TABLE INFRA_SERV (
+    InfSe_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    InfSe_CodigoPadre varchar(10) NULL,
+    InfSe_CodigoFicha varchar(10) NULL,
+    InfSe_Descripcion varchar(100) NULL,
+    InfSe_Coeficiente numeric(18, 4) NULL,
+    InfSe_Estado varchar(1) NULL,
+    InfSe_TipoPredio varchar(1) NULL
+);
+
+CREATE TABLE INFRA_SERV_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    InfSe_Codigo varchar(10) NOT NULL,
+    InfSeP_Medidor varchar(30) NULL
+);
+
+-- Exenciones, recargos y afectaciones del predio (ParDe_Codigo '01' a '18').
+CREATE TABLE PARAMETROS_DETERM_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ParDe_Codigo varchar(10) NOT NULL,
+    ParDeP_Valor numeric(18, 4) NULL,
+    ParDeP_Fecha datetime NULL
+);
+
+CREATE TABLE PRESTAMOS_HIPOTECARIOS (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    PreHi_Codigo int NOT NULL,
+    PreHi_Monto numeric(18, 4) NULL,
+    PreHi_Concesion datetime NULL,
+    PreHi_Plazo int NULL,
+    PreHi_Entidad varchar(100) NULL,
+    PreHi_Excencion numeric(18, 4) NULL
+);
+
+-- Vistas que el código lee por nombre (después de las tablas y de SOLO_TITULOS).
+
+-- Propietario de cada predio: 'N' ciudadano, 'J' institución, 'PD' las dos claves en ceros.
+CREATE VIEW VISTA_PREDIOS_N_J AS
+SELECT Pr.Pre_CodigoCatastral, C.Ciu_Cedula AS RUC_CI, CONCAT(C.Ciu_Apellidos, ' - ', C.Ciu_Nombres) AS Nombre,
+       Pr.Pre_Tipo AS pre_tipo, Pr.Pre_Dominio AS pre_dominio, P.Pro_DireccionDomicilio, 'N' AS Propietario
+FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr
+WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula
+  AND C.Ciu_Cedula <> '0000000000'
+UNION
+SELECT Pr.Pre_CodigoCatastral, Pr.Pro_RucPropietario AS RUC_CI, CONCAT(T.TipOr_Descripcion, ' - ', I.Ins_Nombre) AS Nombre,
+       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, 'J'
+FROM INSTITUCION I, PROPIETARIO P, TIPO_ORGANIZACION T, PREDIO Pr
+WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ins_Ruc = I.Ins_Ruc
+  AND T.TipOr_Codigo = I.TipOr_Codigo AND Pr.Pro_RucPropietario <> '0000000000000'
+UNION
+SELECT Pr.Pre_CodigoCatastral, C.Ciu_Cedula, CONCAT(C.Ciu_Apellidos, ' - ', C.Ciu_Nombres),
+       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, 'PD'
+FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr
+WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula
+  AND Pr.Pro_RucPropietario = '0000000000000' AND Pr.Ciu_Cedula = '0000000000';
+
+-- Títulos con el contribuyente que graba la emisión y el tipo del predio.
+CREATE VIEW VISTA_VALORES AS
+SELECT T.TitPr_NumTitulo, T.Pre_CodigoCatastral, T.TitPr_Nombres AS Nombre, T.TitPr_RUC_CI AS RUC_CI, P.Pre_Tipo
+FROM TITULOS_PREDIO T LEFT JOIN PREDIO P ON P.Pre_CodigoCatastral = T.Pre_CodigoCatastral;
+
+-- Títulos vigentes y pagados con ubicación, contribuyente, domicilio y dominio.
+CREATE VIEW VISTA_TITULOS AS
+SELECT T.Pre_CodigoCatastral, U.Sitio, U.Calle, P.Pre_Numero, T.TitPr_Nombres AS Nombre, T.TitPr_RUC_CI AS RUC_CI,
+       PR.Pro_CiudadDomicilio, PR.Pro_DireccionDomicilio, P.Pre_Dominio AS Domin, T.TitPr_NumTitulo,
+       T.TitPr_ValTotalTerrPredio, T.TitPr_ValTotalEdifPredio,
+       (T.TitPr_ValCultivos + T.TitPr_ValForestales + T.TitPr_ValObrasInter + T.TitPr_ValOtrasInver) AS ValOtrasInversiones,
+       T.TitPr_ValComerPredio, T.TitPr_RebajaHipotec, T.TitPr_BaseImponible, T.TitPr_IPU, T.TitPr_TasaAdministrativa,
+       T.TitPr_Bomberos, T.TitPr_SolNoEdif, T.TitPr_SNERecargo, T.TitPr_ConstObsoleta, T.TitPr_ValorEmitido,
+       T.TitPr_FechaEmision, T.TitPr_Descuento, T.TitPr_Recargo, T.TitPr_Interes, T.TitPr_ValorTCobrado,
+       T.TitPr_FechaRecaudacion, T.TitPr_Estado, T.TitPr_TituloGral, P.Pre_Tipo AS tipoPredio
+FROM SOLO_TITULOS T
+LEFT JOIN PREDIO P ON P.Pre_CodigoCatastral = T.Pre_CodigoCatastral
+LEFT JOIN PROPIETARIO PR ON PR.Ins_Ruc = P.Pro_RucPropietario AND PR.Ciu_Cedula = P.Ciu_Cedula
+LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
+           FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
+
+-- Ficha urbana: DOM/NESC de TRAS_DOMINIO ('T'/'E'), grupos 01 a 05 de DESC_TERRENO.
+CREATE VIEW VISTA_PredioBDD AS
+SELECT P.Pre_CodigoCatastral, P.Pre_CodigoAnterior, U.Sitio, U.Calle, P.Pre_Numero, N.Nombre, N.RUC_CI,
+       PR.Pro_CiudadDomicilio, PR.Pro_DireccionDomicilio, PR.Pro_Telefono, P.Pre_PropietarioAnterior,
+       L.LocPr_CartaTopografica, L.LocPr_FotoAerea, L.LocPr_Otros, L.LocPr_CoordEste, L.LocPr_CoordNorte,
+       L.LocPr_ColindNorte, L.LocPr_ColindSur, L.LocPr_ColindEste, L.LocPr_ColindOeste,
+       P.Pre_AreaTotalTer, P.Pre_AreaTotalConst, P.Pre_FrentePrincipal, P.Pre_Dominio AS Domin,
+       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
+         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'T') AS DOM,
+       P.Pre_Escritura,
+       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
+         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'E') AS NESC,
+       P.Pre_Notaria, P.Pre_FechaInscri, P.Pre_LugarInscri, P.Pre_RegProp, P.Pre_FechaReg,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '01') AS OCUP,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '02') AS SUELO,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '03') AS TOPOG,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '04') AS LOC,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '05') AS FORMA
+FROM PREDIO P
+LEFT JOIN (SELECT Pre_CodigoCatastral, MAX(Nombre) AS Nombre, MAX(RUC_CI) AS RUC_CI
+           FROM VISTA_PREDIOS_N_J GROUP BY Pre_CodigoCatastral) N ON N.Pre_CodigoCatastral = P.Pre_CodigoCatastral
+LEFT JOIN PROPIETARIO PR ON PR.Ins_Ruc = P.Pro_RucPropietario AND PR.Ciu_Cedula = P.Ciu_Cedula
+LEFT JOIN LOCALIZACION_PREDIO L ON L.Pre_CodigoCatastral = P.Pre_CodigoCatastral
+LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
+           FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
+
+-- Ficha rural: DESC_TERRENO 06, 07, 08, 11, 12; INFRA_SERV 06, 07, 11.
+CREATE VIEW VISTA_PREDIO_RURAL AS
+SELECT P.Pre_CodigoCatastral, P.Pre_CodigoAnterior, U.Sitio, U.Calle, P.Pre_Numero, N.Nombre, N.RUC_CI,
+       PR.Pro_CiudadDomicilio, PR.Pro_DireccionDomicilio, PR.Pro_Telefono, P.Pre_PropietarioAnterior,
+       L.LocPr_CartaTopografica, L.LocPr_FotoAerea, L.LocPr_Otros, L.LocPr_CoordEste, L.LocPr_CoordNorte,
+       L.LocPr_ColindNorte, L.LocPr_ColindSur, L.LocPr_ColindEste, L.LocPr_ColindOeste,
+       P.Pre_AreaTotalTer, P.Pre_AreaTotalConst, P.Pre_FrentePrincipal, P.Pre_Dominio AS Domin,
+       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
+         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'T') AS DOM,
+       P.Pre_Escritura,
+       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
+         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'E') AS NESC,
+       P.Pre_Notaria, P.Pre_FechaInscri, P.Pre_LugarInscri, P.Pre_RegProp, P.Pre_FechaReg,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '06') AS TOPOG,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '07') AS RIESGO,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '08') AS FORMA,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '11') AS EROS,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '12') AS DREN,
+       (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
+         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS VIAS,
+       (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
+         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS RIEGO,
+       (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
+         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
+FROM PREDIO P
+LEFT JOIN (SELECT Pre_CodigoCatastral, MAX(Nombre) AS Nombre, MAX(RUC_CI) AS RUC_CI
+           FROM VISTA_PREDIOS_N_J GROUP BY Pre_CodigoCatastral) N ON N.Pre_CodigoCatastral = P.Pre_CodigoCatastral
+LEFT JOIN PROPIETARIO PR ON PR.Ins_Ruc = P.Pro_RucPropietario AND PR.Ciu_Cedula = P.Ciu_Cedula
+LEFT JOIN LOCALIZACION_PREDIO L ON L.Pre_CodigoCatastral = P.Pre_CodigoCatastral
+LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
+           FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
