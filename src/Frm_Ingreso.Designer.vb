@@ -76,24 +76,24 @@ Partial Class Frm_Ingreso
         '
         'Btn_ingreso
         '
-        Me.Btn_ingreso.Location = New System.Drawing.Point(80, 120)
+        Me.Btn_ingreso.Location = New System.Drawing.Point(80, 112)
         Me.Btn_ingreso.Name = "Btn_ingreso"
-        Me.Btn_ingreso.Size = New System.Drawing.Size(80, 32)
+        Me.Btn_ingreso.Size = New System.Drawing.Size(80, 28)
         Me.Btn_ingreso.TabIndex = 2
         Me.Btn_ingreso.Text = "Ingresar"
         '
         'Btn_salir
         '
-        Me.Btn_salir.Location = New System.Drawing.Point(224, 120)
+        Me.Btn_salir.Location = New System.Drawing.Point(224, 112)
         Me.Btn_salir.Name = "Btn_salir"
-        Me.Btn_salir.Size = New System.Drawing.Size(80, 32)
+        Me.Btn_salir.Size = New System.Drawing.Size(80, 28)
         Me.Btn_salir.TabIndex = 3
         Me.Btn_salir.Text = "Salir"
         '
         'Frm_Ingreso
         '
         Me.AcceptButton = Me.Btn_ingreso
-        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.CancelButton = Me.Btn_salir
         Me.BackColor = System.Drawing.Color.AliceBlue
         Me.ClientSize = New System.Drawing.Size(392, 170)
