@@ -447,8 +447,8 @@ LEFT JOIN PROPIETARIO PR ON PR.Ins_Ruc = P.Pro_RucPropietario AND PR.Ciu_Cedula 
 LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
            FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
 
--- Ficha urbana: DOM/NESC de TRAS_DOMINIO ('T'/'E'), grupos 01 a 05 de DESC_TERRENO.
-CREATE VIEW VISTA_PredioBDD AS
+-- Datos generales de la ficha, comunes a la urbana y la rural: DOM/NESC de TRAS_DOMINIO ('T'/'E').
+CREATE VIEW VISTA_PREDIO_GENERAL AS
 SELECT P.Pre_CodigoCatastral, P.Pre_CodigoAnterior, U.Sitio, U.Calle, P.Pre_Numero, N.Nombre, N.RUC_CI,
        PR.Pro_CiudadDomicilio, PR.Pro_DireccionDomicilio, PR.Pro_Telefono, P.Pre_PropietarioAnterior,
        L.LocPr_CartaTopografica, L.LocPr_FotoAerea, L.LocPr_Otros, L.LocPr_CoordEste, L.LocPr_CoordNorte,
@@ -459,17 +459,7 @@ SELECT P.Pre_CodigoCatastral, P.Pre_CodigoAnterior, U.Sitio, U.Calle, P.Pre_Nume
        P.Pre_Escritura,
        (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
          WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'E') AS NESC,
-       P.Pre_Notaria, P.Pre_FechaInscri, P.Pre_LugarInscri, P.Pre_RegProp, P.Pre_FechaReg,
-       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '01') AS OCUP,
-       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '02') AS SUELO,
-       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '03') AS TOPOG,
-       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '04') AS LOC,
-       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '05') AS FORMA
+       P.Pre_Notaria, P.Pre_FechaInscri, P.Pre_LugarInscri, P.Pre_RegProp, P.Pre_FechaReg
 FROM PREDIO P
 LEFT JOIN (SELECT Pre_CodigoCatastral, MAX(Nombre) AS Nombre, MAX(RUC_CI) AS RUC_CI
            FROM VISTA_PREDIOS_N_J GROUP BY Pre_CodigoCatastral) N ON N.Pre_CodigoCatastral = P.Pre_CodigoCatastral
@@ -478,39 +468,38 @@ LEFT JOIN LOCALIZACION_PREDIO L ON L.Pre_CodigoCatastral = P.Pre_CodigoCatastral
 LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
            FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
 
--- Ficha rural: DESC_TERRENO 06, 07, 08, 11, 12; INFRA_SERV 06, 07, 11.
+-- Ficha urbana: datos generales y grupos 01 a 05 de DESC_TERRENO.
+CREATE VIEW VISTA_PredioBDD AS
+SELECT G.*,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '01') AS OCUP,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '02') AS SUELO,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '03') AS TOPOG,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '04') AS LOC,
+       (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '05') AS FORMA
+FROM VISTA_PREDIO_GENERAL G;
+
+-- Ficha rural: datos generales, DESC_TERRENO 06, 07, 08, 11, 12; INFRA_SERV 06, 07, 11.
 CREATE VIEW VISTA_PREDIO_RURAL AS
-SELECT P.Pre_CodigoCatastral, P.Pre_CodigoAnterior, U.Sitio, U.Calle, P.Pre_Numero, N.Nombre, N.RUC_CI,
-       PR.Pro_CiudadDomicilio, PR.Pro_DireccionDomicilio, PR.Pro_Telefono, P.Pre_PropietarioAnterior,
-       L.LocPr_CartaTopografica, L.LocPr_FotoAerea, L.LocPr_Otros, L.LocPr_CoordEste, L.LocPr_CoordNorte,
-       L.LocPr_ColindNorte, L.LocPr_ColindSur, L.LocPr_ColindEste, L.LocPr_ColindOeste,
-       P.Pre_AreaTotalTer, P.Pre_AreaTotalConst, P.Pre_FrentePrincipal, P.Pre_Dominio AS Domin,
-       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
-         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'T') AS DOM,
-       P.Pre_Escritura,
-       (SELECT MAX(TD.TraDo_Descripcion) FROM TRAS_DOMINIO_PREDIO TDP JOIN TRAS_DOMINIO TD ON TD.TraDo_Codigo = TDP.TraDo_Codigo
-         WHERE TDP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND TD.TraDo_Tipo = 'E') AS NESC,
-       P.Pre_Notaria, P.Pre_FechaInscri, P.Pre_LugarInscri, P.Pre_RegProp, P.Pre_FechaReg,
+SELECT G.*,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '06') AS TOPOG,
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '06') AS TOPOG,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '07') AS RIESGO,
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '07') AS RIESGO,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '08') AS FORMA,
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '08') AS FORMA,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '11') AS EROS,
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '11') AS EROS,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
-         WHERE DP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '12') AS DREN,
+         WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '12') AS DREN,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS VIAS,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS VIAS,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS RIEGO,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS RIEGO,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = P.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
-FROM PREDIO P
-LEFT JOIN (SELECT Pre_CodigoCatastral, MAX(Nombre) AS Nombre, MAX(RUC_CI) AS RUC_CI
-           FROM VISTA_PREDIOS_N_J GROUP BY Pre_CodigoCatastral) N ON N.Pre_CodigoCatastral = P.Pre_CodigoCatastral
-LEFT JOIN PROPIETARIO PR ON PR.Ins_Ruc = P.Pro_RucPropietario AND PR.Ciu_Cedula = P.Ciu_Cedula
-LEFT JOIN LOCALIZACION_PREDIO L ON L.Pre_CodigoCatastral = P.Pre_CodigoCatastral
-LEFT JOIN (SELECT C.Ubi_Codigo, C.Ubi_Descripcion AS Calle, S.Ubi_Descripcion AS Sitio
-           FROM UBICACION C LEFT JOIN UBICACION S ON S.Ubi_Codigo = C.Ubi_CodigoPadre) U ON U.Ubi_Codigo = P.Ubi_Codigo;
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
+FROM VISTA_PREDIO_GENERAL G;
