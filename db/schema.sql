@@ -404,6 +404,22 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
     PreHi_Excencion numeric(18, 4) NULL
 );
 
+-- ==== Tablas: Ficha urbana ====
+
+-- ==== Tablas: Ficha rural ====
+
+-- ==== Tablas: Configuración y utilitarios ====
+
+-- ==== Tablas: Parámetros de valoración ====
+
+-- ==== Tablas: Procesos y determinación ====
+
+-- ==== Tablas: Tesorería: cobro de títulos ====
+
+-- ==== Tablas: Tesorería: reportes y cierres ====
+
+-- ==== Tablas: Reportes de catastro ====
+
 -- Vistas que el código lee por nombre (después de las tablas y de SOLO_TITULOS).
 
 -- Propietario de cada predio: 'N' ciudadano, 'J' institución, 'PD' las dos claves en ceros.
@@ -503,3 +519,20 @@ SELECT G.*,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
          WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
 FROM VISTA_PREDIO_GENERAL G;
+
+-- ==== Vistas: Ficha urbana ====
+
+-- ==== Vistas: Ficha rural ====
+
+-- ==== Vistas: Configuración y utilitarios ====
+
+-- ==== Vistas: Parámetros de valoración ====
+
+-- ==== Vistas: Procesos y determinación ====
+
+-- ==== Vistas: Tesorería: cobro de títulos ====
+
+-- ==== Vistas: Tesorería: reportes y cierres ====
+
+-- ==== Vistas: Reportes de catastro ====
+

@@ -25,3 +25,20 @@ INSERT INTO DIVISION_POLITICA VALUES
 
 INSERT INTO FICHA_MUNICIPAL VALUES
     ('1760000000001', '1701', 'MUNICIPIO DE QUITO', 'AV. PRINCIPAL S/N', '022000000', '', '', '');
+
+-- ==== Datos: Ficha urbana ====
+
+-- ==== Datos: Ficha rural ====
+
+-- ==== Datos: Configuración y utilitarios ====
+
+-- ==== Datos: Parámetros de valoración ====
+
+-- ==== Datos: Procesos y determinación ====
+
+-- ==== Datos: Tesorería: cobro de títulos ====
+
+-- ==== Datos: Tesorería: reportes y cierres ====
+
+-- ==== Datos: Reportes de catastro ====
+
