@@ -406,6 +406,91 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
 
 -- ==== Tablas: Ficha urbana ====
 
+-- Uso del suelo urbano: categorías 1 a 4 (producción, consumo, intercambio, gestión), sus grupos
+-- (los combos de la ficha) y los usos de cada grupo (las listas).
+CREATE TABLE USO_SUELO (
+    UsoSu_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    UsoSu_CodigoPadre varchar(10) NULL,
+    UsuSu_Descripcion varchar(100) NULL,
+    UsoSu_Coeficiente numeric(18, 4) NULL,
+    UsoSu_Estado varchar(1) NULL
+);
+
+CREATE TABLE USO_SUELO_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    UsoSu_Codigo varchar(10) NOT NULL
+);
+
+-- Rubros de edificación por grupos (0101 estructura ... 0403) y otras inversiones (05, sus tipos
+-- de 4 dígitos y sus rubros). DesEd_Unidad: la estructura de las columnas 0201 o la unidad de la
+-- inversión. DesEd_CodigoFicha son los dos últimos dígitos del código.
+CREATE TABLE DESC_EDIFICACION (
+    DesEd_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    DesEd_CodigoPadre varchar(10) NULL,
+    DesEd_CodigoFicha varchar(10) NULL,
+    DesEd_Descripcion varchar(100) NULL,
+    DesEd_CoefUrb numeric(18, 4) NULL,
+    DesEd_CoefRur numeric(18, 4) NULL,
+    DesEd_Unidad varchar(10) NULL,
+    DesEd_Estado varchar(1) NULL
+);
+
+CREATE TABLE DESC_EDIF_BLOQUE (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    BloPr_Numero int NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL
+);
+
+CREATE TABLE BLOQUES_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    BloPr_Numero int NOT NULL,
+    BloPr_SuperfConstr numeric(18, 4) NULL,
+    BloPr_SumatIndic numeric(18, 4) NULL,
+    BloPr_ValM2Reps numeric(18, 4) NULL,
+    BloPr_ValComerM2 numeric(18, 4) NULL,
+    BloPr_ValComerEdifBlo numeric(18, 4) NULL,
+    BloPr_EdadConstr int NULL,
+    BloPr_EdadReparacion int NULL,
+    BloPr_NumPisos int NULL,
+    BloPr_RTipoConstr varchar(50) NULL,
+    BloPr_PorcentajeReparacion int NULL
+);
+
+CREATE TABLE DESC_INVERSIONES_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL,
+    DesInP_NumeroArea numeric(18, 4) NULL
+);
+
+-- Valoración urbana: precio del m2 por manzana, factor frente/fondo, valor del m2 de reposición
+-- por rango de la suma de índices (FacRa_Tipo 'U' o 'R') y depreciación por edad.
+CREATE TABLE PRECIO_BASE (
+    DivPo_Codigo varchar(10) NOT NULL,
+    PreBa_Zona varchar(2) NOT NULL,
+    PreBa_Sector varchar(2) NOT NULL,
+    PreBa_Manzana varchar(2) NOT NULL,
+    PreBa_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE FRENTE_FONDO (
+    FreFo_Desde numeric(18, 4) NOT NULL,
+    FreFo_Hasta numeric(18, 4) NOT NULL,
+    FreFo_Factor numeric(18, 4) NULL
+);
+
+CREATE TABLE FACTORES_RANGOS (
+    FacRa_Tipo varchar(1) NOT NULL,
+    FacRa_Desde numeric(18, 4) NOT NULL,
+    FacRa_Hasta numeric(18, 4) NOT NULL,
+    FacRa_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE DEPRECIACION (
+    Dep_EdadDesde int NOT NULL,
+    Dep_EdadHasta int NOT NULL,
+    Dep_Factor numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Ficha rural ====
 
 -- ==== Tablas: Configuración y utilitarios ====

@@ -28,6 +28,104 @@ INSERT INTO FICHA_MUNICIPAL VALUES
 
 -- ==== Datos: Ficha urbana ====
 
+-- Catálogos de la ficha urbana (INSERT IGNORE en las tablas que otras áreas también llenan).
+INSERT IGNORE INTO TIPO_ORGANIZACION VALUES
+    ('01', '', 'Municipio'), ('04', '', 'Ministerios'), ('05', '', 'Empresa Privada'),
+    ('0101', '01', 'Gobierno Municipal'), ('0401', '04', 'Ministerio de Educación'), ('0501', '05', 'Compañía Anónima');
+INSERT IGNORE INTO CIUDADANO VALUES ('0000000000', 'DESCONOCIDO', '');
+INSERT IGNORE INTO INSTITUCION VALUES ('0000000000000', 'NINGUNA', '0101');
+INSERT IGNORE INTO TRAS_DOMINIO VALUES
+    ('T01', '01', 'Compraventa', 'A', 'T'), ('T02', '02', 'Herencia', 'A', 'T'), ('T03', '03', 'Donación', 'A', 'T'),
+    ('E01', '01', 'Posesión', 'A', 'E'), ('E02', '02', 'Escritura en trámite', 'A', 'E');
+INSERT IGNORE INTO UBICACION VALUES
+    ('0001', '', 'CENTRO', '170150'), ('00010001', '0001', 'AV. BOLÍVAR', '170150'),
+    ('00010002', '0001', 'CALLE SUCRE', '170150');
+
+-- Terreno (grupos 01 ocupación, 02 suelo, 03 topografía, 04 localización, 05 forma).
+INSERT IGNORE INTO DESC_TERRENO VALUES
+    ('0101', '01', '01', 'Sin edificación', 1.0000, 'A', 'U'), ('0102', '01', '02', 'En construcción', 1.0000, 'A', 'U'),
+    ('0103', '01', '03', 'Edificado', 1.0000, 'A', 'U'),
+    ('0201', '02', '01', 'Seco', 1.0000, 'A', 'U'), ('0202', '02', '02', 'Húmedo', 0.9500, 'A', 'U'),
+    ('0301', '03', '01', 'Plano', 1.0000, 'A', 'U'), ('0302', '03', '02', 'Pendiente', 0.9000, 'A', 'U'),
+    ('0401', '04', '01', 'Esquinero', 1.1000, 'A', 'U'), ('0402', '04', '02', 'Intermedio', 1.0000, 'A', 'U'),
+    ('0501', '05', '01', 'Regular', 1.0000, 'A', 'U'), ('0502', '05', '02', 'Irregular', 0.9500, 'A', 'U');
+
+-- Infraestructura y servicios (0101 uso de la vía, 0102 material, 02 energía, 03 agua,
+-- 04 alcantarillado, 05 otros).
+INSERT IGNORE INTO INFRA_SERV VALUES
+    ('010101', '0101', '01', 'Vehicular', 1.0000, 'A', 'U'), ('010102', '0101', '02', 'Peatonal', 0.9500, 'A', 'U'),
+    ('010201', '0102', '01', 'Asfalto', 1.0000, 'A', 'U'), ('010202', '0102', '02', 'Tierra', 0.9000, 'A', 'U'),
+    ('0201', '02', '01', 'Red pública', 1.0000, 'A', 'U'), ('0202', '02', '02', 'No tiene', 0.9000, 'A', 'U'),
+    ('0301', '03', '01', 'Red pública', 1.0000, 'A', 'U'), ('0302', '03', '02', 'Pozo', 0.9500, 'A', 'U'),
+    ('0401', '04', '01', 'Red pública', 1.0000, 'A', 'U'), ('0402', '04', '02', 'Pozo séptico', 0.9500, 'A', 'U'),
+    ('0501', '05', '01', 'Teléfono', 1.0000, 'A', 'U'), ('0502', '05', '02', 'Recolección de basura', 1.0000, 'A', 'U');
+
+INSERT INTO USO_SUELO VALUES
+    ('1', '', 'Producción', 1, 'A'), ('2', '', 'Consumo', 1, 'A'), ('3', '', 'Intercambio', 1, 'A'), ('4', '', 'Gestión', 1, 'A'),
+    ('101', '1', 'Agrícola', 1, 'A'), ('201', '2', 'Vivienda', 1, 'A'), ('301', '3', 'Comercio', 1, 'A'), ('401', '4', 'Administración', 1, 'A'),
+    ('10101', '101', 'Huerto', 1, 'A'), ('20101', '201', 'Unifamiliar', 1, 'A'), ('20102', '201', 'Multifamiliar', 1, 'A'),
+    ('30101', '301', 'Tienda', 1, 'A'), ('40101', '401', 'Oficina pública', 1, 'A');
+
+-- Edificación: características generales (0101 a 0105), estructura (0201 a 0206), acabados
+-- (0301 a 0310), instalaciones (0401 a 0403); otras inversiones (05).
+INSERT IGNORE INTO DESC_EDIFICACION VALUES
+    ('010101', '0101', '01', 'Aporticado', 1, 1, '', 'A'), ('010102', '0101', '02', 'Soportante', 1, 1, '', 'A'),
+    ('010103', '0101', '03', 'Mixto', 1, 1, '', 'A'),
+    ('010201', '0102', '01', '0 a 4 años', 1, 1, '', 'A'), ('010202', '0102', '02', '5 a 19 años', 1, 1, '', 'A'),
+    ('010203', '0102', '03', '20 y más años', 1, 1, '', 'A'),
+    ('010301', '0103', '01', 'Estable', 1.0000, 1.0000, '', 'A'), ('010302', '0103', '02', 'A Reparar', 0.8000, 0.8000, '', 'A'),
+    ('010303', '0103', '03', 'Obsoleto', 0.5000, 0.5000, '', 'A'),
+    ('010401', '0104', '01', '0 a 9 años', 1, 1, '', 'A'), ('010402', '0104', '02', '10 y más años', 1, 1, '', 'A'),
+    ('010501', '0105', '01', '1 piso', 1, 1, '', 'A'), ('010502', '0105', '02', '2 a 4 pisos', 1, 1, '', 'A'),
+    ('010503', '0105', '03', '5 y más pisos', 1, 1, '', 'A'),
+    ('020101', '0201', '01', 'Hormigón armado', 0.6000, 0.6000, '010101', 'A'), ('020102', '0201', '02', 'Ladrillo', 0.3000, 0.3000, '010102', 'A'),
+    ('020201', '0202', '01', 'Hormigón armado', 0.4000, 0.4000, '', 'A'), ('020202', '0202', '02', 'Madera', 0.2000, 0.2000, '', 'A'),
+    ('020301', '0203', '01', 'No tiene', 0, 0, '', 'A'), ('020302', '0203', '02', 'Losa de hormigón', 0.3000, 0.3000, '', 'A'),
+    ('020401', '0204', '01', 'Ladrillo', 0.3000, 0.3000, '', 'A'), ('020402', '0204', '02', 'Bloque', 0.2000, 0.2000, '', 'A'),
+    ('020501', '0205', '01', 'No tiene', 0, 0, '', 'A'), ('020502', '0205', '02', 'Hormigón', 0.1000, 0.1000, '', 'A'),
+    ('020601', '0206', '01', 'Losa de hormigón', 0.4000, 0.4000, '', 'A'), ('020602', '0206', '02', 'Teja', 0.2000, 0.2000, '', 'A'),
+    ('030101', '0301', '01', 'Cerámica', 0.2000, 0.2000, '', 'A'), ('030201', '0302', '01', 'Enlucido', 0.1000, 0.1000, '', 'A'),
+    ('030301', '0303', '01', 'Enlucido', 0.1000, 0.1000, '', 'A'), ('030401', '0304', '01', 'No tiene', 0, 0, '', 'A'),
+    ('030402', '0304', '02', 'Cerámica', 0.1000, 0.1000, '', 'A'), ('030501', '0305', '01', 'Enlucido', 0.1000, 0.1000, '', 'A'),
+    ('030601', '0306', '01', 'Teja', 0.1000, 0.1000, '', 'A'), ('030701', '0307', '01', 'Madera', 0.1000, 0.1000, '', 'A'),
+    ('030801', '0308', '01', 'Aluminio', 0.1000, 0.1000, '', 'A'), ('030901', '0309', '01', 'No tiene', 0, 0, '', 'A'),
+    ('031001', '0310', '01', 'Madera', 0.1000, 0.1000, '', 'A'),
+    ('040101', '0401', '01', 'Red pública', 0.1000, 0.1000, '', 'A'), ('040201', '0402', '01', 'Un baño', 0.1000, 0.1000, '', 'A'),
+    ('040301', '0403', '01', 'Empotradas', 0.1000, 0.1000, '', 'A'),
+    ('0501', '05', '01', 'Piscina', 0, 0, 'm3', 'A'), ('0505', '05', '05', 'Cerramiento', 0, 0, 'ml', 'A'),
+    ('050101', '0501', '01', 'Piscina de hormigón', 120.0000, 120.0000, 'm3', 'A'),
+    ('050501', '0505', '01', 'Ladrillo', 40.0000, 40.0000, 'ml', 'A'), ('050502', '0505', '02', 'Malla', 15.0000, 15.0000, 'ml', 'A');
+
+-- Valoración urbana de la parroquia 170150.
+INSERT INTO PRECIO_BASE VALUES ('170150', '01', '01', '01', 50.0000), ('170150', '01', '01', '02', 40.0000);
+INSERT INTO FRENTE_FONDO VALUES (0, 0.5, 0.9000), (0.5, 1, 1.0000), (1, 1000, 1.0500);
+INSERT INTO FACTORES_RANGOS VALUES ('U', 0, 2, 150.0000), ('U', 2, 4, 250.0000), ('U', 4, 100, 350.0000);
+INSERT INTO DEPRECIACION VALUES (0, 4, 1.0000), (5, 19, 0.9000), (20, 200, 0.7000);
+
+-- Un predio urbano de ejemplo: 170150 01 01 01 001 000, de un ciudadano, con un bloque.
+INSERT IGNORE INTO CIUDADANO VALUES ('1700000001', 'PÉREZ LÓPEZ', 'JUAN');
+INSERT IGNORE INTO PROPIETARIO VALUES ('0000000000000', '1700000001', 'QUITO', 'AV. BOLÍVAR 1', '022000001', '');
+INSERT INTO PREDIO (Pre_CodigoCatastral, Pre_FechaIngreso, DivPo_Codigo, Pre_CodigoAnterior, Ubi_Codigo, Pre_Numero,
+    Pro_RucPropietario, Ciu_Cedula, Ciu_RepLegal, Pre_AreaTotalTer, Pre_AreaTotalConst, Pre_FrentePrincipal,
+    Pre_FondoRelativo, Pre_FrenteFondo, Pre_Dominio, Pre_Escritura, Pre_Notaria, Pre_FechaInscri, Pre_LugarInscri,
+    Pre_RegProp, Pre_FechaReg, Pre_DimTomadoPlanos, Pre_linderosDef, Pre_NumNuevoBloque, Pre_NumAmpliBloque, Pre_Tipo,
+    Pre_PropiedadHorizontal, Pre_Estado)
+VALUES ('170150010101001000', '2026-01-05', '170150', 'A-1', '00010001', '1', '0000000000000', '1700000001', '0000000000',
+    200, 80, 10, 20, 0.5, '2', 'SI', '1', '2020-03-02', 'QUITO', '1', '2020-03-10', 'E', 'SI', 0, 0, 'Urbano', '0', 'A');
+INSERT INTO LOCALIZACION_PREDIO VALUES ('170150010101001000', '', '', '', 0, 0, 'CASA 1', 'CALLE SUCRE', 'CASA 3', 'PARQUE');
+INSERT INTO TRAS_DOMINIO_PREDIO VALUES ('170150010101001000', 'T01');
+INSERT INTO DESC_TERRENO_PREDIO VALUES ('170150010101001000', '0103'), ('170150010101001000', '0201'),
+    ('170150010101001000', '0301'), ('170150010101001000', '0402'), ('170150010101001000', '0501');
+INSERT INTO INFRA_SERV_PREDIO VALUES ('170150010101001000', '010101', NULL), ('170150010101001000', '010201', NULL),
+    ('170150010101001000', '0201', '1234'), ('170150010101001000', '0301', NULL), ('170150010101001000', '0401', NULL);
+INSERT INTO USO_SUELO_PREDIO VALUES ('170150010101001000', '20101');
+INSERT INTO BLOQUES_PREDIO VALUES ('170150010101001000', 1, 80, 0, 0, 0, 0, 10, 0, 1, '', 0);
+INSERT INTO DESC_EDIF_BLOQUE VALUES ('170150010101001000', 1, '010101'), ('170150010101001000', 1, '010202'),
+    ('170150010101001000', 1, '010301'), ('170150010101001000', 1, '010501'), ('170150010101001000', 1, '020101'),
+    ('170150010101001000', 1, '020201'), ('170150010101001000', 1, '020301'), ('170150010101001000', 1, '020401'),
+    ('170150010101001000', 1, '020501'), ('170150010101001000', 1, '020602'), ('170150010101001000', 1, '030101'),
+    ('170150010101001000', 1, '030401'), ('170150010101001000', 1, '040101');
+
 -- ==== Datos: Ficha rural ====
 
 -- ==== Datos: Configuración y utilitarios ====

@@ -96,7 +96,11 @@ Public Class Bdd_ModificacionUrbano
         sentencia = New System.Text.StringBuilder(String.Empty)
         ' Nombre is the code and the description separated by two spaces, so "12" and "Plano" give
         ' "12  Plano". The second ? filters by parcel type.
-        sentencia.Append("select  D.DesTe_Codigo, (DesTe_CodigoFicha + '  ' + DesTe_Descripcion) As Nombre ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append("select  D.DesTe_Codigo, CONCAT(DesTe_CodigoFicha, '  ', DesTe_Descripcion) As Nombre ")
+        Else
+            sentencia.Append("select  D.DesTe_Codigo, (DesTe_CodigoFicha + '  ' + DesTe_Descripcion) As Nombre ")
+        End If
         sentencia.Append("from DESC_TERRENO D, DESC_TERRENO_PREDIO DP ")
         sentencia.Append("where ")
         sentencia.Append("D.DesTe_Codigo = DP.DesTe_Codigo and ")
@@ -107,7 +111,11 @@ Public Class Bdd_ModificacionUrbano
 
     Function sp_InfraServ() As String
         sentencia = New System.Text.StringBuilder(String.Empty)
-        sentencia.Append("select  I.InfSe_Codigo, (InfSe_CodigoFicha + '  ' + InfSe_Descripcion) As Nombre,InfSeP_Medidor ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append("select  I.InfSe_Codigo, CONCAT(InfSe_CodigoFicha, '  ', InfSe_Descripcion) As Nombre,InfSeP_Medidor ")
+        Else
+            sentencia.Append("select  I.InfSe_Codigo, (InfSe_CodigoFicha + '  ' + InfSe_Descripcion) As Nombre,InfSeP_Medidor ")
+        End If
         sentencia.Append(" from INFRA_SERV I, INFRA_SERV_PREDIO IP  ")
         sentencia.Append("where ")
         sentencia.Append("I.InfSe_Codigo = IP.InfSe_Codigo and ")
@@ -138,7 +146,11 @@ Public Class Bdd_ModificacionUrbano
         Else
             sentencia.Append(" DesEd_CoefRur As coeficiente, ")
         End If
-        sentencia.Append("BloPr_Numero As bloque, (DesEd_CodigoFicha + '  ' + DesEd_Descripcion) As nombreLista  ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append("BloPr_Numero As bloque, CONCAT(DesEd_CodigoFicha, '  ', DesEd_Descripcion) As nombreLista  ")
+        Else
+            sentencia.Append("BloPr_Numero As bloque, (DesEd_CodigoFicha + '  ' + DesEd_Descripcion) As nombreLista  ")
+        End If
         sentencia.Append("from DESC_EDIF_BLOQUE EB, DESC_EDIFICACION E ")
         sentencia.Append("where ")
         sentencia.Append("EB.DesEd_Codigo = E.DesEd_Codigo and ")
