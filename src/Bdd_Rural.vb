@@ -86,8 +86,7 @@ Public Class Bdd_Rural
     Public Function sp_BorrarPredio()
         Dim Sentencia As New System.Text.StringBuilder(String.Empty)
         Sentencia.Append("delete from predio where pre_codigocatastral=?")
-        Dim Resultado
-        Return Resultado
+        Return Sentencia.ToString
     End Function
 
     ''' <summary>
@@ -202,7 +201,11 @@ Public Class Bdd_Rural
         Dim Sentencia As New System.Text.StringBuilder(String.Empty)
         ' The + joins the code and description into one label, and a null in either makes the
         ' label null. Parameters are the cadastral code, then the transfer type.
-        Sentencia.Append("SELECT (TraDo_CodigoFicha + '  ' + TraDo_Descripcion) as A from TRAS_DOMINIO_PREDIO TP, TRAS_DOMINIO T ")
+        If Nombrebdd = "MySQL" Then
+            Sentencia.Append("SELECT concat(TraDo_CodigoFicha, '  ', TraDo_Descripcion) as A from TRAS_DOMINIO_PREDIO TP, TRAS_DOMINIO T ")
+        Else
+            Sentencia.Append("SELECT (TraDo_CodigoFicha + '  ' + TraDo_Descripcion) as A from TRAS_DOMINIO_PREDIO TP, TRAS_DOMINIO T ")
+        End If
         Sentencia.Append("where TP.TraDo_Codigo = T.TraDo_Codigo ")
         Sentencia.Append("and Pre_CodigoCatastral=? ")
         Sentencia.Append("and  TraDo_Tipo=?")
@@ -279,7 +282,11 @@ Public Class Bdd_Rural
         Dim Sentencia As New System.Text.StringBuilder(String.Empty)
         ' The link table holds rows for more than one kind of property, so the second marker picks
         ' the kind. Parameters are the code, then the type.
-        Sentencia.Append("select  D.DesTe_Codigo, (DesTe_CodigoFicha + '  ' + DesTe_Descripcion) as Nombre ")
+        If Nombrebdd = "MySQL" Then
+            Sentencia.Append("select  D.DesTe_Codigo, concat(DesTe_CodigoFicha, '  ', DesTe_Descripcion) as Nombre ")
+        Else
+            Sentencia.Append("select  D.DesTe_Codigo, (DesTe_CodigoFicha + '  ' + DesTe_Descripcion) as Nombre ")
+        End If
         Sentencia.Append("from DESC_TERRENO D, DESC_TERRENO_PREDIO DP ")
         Sentencia.Append("where ")
         Sentencia.Append("D.DesTe_Codigo = DP.DesTe_Codigo and ")
@@ -292,7 +299,11 @@ Public Class Bdd_Rural
         Dim Sentencia As New System.Text.StringBuilder(String.Empty)
         ' Parameters are the cadastral code, then the property type, as in the land description
         ' query.
-        Sentencia.Append("select  I.InfSe_Codigo, (InfSe_CodigoFicha + '  ' + InfSe_Descripcion) as Nombre ")
+        If Nombrebdd = "MySQL" Then
+            Sentencia.Append("select  I.InfSe_Codigo, concat(InfSe_CodigoFicha, '  ', InfSe_Descripcion) as Nombre ")
+        Else
+            Sentencia.Append("select  I.InfSe_Codigo, (InfSe_CodigoFicha + '  ' + InfSe_Descripcion) as Nombre ")
+        End If
         Sentencia.Append(" from INFRA_SERV I, INFRA_SERV_PREDIO IP  ")
         Sentencia.Append("where ")
         Sentencia.Append("I.InfSe_Codigo = IP.InfSe_Codigo and ")
