@@ -126,7 +126,7 @@ Public Class Cat_ParamAdmDivPo
                     numfilas = ds.Table.Rows.Count
 
                     If numfilas = 0 Then 'guardamos nuevo parroq
-                        objlista.nuevaparro(Txt_Parrcod.Text, Txt_Cantoncod.Text, Txt_Parrnom.Text, "R")
+                        objlista.nuevaparro(Txt_Parrcod.Text, Txt_Cantoncod.Text, Txt_Parrnom.Text, Microsoft.VisualBasic.Left(cmb_tipoParroquia.Text, 1))
                         MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
                         Dim accion As Object = "Guardar Parroquia"
                         Dim descripcion As Object = "Realizó una inserción de nueva Parroquia - " + Txt_Parrcod.Text

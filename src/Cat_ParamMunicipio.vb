@@ -217,6 +217,15 @@ Public Class Cat_ParamMunicipio
             Try
                 Dim dt As New DataTable
                 dt = conex.EjecutaDataTable(bddp.sp_consultar_municipio)
+                ' Grabar y actualizar toman los mismos ocho valores, en este orden.
+                conex.agregaParametro("@ruc", OleDb.OleDbType.VarChar, Me.Txt_Ruc.Text.Trim)
+                conex.agregaParametro("@nombre", OleDb.OleDbType.VarChar, Me.Txt_Nombre.Text.Trim)
+                conex.agregaParametro("@direccion", OleDb.OleDbType.VarChar, Me.Txt_Direccion.Text.Trim)
+                conex.agregaParametro("@telefono", OleDb.OleDbType.VarChar, Me.Txt_Telefono.Text.Trim)
+                conex.agregaParametro("@fax", OleDb.OleDbType.VarChar, Me.Txt_Fax.Text.Trim)
+                conex.agregaParametro("@email", OleDb.OleDbType.VarChar, Me.Txt_email.Text.Trim)
+                conex.agregaParametro("@logo", OleDb.OleDbType.VarChar, ArchivoDestino)
+                conex.agregaParametro("@canton", OleDb.OleDbType.VarChar, Uc_DivPolitica3.txt_canton.Text.Trim)
                 ' An empty table means no municipality record exists yet, so one is inserted.
                 ' Otherwise the existing record is updated. Each branch writes its own audit
                 ' entry.

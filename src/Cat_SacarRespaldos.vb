@@ -69,6 +69,18 @@ Public Class Cat_SacarRespaldos
                         System.IO.File.Copy(Archivo, nombreZip)
                         zUtil.Comprimir(Archivo, nombreZip)
 
+                    ElseIf Nombrebdd = "MySQL" Then
+                        ' MariaDB no tiene BACKUP DATABASE: la base se vuelca en un archivo de
+                        ' sentencias que se comprime, como el de ACCESS, en RespCat_d_m_aaaa.zip.
+                        ' La carpeta se escribe con el separador del sistema en que corre.
+                        Dim carpeta As String = ruta.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
+                        System.IO.Directory.CreateDirectory(carpeta)
+                        Dim archivoSql As String = System.IO.Path.Combine(carpeta, "RespCat_" + Now.Day.ToString & "_" & Now.Month.ToString & "_" & Now.Year.ToString & ".sql")
+                        ado.TipoBDD = Nombrebdd
+                        ado.DataSource = servidor
+                        ado.Respaldar(archivoSql)
+                        zUtil.Comprimir(archivoSql, System.IO.Path.ChangeExtension(archivoSql, ".zip"))
+                        System.IO.File.Delete(archivoSql)
                     Else
                         Dim nombres() As String = { _
                                              "RespCat_", Now.Day.ToString, "_", Now.Month.ToString, "_", Now.Year.ToString _

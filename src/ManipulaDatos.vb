@@ -180,6 +180,44 @@ Namespace Global.ManipulaDatos
 
 #End Region
 
+#Region "Respaldos"
+
+        ''' <summary>
+        ''' Vuelca la base (tablas, vistas y datos) en un archivo de sentencias SQL, con
+        ''' MySqlBackup.NET.
+        ''' </summary>
+        Public Sub Respaldar(ByVal archivo As String)
+            Using cn As New MySqlConnection(CadenaConexion())
+                Using cmd As New MySqlCommand()
+                    cmd.Connection = cn
+                    cn.Open()
+                    Using mb As New MySqlBackup(cmd)
+                        ' len() es del esquema y queda en la base: su definición, escrita en modo
+                        ' MSSQL ("comillas dobles"), no se vuelve a leer en el modo del volcado.
+                        mb.ExportInfo.ExportFunctions = False
+                        mb.ExportToFile(archivo)
+                    End Using
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Ejecuta sobre la base un archivo escrito por Respaldar: deja las tablas como estaban.
+        ''' </summary>
+        Public Sub Restaurar(ByVal archivo As String)
+            Using cn As New MySqlConnection(CadenaConexion())
+                Using cmd As New MySqlCommand()
+                    cmd.Connection = cn
+                    cn.Open()
+                    Using mb As New MySqlBackup(cmd)
+                        mb.ImportFromFile(archivo)
+                    End Using
+                End Using
+            End Using
+        End Sub
+
+#End Region
+
         Private Function Llenar(ByVal cmd As MySqlCommand) As DataTable
             Dim tabla As New DataTable
             Using da As New MySqlDataAdapter(cmd)
