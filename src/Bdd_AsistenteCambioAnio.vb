@@ -27,6 +27,11 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_consultaDBAmeanio()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            ' Un parámetro: el nombre de la base.
+            sentencia.Append(" select schema_name from information_schema.schemata where schema_name = ? ")
+            Return sentencia.ToString()
+        End If
         sentencia.Append(" SELECT name FROM  ")
         sentencia.Append(" master.dbo.sysdatabases ")
         sentencia.Append(" WHERE ")
@@ -45,6 +50,10 @@ Public Class Bdd_AsistenteCambioAnio
         ' FILENAME on the server. The folder must therefore exist at that path on the server.
         ubicacion = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" CREATE DATABASE " & nombre)
+            Return sentencia.ToString()
+        End If
         sentencia.Append(" CREATE DATABASE [" & nombre & "] ON  ")
         sentencia.Append(" (NAME = N'" & nombre & "_Data', FILENAME = N'" & ubicacion & "\Microsoft SQL Server\MSSQL\data\" & nombre & "_Data.MDF', FILEGROWTH = 10%)")
         sentencia.Append(" LOG ON (NAME = N'" & nombre & "_Log', FILENAME = N'" & ubicacion & "\Microsoft SQL Server\MSSQL\data\" & nombre & "_Log.LDF', FILEGROWTH = 10%)")
@@ -60,6 +69,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_consultaTablaDbAMEanioPistas()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_consultaTablaMySQL("PISTA_AUDITORIA")
+        End If
         sentencia.Append(" select name from dbo.sysobjects ")
         sentencia.Append(" where")
         sentencia.Append(" id = object_id(N'[dbo].[PISTA_AUDITORIA]')")
@@ -68,6 +80,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_consultaTablaDbAMEaniotitulos_predio()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_consultaTablaMySQL("TITULOS_PREDIO")
+        End If
         sentencia.Append(" select name from dbo.sysobjects ")
         sentencia.Append(" where")
         sentencia.Append(" id = object_id(N'[dbo].[TITULOS_PREDIO]')")
@@ -100,6 +115,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_consultaTablaDbAMEaniotitulos_pagados()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_consultaTablaMySQL("TITULOS_PAGADOS")
+        End If
         sentencia.Append(" select name from dbo.sysobjects ")
         sentencia.Append(" where")
         sentencia.Append(" id = object_id(N'[dbo].[TITULOS_PAGADOS]')")
@@ -113,6 +131,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_creaTablaDbAMEaniotitulos_pagados()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_creaTablaMySQL("TITULOS_PAGADOS")
+        End If
         sentencia.Append(" CREATE TABLE [TITULOS_PAGADOS] ( ")
         sentencia.Append(" [Pre_CodigoCatastral] [varchar] (18) COLLATE Modern_Spanish_CI_AS NULL , ")
         sentencia.Append(" [TitPa_RUC] [varchar] (13) COLLATE Modern_Spanish_CI_AS NULL , ")
@@ -168,6 +189,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_creaTablaDbAMEaniotitulos_predio()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_creaTablaMySQL("TITULOS_PREDIO")
+        End If
         sentencia.Append(" CREATE TABLE [TITULOS_PREDIO] ( ")
         sentencia.Append(" [Pre_CodigoCatastral] [varchar] (18) COLLATE Modern_Spanish_CI_AS NULL , ")
         sentencia.Append(" [TitPr_RUC] [varchar] (13) COLLATE Modern_Spanish_CI_AS NULL , ")
@@ -270,6 +294,9 @@ Public Class Bdd_AsistenteCambioAnio
     Public Function sp_creaTablaDbAMEaniopistas()
         sentencia = New Text.StringBuilder(String.Empty)
         Dim nombre = "GarbeTro" & AñoTrabajo
+        If Nombrebdd = "MySQL" Then
+            Return sp_creaTablaMySQL("PISTA_AUDITORIA")
+        End If
         sentencia.Append(" CREATE TABLE PISTA_AUDITORIA ( ")
         sentencia.Append(" [PisAu_id] [int] NOT NULL ,")
         sentencia.Append(" [Usu_Codigo] [int] NULL ,")
@@ -322,7 +349,11 @@ Public Class Bdd_AsistenteCambioAnio
         sentencia.Append(" Pre_Numero as " & pref & "_numero, ")
         ' With the usual null handling of +, a null city or address makes the whole combined
         ' address null.
-        sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" concat(Pro_CiudadDomicilio, ' - ', Pro_DireccionDomicilio) as " & pref & "_direccPropietario, ")
+        Else
+            sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        End If
         sentencia.Append(" t.TitPr_ValTotalTerrPredio as " & pref & "_ValTotalTerrPredio , ")
         sentencia.Append(" t.TitPr_ValTotalEdifPredio as " & pref & "_ValTotalEdifPredio, ")
         sentencia.Append(" t.TitPr_ValCultivos as " & pref & "_ValCultivos , ")
@@ -377,7 +408,11 @@ Public Class Bdd_AsistenteCambioAnio
         sentencia.Append(" Nombre as " & pref & "_Nombres, ")
         sentencia.Append(" Calle as " & pref & "_Calle, ")
         sentencia.Append(" Pre_Numero as " & pref & "_numero, ")
-        sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" concat(Pro_CiudadDomicilio, ' - ', Pro_DireccionDomicilio) as " & pref & "_direccPropietario, ")
+        Else
+            sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        End If
         sentencia.Append(" t.TitPr_ValTotalTerrPredio as " & pref & "_ValTotalTerrPredio , ")
         sentencia.Append(" t.TitPr_ValTotalEdifPredio as " & pref & "_ValTotalEdifPredio, ")
         sentencia.Append(" t.TitPr_ValCultivos as " & pref & "_ValCultivos , ")
@@ -424,7 +459,11 @@ Public Class Bdd_AsistenteCambioAnio
         sentencia.Append(" Nombre as " & pref & "_Nombres, ")
         sentencia.Append(" Calle as " & pref & "_Calle, ")
         sentencia.Append(" Pre_Numero as " & pref & "_numero, ")
-        sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" concat(Pro_CiudadDomicilio, ' - ', Pro_DireccionDomicilio) as " & pref & "_direccPropietario, ")
+        Else
+            sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        End If
         sentencia.Append(" t.TitPa_ValTotalTerrPredio as " & pref & "_ValTotalTerrPredio , ")
         sentencia.Append(" t.TitPa_ValTotalEdifPredio as " & pref & "_ValTotalEdifPredio, ")
         sentencia.Append(" t.TitPa_ValCultivos as " & pref & "_ValCultivos , ")
@@ -469,7 +508,11 @@ Public Class Bdd_AsistenteCambioAnio
         sentencia.Append(" Nombre as " & pref & "_Nombres, ")
         sentencia.Append(" Calle as " & pref & "_Calle, ")
         sentencia.Append(" Pre_Numero as " & pref & "_numero, ")
-        sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" concat(Pro_CiudadDomicilio, ' - ', Pro_DireccionDomicilio) as " & pref & "_direccPropietario, ")
+        Else
+            sentencia.Append(" Pro_CiudadDomicilio + ' - ' +  Pro_DireccionDomicilio as " & pref & "_direccPropietario, ")
+        End If
         sentencia.Append(" t.TitPa_ValTotalTerrPredio as " & pref & "_ValTotalTerrPredio , ")
         sentencia.Append(" t.TitPa_ValTotalEdifPredio as " & pref & "_ValTotalEdifPredio, ")
         sentencia.Append(" t.TitPa_ValCultivos as " & pref & "_ValCultivos , ")
@@ -572,6 +615,49 @@ Public Class Bdd_AsistenteCambioAnio
     ''' Adds 2 to every building's construction age, with no filter. Running it twice adds 4, so an
     ''' age of 10 becomes 14 instead of 12.
     ''' </summary>
+    ''' <summary>
+    ''' MariaDB: la tabla en la base del año, GarbeTro seguida del año de trabajo. Un parámetro: el
+    ''' nombre de esa base.
+    ''' </summary>
+    Private Function sp_consultaTablaMySQL(ByVal tabla As String) As String
+        sentencia = New Text.StringBuilder(String.Empty)
+        sentencia.Append(" select table_name from information_schema.tables ")
+        sentencia.Append(" where table_schema = ? and table_name = '" & tabla & "'")
+        Return sentencia.ToString()
+    End Function
+    ''' <summary>
+    ''' MariaDB: la tabla de la base del año con las mismas columnas que la de la base de trabajo.
+    ''' </summary>
+    Private Function sp_creaTablaMySQL(ByVal tabla As String) As String
+        sentencia = New Text.StringBuilder(String.Empty)
+        sentencia.Append(" CREATE TABLE GarbeTro" & AñoTrabajo & "." & tabla & " LIKE " & tabla)
+        Return sentencia.ToString()
+    End Function
+    ''' <summary>
+    ''' Títulos del año en los estados pedidos, para los reportes del cierre. Tres parámetros: el
+    ''' año seguido de %, y dos estados (C y Q cobrados, E y N por cobrar).
+    ''' </summary>
+    Public Function sp_ReporteTitulos() As String
+        sentencia = New Text.StringBuilder(String.Empty)
+        sentencia.Append(" select TitPr_NumTitulo, Pre_CodigoCatastral, TitPr_Nombres, TitPr_ValorEmitido, ")
+        sentencia.Append(" TitPr_ValorTCobrado, TitPr_FechaRecaudacion, TitPr_Estado ")
+        sentencia.Append(" from SOLO_TITULOS ")
+        sentencia.Append(" where TitPr_NumTitulo like ? and TitPr_Estado in (?, ?) ")
+        sentencia.Append(" order by TitPr_NumTitulo ")
+        Return sentencia.ToString()
+    End Function
+    ''' <summary>
+    ''' Cierre de la emisión del año: títulos y valores por estado. Un parámetro: el año seguido de %.
+    ''' </summary>
+    Public Function sp_ReporteCierreEmision() As String
+        sentencia = New Text.StringBuilder(String.Empty)
+        sentencia.Append(" select TitPr_Estado, count(*) as Titulos, sum(TitPr_ValorEmitido) as Emitido, ")
+        sentencia.Append(" sum(TitPr_ValorTCobrado) as Cobrado ")
+        sentencia.Append(" from SOLO_TITULOS ")
+        sentencia.Append(" where TitPr_NumTitulo like ? ")
+        sentencia.Append(" group by TitPr_Estado ")
+        Return sentencia.ToString()
+    End Function
     Public Function sp_depreciacion() As String
         sentencia = New Text.StringBuilder(String.Empty)
 

@@ -68,4 +68,37 @@ Public Class ConfiguracionTests
         Assert.Equal(2, CInt(Consulta("select len('ab ')").Rows(0).Item(0)))
     End Sub
 
+    <Fact>
+    Public Sub Asistente_AvanzaElAñoYPasaLosNoCobradosACarteraVencida()
+        Dim cifrado = Consulta("select CoeDeE_Descripcion from PARAMETROS_GENERALES where CoeDeE_Codigo = '07'").Rows(0).Item(0)
+        Modulo.AñoTrabajo = "2026"
+        Consulta("insert into TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_Nombres, TitPr_RUC_CI, TitPr_Bomberos, TitPr_ValorEmitido, TitPr_NumTitulo, TitPr_Estado) values " & _
+                 "('0101', 'PEREZ JUAN', '1700000001', 1, 10, '20269001U', 'E'), ('0102', 'LOPEZ ANA', '1790000000001', 1, 20, '20269002U', 'C')")
+        Dim stb As New StatusBar
+        stb.Panels.AddRange(New StatusBarPanel() {New StatusBarPanel, New StatusBarPanel, New StatusBarPanel})
+        Dim frm As New CatCamA_Asistente(stb)
+        Try
+            frm.Show()
+            ConMensajes(Sub() Clic(frm, "btn_grabar"))
+            Assert.Equal("2027", Modulo.AñoTrabajo)
+            Assert.Equal("Año de Emisión: 2027", stb.Panels(2).Text)
+            Dim año = Consulta("select CoeDeE_Descripcion from PARAMETROS_GENERALES where CoeDeE_Codigo = '07'").Rows(0).Item(0)
+            Assert.Equal("2027", New Clas_encriptar().DesEncriptar(año, "0"))
+            Dim cartera = Consulta("select CarVe_NumTitulo, CarVe_CI, CarVe_Nombres from CARTERA_VENCIDA where CarVe_NumTitulo like '2026%'")
+            Assert.Equal(1, cartera.Rows.Count)
+            Assert.Equal("20269001U", cartera.Rows(0).Item(0))
+            Assert.Equal("1700000001", cartera.Rows(0).Item(1))
+            Assert.Equal(0, CInt(Consulta("select count(*) from TITULOS_PREDIO where TitPr_NumTitulo like '2026%'").Rows(0).Item(0)))
+            Assert.Equal(2, CInt(Consulta("select count(*) from GarbeTro2026.TITULOS_PREDIO").Rows(0).Item(0)))
+            Assert.True(Ctl(frm, "btn_cerrar").Enabled)
+        Finally
+            frm.Close()
+            Consulta("update PARAMETROS_GENERALES set CoeDeE_Descripcion = ? where CoeDeE_Codigo = '07'", cifrado)
+            Consulta("delete from CARTERA_VENCIDA where CarVe_NumTitulo like '2026%'")
+            Consulta("delete from TITULOS_PREDIO where TitPr_NumTitulo like '2026%'")
+            Consulta("drop database if exists GarbeTro2026")
+            Modulo.AñoTrabajo = "2026"
+        End Try
+    End Sub
+
 End Class
