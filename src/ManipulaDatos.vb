@@ -209,8 +209,14 @@ Namespace Global.ManipulaDatos
                 Using cmd As New MySqlCommand()
                     cmd.Connection = cn
                     cn.Open()
+                    ' El volcado escapa las comillas con \ y nombra con `comillas`: se lee sin el
+                    ' modo MSSQL ni NO_BACKSLASH_ESCAPES del servidor.
+                    cmd.CommandText = "SET SESSION sql_mode = 'NO_AUTO_VALUE_ON_ZERO'"
+                    cmd.ExecuteNonQuery()
                     Using mb As New MySqlBackup(cmd)
+                        mb.ImportInfo.IgnoreSqlError = False
                         mb.ImportFromFile(archivo)
+                        If mb.LastError IsNot Nothing Then Throw mb.LastError
                     End Using
                 End Using
             End Using
