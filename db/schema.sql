@@ -416,6 +416,21 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
 
 -- ==== Tablas: Tesorería: cobro de títulos ====
 
+-- Tasas mensuales en porcentaje por año y mes; la mora guarda la tasa del año en el mes '00'.
+CREATE TABLE INTERES_MORA (
+    IntMo_Año varchar(4) NOT NULL,
+    IntMo_Mes varchar(2) NOT NULL,
+    IntMo_Valor numeric(18, 4) NULL,
+    PRIMARY KEY (IntMo_Año, IntMo_Mes)
+);
+
+CREATE TABLE INTERES_FINANCIAMIENTO (
+    IntFi_Año varchar(4) NOT NULL,
+    IntFi_Mes varchar(2) NOT NULL,
+    IntFi_Valor numeric(18, 4) NULL,
+    PRIMARY KEY (IntFi_Año, IntFi_Mes)
+);
+
 -- ==== Tablas: Tesorería: reportes y cierres ====
 
 -- ==== Tablas: Reportes de catastro ====

@@ -180,4 +180,138 @@ Partial Public Class Bdd_Tesoreria
 
     End Function
 
+#Region " Cobro de títulos "
+    ''' <summary>
+    ''' Contribuyente de cada título de la cartera vencida, como tabla derivada: NumTitulo, Nombre,
+    ''' RUC_CI y Propietario ('N' con cédula, 'J' con RUC). El llamador le pone el alias.
+    ''' </summary>
+    Public Function VISTA_CARTERA_N_J() As String
+        Dim vista As New StringBuilder(String.Empty)
+        vista.Append(" (select CarVe_NumTitulo as NumTitulo, CarVe_Nombres as Nombre, ")
+        vista.Append(" case when CarVe_RUC is null or CarVe_RUC = '' or CarVe_RUC = '0000000000000' then CarVe_CI else CarVe_RUC end as RUC_CI, ")
+        vista.Append(" case when CarVe_RUC is null or CarVe_RUC = '' or CarVe_RUC = '0000000000000' then 'N' else 'J' end as Propietario ")
+        vista.Append(" from CARTERA_VENCIDA) ")
+        Return vista.ToString
+    End Function
+
+    ''' <summary>
+    ''' Un parámetro general por su código: código, descripción y valor (columnas 0, 1 y 2).
+    ''' </summary>
+    Public ReadOnly Property sp_ConsultaImpuestos() As String
+        Get
+            sentencia = New StringBuilder(String.Empty)
+            sentencia.Append(" select CoeDeE_Codigo, CoeDeE_Descripcion, CoeDeE_Valor from PARAMETROS_GENERALES ")
+            sentencia.Append(" where CoeDeE_Codigo = ? ")
+            Return sentencia.ToString
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Avalúo e impuesto del título vigente de un predio (un parámetro, la clave catastral), en el
+    ''' orden que lee el certificado: 1 terreno, 2 edificación, 3 y 5 otras inversiones, 4 valor
+    ''' comercial, 6 cultivos, 7 número de título, 8 tasa administrativa, 9 impuesto, 10 solar no
+    ''' edificado, 11 bomberos, 12 valor emitido y 13 fecha de emisión. Los tres números del
+    ''' certificado no cambian la consulta.
+    ''' </summary>
+    Public Function sp_ConsultaAvaluos(ByVal desde As Integer, ByVal hasta As Integer, ByVal orden As Integer) As String
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" select Pre_CodigoCatastral, TitPr_ValTotalTerrPredio, TitPr_ValTotalEdifPredio, ")
+        sentencia.Append(" TitPr_ValOtrasInver, TitPr_ValComerPredio, TitPr_ValObrasInter, TitPr_ValCultivos, ")
+        sentencia.Append(" TitPr_NumTitulo, TitPr_TasaAdministrativa, TitPr_IPU, TitPr_SolNoEdif, TitPr_Bomberos, ")
+        sentencia.Append(" TitPr_ValorEmitido, TitPr_FechaEmision ")
+        sentencia.Append(" from TITULOS_PREDIO where Pre_CodigoCatastral = ? ")
+        sentencia.Append(" order by TitPr_NumTitulo desc ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' Títulos de la cartera vencida con las columnas de sp_ConsultaTitulos (0 a 32) y luego los
+    ''' rubros propios de la cartera (33 a 39), valor1 y valor2. principal como en
+    ''' sp_ConsultaTitulos; "PREDIO" toma todos los títulos de una clave. Después van los dos estados.
+    ''' </summary>
+    Public Function sp_ConsultaCartera(ByVal principal As String) As String
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" SELECT CV.Pre_CodigoCatastral, Sitio, Calle, Pre_Numero, Nombre, RUC_CI, '' as Pro_CiudadDomicilio, ")
+        sentencia.Append(" CarVe_direccPropietario as Pro_DireccionDomicilio, '' as Domin, CarVe_NumTitulo, CarVe_ValTotalTerrPredio, ")
+        sentencia.Append(" CarVe_ValTotalEdifPredio, (CarVe_ValCultivos+CarVe_ValForestales+CarVe_ValObrasInter+CarVe_ValOtrasInver) as ValOtrasInversiones, ")
+        sentencia.Append(" CarVe_ValComerPredio, CarVe_RebajaHipotec, CarVe_BaseImponible, CarVe_IPU, CarVe_TasaAdministrativa, ")
+        sentencia.Append(" CarVe_Bomberos, CarVe_SolNoEdif, CarVe_SNERecargo, CarVe_ConstObsoleta, CarVe_ValorEmitido, CarVe_FechaEmision, ")
+        sentencia.Append(" 0 as CarVe_Descuento, 0 as CarVe_Recargo, CarVe_Interes, CarVe_ValorTCobrado, CarVe_FechaRecaudacion, CarVe_Estado, ")
+        sentencia.Append(" CarVe_TituloGral, case when right(CarVe_NumTitulo,1) = 'R' then 'Rural' else 'Urbano' end as tipoPredio, ")
+        sentencia.Append(" left(CarVe_NumTitulo,4) as Año, CarVe_Magisterio, CarVe_MedicinaRural, CarVe_EducacionElemental, ")
+        sentencia.Append(" CarVe_EstablecEducativos, CarVe_ViviendaRural, CarVe_OtrosAdicionales, CarVe_RecoleccionBasura, ")
+        sentencia.Append(" CarVe_Valor1 as valor1, CarVe_Valor2 as valor2 ")
+        sentencia.Append(" FROM CARTERA_VENCIDA CV JOIN " + VISTA_CARTERA_N_J() + " VC ON (CV.CarVe_NumTitulo = VC.NumTitulo) ")
+        sentencia.Append(" LEFT JOIN " + UbicacionesPredio() + " P ON (CV.Pre_CodigoCatastral = P.Pre_CodigoCatastral) ")
+        Select Case principal
+            Case "NOMBRE"
+                sentencia.Append(" WHERE Nombre=? ")
+            Case "CEDULA"
+                sentencia.Append(" WHERE RUC_CI=? ")
+            Case "AMBOS"
+                sentencia.Append(" WHERE (RUC_CI=? OR Nombre=?) ")
+            Case "CLAVE"
+                sentencia.Append(" WHERE CV.Pre_CodigoCatastral=? AND CarVe_NumTitulo=? ")
+            Case Else
+                sentencia.Append(" WHERE CV.Pre_CodigoCatastral=? ")
+        End Select
+        sentencia.Append(" AND (CarVe_Estado=? OR CarVe_Estado=?) ")
+        sentencia.Append(" ORDER BY CarVe_NumTitulo ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' El título de un predio para las pantallas de cobro: 0 clave, 1 número, 2 a 8 avalúos,
+    ''' 9 base imponible, 10 impuesto, 11 solar no edificado, 12 tasa administrativa, 13 bomberos,
+    ''' 14 valor emitido, 15 fecha de emisión, 16 estado, 17 rebaja hipotecaria, 18 construcción
+    ''' obsoleta, 19 recargo del solar no edificado, 20 a 25 contribuyente y ubicación, 26 y 27
+    ''' valores adicionales, 28 a 32 lo cobrado. Parámetros: clave, año y dos estados.
+    ''' </summary>
+    Public Function sp_ConsultaTituloPredio() As String
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" SELECT T.Pre_CodigoCatastral, TitPr_NumTitulo, TitPr_ValTotalTerrPredio, TitPr_ValTotalEdifPredio, ")
+        sentencia.Append(" TitPr_ValCultivos, TitPr_ValForestales, TitPr_ValOtrasInver, TitPr_ValObrasInter, TitPr_ValComerPredio, ")
+        sentencia.Append(" TitPr_BaseImponible, TitPr_IPU, TitPr_SolNoEdif, TitPr_TasaAdministrativa, TitPr_Bomberos, ")
+        sentencia.Append(" TitPr_ValorEmitido, TitPr_FechaEmision, TitPr_Estado, TitPr_RebajaHipotec, TitPr_ConstObsoleta, ")
+        sentencia.Append(" TitPr_SNERecargo, TitPr_Nombres, TitPr_RUC_CI, TitPr_DireccionCont, Sitio, Calle, Pre_Numero, ")
+        sentencia.Append(" TitPr_Valor1, TitPr_Valor2, TitPr_Descuento, TitPr_Recargo, TitPr_Interes, TitPr_ValorTCobrado, ")
+        sentencia.Append(" TitPr_FechaRecaudacion ")
+        sentencia.Append(" FROM TITULOS_PREDIO T LEFT JOIN " + UbicacionesPredio() + " P ON (T.Pre_CodigoCatastral = P.Pre_CodigoCatastral) ")
+        sentencia.Append(" WHERE T.Pre_CodigoCatastral=? AND left(TitPr_NumTitulo,4)=? ")
+        sentencia.Append(" AND (TitPr_Estado=? OR TitPr_Estado=?) ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' Títulos del mismo contribuyente (nombre o RUC/CI) y tipo de predio, en las 28 columnas que
+    ''' leen las grillas de otras propiedades: 0 clave, 1 calle, 3 total a pagar, 4 número, 5 estado,
+    ''' 6 impuesto, 7 valor emitido, 22 a 24 descuento, recargo e interés, 26 selección. Parámetros:
+    ''' nombre, RUC/CI, letra del tipo (U o R), año y dos estados.
+    ''' </summary>
+    Public Function sp_ConsultaOtrosTitulos() As String
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" SELECT T.Pre_CodigoCatastral, Calle, TitPr_Tipo as Tipo, TitPr_ValorTCobrado, TitPr_NumTitulo, ")
+        sentencia.Append(" TitPr_Estado, TitPr_IPU, TitPr_ValorEmitido, TitPr_ValTotalTerrPredio, TitPr_ValTotalEdifPredio, ")
+        sentencia.Append(" TitPr_ValCultivos, TitPr_ValForestales, TitPr_ValOtrasInver, TitPr_ValObrasInter, TitPr_ValComerPredio, ")
+        sentencia.Append(" TitPr_BaseImponible, TitPr_SolNoEdif, TitPr_TasaAdministrativa, TitPr_Bomberos, TitPr_FechaEmision, ")
+        sentencia.Append(" TitPr_RebajaHipotec, TitPr_ConstObsoleta, TitPr_Descuento, TitPr_Recargo, TitPr_Interes, ")
+        sentencia.Append(" TitPr_SNERecargo, '0' as Seleccion, TitPr_TituloGral ")
+        sentencia.Append(" FROM TITULOS_PREDIO T LEFT JOIN " + UbicacionesPredio() + " P ON (T.Pre_CodigoCatastral = P.Pre_CodigoCatastral) ")
+        sentencia.Append(" WHERE (TitPr_Nombres=? OR TitPr_RUC_CI=?) AND RIGHT(TitPr_NumTitulo,1)=? ")
+        sentencia.Append(" AND left(TitPr_NumTitulo,4)=? AND (TitPr_Estado=? OR TitPr_Estado=?) ")
+        sentencia.Append(" ORDER BY T.Pre_CodigoCatastral ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' Sitio (ubicación padre de cuatro caracteres), calle y número de cada predio.
+    ''' </summary>
+    Private Function UbicacionesPredio() As String
+        Return " (select C.Pre_CodigoCatastral, S.Ubi_Descripcion As Sitio, C.Ubi_Descripcion As Calle, Pre_Numero " & _
+               " from (select Pre_CodigoCatastral, Ubi_Descripcion, U.Ubi_CodigoPadre, Pre_Numero from UBICACION U, PREDIO P " & _
+               " where U.Ubi_Codigo = P.Ubi_Codigo) as C, (select Ubi_Descripcion, U.Ubi_codigo from UBICACION U " & _
+               " where len(U.Ubi_Codigo) = 4) AS S where C.Ubi_CodigoPadre = S.Ubi_Codigo) "
+    End Function
+#End Region
+
 End Class

@@ -1,0 +1,336 @@
+Imports ManipulaDatos
+Imports CrystalDecisions.CrystalReports.Engine
+
+''' <summary>
+''' Títulos de crédito en tesorería: descuentos, recargos e intereses del cobro, marca, desmarca y
+''' baja de títulos, y los títulos de Crystal que se imprimen.
+''' </summary>
+Public Class Clas_Titulo
+
+    ''' <summary>
+    ''' Lo que dio el último CalcularDescRec: descuento y recargo de los dos dividendos juntos e
+    ''' interés por mora.
+    ''' </summary>
+    Public _descuento, _recargo, _interes As Double
+    ''' <summary>
+    ''' "URBANO" o "RURAL": cambia el informe y el texto del impuesto del título.
+    ''' </summary>
+    Public tipoUR As String = ""
+    ''' <summary>
+    ''' Nombres de los valores adicionales 1 y 2 del tipo de predio (CargaParam).
+    ''' </summary>
+    Public valor1, valor2 As String
+
+    Private Objbdd As New Bdd_Tesoreria
+
+    ''' <summary>
+    ''' Descuento al impuesto por quincena de enero a junio (COOTAD, art. 512), en porcentaje.
+    ''' </summary>
+    Private Shared ReadOnly DescuentoQuincena() As Double = {10, 9, 8, 7, 6, 5, 4, 3, 3, 2, 2, 1}
+    ''' <summary>
+    ''' Recargo anual al impuesto desde julio, y el descuento del dividendo rural pagado hasta 15
+    ''' días antes de su vencimiento (1 de marzo y 1 de septiembre), en porcentaje.
+    ''' </summary>
+    Private Const RecargoAnual As Double = 10
+    Private Const DescuentoDividendo As Double = 10
+
+    Private Function Conexion() As ado
+        Dim con As New ado
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        Return con
+    End Function
+
+    ''' <summary>
+    ''' Carga en valor1 y valor2 los nombres de los valores adicionales: códigos 0213 y 0214 para
+    ''' urbano, 0215 y 0216 para rural (tipo "Rural" o "RURAL").
+    ''' </summary>
+    Public Sub CargaParam(ByVal tipo As String)
+        Dim codigo As Integer = If(tipo.ToUpper = "RURAL", 215, 213)
+        valor1 = NombreParametro("0" & codigo)
+        valor2 = NombreParametro("0" & (codigo + 1))
+    End Sub
+
+    Private Function NombreParametro(ByVal codigo As String) As String
+        Dim con As ado = Conexion()
+        con.agregaParametro("@Codigo", OleDb.OleDbType.VarChar, codigo)
+        Dim dt As DataTable = con.EjecutaDataTable(Objbdd.sp_ConsultaImpuestos)
+        If dt.Rows.Count = 0 Then Return ""
+        Return DatoNulo(dt.Rows(0).Item(1))
+    End Function
+
+#Region " Descuentos, recargos e intereses "
+    ''' <summary>
+    ''' Descuento o recargo del título a la fecha de pago. Devuelve una matriz: la fila 0 es el pago
+    ''' anual urbano o el primer dividendo rural, la fila 1 el segundo dividendo; en cada fila la
+    ''' columna 0 es el valor y la 1 "D" (descuento), "R" (recargo) o "". El urbano descuenta por
+    ''' quincena de enero a junio y recarga desde julio 10% anual por mes. El rural parte el impuesto
+    ''' en dos dividendos (1 de marzo y 1 de septiembre): 10% de descuento si se paga hasta 15 días
+    ''' antes, y recargo del 10% anual por mes o fracción de atraso. Un título de un año anterior
+    ''' (año, vacío es el año de trabajo) no tiene descuento ni recargo sino interés por mora.
+    ''' </summary>
+    Public Function CalcularDescRec(ByVal impuesto As Object, ByVal emitido As Object, ByVal tipo As String, ByVal fecha As Object, ByVal año As String) As Object(,)
+        Dim res(2, 2) As Object
+        Dim dia As Date = CDate(fecha)
+        Dim ipu As Double = CDbl(DatoACero(impuesto))
+        Dim i As Integer
+        For i = 0 To 2
+            res(i, 0) = 0.0
+            res(i, 1) = ""
+        Next
+        _descuento = 0
+        _recargo = 0
+        _interes = 0
+        If año = "" Then año = AñoTrabajo
+        If CInt(año) < dia.Year Then
+            _interes = InteresMora(CDbl(DatoACero(emitido)), CInt(año), dia)
+            Return res
+        End If
+        If tipo.ToUpper = "RURAL" Then
+            Dim mitades() As Double = Division(ipu)
+            Dim vence() As Date = {New Date(dia.Year, 3, 1), New Date(dia.Year, 9, 1)}
+            For i = 0 To 1
+                If dia <= vence(i).AddDays(-15) Then
+                    PonerValor(res, i, mitades(i) * DescuentoDividendo / 100, "D")
+                ElseIf dia > vence(i) Then
+                    Dim meses As Integer = (dia.Year - vence(i).Year) * 12 + dia.Month - vence(i).Month + If(dia.Day > 1, 1, 0)
+                    PonerValor(res, i, mitades(i) * RecargoAnual / 12 * meses / 100, "R")
+                End If
+            Next
+        ElseIf dia.Month <= 6 Then
+            PonerValor(res, 0, ipu * DescuentoQuincena((dia.Month - 1) * 2 + If(dia.Day > 15, 1, 0)) / 100, "D")
+        Else
+            PonerValor(res, 0, ipu * Math.Round(RecargoAnual / 12 * (dia.Month - 6), 2) / 100, "R")
+        End If
+        Return res
+    End Function
+
+    Private Sub PonerValor(ByVal res(,) As Object, ByVal fila As Integer, ByVal valor As Double, ByVal tipo As String)
+        valor = Math.Round(valor, 2)
+        res(fila, 0) = valor
+        res(fila, 1) = tipo
+        If tipo = "D" Then _descuento += valor Else _recargo += valor
+    End Sub
+
+    ''' <summary>
+    ''' Interés por mora de un título del año dado: por cada mes o fracción desde enero del año
+    ''' siguiente hasta la fecha de pago, el valor emitido por la tasa mensual del año de ese mes
+    ''' (INTERES_MORA, mes '00'). Un año sin tasa no suma.
+    ''' </summary>
+    Private Function InteresMora(ByVal emitido As Double, ByVal año As Integer, ByVal dia As Date) As Double
+        Dim tasas As DataTable = New Clas_IntMensual().cargar_tabla_mora()
+        Dim porcentaje As Double = 0
+        For Each fila As DataRow In tasas.Rows
+            Dim añoTasa As Integer = CInt(fila.Item(0))
+            If añoTasa > año And añoTasa < dia.Year Then
+                porcentaje += CDbl(DatoACero(fila.Item(2))) * 12
+            ElseIf añoTasa = dia.Year Then
+                porcentaje += CDbl(DatoACero(fila.Item(2))) * dia.Month
+            End If
+        Next
+        Return Math.Round(emitido * porcentaje / 100, 2)
+    End Function
+#End Region
+
+#Region " Marca, desmarca y baja "
+    ''' <summary>
+    ''' Graba el estado y lo cobrado de un título (sp_MarcaDesmarcaTitulo): MD 1 graba además sus
+    ''' nueve valores (base imponible a recargo del solar no edificado). La fecha vacía queda nula y
+    ''' el título general vacío es el mismo número de título.
+    ''' </summary>
+    Public Sub MarcarDesmarcaTitulo(ByVal clave As String, ByVal descuento As String, ByVal recargo As String, ByVal interes As String, ByVal totalCobrado As String, ByVal fecha As String, ByVal estado As String, ByVal numTitulo As String, ByVal MD As Integer, _
+                                    Optional ByVal baseImponible As String = "", Optional ByVal rebajaHipotec As String = "", Optional ByVal ipu As String = "", Optional ByVal solNoEdif As String = "", Optional ByVal tasaAdministrativa As String = "", _
+                                    Optional ByVal constObsoleta As String = "", Optional ByVal bomberos As String = "", Optional ByVal valorEmitido As String = "", Optional ByVal sneRecargo As String = "", Optional ByVal tituloGral As String = "")
+        Dim con As ado = Conexion()
+        con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, estado)
+        For Each valor As String In New String() {descuento, recargo, interes, totalCobrado}
+            con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
+        Next
+        con.agregaParametro("@Fecha", OleDb.OleDbType.Date, If(fecha = "", CObj(DBNull.Value), CDate(fecha)))
+        If MD = 1 Then
+            For Each valor As String In New String() {baseImponible, rebajaHipotec, ipu, solNoEdif, tasaAdministrativa, constObsoleta, bomberos, valorEmitido, sneRecargo}
+                con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
+            Next
+        End If
+        con.agregaParametro("@TituloGral", OleDb.OleDbType.VarChar, If(tituloGral = "", numTitulo, tituloGral))
+        con.agregaParametro("@Clave", OleDb.OleDbType.VarChar, clave)
+        con.agregaParametro("@NumTitulo", OleDb.OleDbType.VarChar, numTitulo)
+        con.EjecutaNonQuery(Objbdd.sp_MarcaDesmarcaTitulo(MD))
+    End Sub
+
+    ''' <summary>
+    ''' Títulos de una clave y un número en las columnas de sp_ConsultaTitulos: tipo 0 los títulos
+    ''' del predio, 1 y 2 la cartera vencida. Sin estados busca los emitidos ("E" y "N").
+    ''' </summary>
+    Public Function fnc_CargarBaja(ByVal titulo As String, ByVal tipo As Integer, ByVal clave As String, ByVal estado1 As String, ByVal estado2 As String) As DataTable
+        Dim con As ado = Conexion()
+        Dim sql As String
+        If tipo = 0 Then
+            sql = Objbdd.sp_ConsultaTitulos("CLAVE", If(titulo.EndsWith("R"), "Rural", "Urbano"), "", Left(titulo, 4))
+        Else
+            sql = Objbdd.sp_ConsultaCartera("CLAVE")
+        End If
+        con.agregaParametro("@Clave", OleDb.OleDbType.VarChar, clave)
+        con.agregaParametro("@Titulo", OleDb.OleDbType.VarChar, titulo)
+        con.agregaParametro("@Estado1", OleDb.OleDbType.VarChar, If(estado1 = "", "E", estado1))
+        con.agregaParametro("@Estado2", OleDb.OleDbType.VarChar, If(estado2 = "", "N", estado2))
+        Return con.EjecutaDataTable(sql)
+    End Function
+
+    ''' <summary>
+    ''' Cambia el estado de un título con sp_CambioEstadoTitPr, o con sp_CambioEstadoCarVe si es de
+    ''' la cartera ("CARTERA" o "CARTERAANT"). Descuento, recargo, interés y total salen de las
+    ''' columnas 24 a 27 de la fila del título en dt. tipoTransaccion: "BAJA" graba la observación,
+    ''' "COBRO" la fecha y el título general, "DESMARCA" borra la fecha.
+    ''' </summary>
+    Public Sub fnc_CambioEstado(ByVal dt As DataTable, ByVal nuevoEstado As String, ByVal tipoTransaccion As String, ByVal tipoReporte As String, ByVal observacion As String, ByVal clave As String, ByVal titulo As String, ByVal tituloGral As String)
+        Dim fila As DataRow = dt.Rows(0)
+        For Each f As DataRow In dt.Rows
+            If DatoNulo(f.Item(9)) = titulo Then fila = f
+        Next
+        Dim cartera As Boolean = tipoReporte.StartsWith("CARTERA")
+        Dim con As ado = Conexion()
+        con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, nuevoEstado)
+        For i As Integer = If(cartera, 26, 24) To 27
+            con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(fila.Item(i))))
+        Next
+        If tipoTransaccion <> "DESMARCA" Then con.agregaParametro("@Fecha", OleDb.OleDbType.Date, Now)
+        Select Case tipoTransaccion
+            Case "BAJA"
+                con.agregaParametro("@Observacion", OleDb.OleDbType.VarChar, observacion)
+            Case Else
+                con.agregaParametro("@TituloGral", OleDb.OleDbType.VarChar, If(tituloGral = "", titulo, tituloGral))
+        End Select
+        con.agregaParametro("@Clave", OleDb.OleDbType.VarChar, clave)
+        con.agregaParametro("@Titulo", OleDb.OleDbType.VarChar, titulo)
+        If cartera Then
+            con.EjecutaNonQuery(Objbdd.sp_CambioEstadoCarVe(tipoTransaccion))
+        Else
+            con.EjecutaNonQuery(Objbdd.sp_CambioEstadoTitPr(tipoTransaccion))
+        End If
+    End Sub
+#End Region
+
+#Region " Informes de títulos "
+    ''' <summary>
+    ''' Tabla de datos de los títulos que reciben los informes: una fila por título.
+    ''' </summary>
+    Private Function TablaTitulos() As DataTable
+        Dim dt As New DataTable("Titulos")
+        For Each columna As String In New String() {"NumTitulo", "ClaveCatastral", "FechaEmision", "FechaRecaudacion", "Hora", "Contribuyente", "RUC_CI", _
+                "Direccion", "Sitio", "Calle", "Numero", "ValorTerreno", "ValorConstruccion", "ValorOInversiones", "ValorPropiedad", "BaseImponible", _
+                "RebajaHipotec", "IPU", "ServAdministrativos", "SNE", "Bomberos", "ValorEmitido", "Descuento", "Recargo", "Interes", "TotalCobrado", _
+                "ConstObsoleta", "RecargoSNE", "Valor1", "Valor2"}
+            dt.Columns.Add(columna)
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' El informe del tipo de título con sus datos y parámetros: Crp_TituloCartera para la
+    ''' cartera, si no el urbano o el rural según tipoUR.
+    ''' </summary>
+    Private Function Informe(ByVal dt As DataTable, ByVal sello As String, ByVal anulado As String, Optional ByVal cartera As Boolean = False) As ReportDocument
+        Dim rep As ReportDocument
+        If cartera Then
+            rep = New Crp_TituloCartera
+        ElseIf tipoUR.ToUpper = "RURAL" Then
+            rep = New Crp_TituloRuralUnificado
+        Else
+            rep = New Crp_TituloUrbanoUnificado
+        End If
+        CargaParam(If(tipoUR = "", "URBANO", tipoUR))
+        rep.SetDataSource(dt)
+        rep.SetParameterValue("Param_Municipio", NombreMunicipio)
+        rep.SetParameterValue("Param_TipoImpuesto", If(tipoUR.ToUpper = "RURAL", "IMPUESTO PREDIAL RURAL", "IMPUESTO PREDIAL URBANO"))
+        rep.SetParameterValue("Param_Anulado", anulado)
+        rep.SetParameterValue("Param_Imprimir", sello)
+        rep.SetParameterValue("param_valor1", valor1)
+        rep.SetParameterValue("param_valor2", valor2)
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Título de un predio con los valores de la pantalla. sello va al parámetro Param_Imprimir y
+    ''' anulado a Param_Anulado.
+    ''' </summary>
+    Public Function EjecutaRepTitulo(ByVal numTitulo As String, ByVal clave As String, ByVal fechaEmision As String, ByVal fechaRecaudacion As String, ByVal hora As String, _
+                                     ByVal contribuyente As String, ByVal rucCi As String, ByVal direccion As String, ByVal sitio As String, ByVal calle As String, _
+                                     ByVal numero As String, ByVal valorTerreno As String, ByVal valorConstruccion As String, ByVal valorOInversiones As String, ByVal valorPropiedad As String, _
+                                     ByVal baseImponible As String, ByVal rebajaHipotec As String, ByVal ipu As String, ByVal servAdministrativos As String, ByVal sne As String, _
+                                     ByVal bomberos As String, ByVal valorEmitido As String, ByVal descuento As String, ByVal recargo As String, ByVal interes As String, _
+                                     ByVal totalCobrado As String, ByVal sello As String, ByVal constObsoleta As String, ByVal recargoSNE As String, ByVal valor1Val As String, _
+                                     ByVal valor2Val As String, ByVal anulado As String) As Object
+        Dim dt As DataTable = TablaTitulos()
+        dt.Rows.Add(numTitulo, clave, fechaEmision, fechaRecaudacion, hora, contribuyente, rucCi, direccion, sitio, calle, numero, valorTerreno, valorConstruccion, _
+                    valorOInversiones, valorPropiedad, baseImponible, rebajaHipotec, ipu, servAdministrativos, sne, bomberos, valorEmitido, descuento, recargo, _
+                    interes, totalCobrado, constObsoleta, recargoSNE, valor1Val, valor2Val)
+        Return Informe(dt, sello, anulado)
+    End Function
+
+    ''' <summary>
+    ''' Un título por fila de DT_OTROS (las 28 columnas de sp_ConsultaOtrosTitulos) con el
+    ''' contribuyente y la fecha de la pantalla.
+    ''' </summary>
+    Public Function EjecutaRepTituloVarios(ByVal DT_OTROS As DataTable, ByVal fechaRecaudacion As String, ByVal hora As String, ByVal contribuyente As String, ByVal rucCi As String, _
+                                           ByVal direccion As String, ByVal sitio As String, ByVal calle As String, ByVal numero As String, ByVal sello As String, _
+                                           ByVal anulado As String, ByVal tituloGral As String) As Object
+        Dim dt As DataTable = TablaTitulos()
+        For Each f As DataRow In DT_OTROS.Rows
+            dt.Rows.Add(f(4), f(0), f(19), fechaRecaudacion, hora, contribuyente, rucCi, direccion, sitio, f(1), numero, f(8), f(9), _
+                        CDbl(DatoACero(f(10))) + CDbl(DatoACero(f(11))) + CDbl(DatoACero(f(12))) + CDbl(DatoACero(f(13))), f(14), f(15), f(20), f(6), f(17), f(16), _
+                        f(18), f(7), f(22), f(23), f(24), f(3), f(21), f(25), "", "")
+        Next
+        Dim rep As ReportDocument = Informe(dt, sello, anulado)
+        rep.SetParameterValue("Param_TituloGral", tituloGral)
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Título unificado: el detalle de los títulos de DT_OTROS bajo el número y los totales de la
+    ''' pantalla.
+    ''' </summary>
+    Public Function EjecutaRepTituloUnificado(ByVal numTitulo As String, ByVal clave As String, ByVal fechaEmision As String, ByVal fechaRecaudacion As String, ByVal hora As String, _
+                                              ByVal contribuyente As String, ByVal rucCi As String, ByVal direccion As String, ByVal sitio As String, ByVal calle As String, _
+                                              ByVal numero As String, ByVal valorTerreno As String, ByVal valorConstruccion As String, ByVal valorOInversiones As String, ByVal valorPropiedad As String, _
+                                              ByVal baseImponible As String, ByVal rebajaHipotec As String, ByVal ipu As String, ByVal servAdministrativos As String, ByVal sne As String, _
+                                              ByVal bomberos As String, ByVal valorEmitido As String, ByVal descuento As String, ByVal recargo As String, ByVal interes As String, _
+                                              ByVal totalCobrado As String, ByVal sello As String, ByVal constObsoleta As String, ByVal recargoSNE As String, ByVal anulado As String, _
+                                              ByVal DT_OTROS As DataTable, ByVal tituloGral As String) As Object
+        Dim rep As ReportDocument = EjecutaRepTituloVarios(DT_OTROS, fechaRecaudacion, hora, contribuyente, rucCi, direccion, sitio, calle, numero, sello, anulado, numTitulo)
+        rep.SetParameterValue("Param_Impuesto", ipu)
+        rep.SetParameterValue("Param_ValTotal", totalCobrado)
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Títulos marcados (columna Seleccion) de una tabla con las columnas de sp_ConsultaTitulos.
+    ''' </summary>
+    Public Function EjecutaReporteTitulos(ByVal tipo As String, ByVal unificado As Boolean, ByVal dt As DataTable, ByVal fecha As String, ByVal hora As String, _
+                                         ByVal contribuyente As String, ByVal rucCi As String, ByVal direccion As String, ByVal anulado As String) As ReportDocument
+        tipoUR = tipo
+        Return Informe(TitulosMarcados(dt, fecha, hora, contribuyente, rucCi, direccion), "", anulado)
+    End Function
+
+    ''' <summary>
+    ''' Lo mismo para los títulos de la cartera vencida, con Crp_TituloCartera.
+    ''' </summary>
+    Public Function EjecutaReporteTitCartera(ByVal tipo As String, ByVal unificado As Boolean, ByVal dt As DataTable, ByVal fecha As String, ByVal hora As String, _
+                                             ByVal contribuyente As String, ByVal rucCi As String, ByVal direccion As String, ByVal anulado As String) As ReportDocument
+        tipoUR = tipo
+        Return Informe(TitulosMarcados(dt, fecha, hora, contribuyente, rucCi, direccion), "", anulado, True)
+    End Function
+
+    Private Function TitulosMarcados(ByVal dt As DataTable, ByVal fecha As String, ByVal hora As String, ByVal contribuyente As String, ByVal rucCi As String, ByVal direccion As String) As DataTable
+        Dim datos As DataTable = TablaTitulos()
+        For Each f As DataRow In dt.Rows
+            If dt.Columns.Contains("Seleccion") AndAlso Not CBool(DatoAValor(f("Seleccion"))) Then Continue For
+            datos.Rows.Add(f(9), f(0), f(23), fecha, hora, contribuyente, rucCi, direccion, f(1), f(2), f(3), f(10), f(11), f(12), f(13), f(15), _
+                           f(14), f(16), f(17), f(19), f(18), f(22), f(24), f(25), f(26), f(27), f(21), f(20), _
+                           If(dt.Columns.Contains("valor1"), f("valor1"), ""), If(dt.Columns.Contains("valor2"), f("valor2"), ""))
+        Next
+        Return datos
+    End Function
+#End Region
+
+End Class
