@@ -456,6 +456,16 @@ CREATE TABLE BLOQUES_PREDIO (
     BloPr_PorcentajeReparacion int NULL
 );
 
+-- Como la reclama h07 (ficha rural); la ficha urbana la graba en propiedad horizontal.
+CREATE TABLE ALICUOTA_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    AliPr_TerrCom numeric(18, 4) NULL,
+    AliPr_TerrPriv numeric(18, 4) NULL,
+    AliPr_EdifCom numeric(18, 4) NULL,
+    AliPr_EdifPriv numeric(18, 4) NULL,
+    AliPr_General numeric(18, 4) NULL
+);
+
 CREATE TABLE DESC_INVERSIONES_PREDIO (
     Pre_CodigoCatastral varchar(18) NOT NULL,
     DesEd_Codigo varchar(10) NOT NULL,

@@ -151,8 +151,8 @@ Public Class Clas_ModificacionUrbano
     End Property
 
     ''' <summary>
-    ''' Observaciones y datos de la toma: fuente de la superficie (Pre_DimTomadoPlanos "E"
-    ''' escritura, "P" propietario, "C" cartografía), propietario desconocido, otra fuente,
+    ''' Observaciones y datos de la toma: fuente de la superficie (Pre_DimTomadoPlanos "SI"
+    ''' planos, "E" escritura, otro valor el propietario), propietario desconocido, otra fuente,
     ''' linderos definidos, nuevo bloque y bloque ampliado.
     ''' </summary>
     Public Sub Fnc_Observaciones(ByVal observaciones As TextBox, ByVal dimensiones As CheckBox, ByVal desconoce As CheckBox, _
@@ -165,9 +165,10 @@ Public Class Clas_ModificacionUrbano
         Dim fila As DataRow = dt.Rows(0)
         observaciones.Text = DatoNulo(fila("Pre_Observaciones"))
         Select Case DatoNulo(fila("Pre_DimTomadoPlanos"))
+            Case "SI" : supCartografia.Checked = True
             Case "E" : supEscritura.Checked = True
-            Case "P" : supPropietario.Checked = True
-            Case "C" : supCartografia.Checked = True
+            Case "" 
+            Case Else : supPropietario.Checked = True
         End Select
         desconoce.Checked = DatoNulo(fila("Pre_DescnPropietario")) = "SI"
         otraFuente.Checked = DatoNulo(fila("Pre_OtraFuenteInf")) = "SI"

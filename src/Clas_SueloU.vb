@@ -8,6 +8,7 @@ Public Class Clas_SueloU
     ''' Marca en la lista los usos que ya están en DtSuelo.
     ''' </summary>
     Public Sub CheckedList(ByVal ckl As CheckedListBox, ByVal dtSuelo As DataTable)
+        If Not dtSuelo.Columns.Contains("codigo") Then Exit Sub
         For i As Integer = 0 To ckl.Items.Count - 1
             If dtSuelo.Select("codigo = '" & Replace(Codigo(ckl.Items(i)), "'", "''") & "'").Length > 0 Then
                 ckl.SetItemChecked(i, True)

@@ -367,14 +367,29 @@ Namespace Microsoft.Office.Interop.Word
 
     <ProgId("Word.Application")>
     Public Class Application
+        Private mVisible As Boolean
         Public Property DisplayAlerts() As WdAlertLevel
-        Public Property Visible() As Boolean
         Public ReadOnly Property Documents() As Documents
         Public ReadOnly Property Selection() As New Selection
 
         Public Sub New()
             Documents = New Documents(Me)
         End Sub
+
+        ' Al mostrarse, los documentos se escriben como texto en la carpeta temporal.
+        Public Property Visible() As Boolean
+            Get
+                Return mVisible
+            End Get
+            Set(ByVal value As Boolean)
+                mVisible = value
+                If value Then
+                    For Each d As Document In Documents.Lista
+                        d.Guardar()
+                    Next
+                End If
+            End Set
+        End Property
 
         Public Sub Quit()
             Documents.Lista.Clear()
@@ -389,6 +404,14 @@ Namespace Microsoft.Office.Interop.Word
             App = a
         End Sub
 
+        ' Documento vacío; lo que se escribe con Selection.TypeText va a él.
+        Public Function Add() As Document
+            Dim d As New Document(App, "")
+            Lista.Add(d)
+            App.Selection.Documento = d
+            Return d
+        End Function
+
         ' Lee el archivo como texto.
         Public Function Open(ByVal FileName As Object) As Document
             Dim d As New Document(App, File.ReadAllText(CStr(FileName)))
@@ -398,12 +421,20 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class Document
+        Private Shared Contador As Integer
         Private ReadOnly App As Application
-        Private ReadOnly Texto As String
+        Friend Texto As String
+        Private ReadOnly Numero As Integer
 
         Friend Sub New(ByVal a As Application, ByVal t As String)
             App = a
             Texto = t
+            Contador += 1
+            Numero = Contador
+        End Sub
+
+        Friend Sub Guardar()
+            File.WriteAllText(Path.Combine(Path.GetTempPath(), "Word_Documento" & Numero & ".txt"), Texto, Encoding.UTF8)
         End Sub
 
         Public Sub [Select]()
@@ -417,6 +448,12 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Selection
         Friend Texto As String
+        Friend Documento As Document
+
+        ' Escribe el texto al final del documento agregado.
+        Public Sub TypeText(ByVal Text As String)
+            If Not Documento Is Nothing Then Documento.Texto &= Text
+        End Sub
 
         Public Sub [Select]()
         End Sub
