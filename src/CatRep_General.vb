@@ -109,15 +109,14 @@ Public Class CatRep_General
                 Dim ClaveDesde As String = CodigoLocal & txt_zonaDsd.Text & txt_sectorDsd.Text & txt_manzDsd.Text & txt_predioDsd.Text
                 Dim ClaveHasta As String = CodigoLocal & txt_zonaHst.Text & txt_sectorHst.Text & txt_manzHst.Text & txt_predioHst.Text
                 Dim j As Int16
-                ' Pads the lower key with zeros to 19 characters, because the loop runs from the
-                ' current length up to 18. For example, a 6-character local code plus zone "01"
-                ' and sector "02" gives 10 characters, so 9 zeros are added. Keys already 19 or
-                ' longer are left as they are, not cut.
-                For j = ClaveDesde.Length To 18
+                ' Pads the lower key with zeros to the 18 characters of a cadastral key. For
+                ' example, a 6-character local code plus zone "01" and sector "02" gives 10
+                ' characters, so 8 zeros are added.
+                For j = ClaveDesde.Length To 17
                     ClaveDesde &= "0"
                 Next
                 Dim k As Int16
-                ' Pads the upper key with nines to the same 19 characters, so any part left blank
+                ' Pads the upper key with nines to 19 characters, so any part left blank
                 ' covers its whole range. A blank "Hasta" row becomes the local code followed by
                 ' nines only.
                 For k = ClaveHasta.Length To 18
@@ -165,7 +164,7 @@ Public Class CatRep_General
                 Dim ClaveDesde As String = CodigoLocal & txt_zonaDsd.Text & txt_sectorDsd.Text & txt_manzDsd.Text & txt_predioDsd.Text
                 Dim ClaveHasta As String = CodigoLocal & txt_zonaHst.Text & txt_sectorHst.Text & txt_manzHst.Text & txt_predioHst.Text
                 Dim j As Int16
-                For j = ClaveDesde.Length To 18
+                For j = ClaveDesde.Length To 17
                     ClaveDesde &= "0"
                 Next
                 Dim k As Int16

@@ -26,7 +26,8 @@ Public Class UrbanoTests
                                        frm.DialogResult = respuesta
                                    ElseIf frm.Modal And Not alDialogo Is Nothing And Not vistos.Contains(frm) Then
                                        vistos.Add(frm)
-                                       alDialogo(frm)
+                                       Dim dialogo As Form = frm
+                                       frm.BeginInvoke(Sub() alDialogo(dialogo))
                                    End If
                                Next
                            End Sub
@@ -39,6 +40,21 @@ Public Class UrbanoTests
         End Try
         Return textos
     End Function
+
+    ' Deja la caja como si el usuario saliera de ella: corre su manejador Validated.
+    Private Sub Salir(ByVal frm As Form, ByVal caja As String)
+        frm.GetType.GetMethod(caja & "_Validated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+    End Sub
+
+    Private Sub CerrarTodo()
+        For Each frm As Form In New ArrayList(Application.OpenForms)
+            frm.Close()
+        Next
+    End Sub
+
+    Private Sub Clic(ByVal frm As Form, ByVal boton As String)
+        Ctl(Of Button)(frm, boton).PerformClick()
+    End Sub
 
     Private Function Ctl(Of T As Control)(ByVal frm As Form, ByVal nombre As String) As T
         Return CType(frm.Controls.Find(nombre, True)(0), T)
@@ -121,8 +137,216 @@ Public Class UrbanoTests
         Assert.Equal("20101", Consulta("select UsoSu_Codigo from USO_SUELO_PREDIO where Pre_CodigoCatastral = ?", clave).Rows(0)(0))
         Assert.Equal(2, Consulta("select * from TRAS_DOMINIO_PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Assert.Equal(antes + 1, Consulta(pistas, clave).Rows.Count)
-        For Each frm As Form In New ArrayList(Application.OpenForms)
-            frm.Close()
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Modificacion_GrabaElCambioYLoDejaEnLaPista()
+        Dim f = Ficha("Modi", Ejemplo)
+        Assert.Equal("PÉREZ LÓPEZ", Ctl(Of TextBox)(f, "txt_ProApellidos").Text)
+        Assert.True(Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_eliminar.Visible)
+        Dim numero = CStr(DateTime.Now.Ticks Mod 100000)
+        Ctl(Of TextBox)(f, "txt_numeroU").Text = numero
+        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Assert.Equal({"Ficha catastral grabada: " & Ejemplo}, avisos.ToArray)
+        Assert.Equal(numero, Consulta("select Pre_Numero from PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows(0)(0))
+        Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA URBANA' and PisAu_Desc2 = ?", Ejemplo & " Ubicac. número: " & numero).Rows.Count)
+        Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows.Count)
+        Assert.Equal(6, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? and DesEd_Codigo like '02%'", Ejemplo).Rows.Count)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Consulta_AbreLaFichaSoloParaLeerConImprimir()
+        Dim f = Ficha("Cons", Ejemplo)
+        Dim barra = Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1")
+        Assert.Equal("PÉREZ LÓPEZ", Ctl(Of TextBox)(f, "txt_ProApellidos").Text)
+        Assert.Equal("AV. BOLÍVAR", Ctl(Of TextBox)(f, "txt_Nombre_Calle").Text)
+        Assert.False(Ctl(Of TabPage)(f, "Pag_DatosI").Enabled)
+        Assert.False(Ctl(Of TabPage)(f, "pag_DatosII").Enabled)
+        Assert.False(barra.btn_grabar.Visible)
+        Assert.True(barra.btn_imprimir.Visible)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Valoracion_MuestraElValorQueDanLasTablas()
+        Dim f = Ficha("Cons", Ejemplo)
+        Dim valores As New Dictionary(Of String, String)
+        Dim avisos = Mensajes(Sub() Clic(f, "btn_valoracion"), , Sub(d)
+                                                                     For Each l In {"lbl_valorComTerreno", "lbl_Edificacion", "lbl_valorPredial", "lbl_PrecioBase", "lbl_FFrenteFondo"}
+                                                                         valores(l) = Ctl(Of Label)(d, l).Text
+                                                                     Next
+                                                                     d.Close()
+                                                                 End Sub)
+        Assert.Empty(avisos)
+        ' Terreno: 50 (manzana 01) x 0,9 (frente/fondo 0,5) x 200 m2; bloque de 80 m2 con índices
+        ' 1,8 (rango de 150 el m2) y 10 años (depreciación 0,9), estable.
+        Assert.Equal(Format(50, "fixed"), valores("lbl_PrecioBase"))
+        Assert.Equal(Format(0.9, "n4"), valores("lbl_FFrenteFondo"))
+        Assert.Equal(Format(9000, "fixed"), valores("lbl_valorComTerreno"))
+        Assert.Equal(Format(10800, "fixed"), valores("lbl_Edificacion"))
+        Assert.Equal(Format(19800, "n2"), valores("lbl_valorPredial"))
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub ResumenEdificacion_MuestraLosRubrosDelBloque()
+        Dim f = Ficha("Modi", Ejemplo)
+        Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "Pag_edificacion")
+        Ctl(Of TabControl)(f, "TabControl2").SelectedTab = Ctl(Of TabPage)(f, "TabPage4")
+        Dim filas As New Dictionary(Of String, String)
+        Dim avisos = Mensajes(Sub() Clic(f, "btn_verGrillaEdif"), , Sub(d)
+                                                            For Each fila As DataRow In CType(d, Cat_resumenEdif).dtresumen.Rows
+                                                                filas(CStr(fila(0))) = Convert.ToString(fila(1))
+                                                            Next
+                                                            d.Close()
+                                                        End Sub)
+        Assert.Empty(avisos)
+        Assert.Equal("01  Aporticado ", filas("1.1"))
+        Assert.Equal("10 Años", filas("1.2"))
+        Assert.Equal("01  Hormigón armado ", filas("2.1"))
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub ModificarClave_MueveLaFichaALaClaveNueva()
+        Dim clave = "170150010102007000", nueva = "170150010102008000"
+        Call New Clas_IngresoU_R().Eliminar(clave)
+        Call New Clas_IngresoU_R().Eliminar(nueva)
+        IngresarPredio(clave)
+        CerrarTodo()
+        Dim pistas = "select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION CLAVE CATASTRAL' and PisAu_Desc = ? and PisAu_Desc2 = ?"
+        Dim antes = Consulta(pistas, clave, nueva).Rows.Count
+        Dim f = Ficha("Modi", clave)
+        Mensajes(Sub() Clic(f, "btn_ModificarClave"), , Sub(d)
+                                                              For Each par In {"txt_zona|01", "txt_sector|01", "txt_manzana|02", "txt_predio|008", "txt_PHorz|000"}
+                                                                  Ctl(Of TextBox)(d, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
+                                                                  Salir(d, par.Split("|"c)(0))
+                                                              Next
+                                                              Clic(d, "btn_aceptar")
+                                                          End Sub)
+        Assert.Equal(nueva, Ctl(Of Label)(f, "lbl_claveCatastralVisible").Text)
+        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Assert.Equal({"Ficha catastral grabada: " & nueva}, avisos.ToArray)
+        Assert.Equal(0, Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
+        Assert.Equal("GARCÍA", Consulta("select Ciu_Apellidos from PREDIO P, CIUDADANO C where C.Ciu_Cedula = P.Ciu_Cedula and Pre_CodigoCatastral = ?", nueva).Rows(0)(0))
+        Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", nueva).Rows.Count)
+        Assert.Equal(antes + 1, Consulta(pistas, clave, nueva).Rows.Count)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Eliminar_BorraElPredioConSuFicha()
+        Dim clave = "170150010102009000"
+        Call New Clas_IngresoU_R().Eliminar(clave)
+        IngresarPredio(clave)
+        CerrarTodo()
+        Dim f = Ficha("Modi", clave)
+        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_eliminar.PerformClick(), DialogResult.Yes)
+        Assert.Equal("Predio eliminado: " & clave, avisos.Last)
+        Assert.Equal(0, Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
+        Assert.Equal(0, Consulta("select * from INFRA_SERV_PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
+        Assert.True(Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'ELIMINACION FICHA URBANA' and PisAu_Desc = ?", clave).Rows.Count > 0)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub ModificacionGeneral_CambiaElCampoEnTodoElRango()
+        Dim segundo = "170150010101002000"
+        If Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", segundo).Rows.Count = 0 Then IngresarPredio(segundo)
+        CerrarTodo()
+        Dim rep As New CatRep_General("U", "M")
+        rep.Show()
+        Ctl(Of RadioButton)(rep, "rbt_Parroq").Checked = True
+        Ctl(Of TextBox)(rep, "txt_parrq").Text = "170150"
+        For Each par In {"txt_zonaDsd|01", "txt_sectorDsd|01", "txt_manzDsd|01", "txt_zonaHst|01", "txt_sectorHst|01", "txt_manzHst|01"}
+            Ctl(Of TextBox)(rep, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
         Next
+        Ctl(Of ListBox)(rep, "lst_existentes").SelectedItem = "01. Código Anterior"
+        Clic(rep, "btn_pasar")
+        Mensajes(Sub() Clic(rep, "btn_continuar"), DialogResult.Yes)
+        Dim grilla = CType(Application.OpenForms.OfType(Of CatModG_Urbano)().First(), Form)
+        Dim dt = CType(Ctl(Of DataGrid)(grilla, "dtg_Predios").DataSource, DataTable)
+        Assert.Equal({Ejemplo, segundo}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Clave"))).ToArray)
+        Dim nuevo = "MG-" & CStr(DateTime.Now.Ticks Mod 100000)
+        For Each fila As DataRow In dt.Rows
+            fila("Cód Ant") = nuevo
+        Next
+        Dim avisos = Mensajes(Sub() Clic(grilla, "btn_grabar"))
+        Assert.Equal({"Datos modificados: 2"}, avisos.ToArray)
+        Assert.Equal(2, Consulta("select * from PREDIO where Pre_CodigoAnterior = ?", nuevo).Rows.Count)
+        Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION GENERAL' and PisAu_Desc2 = ?", segundo & " Cód Ant: " & nuevo).Rows.Count)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub ReporteGeneral_EscribeLosCamposElegidos()
+        Dim archivo = IO.Path.Combine(IO.Path.GetTempPath(), "ReporteGeneral.txt")
+        IO.File.Delete(archivo)
+        Dim rep As New CatRep_General("", "G")
+        rep.Show()
+        Ctl(Of RadioButton)(rep, "rbt_Parroq").Checked = True
+        Ctl(Of TextBox)(rep, "txt_parrq").Text = "170150"
+        For Each campo In {"07. Superficie del Predio", "09. Dominio"}
+            Ctl(Of ListBox)(rep, "lst_existentes").SelectedItem = campo
+            Clic(rep, "btn_pasar")
+        Next
+        Ctl(Of ComboBox)(rep, "cmb_tipoArchivo").SelectedIndex = 2
+        Mensajes(Sub() Clic(rep, "btn_imprimir"), DialogResult.Yes)
+        Dim lineas = IO.File.ReadAllLines(archivo)
+        Assert.Equal("Clave" & vbTab & "Area T" & vbTab & "Fr Princ" & vbTab & "Dominio", lineas(2))
+        Assert.Contains(Ejemplo & vbTab & "200.0000" & vbTab & "10.0000" & vbTab & "2", lineas)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Clave_RechazaDuplicadaZonaRuralYUnidadSinMatriz()
+        Dim f = Ficha("Ing")
+        Ctl(Of TextBox)(f, "txt_parrq").Text = Left(Ejemplo, 6)
+        For Each par In {"txt_zona|01", "txt_sector|01", "txt_manzana|01", "txt_predio|001", "txt_PHorz|000"}
+            Ctl(Of TextBox)(f, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
+        Next
+        Assert.Equal({" Error: Clave Duplicada, Ingrese una nueva clave "}, Mensajes(Sub() Salir(f, "txt_PHorz")).ToArray)
+        Assert.Equal("", Ctl(Of TextBox)(f, "txt_predio").Text)
+        Ctl(Of TextBox)(f, "txt_zona").Text = "60"
+        Assert.Equal({"Código de Zona equivocado, debe ser MENOR o IGUAL a 50"}, Mensajes(Sub() Salir(f, "txt_zona")).ToArray)
+        Assert.Equal("", Ctl(Of TextBox)(f, "txt_zona").Text)
+        Ctl(Of TextBox)(f, "txt_zona").Text = "01"
+        Ctl(Of TextBox)(f, "txt_predio").Text = "777"
+        Ctl(Of TextBox)(f, "txt_PHorz").Text = "001"
+        Assert.Equal({"Código de Propiedad Horizontal no válido"}, Mensajes(Sub() Salir(f, "txt_PHorz")).ToArray)
+        Assert.Equal("000", Ctl(Of TextBox)(f, "txt_PHorz").Text)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Grabar_RechazaLaFichaIncompleta()
+        Dim antes = Consulta("select count(*) from PREDIO").Rows(0)(0)
+        Dim f = Ficha("Ing")
+        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Assert.Contains(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", avisos)
+        Assert.Contains(" Datos Incompletos en Terrenos/Infra. S., Ingrese la información completa", avisos)
+        Assert.DoesNotContain(avisos, Function(a) a.StartsWith("Ficha catastral grabada"))
+        Assert.Equal(antes, Consulta("select count(*) from PREDIO").Rows(0)(0))
+        CerrarTodo()
+    End Sub
+
+    <Fact>
+    Public Sub Areas_FondoRelativoFactorYAreaDeConstruccion()
+        Dim f = Ficha("Ing")
+        Ctl(Of TextBox)(f, "txt_AreaTotal").Text = "300"
+        Ctl(Of TextBox)(f, "txt_FrentePrincipal").Text = "15"
+        f.GetType.GetMethod("txt_AreaTotal_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f, New KeyEventArgs(Keys.D0)})
+        Assert.Equal(Format(20, "n2"), Ctl(Of TextBox)(f, "txt_FondoRelativo").Text)
+        Assert.Equal(Format(0.75, "n2"), Ctl(Of TextBox)(f, "txt_FactorFf").Text)
+        Dim datos As New Clas_DatosII
+        Dim bloques = datos.CrearBloque(2)
+        bloques.Rows(0)(1) = "80,5".Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+        Assert.Equal(80.5, datos.AreaConstruccion(bloques))
+        bloques = datos.CrearBloque(3, bloques, 2)
+        Assert.Equal({1, 2, 3}, bloques.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray)
+        Assert.Equal(80.5, datos.AreaConstruccion(bloques))
+        CerrarTodo()
     End Sub
 End Class
