@@ -412,6 +412,108 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
 
 -- ==== Tablas: Parámetros de valoración ====
 
+-- Zonas homogéneas rurales de cada parroquia, sus clases de tierra y el valor de la hectárea
+-- por clase y rango de superficie; usos del suelo rural con su coeficiente (Cat_ParamTerRural).
+CREATE TABLE ZONA_HOMOGENEA (
+    ZonHo_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ZonHo_Descripcion varchar(100) NULL,
+    ZonHo_PrecioBase numeric(18, 4) NULL,
+    DivPo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE CLASE_TIERRAS (
+    ClaTi_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ClaTi_Descripcion varchar(100) NULL,
+    ZonHo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE USO_SUELO_RURAL (
+    UsoSuR_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    UsoSuR_Descripcion varchar(100) NULL,
+    UsoSuR_Coeficiente numeric(18, 4) NULL
+);
+
+-- Rangos de superficie en hectáreas: mayor que ValorIni y hasta ValorFin.
+CREATE TABLE SUPERFICIE_RURAL (
+    SupRu_Codigo int NOT NULL PRIMARY KEY,
+    SupRu_ValorIni numeric(18, 4) NULL,
+    SupRu_ValorFin numeric(18, 4) NULL
+);
+
+CREATE TABLE VALOR_APLIC_RURAL (
+    ClaTi_Codigo varchar(10) NOT NULL,
+    SupRu_Codigo int NOT NULL,
+    ValApR_ValorTerreno numeric(18, 4) NULL
+);
+
+-- Obras internas: los conceptos (TipObI_CodPadre vacío) y los materiales bajo cada concepto,
+-- con su valor (Cat_ParamOInt).
+CREATE TABLE TIPO_OBRAS_INTER (
+    TipObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    TipObI_CodPadre varchar(10) NULL,
+    TipObI_Descripcion varchar(100) NULL,
+    TipObI_Unidad varchar(20) NULL,
+    TipObI_Valor numeric(18, 4) NULL
+);
+
+-- Tablas de las fichas urbana (h06) y rural (h07) que estas pantallas leen: precio base,
+-- edificación y depreciación que graban, y los usos de cada parámetro en los predios.
+CREATE TABLE IF NOT EXISTS DESC_EDIFICACION (
+    DesEd_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    DesEd_CodigoPadre varchar(10) NULL,
+    DesEd_CodigoFicha varchar(10) NULL,
+    DesEd_Descripcion varchar(100) NULL,
+    DesEd_CoefUrb numeric(18, 4) NULL,
+    DesEd_CoefRur numeric(18, 4) NULL,
+    DesEd_Unidad varchar(20) NULL,
+    DesEd_Estado varchar(1) NULL
+);
+
+CREATE TABLE IF NOT EXISTS PRECIO_BASE (
+    DivPo_Codigo varchar(10) NOT NULL,
+    PreBa_Zona varchar(2) NOT NULL,
+    PreBa_Sector varchar(2) NOT NULL,
+    PreBa_Manzana varchar(3) NOT NULL,
+    PreBa_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS DEPRECIACION (
+    Dep_EdadDesde int NOT NULL,
+    Dep_EdadHasta int NULL,
+    Dep_Factor numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS DESC_EDIF_BLOQUE (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    BloPr_Numero int NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL
+);
+
+CREATE TABLE IF NOT EXISTS DESC_INVERSIONES_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL,
+    DesInP_NumeroArea numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ClaTi_Codigo varchar(10) NOT NULL,
+    UsoSuR_Codigo varchar(10) NOT NULL,
+    TerRuP_Superficie numeric(18, 4) NULL,
+    TerRuP_ValUniHect numeric(18, 4) NULL,
+    TerRuP_ValSubTotal numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS CULTIVOS_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TipCu_Codigo varchar(10) NOT NULL,
+    ConCu_Tipo varchar(20) NULL,
+    CulInP_Superficie numeric(18, 4) NULL,
+    CulInP_PlantasxHa numeric(18, 4) NULL,
+    CulInP_Edad numeric(18, 4) NULL,
+    CulInP_Valor numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Procesos y determinación ====
 
 -- ==== Tablas: Tesorería: cobro de títulos ====

@@ -214,6 +214,8 @@ Partial Public Class Cat_ParamDescTerR
                 AddHandler cntrl.Click, AddressOf grabar
             ElseIf nombre = "btn_salir" Then
                 AddHandler cntrl.Click, AddressOf salir
+            ElseIf TypeOf cntrl Is DataGrid Then
+                AddHandler cntrl.Enter, AddressOf grilla_Enter
             End If
             ' The recursion reaches buttons nested in group boxes or panels, not only direct
             ' children of the form.
@@ -221,17 +223,87 @@ Partial Public Class Cat_ParamDescTerR
         Next
     End Sub
 
+    ''' <summary>
+    ''' Grilla en la que estuvo el usuario por última vez; nuevo y eliminar obran sobre ella.
+    ''' </summary>
+    Private grillaActual As DataGrid
+    Private bdd As New Bdd_Parametros
+
+    Private Sub grilla_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        grillaActual = CType(sender, DataGrid)
+    End Sub
+
+    Private Function Grillas() As DataGrid()
+        Return New DataGrid() {Dtg_topografiaR, Dtg_Erosion, Dtg_Tiporiesgo, Dtg_FormaR, Dtg_Drenaje, _
+                               Dtg_ServBasR, Dtg_Poblaciones, Dtg_ViasR, Dtg_Riego}
+    End Function
+
+    ' Tabla de la grilla ("T" descripción del terreno, "I" infraestructura) y su grupo, los de Load.
+    Private Function Grupo(ByVal grilla As DataGrid) As String()
+        Select Case grilla.Name
+            Case "Dtg_topografiaR" : Return New String() {"T", "06"}
+            Case "Dtg_Erosion" : Return New String() {"T", "11"}
+            Case "Dtg_Tiporiesgo" : Return New String() {"T", "07"}
+            Case "Dtg_FormaR" : Return New String() {"T", "08"}
+            Case "Dtg_Drenaje" : Return New String() {"T", "12"}
+            Case "Dtg_ServBasR" : Return New String() {"I", "12"}
+            Case "Dtg_Poblaciones" : Return New String() {"I", "11"}
+            Case "Dtg_ViasR" : Return New String() {"I", "07"}
+            Case Else : Return New String() {"I", "06"}
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Abre la grilla actual a la edición y le agrega una fila; su código se genera al grabar.
+    ''' </summary>
     Private Sub nuevo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If grillaActual Is Nothing Then grillaActual = Dtg_topografiaR
+        grillaActual.ReadOnly = False
+        For Each columna As DataGridColumnStyle In grillaActual.TableStyles(0).GridColumnStyles
+            columna.ReadOnly = False
+        Next
+        Objlista.AgregarFila(grillaActual)
     End Sub
 
+    ''' <summary>
+    ''' Vuelve a leer todas las grillas de la base, sin los cambios no grabados, y las deja en
+    ''' consulta.
+    ''' </summary>
     Private Sub Buscar(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+        For Each grilla As DataGrid In Grillas()
+            Dim dt As DataTable = CType(grilla.DataSource, DataTable)
+            Dim g() As String = Grupo(grilla)
+            dt.Rows.Clear()
+            If g(0) = "T" Then
+                Objlista.pasargrid(dt, Objlista.llenargridterren(grilla, g(1)))
+            Else
+                Objlista.pasargrid(dt, Objlista.llenargridinfra(grilla, g(1)))
+            End If
+            grilla.ReadOnly = True
+        Next
     End Sub
 
+    ''' <summary>
+    ''' Quita la fila actual de la grilla si ningún predio usa su código; se borra al grabar.
+    ''' </summary>
     Private Sub eliminar(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not grillaActual Is Nothing Then Objlista.QuitarFila(grillaActual, bdd.sp_DescTerreno(Grupo(grillaActual)(0))(4))
     End Sub
 
+    ''' <summary>
+    ''' Graba las altas, cambios y bajas de todas las grillas y las deja en la pista de auditoría.
+    ''' </summary>
     Private Sub grabar(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            For Each grilla As DataGrid In Grillas()
+                Dim g() As String = Grupo(grilla)
+                Objlista.GrabarCambios(CType(grilla.DataSource, DataTable), 1, 3, bdd.sp_DescTerreno(g(0)), g(1), _
+                                       New Object() {g(1), "R"}, "Parámetros Terreno Rural")
+            Next
+            MsgBox("Datos guardados exitosamente", 64)
+        Catch ex As Exception
+            MsgBox("Los datos no se han guardado.", 64)
+        End Try
     End Sub
 
     Private Sub salir(ByVal sender As System.Object, ByVal e As System.EventArgs)

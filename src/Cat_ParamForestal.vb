@@ -388,7 +388,7 @@ Public Class Cat_ParamForestal
 
                 conversor = CInt(CDbl(Microsoft.VisualBasic.Right(objcod, objcod.Length - 4)) + 1)
 
-                objcod = cod & conversor
+                objcod = cod & Format(conversor, "00")
 
                 conec.agregaParametro("@codigo", OleDb.OleDbType.Char, objcod)
                 conec.agregaParametro("@codigo", OleDb.OleDbType.Char, especial)

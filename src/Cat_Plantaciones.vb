@@ -327,7 +327,7 @@ Public Class Cat_Plantaciones
                 codigo = Strings.Left(maximo1, 4)
 
                 maximo = CDbl(Strings.Right(maximo1, maximo1.Length - 4)) + 1
-                maximo1 = codigo & maximo
+                maximo1 = codigo & Format(maximo, "00")
 
                 Ado.agregaParametro("@codigo", OleDbType.Char, maximo1)
                 Ado.agregaParametro("@codpadre", OleDbType.Char, codigo)

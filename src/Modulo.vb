@@ -249,9 +249,28 @@ Public Module Modulo
         Return CStr(dt.Rows(0).Item(0))
     End Function
 
-    ' Llamada por padre_Load entre las actualizaciones de la base. Nada en el sistema indica qué
-    ' datos de depreciación debe subir, así que no hace nada.
+    ' Llamada por padre_Load entre las actualizaciones de la base: si la tabla de depreciación
+    ' está vacía, sube la inicial, un factor por rango de cinco años de edad (mayor que desde y
+    ' hasta hasta) que baja del 1 al 0,5; se ajusta en Parámetros Valoración › Tabla de
+    ' Depreciación.
     Public Sub Subir_Depreciacion()
+        Dim con As New ado
+        Dim hasta As Integer
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        Try
+            con.LimpiarParametro()
+            If CInt(con.EjecutaDataTable("select count(*) from DEPRECIACION").Rows(0).Item(0)) > 0 Then Exit Sub
+            For desde As Integer = 0 To 50 Step 5
+                hasta = If(desde < 50, desde + 5, 999)
+                con.LimpiarParametro()
+                con.agregaParametro("@desde", OleDb.OleDbType.Integer, desde)
+                con.agregaParametro("@hasta", OleDb.OleDbType.Integer, hasta)
+                con.agregaParametro("@factor", OleDb.OleDbType.Double, 1 - desde / 100)
+                con.EjecutaNonQuery(New Bdd_Parametros().sp_Depreciacion()(0))
+            Next
+        Catch ex As Exception
+        End Try
     End Sub
 #End Region
 

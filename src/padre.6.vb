@@ -231,6 +231,16 @@ Partial Public Class padre
         End Try
     End Sub
 
+    Private Sub mnu_deprec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_deprec.Click
+        Try
+            Dim frmIPU As New Cat_ParamDepreciacion
+            frmIPU.MdiParent = Me
+            frmIPU.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
     Private Sub mnu_ObInternas_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ObInternas.Click
         Try
             Dim frmIPU As New Cat_ParamOInt

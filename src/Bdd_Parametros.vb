@@ -1,0 +1,265 @@
+''' <summary>
+''' Sentencias SQL de las pantallas de parámetros. Esta parte tiene las de los parámetros de
+''' valoración: plantaciones forestales y perennes, obras internas, descripción del terreno,
+''' edificación, precio base, depreciación y sectores homogéneos rurales.
+''' </summary>
+Public Class Bdd_Parametros
+
+#Region " Plantaciones forestales y perennes "
+    ' Texto listo para ir entre comillas simples.
+    Private Function Texto(ByVal dato As String) As String
+        Return "'" & Replace(dato, "'", "''") & "'"
+    End Function
+
+    ''' <summary>
+    ''' Especies con valores en FORESTALES: código, descripción y el valor de cada rango de edad de
+    ''' Clas_Forestal, como texto y "0" donde falta el rango.
+    ''' </summary>
+    Public Function sp_llenar_gridfores() As String
+        Dim cadena As New System.Text.StringBuilder("select T.TipCu_Codigo, T.TipCu_Descripcion")
+        For Each desde As Integer In Clas_Forestal.EdadDesde
+            cadena.Append(", coalesce((select cast(max(F.For_Valor) as char) from FORESTALES F where F.TipCu_Codigo = T.TipCu_Codigo")
+            cadena.Append(" and F.For_EdadDesde = " & desde & "), '0')")
+        Next
+        cadena.Append(" from TIPO_CULTIVO T")
+        cadena.Append(" where exists (select * from FORESTALES F where F.TipCu_Codigo = T.TipCu_Codigo)")
+        cadena.Append(" order by T.TipCu_Codigo")
+        Return cadena.ToString
+    End Function
+
+    ''' <summary>
+    ''' Especies con valores en CONSERV_CULTIVOS: código, descripción, crecimiento, producción y
+    ''' decrecimiento, como texto y "0" donde falta el valor.
+    ''' </summary>
+    Public Function sp_llenar_gridplantaciones() As String
+        Dim cadena As New System.Text.StringBuilder("select T.TipCu_Codigo, T.TipCu_Descripcion")
+        For Each tipo As String In Clas_Plantaciones.TiposConservacion
+            cadena.Append(", coalesce((select cast(max(C.ConCu_Valor) as char) from CONSERV_CULTIVOS C where C.TipCu_Codigo = T.TipCu_Codigo")
+            cadena.Append(" and left(C.ConCu_Tipo, 3) = '" & Left(tipo, 3) & "'), '0')")
+        Next
+        cadena.Append(" from TIPO_CULTIVO T")
+        cadena.Append(" where exists (select * from CONSERV_CULTIVOS C where C.TipCu_Codigo = T.TipCu_Codigo)")
+        cadena.Append(" order by T.TipCu_Codigo")
+        Return cadena.ToString
+    End Function
+
+    ''' <summary>
+    ''' Especies que se pueden marcar en la lista: las del grupo forestal "07BA" o, si forestal es
+    ''' False, las de los demás grupos (código de más de cuatro caracteres).
+    ''' </summary>
+    Public Function sp_listas_plantacion(ByVal forestal As Boolean) As String
+        If forestal Then
+            Return "select TipCu_Codigo, TipCu_Descripcion from TIPO_CULTIVO where TipCu_CodPadre = '07BA' order by TipCu_Codigo"
+        End If
+        Return "select TipCu_Codigo, TipCu_Descripcion from TIPO_CULTIVO where len(TipCu_Codigo) > 4 and TipCu_CodPadre <> '07BA' order by TipCu_Codigo"
+    End Function
+
+    ''' <summary>
+    ''' Grupos de plantaciones bajo el código padre (?): descripción y código, sin los forestales.
+    ''' </summary>
+    Public Function sp_grupos_plantacion() As String
+        Return "select TipCu_Descripcion, TipCu_Codigo from TIPO_CULTIVO where TipCu_CodPadre = ? and TipCu_Codigo not like '07%' order by TipCu_Codigo"
+    End Function
+
+    ''' <summary>
+    ''' Nueva especie: código, código padre y descripción (?, ?, ?). Toma el porcentaje y el
+    ''' indicador de las otras especies del mismo grupo.
+    ''' </summary>
+    Public Function sp_agregar_plantacion() As String
+        Return "insert into TIPO_CULTIVO (TipCu_Codigo, TipCu_CodPadre, TipCu_Descripcion, TipCu_Porcentaje, TipCu_Indicador) " & _
+               "select n.c, n.p, n.d, coalesce(max(h.TipCu_Porcentaje), 0), coalesce(max(h.TipCu_Indicador), '0') " & _
+               "from (select ? c, ? p, ? d) n left join TIPO_CULTIVO h on h.TipCu_CodPadre = n.p group by n.c, n.p, n.d"
+    End Function
+
+    Public Function sp_comprobar_plantacion(ByVal descripcion As String) As String
+        Return "select TipCu_Codigo from TIPO_CULTIVO where TipCu_Descripcion = " & Texto(descripcion)
+    End Function
+
+    ' Solo especies: un grupo (código de cuatro caracteres o menos) no se borra.
+    Public Function sp_quitar_plantacion(ByVal descripcion As String) As String
+        Return "delete from TIPO_CULTIVO where TipCu_Descripcion = " & Texto(descripcion) & " and len(TipCu_Codigo) > 4"
+    End Function
+
+    ''' <summary>
+    ''' La especie está en uso si tiene valores en tablaValores o algún predio la tiene.
+    ''' </summary>
+    Private Function UtilizaPlantacion(ByVal descripcion As String, ByVal tablaValores As String) As String
+        Return "select T.TipCu_Codigo from TIPO_CULTIVO T where T.TipCu_Descripcion = " & Texto(descripcion) & _
+               " and (exists (select * from " & tablaValores & " V where V.TipCu_Codigo = T.TipCu_Codigo)" & _
+               " or exists (select * from CULTIVOS_INVER_PREDIO P where P.TipCu_Codigo = T.TipCu_Codigo))"
+    End Function
+
+    Public Function sp_utiliza_plantacion(ByVal descripcion As String) As String
+        Return UtilizaPlantacion(descripcion, "CONSERV_CULTIVOS")
+    End Function
+
+    Public Function sp_utilizaarbol_forestal(ByVal descripcion As String) As String
+        Return UtilizaPlantacion(descripcion, "FORESTALES")
+    End Function
+
+    ' Mayor código de especie bajo el grupo.
+    Public Function Obtenermaximo_plantacion(ByVal codigoPadre As String) As String
+        Return "select max(TipCu_Codigo) from TIPO_CULTIVO where TipCu_CodPadre = " & Texto(codigoPadre)
+    End Function
+
+    ' Guardar_forestal y Guardar_Plantaciones reescriben toda la tabla de valores.
+    Public Function sp_borrar_valoresplantacion(ByVal forestal As Boolean) As String
+        Return If(forestal, "delete from FORESTALES", "delete from CONSERV_CULTIVOS")
+    End Function
+
+    ' Código, edad desde, edad hasta y valor.
+    Public Function sp_grabar_forestal() As String
+        Return "insert into FORESTALES (TipCu_Codigo, For_EdadDesde, For_EdadHasta, For_Valor) values (?, ?, ?, ?)"
+    End Function
+
+    ' Código, tipo (Crecimiento, Produccion, Decrecimiento) y valor.
+    Public Function sp_grabar_plantacion() As String
+        Return "insert into CONSERV_CULTIVOS (TipCu_Codigo, ConCu_Tipo, ConCu_Valor) values (?, ?, ?)"
+    End Function
+#End Region
+
+#Region " Obras internas "
+    ' Conceptos: descripción y código (el que llevan sus materiales en TipObI_CodPadre).
+    Public Function sp_consultaConcepto() As String
+        Return "select TipObI_Descripcion, TipObI_Codigo from TIPO_OBRAS_INTER where coalesce(TipObI_CodPadre, '') = '' order by TipObI_Codigo"
+    End Function
+
+    ' Materiales: código, concepto, descripción y valor.
+    Public Function sp_consultaTipoMaterial() As String
+        Return "select TipObI_Codigo, TipObI_CodPadre, TipObI_Descripcion, TipObI_Valor from TIPO_OBRAS_INTER where coalesce(TipObI_CodPadre, '') <> '' order by TipObI_Codigo"
+    End Function
+
+    ' Valor y código.
+    Public Function sp_grabar_ObInternas() As String
+        Return "update TIPO_OBRAS_INTER set TipObI_Valor = ? where TipObI_Codigo = ?"
+    End Function
+#End Region
+
+#Region " Tablas de parámetros en grilla (Clas_ParamGenerales.GrabarCambios) "
+    ' Cada función da, en este orden, las sentencias para insertar, actualizar, borrar, el mayor
+    ' código bajo un prefijo (? es el prefijo) y los predios que usan un código (? es el código).
+
+    ''' <summary>
+    ''' Descripción del terreno (tabla "T") o infraestructura y servicios ("I"): código,
+    ''' descripción y coeficiente; al insertar, además el grupo y el tipo de predio.
+    ''' </summary>
+    Public Function sp_DescTerreno(ByVal tabla As String) As String()
+        Dim t As String = "DESC_TERRENO", p As String = "DesTe"
+        If tabla = "I" Then t = "INFRA_SERV" : p = "InfSe"
+        Return New String() { _
+            "insert into " & t & " (" & p & "_Codigo, " & p & "_Descripcion, " & p & "_Coeficiente, " & p & "_CodigoPadre, " & _
+                p & "_TipoPredio, " & p & "_CodigoFicha, " & p & "_Estado) select n.c, n.d, n.v, n.p, n.t, right(n.c, 2), 'A' " & _
+                "from (select ? c, ? d, ? v, ? p, ? t) n", _
+            "update " & t & " set " & p & "_Descripcion = ?, " & p & "_Coeficiente = ? where " & p & "_Codigo = ?", _
+            "delete from " & t & " where " & p & "_Codigo = ?", _
+            "select max(" & p & "_Codigo) from " & t & " where " & p & "_Codigo like concat(?, '__')", _
+            "select Pre_CodigoCatastral from " & t & "_PREDIO where " & p & "_Codigo = ?"}
+    End Function
+
+    ' Grupos de edificación: código padre y su descripción (el código si no tiene fila propia).
+    Public Function sp_grupos_Edificacion() As String
+        Return "select distinct H.DesEd_CodigoPadre, concat(H.DesEd_CodigoPadre, '  ', coalesce(P.DesEd_Descripcion, '')) " & _
+               "from DESC_EDIFICACION H left join DESC_EDIFICACION P on P.DesEd_Codigo = H.DesEd_CodigoPadre " & _
+               "where coalesce(H.DesEd_CodigoPadre, '') <> '' order by H.DesEd_CodigoPadre"
+    End Function
+
+    ' Rubros de un grupo (?): código, descripción, coeficiente urbano y rural.
+    Public Function sp_consultar_Edificacion() As String
+        Return "select DesEd_Codigo, DesEd_Descripcion, DesEd_CoefUrb, DesEd_CoefRur from DESC_EDIFICACION where DesEd_CodigoPadre = ? order by DesEd_Codigo"
+    End Function
+
+    ' Al insertar, además el grupo.
+    Public Function sp_Edificacion() As String()
+        Return New String() { _
+            "insert into DESC_EDIFICACION (DesEd_Codigo, DesEd_Descripcion, DesEd_CoefUrb, DesEd_CoefRur, DesEd_CodigoPadre, " & _
+                "DesEd_CodigoFicha, DesEd_Unidad, DesEd_Estado) select n.c, n.d, n.u, n.r, n.p, right(n.c, 2), '', 'A' " & _
+                "from (select ? c, ? d, ? u, ? r, ? p) n", _
+            "update DESC_EDIFICACION set DesEd_Descripcion = ?, DesEd_CoefUrb = ?, DesEd_CoefRur = ? where DesEd_Codigo = ?", _
+            "delete from DESC_EDIFICACION where DesEd_Codigo = ?", _
+            "select max(DesEd_Codigo) from DESC_EDIFICACION where DesEd_Codigo like concat(?, '__')", _
+            "select Pre_CodigoCatastral from DESC_EDIF_BLOQUE where DesEd_Codigo = ? " & _
+                "union select Pre_CodigoCatastral from DESC_INVERSIONES_PREDIO where DesEd_Codigo = ?"}
+    End Function
+
+    ' Parroquias del cantón (?): código y nombre.
+    Public Function sp_parroquias() As String
+        Return "select DivPo_Codigo, concat(DivPo_Codigo, '  ', DivPo_Nombre) from DIVISION_POLITICA where DivPo_CodigoPadre = ? order by DivPo_Codigo"
+    End Function
+
+    ' Precio base de la parroquia (?): parroquia, zona, sector, manzana y valor del m2.
+    Public Function sp_consultar_PrecioBase() As String
+        Return "select DivPo_Codigo, PreBa_Zona, PreBa_Sector, PreBa_Manzana, PreBa_Valor from PRECIO_BASE " & _
+               "where DivPo_Codigo = ? order by PreBa_Zona, PreBa_Sector, PreBa_Manzana"
+    End Function
+
+    Public Function sp_PrecioBase() As String()
+        Const clave As String = " where DivPo_Codigo = ? and PreBa_Zona = ? and PreBa_Sector = ? and PreBa_Manzana = ?"
+        Return New String() { _
+            "insert into PRECIO_BASE (DivPo_Codigo, PreBa_Zona, PreBa_Sector, PreBa_Manzana, PreBa_Valor) values (?, ?, ?, ?, ?)", _
+            "update PRECIO_BASE set PreBa_Valor = ?" & clave, _
+            "delete from PRECIO_BASE" & clave, "", ""}
+    End Function
+
+    ' Edad desde, edad hasta y factor.
+    Public Function sp_consultar_Depreciacion() As String
+        Return "select Dep_EdadDesde, Dep_EdadHasta, Dep_Factor from DEPRECIACION order by Dep_EdadDesde"
+    End Function
+
+    Public Function sp_Depreciacion() As String()
+        Return New String() { _
+            "insert into DEPRECIACION (Dep_EdadDesde, Dep_EdadHasta, Dep_Factor) values (?, ?, ?)", _
+            "update DEPRECIACION set Dep_EdadHasta = ?, Dep_Factor = ? where Dep_EdadDesde = ?", _
+            "delete from DEPRECIACION where Dep_EdadDesde = ?", "", ""}
+    End Function
+
+    ' Al insertar, además la parroquia.
+    Public Function sp_ZonaHomogenea() As String()
+        Return New String() { _
+            "insert into ZONA_HOMOGENEA (ZonHo_Codigo, ZonHo_Descripcion, ZonHo_PrecioBase, DivPo_Codigo) values (?, ?, ?, ?)", _
+            "update ZONA_HOMOGENEA set ZonHo_Descripcion = ?, ZonHo_PrecioBase = ? where ZonHo_Codigo = ?", _
+            "delete from ZONA_HOMOGENEA where ZonHo_Codigo = ?", _
+            "select max(ZonHo_Codigo) from ZONA_HOMOGENEA where ZonHo_Codigo like concat(?, '__')", _
+            "select ClaTi_Codigo from CLASE_TIERRAS where ZonHo_Codigo = ?"}
+    End Function
+
+    ' Código, descripción y zona (la de Bdd_SeleccionDatos1R.sp_Combo_CalidadSuelo).
+    Public Function sp_ClaseTierras() As String()
+        Return New String() { _
+            "insert into CLASE_TIERRAS (ClaTi_Codigo, ClaTi_Descripcion, ZonHo_Codigo) values (?, ?, ?)", _
+            "update CLASE_TIERRAS set ClaTi_Descripcion = ?, ZonHo_Codigo = ? where ClaTi_Codigo = ?", _
+            "delete from CLASE_TIERRAS where ClaTi_Codigo = ?", _
+            "select max(ClaTi_Codigo) from CLASE_TIERRAS where ClaTi_Codigo like concat(?, '__')", _
+            "select Pre_CodigoCatastral from TERRENO_RURAL_PREDIO where ClaTi_Codigo = ?"}
+    End Function
+
+    Public Function sp_UsoSueloRural() As String()
+        Return New String() { _
+            "insert into USO_SUELO_RURAL (UsoSuR_Codigo, UsoSuR_Descripcion, UsoSuR_Coeficiente) values (?, ?, ?)", _
+            "update USO_SUELO_RURAL set UsoSuR_Descripcion = ?, UsoSuR_Coeficiente = ? where UsoSuR_Codigo = ?", _
+            "delete from USO_SUELO_RURAL where UsoSuR_Codigo = ?", _
+            "select max(UsoSuR_Codigo) from USO_SUELO_RURAL where UsoSuR_Codigo like concat(?, '__')", _
+            "select Pre_CodigoCatastral from TERRENO_RURAL_PREDIO where UsoSuR_Codigo = ?"}
+    End Function
+
+    ' Rangos de superficie rural: código, desde y hasta (hectáreas).
+    Public Function sp_consultar_SuperficieRural() As String
+        Return "select SupRu_Codigo, SupRu_ValorIni, SupRu_ValorFin from SUPERFICIE_RURAL order by SupRu_Codigo"
+    End Function
+
+    ' Valor de la hectárea de cada clase de tierra de la zona (?) por rango de superficie.
+    Public Function sp_consultar_ValorAplicRural() As String
+        Return "select V.ClaTi_Codigo, V.SupRu_Codigo, V.ValApR_ValorTerreno from VALOR_APLIC_RURAL V, CLASE_TIERRAS C " & _
+               "where C.ClaTi_Codigo = V.ClaTi_Codigo and C.ZonHo_Codigo = ?"
+    End Function
+
+    ' Los valores de una clase (?) se reescriben al grabar.
+    Public Function sp_borrar_ValorAplicRural() As String
+        Return "delete from VALOR_APLIC_RURAL where ClaTi_Codigo = ?"
+    End Function
+
+    Public Function sp_grabar_ValorAplicRural() As String
+        Return "insert into VALOR_APLIC_RURAL (ClaTi_Codigo, SupRu_Codigo, ValApR_ValorTerreno) values (?, ?, ?)"
+    End Function
+#End Region
+
+End Class

@@ -1,0 +1,400 @@
+Imports ManipulaDatos
+
+' Parámetros de valoración: cada pantalla se abre como la abre su menú en padre.6.vb y se usa
+' con sus botones. Las filas de prueba se borran al final.
+Public Class ParametrosValoracionTests
+    Implements IDisposable
+
+    Private principal As New padre
+
+    Public Sub New()
+        Modulo.CargarConfiguracion()
+        Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+        principal.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        principal.Close()
+        principal.Dispose()
+    End Sub
+
+    Private Function Abrir(Of T As Form)(ByVal frm As T) As T
+        frm.MdiParent = principal
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Private Function Control(Of T As Windows.Forms.Control)(ByVal frm As Form, ByVal nombre As String) As T
+        Return CType(frm.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    ' Pulsa el botón y acepta los mensajes que muestre.
+    Private Sub Pulsar(ByVal frm As Form, ByVal boton As String)
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.GetType.Name.Contains("MessageBox") Then
+                                           f.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        reloj.Start()
+        Control(Of Button)(frm, boton).PerformClick()
+        reloj.Stop()
+    End Sub
+
+    Private Function Tabla(ByVal grilla As DataGrid) As DataTable
+        Return CType(grilla.DataSource, DataTable)
+    End Function
+
+    Private Function Consultar(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+        Return New Clas_ParamGenerales().Consultar(sql, valores)
+    End Function
+
+    Private Sub Ejecutar(ByVal sql As String, ByVal ParamArray valores() As Object)
+        Dim con As New ado
+        con.TipoBDD = Modulo.Nombrebdd
+        con.DataSource = Modulo.servidor
+        For Each valor As Object In valores
+            con.agregaParametro("@valor", OleDb.OleDbType.VarChar, valor)
+        Next
+        con.EjecutaNonQuery(sql)
+    End Sub
+
+    ' Siguiente código de dos dígitos bajo el prefijo, según el mayor de la consulta.
+    Private Function Siguiente(ByVal prefijo As String, ByVal maximo As String, ByVal mas As Integer) As String
+        Dim dt = Consultar(maximo, prefijo)
+        Dim ultimo = If(IsDBNull(dt.Rows(0)(0)), 0, CInt(Mid(CStr(dt.Rows(0)(0)), prefijo.Length + 1)))
+        Return prefijo & Format(ultimo + mas, "00")
+    End Function
+
+    Private Function Pistas(ByVal accion As String, ByVal texto As String) As DataTable
+        Return Consultar("select PisAu_Desc, PisAu_Desc2 from PISTA_AUDITORIA where PisAu_Acciones = ? and PisAu_Desc2 like ? order by PisAu_id", _
+                         accion, "%" & texto & "%")
+    End Function
+
+    <Fact>
+    Public Sub PrecioBase_GrabaLaManzanaNuevaYSuCambioConSuPista()
+        Dim frm = Abrir(New Cat_ParamPrecioBase)
+        Try
+            Dim previas = Pistas("Parámetros Precio Base", "170150 09 09 901").Rows.Count
+            Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170150"
+            Pulsar(frm, "btn_nuevo")
+            Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_PrecioBase"))
+            Dim fila = dt.Rows(dt.Rows.Count - 1)
+            fila("PreBa_Zona") = "09"
+            fila("PreBa_Sector") = "09"
+            fila("PreBa_Manzana") = "901"
+            fila("PreBa_Valor") = 75
+            Pulsar(frm, "btn_grabar")
+            fila("PreBa_Valor") = 80
+            Pulsar(frm, "btn_grabar")
+            Dim guardado = Consultar("select PreBa_Valor from PRECIO_BASE where DivPo_Codigo = '170150' and PreBa_Zona = '09' and PreBa_Manzana = '901'")
+            Assert.Equal(1, guardado.Rows.Count)
+            Assert.Equal(80D, CDec(guardado.Rows(0)(0)))
+            Dim pista = Pistas("Parámetros Precio Base", "170150 09 09 901")
+            Assert.Equal(previas + 2, pista.Rows.Count)
+            Assert.StartsWith("170150 09 09 901 75", pista.Rows(previas + 1)("PisAu_Desc"))
+        Finally
+            Ejecutar("delete from PRECIO_BASE where PreBa_Manzana = '901'")
+        End Try
+    End Sub
+
+    ' Las filas nuevas reciben, al grabar, los códigos siguientes del grupo en orden.
+    <Fact>
+    Public Sub DescTerrenoUrbano_AgregaRubrosConLosCodigosSiguientesDelGrupo()
+        Dim frm = Abrir(New Cat_ParamDesTerU)
+        Try
+            Control(Of ListBox)(frm, "lst_grupo").SelectedIndex = 4
+            Dim maximo = New Bdd_Parametros().sp_DescTerreno("T")(3)
+            Dim primero = Siguiente("05", maximo, 1), segundo = Siguiente("05", maximo, 2)
+            Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_Valores"))
+            Pulsar(frm, "btn_nuevo")
+            dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA UNO"
+            dt.Rows(dt.Rows.Count - 1)("Valor") = 0.8
+            Pulsar(frm, "btn_nuevo")
+            dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA DOS"
+            Pulsar(frm, "btn_grabar")
+            ' La ficha urbana lee el grupo con su consulta de listas.
+            Dim ficha = Consultar(New bdd_SeleccionDatos1U().sp_llenar_listas, "U", "05").Select("desTe_Descripcion like 'PRUEBA%'", "desTe_codigo")
+            Assert.Equal(2, ficha.Length)
+            Assert.Equal(primero, ficha(0)(0))
+            Assert.Equal(Right(primero, 2), ficha(0)(1))
+            Assert.Equal(0.8D, CDec(ficha(0)(3)))
+            Assert.Equal(segundo, ficha(1)(0))
+        Finally
+            Ejecutar("delete from DESC_TERRENO where DesTe_Descripcion like 'PRUEBA%'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EdificacionUrbana_GrabaElRubroNuevoConSoloElCoeficienteUrbano()
+        Dim frm = Abrir(New Cat_ParamEdificacion("U"))
+        Try
+            Control(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
+            Dim grilla = Control(Of DataGrid)(frm, "Dtg_Edificacion")
+            Assert.False(grilla.TableStyles(0).GridColumnStyles.Contains("DesEd_CoefRur"))
+            Pulsar(frm, "btn_nuevo")
+            Dim dt = Tabla(grilla)
+            dt.Rows(dt.Rows.Count - 1)("DesEd_Descripcion") = "PRUEBA EDIF"
+            dt.Rows(dt.Rows.Count - 1)("DesEd_CoefUrb") = 1.45
+            Pulsar(frm, "btn_grabar")
+            Dim cmd As New ado
+            cmd.TipoBDD = Modulo.Nombrebdd
+            cmd.DataSource = Modulo.servidor
+            cmd.agregaParametro("@padre", OleDb.OleDbType.VarChar, "0204")
+            ' La ficha urbana lee los rubros del grupo con su coeficiente urbano.
+            Dim rubro = cmd.EjecutaDataTable(New Bdd_Edificacion().sp_TiposEdificacion("U")).Select("DesEd_Descripcion = 'PRUEBA EDIF'")
+            Assert.Equal(1, rubro.Length)
+            Assert.Equal(1.45D, CDec(rubro(0)(3)))
+            Assert.True(IsDBNull(Consultar("select DesEd_CoefRur from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'").Rows(0)(0)))
+        Finally
+            Ejecutar("delete from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SectoresHomogeneos_GrabaLaClaseNuevaConSuValorPorSuperficie()
+        Dim frm = Abrir(New Cat_ParamTerRural)
+        Try
+            Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170151"
+            Dim zona = CStr(Tabla(Control(Of DataGrid)(frm, "Dtg_Zonas")).DefaultView(0)(0))
+            Dim clases = Control(Of DataGrid)(frm, "Dtg_Clases")
+            clases.Focus()
+            Pulsar(frm, "btn_nuevo")
+            Dim fila = Tabla(clases).Rows(Tabla(clases).Rows.Count - 1)
+            fila("ClaTi_Descripcion") = "CLASE PRUEBA"
+            fila("R1") = 3100
+            fila("R2") = 2900
+            Pulsar(frm, "btn_grabar")
+            Dim codigo = Consultar("select ClaTi_Codigo, ZonHo_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
+            Assert.Equal(1, codigo.Rows.Count)
+            Assert.Equal(zona, codigo.Rows(0)(1))
+            Assert.StartsWith(zona, CStr(codigo.Rows(0)(0)))
+            ' El precio de la hectárea que lee la valoración rural, por clase y rango.
+            Dim precio = Consultar(New Bdd_ValoracionRural().sp_PrecioTerreno, codigo.Rows(0)(0), 1)
+            Assert.Equal(3100D, CDec(precio.Rows(0)(0)))
+            Assert.Equal(2900D, CDec(Consultar(New Bdd_ValoracionRural().sp_PrecioTerreno, codigo.Rows(0)(0), 2).Rows(0)(0)))
+        Finally
+            Ejecutar("delete from VALOR_APLIC_RURAL where ClaTi_Codigo in (select ClaTi_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA')")
+            Ejecutar("delete from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
+        End Try
+    End Sub
+
+    ' Marca en la lista la primera especie sin valores; devuelve su descripción.
+    Private Function MarcarEspecie(ByVal lista As CheckedListBox) As String
+        For i As Integer = 0 To lista.Items.Count - 1
+            If Not lista.GetItemChecked(i) Then
+                lista.SetItemChecked(i, True)
+                lista.SelectedIndex = i
+                Return CStr(lista.Items(i))
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub Forestal_GrabaLosValoresPorEdadDeLaEspecieMarcada()
+        Dim frm = Abrir(New Cat_ParamForestal)
+        Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Forestal"))
+        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        Try
+            Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
+            For j = 2 To 6
+                fila(j) = j / 10
+            Next
+            Pulsar(frm, "btn_grabar")
+            ' La valoración rural lee todos los rangos forestales.
+            Dim rangos = Consultar(New Bdd_ValoracionRural().sp_PrecioCultivos("F")).Select("TipCu_Codigo = '" & codigo & "'", "For_EdadDesde")
+            Assert.Equal(5, rangos.Length)
+            Assert.Equal(6, CInt(rangos(2)("For_EdadDesde")))
+            Assert.Equal(15, CInt(rangos(2)("For_EdadHasta")))
+            Assert.Equal(0.4D, CDec(rangos(2)("For_Valor")))
+        Finally
+            Ejecutar("delete from FORESTALES where TipCu_Codigo = ?", codigo)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Plantaciones_GrabaCrecimientoProduccionYDecrecimientoDeLaMarcada()
+        Dim frm = Abrir(New Cat_Plantaciones)
+        Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
+        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        Try
+            Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Plantaciones")).Select("Descripcion = '" & especie & "'")(0)
+            fila(2) = 0.11
+            fila(3) = 0.33
+            fila(4) = 0.22
+            Pulsar(frm, "btn_grabar")
+            ' La valoración rural lee cada valor por las tres primeras letras del tipo.
+            Dim valoracion As New Bdd_ValoracionRural
+            Assert.Equal(0.33D, CDec(Consultar(valoracion.sp_PrecioCultivos("P"), codigo, "Pro").Rows(0)(0)))
+            Assert.Equal(0.22D, CDec(Consultar(valoracion.sp_PrecioCultivos("P"), codigo, "Dec").Rows(0)(0)))
+        Finally
+            Ejecutar("delete from CONSERV_CULTIVOS where TipCu_Codigo = ?", codigo)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DescTerrenoRural_NuevoAgregaAlGrupoDeLaGrillaYEliminarLoQuita()
+        Dim frm = Abrir(New Cat_ParamDescTerR)
+        Try
+            Dim grilla = Control(Of DataGrid)(frm, "Dtg_Erosion")
+            grilla.Focus()
+            Pulsar(frm, "btn_nuevo")
+            Assert.False(grilla.ReadOnly)
+            Dim dt = Tabla(grilla)
+            dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA EROSION"
+            dt.Rows(dt.Rows.Count - 1)("Valor") = 0.75
+            Pulsar(frm, "btn_grabar")
+            ' La ficha rural lee el grupo 11 de terreno.
+            Dim ficha = Consultar(New bdd_SeleccionDatos1U().sp_llenar_listas, "R", "11").Select("desTe_Descripcion = 'PRUEBA EROSION'")
+            Assert.Equal(1, ficha.Length)
+            Assert.Equal(0.75D, CDec(ficha(0)(3)))
+            grilla.CurrentRowIndex = dt.Rows.Count - 1
+            Pulsar(frm, "btn_eliminar")
+            Pulsar(frm, "btn_grabar")
+            Assert.Equal(0, Consultar("select * from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'").Rows.Count)
+        Finally
+            Ejecutar("delete from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ObrasInternas_GrabaElValorCambiadoYLoDejaEnLaPista()
+        Dim frm = Abrir(New Cat_ParamOInt)
+        Dim grilla = Control(Of DataGrid)(frm, "Dtg_tipoMaterial")
+        Dim dt = Tabla(grilla)
+        Dim codigo = dt.Rows(0)(0), antes = CDec(dt.Rows(0)(3))
+        Dim previas = Pistas("Actualizar Obras internas", codigo & " ").Rows.Count
+        Try
+            dt.Rows(0)(3) = antes + 1.25D
+            grilla.CurrentCell = New DataGridCell(1, 1)
+            Pulsar(frm, "btn_grabar")
+            ' La valoración rural lee el valor por el código del material.
+            Assert.Equal(antes + 1.25D, CDec(Consultar(New Bdd_ValoracionRural().sp_ObrasInternas, codigo).Rows(0)(0)))
+            Assert.Equal(previas + 1, Pistas("Actualizar Obras internas", codigo & " ").Rows.Count)
+        Finally
+            Ejecutar("update TIPO_OBRAS_INTER set TipObI_Valor = " & antes.ToString(Globalization.CultureInfo.InvariantCulture) & " where TipObI_Codigo = ?", codigo)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Depreciacion_LaPantallaDelMenuGrabaElFactorCambiado()
+        Modulo.Subir_Depreciacion()
+        Dim frm = Abrir(New Cat_ParamDepreciacion)
+        Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_Depreciacion"))
+        Dim desde = dt.Rows(0)(0), antes = dt.Rows(0)(2)
+        Try
+            dt.Rows(0)(2) = 0.97
+            Pulsar(frm, "btn_grabar")
+            Assert.Equal(0.97D, CDec(Consultar("select Dep_Factor from DEPRECIACION where Dep_EdadDesde = ?", desde).Rows(0)(0)))
+        Finally
+            Ejecutar("update DEPRECIACION set Dep_Factor = " & CDec(antes).ToString(Globalization.CultureInfo.InvariantCulture) & " where Dep_EdadDesde = ?", desde)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SubirDepreciacion_LlenaLaTablaVaciaUnaSolaVez()
+        Dim antes = Consultar("select Dep_EdadDesde, Dep_EdadHasta, Dep_Factor from DEPRECIACION")
+        Try
+            Ejecutar("delete from DEPRECIACION")
+            Modulo.Subir_Depreciacion()
+            Modulo.Subir_Depreciacion()
+            Dim dt = Consultar(New Bdd_Parametros().sp_consultar_Depreciacion)
+            Assert.Equal(11, dt.Rows.Count)
+            Assert.Equal(1D, CDec(dt.Rows(0)(2)))
+            Assert.Equal(5, CInt(dt.Rows(0)(1)))
+            Assert.Equal(50, CInt(dt.Rows(10)(0)))
+            Assert.Equal(0.5D, CDec(dt.Rows(10)(2)))
+        Finally
+            Ejecutar("delete from DEPRECIACION")
+            For Each fila As DataRow In antes.Rows
+                Ejecutar("insert into DEPRECIACION values (?, ?, ?)", fila(0), fila(1), fila(2))
+            Next
+        End Try
+    End Sub
+
+    ' Una especie con valores o que tiene un predio no se quita; un rubro del terreno que tiene
+    ' un predio, tampoco.
+    <Fact>
+    Public Sub ParametrosEnUso_NoSeQuitan()
+        Ejecutar("insert into TIPO_CULTIVO values ('03FR97', '03FR', 'PRUEBA PREDIO', 1, '1'), ('03FR98', '03FR', 'PRUEBA LIBRE', 1, '1')")
+        Ejecutar("insert into CULTIVOS_INVER_PREDIO (Pre_CodigoCatastral, TipCu_Codigo) values ('PRUEBA', '03FR97')")
+        Ejecutar("insert into DESC_TERRENO_PREDIO values ('PRUEBA', '0601')")
+        Try
+            Dim frm = Abrir(New Cat_Plantaciones)
+            Control(Of GroupBox)(frm, "Frm_Nuevo").Visible = True
+            Dim valorada = CStr(Tabla(Control(Of DataGrid)(frm, "Dtg_Plantaciones")).Rows(0)(1))
+            For Each especie In New String() {valorada, "PRUEBA PREDIO", "PRUEBA LIBRE"}
+                Control(Of TextBox)(frm, "Txt_descripcion").Text = especie
+                Pulsar(frm, "btn_eliminar")
+            Next
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada)).Rows.Count)
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO")).Rows.Count)
+            Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE")).Rows.Count)
+
+            Dim rural = Abrir(New Cat_ParamDescTerR)
+            Dim grilla = Control(Of DataGrid)(rural, "Dtg_topografiaR")
+            grilla.Focus()
+            For i = 0 To Tabla(grilla).Rows.Count - 1
+                If Tabla(grilla).Rows(i)(0) = "0601" Then grilla.CurrentRowIndex = i
+            Next
+            Pulsar(rural, "btn_eliminar")
+            Pulsar(rural, "btn_grabar")
+            Assert.Equal(1, Consultar("select * from DESC_TERRENO where DesTe_Codigo = '0601'").Rows.Count)
+        Finally
+            Ejecutar("delete from CULTIVOS_INVER_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Ejecutar("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
+        End Try
+    End Sub
+
+    ' Una especie nueva toma el código siguiente al mayor, con dos dígitos; un nombre repetido no
+    ' se agrega.
+    <Fact>
+    Public Sub Forestal_AgregaEspeciesConCodigosEnSecuencia()
+        Dim frm = Abrir(New Cat_ParamForestal)
+        Control(Of GroupBox)(frm, "GroupBox1").Visible = True
+        Dim maximo = CStr(Consultar(Modulo.Obtenermaximo("TIPO_CULTIVO", "TipCu_Codigo")).Rows(0)(0))
+        Dim prefijo = Left(maximo, 4), numero = CInt(Mid(maximo, 5))
+        Try
+            For Each especie In New String() {"PRUEBA UNO", "PRUEBA DOS", "PRUEBA DOS"}
+                Control(Of TextBox)(frm, "Txt_descripcion").Text = especie
+                Pulsar(frm, "Btn_Agregar")
+            Next
+            Dim nuevas = Consultar("select TipCu_Codigo, TipCu_CodPadre from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%' order by TipCu_Codigo")
+            Assert.Equal(2, nuevas.Rows.Count)
+            Assert.Equal(prefijo & Format(numero + 1, "00"), nuevas.Rows(0)(0))
+            Assert.Equal(prefijo & Format(numero + 2, "00"), nuevas.Rows(1)(0))
+            Assert.Equal("07BA", nuevas.Rows(1)(1))
+        Finally
+            Ejecutar("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
+        End Try
+    End Sub
+
+    ' La tecla llega a la caja de la celda en edición; True si la rechaza.
+    Private Function Rechaza(ByVal columna As DataGridColumnStyle, ByVal tecla As Char) As Boolean
+        Dim e As New KeyPressEventArgs(tecla)
+        GetType(Windows.Forms.Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(CType(columna, DataGridTextBoxColumn).TextBox, New Object() {e})
+        Return e.Handled
+    End Function
+
+    ' Las celdas de valores solo aceptan dígitos y el separador decimal; las de códigos, dígitos.
+    <Fact>
+    Public Sub CeldasNumericas_RechazanLetras()
+        Dim forestal = Abrir(New Cat_ParamForestal)
+        Dim valor = Control(Of DataGrid)(forestal, "Dtg_Forestal").TableStyles(0).GridColumnStyles(2)
+        Assert.True(Rechaza(valor, "a"c))
+        Assert.False(Rechaza(valor, "5"c))
+        Assert.False(Rechaza(valor, "."c))
+        Dim precios = Abrir(New Cat_ParamPrecioBase)
+        Dim manzana = Control(Of DataGrid)(precios, "Dtg_PrecioBase").TableStyles(0).GridColumnStyles("PreBa_Manzana")
+        Assert.True(Rechaza(manzana, "x"c))
+        Assert.True(Rechaza(manzana, "."c))
+        Assert.False(Rechaza(manzana, "7"c))
+    End Sub
+End Class
