@@ -1,6 +1,6 @@
 ''' <summary>
-''' Tabla de depreciación: factor de la edificación por rango de edad (mayor que desde y hasta
-''' hasta, en años). La sube Subir_Depreciacion al arrancar y la lee la valoración
+''' Tabla de depreciación: factor de la edificación por rango de edad (de desde a hasta
+''' inclusive, en años). La sube Subir_Depreciacion al arrancar y la lee la valoración
 ''' (Bdd_ValoracionUrb.sp_Depreciacion).
 ''' </summary>
 Public Class Cat_ParamDepreciacion

@@ -26,13 +26,13 @@ Public Class Cat_ParamPrecioBase
         crep.tipo = 1
         ts.GridColumnStyles.Add(crep.Columnavalida("PreBa_Zona", "Zona", 100, "", 2, 2))
         ts.GridColumnStyles.Add(crep.Columnavalida("PreBa_Sector", "Sector", 100, "", 2, 2))
-        ts.GridColumnStyles.Add(crep.Columnavalida("PreBa_Manzana", "Manzana", 100, "", 2, 3))
+        ts.GridColumnStyles.Add(crep.Columnavalida("PreBa_Manzana", "Manzana", 100, "", 2, 2))
         crep = New Clas_ColumnStyle
         ts.GridColumnStyles.Add(crep.Columnavalida("PreBa_Valor", "Valor m2", 120, "n2", 1, 20))
         ts.AllowSorting = False
         Dtg_PrecioBase.TableStyles.Add(ts)
 
-        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_parroquias, DP))
+        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_cargarparroquia(DP, 6)))
         AsignarEventos(Me)
         AddHandler Uc_CabeceraP1.btn_buscar.Click, AddressOf buscar
     End Sub

@@ -250,8 +250,8 @@ Public Module Modulo
     End Function
 
     ' Llamada por padre_Load entre las actualizaciones de la base: si la tabla de depreciación
-    ' está vacía, sube la inicial, un factor por rango de cinco años de edad (mayor que desde y
-    ' hasta hasta) que baja del 1 al 0,5; se ajusta en Parámetros Valoración › Tabla de
+    ' está vacía, sube la inicial, un factor por rango de cinco años de edad (de desde a hasta,
+    ' inclusive) que baja del 1 al 0,5; se ajusta en Parámetros Valoración › Tabla de
     ' Depreciación.
     Public Sub Subir_Depreciacion()
         Dim con As New ado
@@ -262,7 +262,7 @@ Public Module Modulo
             con.LimpiarParametro()
             If CInt(con.EjecutaDataTable("select count(*) from DEPRECIACION").Rows(0).Item(0)) > 0 Then Exit Sub
             For desde As Integer = 0 To 50 Step 5
-                hasta = If(desde < 50, desde + 5, 999)
+                hasta = If(desde < 50, desde + 4, 999)
                 con.LimpiarParametro()
                 con.agregaParametro("@desde", OleDb.OleDbType.Integer, desde)
                 con.agregaParametro("@hasta", OleDb.OleDbType.Integer, hasta)

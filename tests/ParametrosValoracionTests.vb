@@ -79,26 +79,26 @@ Public Class ParametrosValoracionTests
     Public Sub PrecioBase_GrabaLaManzanaNuevaYSuCambioConSuPista()
         Dim frm = Abrir(New Cat_ParamPrecioBase)
         Try
-            Dim previas = Pistas("Parámetros Precio Base", "170150 09 09 901").Rows.Count
+            Dim previas = Pistas("Parámetros Precio Base", "170150 09 09 91").Rows.Count
             Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170150"
             Pulsar(frm, "btn_nuevo")
             Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_PrecioBase"))
             Dim fila = dt.Rows(dt.Rows.Count - 1)
             fila("PreBa_Zona") = "09"
             fila("PreBa_Sector") = "09"
-            fila("PreBa_Manzana") = "901"
+            fila("PreBa_Manzana") = "91"
             fila("PreBa_Valor") = 75
             Pulsar(frm, "btn_grabar")
             fila("PreBa_Valor") = 80
             Pulsar(frm, "btn_grabar")
-            Dim guardado = Consultar("select PreBa_Valor from PRECIO_BASE where DivPo_Codigo = '170150' and PreBa_Zona = '09' and PreBa_Manzana = '901'")
+            Dim guardado = Consultar("select PreBa_Valor from PRECIO_BASE where DivPo_Codigo = '170150' and PreBa_Zona = '09' and PreBa_Manzana = '91'")
             Assert.Equal(1, guardado.Rows.Count)
             Assert.Equal(80D, CDec(guardado.Rows(0)(0)))
-            Dim pista = Pistas("Parámetros Precio Base", "170150 09 09 901")
+            Dim pista = Pistas("Parámetros Precio Base", "170150 09 09 91")
             Assert.Equal(previas + 2, pista.Rows.Count)
-            Assert.StartsWith("170150 09 09 901 75", pista.Rows(previas + 1)("PisAu_Desc"))
+            Assert.StartsWith("170150 09 09 91 75", pista.Rows(previas + 1)("PisAu_Desc"))
         Finally
-            Ejecutar("delete from PRECIO_BASE where PreBa_Manzana = '901'")
+            Ejecutar("delete from PRECIO_BASE where PreBa_Manzana = '91'")
         End Try
     End Sub
 
@@ -306,7 +306,7 @@ Public Class ParametrosValoracionTests
             Dim dt = Consultar(New Bdd_Parametros().sp_consultar_Depreciacion)
             Assert.Equal(11, dt.Rows.Count)
             Assert.Equal(1D, CDec(dt.Rows(0)(2)))
-            Assert.Equal(5, CInt(dt.Rows(0)(1)))
+            Assert.Equal(4, CInt(dt.Rows(0)(1)))
             Assert.Equal(50, CInt(dt.Rows(10)(0)))
             Assert.Equal(0.5D, CDec(dt.Rows(10)(2)))
         Finally
