@@ -541,8 +541,15 @@ CREATE TABLE TIPO_OBRAS_INTER (
     TipObI_Valor numeric(18, 4) NULL
 );
 
--- Tablas de la ficha rural que estas pantallas consultan: los predios que usan una clase de
--- tierra, un uso del suelo o una plantación.
+-- Tablas de la ficha rural (h07) que estas pantallas consultan: los predios que usan una clase
+-- de tierra, un uso del suelo o una plantación, y la conservación de las obras internas con la
+-- que la valoración rural multiplica su valor.
+CREATE TABLE IF NOT EXISTS CONSERV_OBRAS_INTE (
+    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ConObI_Descripcion varchar(100) NULL,
+    ConObI_Coeficiente numeric(18, 4) NULL
+);
+
 CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
     Pre_CodigoCatastral varchar(18) NOT NULL,
     ClaTi_Codigo varchar(10) NOT NULL,

@@ -75,8 +75,68 @@ Public Class ParametrosValoracionTests
                          accion, "%" & texto & "%")
     End Function
 
+    ' Valoración urbana como la arma la ficha (Pesta_aUrbano.12.vb, Valoracion): precio base y
+    ' depreciación de Bdd_ValoracionUrb; un bloque de 100 m2 con una columna de hormigón y la
+    ' edad dada.
+    Private Function ValorarUrbano(ByVal clave As String, ByVal edad As Object) As Clas_ValoracionU
+        Dim con As New ado
+        Dim bdd As New Bdd_ValoracionUrb
+        Dim objval As New Clas_ValoracionU
+        con.TipoBDD = Modulo.Nombrebdd
+        con.DataSource = Modulo.servidor
+        objval.ClaveCatastral = clave
+        objval.SuperficieTerreno = 100
+        objval.fnc_ConfigDTvaloresPredio()
+        objval.NumBloques = "1"
+        objval.DtEdBloque = New DataTable
+        objval.DtEdBloque.Columns.Add("Bloque")
+        objval.DtEdBloque.Columns.Add("Area")
+        objval.DtEdBloque.Rows.Add("1", "100")
+        objval.DTvalEdificacion = New DataTable
+        For Each columna In New String() {"Codigo", "Descripcion", "Coeficiente", "Bloque", "Valor"}
+            objval.DTvalEdificacion.Columns.Add(columna)
+        Next
+        objval.DTvalEdificacion.Rows.Add("020101", "", "0.6", "1", "")
+        objval.DTvalEdificacion.Rows.Add("010201", "", "1", "1", CStr(edad))
+        objval.Dt_factoresRangos = con.EjecutaDataTable(bdd.sp_VBfactoresDrangos("U"))
+        objval.Dt_PrecioBaseTotal = con.EjecutaDataSet(bdd.sp_VBPrecioBase(Left(clave, 6)))
+        objval.DT_DepreciacionT = con.EjecutaDataTable(bdd.sp_Depreciacion)
+        objval.Valoracion("ind", 2)
+        Return objval
+    End Function
+
+    ' Valoración rural como la arma la ficha (Pesta_a_Rural.2.vb): lotes (clase, uso, hectáreas),
+    ' cultivos (código, conservación, edad, plantas por hectárea, hectáreas) y obras internas
+    ' (código, conservación, cantidad).
+    Private Function ValorarRural(ByVal clave As String, ByVal superficie As Double, ByVal lotes()() As Object, _
+                                  ByVal cultivos()() As Object, ByVal obras()() As Object) As Clas_ValoracionRural
+        Dim rural As New Clas_ValoracionRural
+        rural.CodigoCatastral = clave
+        rural.fnc_ConfigDTvaloresPredio()
+        rural.Terrenos = Filas(New String() {"CS_cod", "US_cod", "Superficie"}, lotes)
+        rural.Cultivos = Filas(New String() {"Codigo", "Conservacion_desc", "Edad", "NumPlantas", "Superficie"}, cultivos)
+        rural.ObrasInternas = Filas(New String() {"Codigo", "Conservacion_cod", "Cantidad"}, obras)
+        rural.OtrasInver = Filas(New String() {"c0", "c1", "c2", "c3"}, New Object()() {})
+        rural.superficieTerreno = superficie
+        rural.ValorPredioRural()
+        Return rural
+    End Function
+
+    Private Function Filas(ByVal columnas() As String, ByVal valores()() As Object) As DataTable
+        Dim dt As New DataTable
+        For Each columna In columnas
+            dt.Columns.Add(columna)
+        Next
+        dt.Columns.Add("VU", GetType(Double))
+        dt.Columns.Add("VT", GetType(Double))
+        For Each fila In valores
+            dt.Rows.Add(fila)
+        Next
+        Return dt
+    End Function
+
     <Fact>
-    Public Sub PrecioBase_GrabaLaManzanaNuevaYSuCambioConSuPista()
+    Public Sub PrecioBase_LaValoracionUrbanaTomaElPrecioGrabadoDeLaManzana()
         Dim frm = Abrir(New Cat_ParamPrecioBase)
         Try
             Dim previas = Pistas("Parámetros Precio Base", "170150 09 09 91").Rows.Count
@@ -91,9 +151,9 @@ Public Class ParametrosValoracionTests
             Pulsar(frm, "btn_grabar")
             fila("PreBa_Valor") = 80
             Pulsar(frm, "btn_grabar")
-            Dim guardado = Consultar("select PreBa_Valor from PRECIO_BASE where DivPo_Codigo = '170150' and PreBa_Zona = '09' and PreBa_Manzana = '91'")
-            Assert.Equal(1, guardado.Rows.Count)
-            Assert.Equal(80D, CDec(guardado.Rows(0)(0)))
+            Dim valoracion = ValorarUrbano("170150090991001000", 0)
+            Assert.Equal(80.0, valoracion.PrecioBase)
+            Assert.Equal(8000.0, valoracion.ValorTerreno)
             Dim pista = Pistas("Parámetros Precio Base", "170150 09 09 91")
             Assert.Equal(previas + 2, pista.Rows.Count)
             Assert.StartsWith("170150 09 09 91 75", pista.Rows(previas + 1)("PisAu_Desc"))
@@ -117,8 +177,8 @@ Public Class ParametrosValoracionTests
             Pulsar(frm, "btn_nuevo")
             dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA DOS"
             Pulsar(frm, "btn_grabar")
-            ' La ficha urbana lee el grupo con su consulta de listas.
-            Dim ficha = Consultar(New bdd_SeleccionDatos1U().sp_llenar_listas, "U", "05").Select("desTe_Descripcion like 'PRUEBA%'", "desTe_codigo")
+            ' La ficha urbana llena su lista de forma con el grupo y su coeficiente.
+            Dim ficha = New Clas_UrbanoRural().llenarlistas("05", "U", "T").Select("desTe_Descripcion like 'PRUEBA%'", "desTe_codigo")
             Assert.Equal(2, ficha.Length)
             Assert.Equal(primero, ficha(0)(0))
             Assert.Equal(Right(primero, 2), ficha(0)(1))
@@ -141,12 +201,8 @@ Public Class ParametrosValoracionTests
             dt.Rows(dt.Rows.Count - 1)("DesEd_Descripcion") = "PRUEBA EDIF"
             dt.Rows(dt.Rows.Count - 1)("DesEd_CoefUrb") = 1.45
             Pulsar(frm, "btn_grabar")
-            Dim cmd As New ado
-            cmd.TipoBDD = Modulo.Nombrebdd
-            cmd.DataSource = Modulo.servidor
-            cmd.agregaParametro("@padre", OleDb.OleDbType.VarChar, "0204")
-            ' La ficha urbana lee los rubros del grupo con su coeficiente urbano.
-            Dim rubro = cmd.EjecutaDataTable(New Bdd_Edificacion().sp_TiposEdificacion("U")).Select("DesEd_Descripcion = 'PRUEBA EDIF'")
+            ' La ficha urbana llena la lista de paredes con el coeficiente urbano.
+            Dim rubro = New Clas_UrbanoRural().llenarlistas("0204", "U", "Ed").Select("DesEd_Descripcion = 'PRUEBA EDIF'")
             Assert.Equal(1, rubro.Length)
             Assert.Equal(1.45D, CDec(rubro(0)(3)))
             Assert.True(IsDBNull(Consultar("select DesEd_CoefRur from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'").Rows(0)(0)))
@@ -156,8 +212,10 @@ Public Class ParametrosValoracionTests
     End Sub
 
     <Fact>
-    Public Sub SectoresHomogeneos_GrabaLaClaseNuevaConSuValorPorSuperficie()
+    Public Sub SectoresHomogeneos_LaValoracionRuralTomaElValorDeLaClaseYElCoeficienteDelUso()
         Dim frm = Abrir(New Cat_ParamTerRural)
+        Dim usos = Tabla(Control(Of DataGrid)(frm, "Dtg_UsoSuelo"))
+        Dim uso = usos.Rows(0)(0), coeficiente = usos.Rows(0)(2)
         Try
             Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170151"
             Dim zona = CStr(Tabla(Control(Of DataGrid)(frm, "Dtg_Zonas")).DefaultView(0)(0))
@@ -168,16 +226,18 @@ Public Class ParametrosValoracionTests
             fila("ClaTi_Descripcion") = "CLASE PRUEBA"
             fila("R1") = 3100
             fila("R2") = 2900
+            Tabla(Control(Of DataGrid)(frm, "Dtg_UsoSuelo")).Rows(0)(2) = 0.5
             Pulsar(frm, "btn_grabar")
             Dim codigo = Consultar("select ClaTi_Codigo, ZonHo_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
             Assert.Equal(1, codigo.Rows.Count)
             Assert.Equal(zona, codigo.Rows(0)(1))
             Assert.StartsWith(zona, CStr(codigo.Rows(0)(0)))
-            ' El precio de la hectárea que lee la valoración rural, por clase y rango.
-            Dim precio = Consultar(New Bdd_ValoracionRural().sp_PrecioTerreno, codigo.Rows(0)(0), 1)
-            Assert.Equal(3100D, CDec(precio.Rows(0)(0)))
-            Assert.Equal(2900D, CDec(Consultar(New Bdd_ValoracionRural().sp_PrecioTerreno, codigo.Rows(0)(0), 2).Rows(0)(0)))
+            ' Un predio de 3 ha cae en el primer rango; uno de 10 ha, en el segundo.
+            Dim lote = New Object()() {New Object() {codigo.Rows(0)(0), uso, 2}}
+            Assert.Equal(3100.0, ValorarRural("PRUEBA", 3, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado)
+            Assert.Equal(2900.0, ValorarRural("PRUEBA", 10, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado)
         Finally
+            Ejecutar("update USO_SUELO_RURAL set UsoSuR_Coeficiente = " & CDec(coeficiente).ToString(Globalization.CultureInfo.InvariantCulture) & " where UsoSuR_Codigo = ?", uso)
             Ejecutar("delete from VALOR_APLIC_RURAL where ClaTi_Codigo in (select ClaTi_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA')")
             Ejecutar("delete from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
         End Try
@@ -196,7 +256,7 @@ Public Class ParametrosValoracionTests
     End Function
 
     <Fact>
-    Public Sub Forestal_GrabaLosValoresPorEdadDeLaEspecieMarcada()
+    Public Sub Forestal_LaValoracionRuralTomaElValorDelRangoDeEdad()
         Dim frm = Abrir(New Cat_ParamForestal)
         Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Forestal"))
         Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
@@ -206,19 +266,16 @@ Public Class ParametrosValoracionTests
                 fila(j) = j / 10
             Next
             Pulsar(frm, "btn_grabar")
-            ' La valoración rural lee todos los rangos forestales.
-            Dim rangos = Consultar(New Bdd_ValoracionRural().sp_PrecioCultivos("F")).Select("TipCu_Codigo = '" & codigo & "'", "For_EdadDesde")
-            Assert.Equal(5, rangos.Length)
-            Assert.Equal(6, CInt(rangos(2)("For_EdadDesde")))
-            Assert.Equal(15, CInt(rangos(2)("For_EdadHasta")))
-            Assert.Equal(0.4D, CDec(rangos(2)("For_Valor")))
+            ' 10 años cae en el rango de 6 a 15 (0,4 por planta): 100 plantas por hectárea en 2 ha.
+            Dim cultivo = New Object()() {New Object() {codigo, "", 10, 100, 2}}
+            Assert.Equal(80.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Forestales, 6)
         Finally
             Ejecutar("delete from FORESTALES where TipCu_Codigo = ?", codigo)
         End Try
     End Sub
 
     <Fact>
-    Public Sub Plantaciones_GrabaCrecimientoProduccionYDecrecimientoDeLaMarcada()
+    Public Sub Plantaciones_LaValoracionRuralTomaElValorDeSuConservacion()
         Dim frm = Abrir(New Cat_Plantaciones)
         Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
         Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
@@ -228,18 +285,19 @@ Public Class ParametrosValoracionTests
             fila(3) = 0.33
             fila(4) = 0.22
             Pulsar(frm, "btn_grabar")
-            ' La valoración rural lee cada valor por las tres primeras letras del tipo.
-            Dim valoracion As New Bdd_ValoracionRural
-            Assert.Equal(0.33D, CDec(Consultar(valoracion.sp_PrecioCultivos("P"), codigo, "Pro").Rows(0)(0)))
-            Assert.Equal(0.22D, CDec(Consultar(valoracion.sp_PrecioCultivos("P"), codigo, "Dec").Rows(0)(0)))
+            Dim cultivo = New Object()() {New Object() {codigo, "Produccion", 0, 100, 2}}
+            Assert.Equal(66.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Cultivos, 6)
         Finally
             Ejecutar("delete from CONSERV_CULTIVOS where TipCu_Codigo = ?", codigo)
         End Try
     End Sub
 
     <Fact>
-    Public Sub DescTerrenoRural_NuevoAgregaAlGrupoDeLaGrillaYEliminarLoQuita()
+    Public Sub DescTerrenoRural_LaValoracionRuralAplicaElCoeficienteDelRubroNuevo()
         Dim frm = Abrir(New Cat_ParamDescTerR)
+        Dim clase = Consultar("select ClaTi_Codigo, ValApR_ValorTerreno from VALOR_APLIC_RURAL where SupRu_Codigo = 1").Rows(0)
+        Dim uso = Consultar("select UsoSuR_Codigo, UsoSuR_Coeficiente from USO_SUELO_RURAL").Rows(0)
+        Dim lote = New Object()() {New Object() {clase(0), uso(0), 1}}
         Try
             Dim grilla = Control(Of DataGrid)(frm, "Dtg_Erosion")
             grilla.Focus()
@@ -249,48 +307,59 @@ Public Class ParametrosValoracionTests
             dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA EROSION"
             dt.Rows(dt.Rows.Count - 1)("Valor") = 0.75
             Pulsar(frm, "btn_grabar")
-            ' La ficha rural lee el grupo 11 de terreno.
-            Dim ficha = Consultar(New bdd_SeleccionDatos1U().sp_llenar_listas, "R", "11").Select("desTe_Descripcion = 'PRUEBA EROSION'")
-            Assert.Equal(1, ficha.Length)
-            Assert.Equal(0.75D, CDec(ficha(0)(3)))
+            Dim rubro = Consultar("select DesTe_Codigo, DesTe_CodigoPadre, DesTe_TipoPredio from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
+            Assert.Equal("11", rubro.Rows(0)(1))
+            Assert.Equal("R", rubro.Rows(0)(2))
+            ' Un predio que tiene el rubro vale 0,75 de su terreno.
+            Ejecutar("insert into DESC_TERRENO_PREDIO values ('PRUEBA', ?)", rubro.Rows(0)(0))
+            Assert.Equal(CDbl(clase(1)) * CDbl(uso(1)) * 0.75, ValorarRural("PRUEBA", 3, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado, 6)
+            grilla.CurrentRowIndex = dt.Rows.Count - 1
+            Pulsar(frm, "btn_eliminar")
+            Pulsar(frm, "btn_grabar")
+            Assert.Equal(1, Consultar("select * from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'").Rows.Count)
+            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
             grilla.CurrentRowIndex = dt.Rows.Count - 1
             Pulsar(frm, "btn_eliminar")
             Pulsar(frm, "btn_grabar")
             Assert.Equal(0, Consultar("select * from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'").Rows.Count)
         Finally
+            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
             Ejecutar("delete from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
         End Try
     End Sub
 
     <Fact>
-    Public Sub ObrasInternas_GrabaElValorCambiadoYLoDejaEnLaPista()
+    Public Sub ObrasInternas_LaValoracionRuralTomaElValorCambiadoYQuedaEnLaPista()
         Dim frm = Abrir(New Cat_ParamOInt)
         Dim grilla = Control(Of DataGrid)(frm, "Dtg_tipoMaterial")
         Dim dt = Tabla(grilla)
         Dim codigo = dt.Rows(0)(0), antes = CDec(dt.Rows(0)(3))
         Dim previas = Pistas("Actualizar Obras internas", codigo & " ").Rows.Count
+        Ejecutar("insert into CONSERV_OBRAS_INTE values ('PR', 'PRUEBA', 1)")
         Try
-            dt.Rows(0)(3) = antes + 1.25D
+            dt.Rows(0)(3) = 7.25
             grilla.CurrentCell = New DataGridCell(1, 1)
             Pulsar(frm, "btn_grabar")
-            ' La valoración rural lee el valor por el código del material.
-            Assert.Equal(antes + 1.25D, CDec(Consultar(New Bdd_ValoracionRural().sp_ObrasInternas, codigo).Rows(0)(0)))
+            Dim obra = New Object()() {New Object() {codigo, "PR", 10}}
+            Assert.Equal(72.5, ValorarRural("PRUEBA", 3, New Object()() {}, New Object()() {}, obra).Val_ObrasInternas, 6)
             Assert.Equal(previas + 1, Pistas("Actualizar Obras internas", codigo & " ").Rows.Count)
         Finally
+            Ejecutar("delete from CONSERV_OBRAS_INTE where ConObI_Codigo = 'PR'")
             Ejecutar("update TIPO_OBRAS_INTER set TipObI_Valor = " & antes.ToString(Globalization.CultureInfo.InvariantCulture) & " where TipObI_Codigo = ?", codigo)
         End Try
     End Sub
 
     <Fact>
-    Public Sub Depreciacion_LaPantallaDelMenuGrabaElFactorCambiado()
+    Public Sub Depreciacion_LaValoracionDelBloqueTomaElFactorGrabado()
         Modulo.Subir_Depreciacion()
         Dim frm = Abrir(New Cat_ParamDepreciacion)
         Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_Depreciacion"))
         Dim desde = dt.Rows(0)(0), antes = dt.Rows(0)(2)
         Try
-            dt.Rows(0)(2) = 0.97
+            dt.Rows(0)(2) = 0.5
             Pulsar(frm, "btn_grabar")
-            Assert.Equal(0.97D, CDec(Consultar("select Dep_Factor from DEPRECIACION where Dep_EdadDesde = ?", desde).Rows(0)(0)))
+            Dim bloque = ValorarUrbano("170150010101001000", desde).DtValoresEdBloque.Rows(0)
+            Assert.Equal(Math.Round(CDbl(bloque("Valorm2Reposicion")) * 0.5, 2), CDbl(bloque("Valorm2Comercial")))
         Finally
             Ejecutar("update DEPRECIACION set Dep_Factor = " & CDec(antes).ToString(Globalization.CultureInfo.InvariantCulture) & " where Dep_EdadDesde = ?", desde)
         End Try
