@@ -243,6 +243,7 @@ Public Class Cat_ParamForestal
             crep = New Clas_ColumnStyle
             ts.GridColumnStyles.Add(crep.Columnavalida("20 a mas", "20 a mas", 110, "n", 2, 20))
 
+            Dtg_Forestal.TableStyles.Clear()
             Dtg_Forestal.TableStyles.Add(ts)
             Dtg_Forestal.DataSource = DTgrid2
         Catch ex As Exception
@@ -350,6 +351,7 @@ Public Class Cat_ParamForestal
         ts.GridColumnStyles.Add(crep.Columnavalida("15 a 20 años", "15 a 20 años", 110, "n", 2, 20))
         ts.GridColumnStyles.Add(crep.Columnavalida("20 a mas", "20 a mas", 110, "n", 2, 20))
 
+        Dtg_Forestal.TableStyles.Clear()
         Dtg_Forestal.TableStyles.Add(ts)
         Dtg_Forestal.DataSource = DTgrid2
     End Sub

@@ -50,6 +50,7 @@ Public Class Cat_ParamOInt
             mySytleInternas.GridColumnStyles.Add(columStilos.Columna(dtMaterial.Columns(2).ColumnName, "Descripción", 160, Brushes.AliceBlue, Brushes.Navy, 2))
             mySytleInternas.GridColumnStyles.Add(columStilos.Columnavalida(dtMaterial.Columns(3).ColumnName, "Valor", 75, "n4", 2, 20))
             mySytleInternas.AllowSorting = False
+            Dtg_tipoMaterial.TableStyles.Clear()
             Dtg_tipoMaterial.TableStyles.Add(mySytleInternas)
             Dtg_tipoMaterial.DataSource = dtFiltro2
         Catch ex As Exception

@@ -180,6 +180,7 @@ Public Class Cat_Plantaciones
             ts.GridColumnStyles.Add(cs0.Columnavalida("Producción", "Producción", 155, "n", 2, 20))
             ts.GridColumnStyles.Add(cs0.Columnavalida("Decrecimiento", "Decrecimiento", 155, "n", 2, 20))
 
+            Dtg_Plantaciones.TableStyles.Clear()
             Dtg_Plantaciones.TableStyles.Add(ts)
 
             Dtg_Plantaciones.DataSource = DTgrid2
@@ -284,6 +285,7 @@ Public Class Cat_Plantaciones
         ts.GridColumnStyles.Add(cs0.Columnavalida("Crecimiento", "Crecimiento", 155, "n", 2, 20))
         ts.GridColumnStyles.Add(cs0.Columnavalida("Producción", "Producción", 155, "n", 2, 20))
         ts.GridColumnStyles.Add(cs0.Columnavalida("Decrecimiento", "Decrecimiento", 155, "n", 2, 20))
+        Dtg_Plantaciones.TableStyles.Clear()
         Dtg_Plantaciones.TableStyles.Add(ts)
 
         Dtg_Plantaciones.DataSource = DTgrid2

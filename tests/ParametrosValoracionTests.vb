@@ -258,7 +258,12 @@ Public Class ParametrosValoracionTests
     <Fact>
     Public Sub Forestal_LaValoracionRuralTomaElValorDelRangoDeEdad()
         Dim frm = Abrir(New Cat_ParamForestal)
-        Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Forestal"))
+        Dim lista = Control(Of CheckedListBox)(frm, "Ckl_Forestal")
+        Dim especie = MarcarEspecie(lista)
+        ' Deshacer vuelve a la matriz grabada.
+        Pulsar(frm, "btn_Deshacer")
+        Assert.Equal(0, Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
+        Assert.Equal(especie, MarcarEspecie(lista))
         Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
         Try
             Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
@@ -332,7 +337,13 @@ Public Class ParametrosValoracionTests
     Public Sub ObrasInternas_LaValoracionRuralTomaElValorCambiadoYQuedaEnLaPista()
         Dim frm = Abrir(New Cat_ParamOInt)
         Dim grilla = Control(Of DataGrid)(frm, "Dtg_tipoMaterial")
+        ' Cada concepto muestra sus materiales.
+        Dim conceptos = Control(Of ListBox)(frm, "lst_concepto")
+        conceptos.SelectedIndex = 1
+        Dim otro = Tabla(grilla).Rows(0)("TipObI_CodPadre")
+        conceptos.SelectedIndex = 0
         Dim dt = Tabla(grilla)
+        Assert.NotEqual(otro, dt.Rows(0)("TipObI_CodPadre"))
         Dim codigo = dt.Rows(0)(0), antes = CDec(dt.Rows(0)(3))
         Dim previas = Pistas("Actualizar Obras internas", codigo & " ").Rows.Count
         Ejecutar("insert into CONSERV_OBRAS_INTE values ('PR', 'PRUEBA', 1)")
