@@ -134,7 +134,7 @@ Public Class Clas_ParamGenerales
             End Select
             lote.Add(sentencia.ToArray)
         Next
-        EjecutarTransaccion(lote)
+        If lote.Count > 0 Then EjecutarTransaccion(lote)
         dt.AcceptChanges()
         Dim audi As New Clas_Auditoria
         For Each pista As String() In pistas
