@@ -205,12 +205,14 @@ Namespace Global.ManipulaDatos
         ''' Ejecuta sobre la base un archivo escrito por Respaldar: deja las tablas como estaban.
         ''' </summary>
         Public Sub Restaurar(ByVal archivo As String)
-            Using cn As New MySqlConnection(CadenaConexion())
+            Dim cadena As New MySqlConnectionStringBuilder(CadenaConexion())
+            cadena.NoBackslashEscapes = False
+            Using cn As New MySqlConnection(cadena.ConnectionString)
                 Using cmd As New MySqlCommand()
                     cmd.Connection = cn
                     cn.Open()
                     ' El volcado escapa las comillas con \ y nombra con `comillas`: se lee sin el
-                    ' modo MSSQL ni NO_BACKSLASH_ESCAPES del servidor.
+                    ' modo MSSQL ni NO_BACKSLASH_ESCAPES, en el servidor y en la conexión.
                     cmd.CommandText = "SET SESSION sql_mode = 'NO_AUTO_VALUE_ON_ZERO'"
                     cmd.ExecuteNonQuery()
                     Using mb As New MySqlBackup(cmd)

@@ -51,6 +51,8 @@ Public Class ConfiguracionTests
 
     <Fact>
     Public Sub Respaldo_SeRecuperaConLasMismasFilas()
+        Consulta("delete from USUARIO where Usu_Usuario in ('obrien', 'x')")
+        Consulta("insert into USUARIO (Usu_Nombre, Usu_Usuario, Usu_Clave, Usu_Perfil) values (?, 'obrien', 'x', 'Digitador')", "O'Brien \ ?")
         Dim antes = Consulta("select count(*) from USUARIO").Rows(0).Item(0)
         Dim año = Consulta("select CoeDeE_Descripcion from PARAMETROS_GENERALES where CoeDeE_Codigo = '07'").Rows(0).Item(0)
         Dim frm As New Cat_SacarRespaldos
@@ -64,8 +66,10 @@ Public Class ConfiguracionTests
         Ctl(rec, "txt_origen").Text = zip
         ConMensajes(Sub() Clic(rec, "btn_recuperar"))
         Assert.Equal(antes, Consulta("select count(*) from USUARIO").Rows(0).Item(0))
+        Assert.Equal("O'Brien \ ?", Consulta("select Usu_Nombre from USUARIO where Usu_Usuario = 'obrien'").Rows(0).Item(0))
         Assert.Equal(año, Consulta("select CoeDeE_Descripcion from PARAMETROS_GENERALES where CoeDeE_Codigo = '07'").Rows(0).Item(0))
         Assert.Equal(2, CInt(Consulta("select len('ab ')").Rows(0).Item(0)))
+        Consulta("delete from USUARIO where Usu_Usuario = 'obrien'")
     End Sub
 
     <Fact>
