@@ -414,6 +414,30 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
 
 -- ==== Tablas: Procesos y determinación ====
 
+-- Totales de la emisión cerrada por división política (parroquia o cantón), año y tipo 'U'/'R'.
+CREATE TABLE EMISION_DIVISION_PERIODO (
+    PerCa_Codigo int NOT NULL,
+    DivPo_Codigo varchar(10) NOT NULL,
+    EmiDiP_IPUR numeric(18, 4) NULL,
+    EmiDiP_Bomberos numeric(18, 4) NULL,
+    EmiDiP_TasaAdministrativa numeric(18, 4) NULL,
+    EmiDiP_SolNoEdif numeric(18, 4) NULL,
+    EmiDiP_SNERecargo numeric(18, 4) NULL,
+    EmiDiP_ConstObsoleta numeric(18, 4) NULL,
+    EmiDiP_ValorEmitido numeric(18, 4) NULL,
+    EmiDiP_Tipo varchar(1) NOT NULL
+);
+
+-- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
+CREATE TABLE ALICUOTA_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL PRIMARY KEY,
+    AliPr_TerrCom numeric(18, 4) NULL,
+    AliPr_TerrPriv numeric(18, 4) NULL,
+    AliPr_EdifCom numeric(18, 4) NULL,
+    AliPr_EdifPriv numeric(18, 4) NULL,
+    AliPr_General numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Tesorería: cobro de títulos ====
 
 -- ==== Tablas: Tesorería: reportes y cierres ====

@@ -141,7 +141,7 @@ Public Class Bdd_Determinacion
         ' Catastral code, owner name and RUC_CI filters are prefix matches (LIKE 'value%'), not
         ' exact matches.
         If CLAVE <> "" Then
-            sentencia.Append(" and Pre_CodigoCatastral like '" & EscapaTexto(CLAVE) & "%'")
+            sentencia.Append(" and v.Pre_CodigoCatastral like '" & EscapaTexto(CLAVE) & "%'")
         End If
         If TipoPredio <> "TODOS" Then
             sentencia.Append(" and pre_tipo = '" + EscapaTexto(TipoPredio) + "'")
@@ -254,7 +254,7 @@ Public Class Bdd_Determinacion
 
         sentencia.Append(" where Propietario <> 'X' ")
         If CLAVE <> "" Then
-            sentencia.Append(" and Pre_CodigoCatastral like '" & EscapaTexto(CLAVE) & "%'")
+            sentencia.Append(" and v.Pre_CodigoCatastral like '" & EscapaTexto(CLAVE) & "%'")
         End If
         If TipoPredio <> "TODOS" Then
             sentencia.Append(" and pre_tipo = '" + EscapaTexto(TipoPredio) + "'")
@@ -1154,6 +1154,12 @@ Public Class Bdd_Determinacion
 
     Function sp_COnsultaPropietarioTitulo() As String
         Dim consulta As New System.Text.StringBuilder(String.Empty)
+        ' MariaDB no une textos con +: la vista VISTA_PREDIOS_N_J es esta misma unión.
+        If Nombrebdd = "MySQL" Then
+            consulta.Append(" SELECT Pre_CodigoCatastral, Nombre, RUC_CI, Pro_DireccionDomicilio, pre_tipo, Propietario as prop ")
+            consulta.Append(" FROM VISTA_PREDIOS_N_J ")
+            Return consulta.ToString
+        End If
         ' The literal prop column tags which branch produced the row: 'N', 'J' or 'PD'. With +
         ' concatenation, a NULL surname or name makes Nombre NULL in both Access and SQL Server.
         consulta.Append(" SELECT Pr.Pre_CodigoCatastral,  Ciu_Apellidos + ' - ' + Ciu_Nombres AS [Nombre], C.Ciu_Cedula as RUC_CI, Pro_DireccionDomicilio, pre_tipo, 'N' as prop  ")
@@ -1169,6 +1175,58 @@ Public Class Bdd_Determinacion
         consulta.Append(" FROM  CIUDADANO C, PROPIETARIO P, PREDIO Pr")
         consulta.Append(" WHERE Pr.Ciu_Cedula = P.Ciu_Cedula And Pr.Pro_RucPropietario = P.Ins_Ruc And P.Ciu_Cedula = C.Ciu_Cedula And ")
         consulta.Append(" Pr.Pro_RucPropietario = '0000000000000' AND Pr.Ciu_Cedula = '0000000000' ")
+
+        Return consulta.ToString
+    End Function
+
+    ''' <summary>
+    ''' Totales de los títulos de un año (?, cuatro cifras), un tipo (?, la letra final del número)
+    ''' y las claves que empiezan con una división (?, con su %).
+    ''' </summary>
+    Function sp_SumaTitulosEmision() As String
+        Dim consulta As New System.Text.StringBuilder(String.Empty)
+
+        consulta.Append(" select sum(TitPr_IPU), sum(TitPr_Bomberos), sum(TitPr_TasaAdministrativa), ")
+        consulta.Append(" sum(TitPr_SolNoEdif), sum(TitPr_SNERecargo), sum(TitPr_ConstObsoleta), sum(TitPr_ValorEmitido) ")
+        consulta.Append(" from TITULOS_PREDIO ")
+        consulta.Append(" where LEFT(TitPr_NumTitulo,4) = ? ")
+        consulta.Append(" and RIGHT(TitPr_NumTitulo,1) = ? ")
+        consulta.Append(" and Pre_CodigoCatastral like ? ")
+
+        Return consulta.ToString
+    End Function
+
+    ''' <summary>
+    ''' Predios de un tipo (?) cuya clave empieza con una división (?, con su %), con su dueño y su
+    ''' valor de la propiedad, para la hoja de valores adicionales.
+    ''' </summary>
+    Function sp_SelectValoresAdicionales() As String
+        Dim consulta As New System.Text.StringBuilder(String.Empty)
+
+        consulta.Append(" select V.Pre_CodigoCatastral, N.Nombre, N.RUC_CI, V.ValPr_ValComerPredio ")
+        consulta.Append(" from VALORES_PREDIO V, VISTA_PREDIOS_N_J N ")
+        consulta.Append(" where V.Pre_CodigoCatastral = N.Pre_CodigoCatastral ")
+        consulta.Append(" and N.pre_tipo = ? ")
+        consulta.Append(" and V.Pre_CodigoCatastral like ? ")
+        consulta.Append(" order by V.Pre_CodigoCatastral ")
+
+        Return consulta.ToString
+    End Function
+
+    ''' <summary>
+    ''' Graba el primer ("valor1") o el segundo valor adicional de un predio: el valor, luego la
+    ''' clave.
+    ''' </summary>
+    Function sp_GrabarValorAdicional(ByVal giro As String) As String
+        Dim consulta As New System.Text.StringBuilder(String.Empty)
+
+        consulta.Append(" update VALORES_PREDIO ")
+        If giro = "valor1" Then
+            consulta.Append(" set ValPr_Valor1 = ? ")
+        Else
+            consulta.Append(" set ValPr_Valor2 = ? ")
+        End If
+        consulta.Append(" where Pre_CodigoCatastral = ? ")
 
         Return consulta.ToString
     End Function
