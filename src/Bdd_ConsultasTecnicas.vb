@@ -9,7 +9,11 @@ Public Class Bdd_ConsultasTecnicas
     Dim sentencia As StringBuilder
     Public Function BuscaNombreFactorTerreno()
         sentencia = New StringBuilder(String.Empty)
-        sentencia.Append(" select P.DesTe_Descripcion, T.DesTe_CodigoFicha + '. ' + T.DesTe_Descripcion, DesTe_Coeficiente  ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" select P.DesTe_Descripcion, concat(T.DesTe_CodigoFicha, '. ', T.DesTe_Descripcion), DesTe_Coeficiente  ")
+        Else
+            sentencia.Append(" select P.DesTe_Descripcion, T.DesTe_CodigoFicha + '. ' + T.DesTe_Descripcion, DesTe_Coeficiente  ")
+        End If
         sentencia.Append("  from desc_terreno T,  ")
         ' P is the same table read again to supply the parent's description, so a factor whose
         ' CodigoPadre matches no row returns nothing.
@@ -20,7 +24,11 @@ Public Class Bdd_ConsultasTecnicas
     End Function
     Public Function BuscaNombreFactorInfraestructura()
         sentencia = New StringBuilder(String.Empty)
-        sentencia.Append(" select P.InfSe_Descripcion, I.InfSe_CodigoFicha + '. ' + I.InfSe_Descripcion, InfSe_Coeficiente  ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" select P.InfSe_Descripcion, concat(I.InfSe_CodigoFicha, '. ', I.InfSe_Descripcion), InfSe_Coeficiente  ")
+        Else
+            sentencia.Append(" select P.InfSe_Descripcion, I.InfSe_CodigoFicha + '. ' + I.InfSe_Descripcion, InfSe_Coeficiente  ")
+        End If
         sentencia.Append(" from INFRA_SERV I, ")
         sentencia.Append(" (select InfSe_Codigo, InfSe_Descripcion from INFRA_SERV ) P ")
         sentencia.Append(" where p.InfSe_Codigo = I.InfSe_CodigoPadre")
@@ -41,7 +49,11 @@ Public Class Bdd_ConsultasTecnicas
     Public Function TerrenoRural(ByVal codigo As String) As Object
         sentencia = New StringBuilder(String.Empty)
         sentencia.Append("	SELECT  tp.Pre_CodigoCatastral, ZonHo_Descripcion, ClaTi_Descripcion, TerRup_Superficie,")
-        sentencia.Append("	ValApR_ValorTerreno,  UsoSuR_Coeficiente, US.UsoSuR_Codigo + ' ' + US.UsoSuR_Descripcion, CT.Clati_Codigo,US.UsoSur_Codigo ")
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append("	ValApR_ValorTerreno,  UsoSuR_Coeficiente, concat(US.UsoSuR_Codigo, ' ', US.UsoSuR_Descripcion), CT.Clati_Codigo,US.UsoSur_Codigo ")
+        Else
+            sentencia.Append("	ValApR_ValorTerreno,  UsoSuR_Coeficiente, US.UsoSuR_Codigo + ' ' + US.UsoSuR_Descripcion, CT.Clati_Codigo,US.UsoSur_Codigo ")
+        End If
         sentencia.Append("	FROM TERRENO_RURAL_PREDIO AS TP, SUPERFICIE_RURAL AS SR, 	")
         sentencia.Append("	VALOR_APLIC_RURAL AS VA, USO_SUELO_RURAL AS US, 	")
         sentencia.Append("	ZONA_HOMOGENEA AS ZH, CLASE_TIERRAS CT, PREDIO P	")

@@ -31,6 +31,8 @@ Public Class ConsT_ingreso
         pass = Txt_password.Text
         Try
             Sql = Frm.sp_ingresar_usu(Usu, pass)
+            ado.agregaParametro("@usuario", OleDb.OleDbType.VarChar, Usu)
+            ado.agregaParametro("@clave", OleDb.OleDbType.VarChar, pass)
             ds = ado.EjecutaDataViewR(Sql)
             If ds.Table.Rows.Count > 0 Then
                 ConsT_Consulta.DefInstance.Show()

@@ -127,6 +127,26 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    ' Consultas Técnicas tiene su propio ingreso de usuario, que abre la consulta.
+    Private Sub mnu_consTecnicas_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_consTecnicas.Click
+        Try
+            Dim frmCT As New ConsT_ingreso
+            frmCT.MdiParent = Me
+            frmCT.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    ' Seguridad: los usuarios del sistema, sus claves y perfiles.
+    Private Sub MenuItem8_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem8.Click
+        Try
+            Dim frmPU As New Cat_ParamUsu
+            frmPU.MdiParent = Me
+            frmPU.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
 
     Private Sub mnu_cambioanioemision_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_cambioanioemision.Click
         Try

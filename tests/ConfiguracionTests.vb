@@ -55,10 +55,11 @@ Public Class ConfiguracionTests
         Consulta("insert into USUARIO (Usu_Nombre, Usu_Usuario, Usu_Clave, Usu_Perfil) values (?, 'obrien', 'x', 'Digitador')", "O'Brien \ ?")
         Dim antes = Consulta("select count(*) from USUARIO").Rows(0).Item(0)
         Dim año = Consulta("select CoeDeE_Descripcion from PARAMETROS_GENERALES where CoeDeE_Codigo = '07'").Rows(0).Item(0)
+        Dim zip = IO.Path.Combine("C:\Respaldos SIC".Replace("\"c, IO.Path.DirectorySeparatorChar), "RespCat_" & Now.Day & "_" & Now.Month & "_" & Now.Year & ".zip")
+        IO.File.Delete(zip)
         Dim frm As New Cat_SacarRespaldos
         frm.Show()
         ConMensajes(Sub() frm.btn_valorarBloque.PerformClick())
-        Dim zip = IO.Path.Combine("C:\Respaldos SIC".Replace("\"c, IO.Path.DirectorySeparatorChar), "RespCat_" & Now.Day & "_" & Now.Month & "_" & Now.Year & ".zip")
         Assert.True(IO.File.Exists(zip))
         Consulta("insert into USUARIO (Usu_Nombre, Usu_Usuario, Usu_Clave, Usu_Perfil) values ('X', 'x', 'x', 'Digitador')")
         Dim rec As New Cat_recuperarRespaldo
@@ -102,6 +103,149 @@ Public Class ConfiguracionTests
             Consulta("delete from TITULOS_PREDIO where TitPr_NumTitulo like '2026%'")
             Consulta("drop database if exists GarbeTro2026")
             Modulo.AñoTrabajo = "2026"
+        End Try
+    End Sub
+
+    Private Sub LlenarUsuario(ByVal frm As Form, ByVal nombre As String, ByVal usuario As String, ByVal clave As String, ByVal perfil As String)
+        Ctl(frm, "Txt_Nombre").Text = nombre
+        Ctl(frm, "Txt_Usuario").Text = usuario
+        Ctl(frm, "Txt_Password").Text = clave
+        CType(Ctl(frm, "cmb_perfil"), ComboBox).SelectedItem = perfil
+    End Sub
+
+    <Fact>
+    Public Sub Usuarios_ElNuevoIngresaYElEliminadoYaNo()
+        Consulta("delete from USUARIO where Usu_Usuario = 'nuevo'")
+        Dim frm As New Cat_ParamUsu
+        frm.Show()
+        LlenarUsuario(frm, "USUARIO NUEVO", "nuevo", "clave1", "Catastro")
+        ConMensajes(Sub() Clic(frm, "btn_grabar"))
+        Assert.True(New Frm_Ingreso().Ingresar("nuevo", "clave1"))
+        Assert.Equal("Catastro", Modulo.perfil)
+
+        Dim grilla = CType(Ctl(frm, "Dtg_Usuarios"), DataGrid)
+        Dim fila = CType(grilla.DataSource, DataTable).Rows.IndexOf(CType(grilla.DataSource, DataTable).Select("Usu_Usuario = 'nuevo'")(0))
+        grilla.CurrentCell = New DataGridCell(fila, 1)
+        Assert.Equal("nuevo", Ctl(frm, "Txt_Usuario").Text)
+        ConMensajes(Sub() Clic(frm, "btn_eliminar"))
+        Assert.False(New Frm_Ingreso().Ingresar("nuevo", "clave1"))
+    End Sub
+
+    <Fact>
+    Public Sub Usuarios_RechazaElRepetidoYElIncompleto()
+        Dim antes = Consulta("select count(*) from USUARIO").Rows(0).Item(0)
+        Dim frm As New Cat_ParamUsu
+        frm.Show()
+        LlenarUsuario(frm, "OTRO ADMINISTRADOR", "admin", "otra", "Administrador")
+        Assert.Contains("ya existe", String.Join("/", ConMensajes(Sub() Clic(frm, "btn_grabar"))))
+        LlenarUsuario(frm, "OTRO", "otro", "", "Digitador")
+        Assert.Contains("llenar todos los campos", String.Join("/", ConMensajes(Sub() Clic(frm, "btn_grabar"))))
+        Assert.Equal(antes, Consulta("select count(*) from USUARIO").Rows(0).Item(0))
+        Assert.True(New Frm_Ingreso().Ingresar("admin", "admin"))
+    End Sub
+
+    <Fact>
+    Public Sub Municipio_LoGrabadoSeVuelveALeer()
+        Dim lbl As New Label
+        Dim pbx As New PictureBox
+        Dim frm As New Cat_ParamMunicipio(lbl, pbx)
+        Try
+            frm.Show()
+            Assert.Equal("MUNICIPIO DE QUITO", Ctl(frm, "Txt_Nombre").Text)
+            Ctl(frm, "Txt_Nombre").Text = "MUNICIPIO DEL DISTRITO"
+            Ctl(frm, "Txt_email").Text = "municipio@correo.ec"
+            ConMensajes(Sub() Clic(frm, "btn_grabar"))
+            Assert.Equal("MUNICIPIO DEL DISTRITO", lbl.Text)
+            Dim otra As New Cat_ParamMunicipio(lbl, pbx)
+            otra.Show()
+            Assert.Equal("MUNICIPIO DEL DISTRITO", Ctl(otra, "Txt_Nombre").Text)
+            Assert.Equal("municipio@correo.ec", Ctl(otra, "Txt_email").Text)
+            Assert.Equal("1760000000001", Ctl(otra, "Txt_Ruc").Text)
+            Assert.Equal(1, CInt(Consulta("select count(*) from FICHA_MUNICIPAL").Rows(0).Item(0)))
+            otra.Close()
+        Finally
+            Consulta("update FICHA_MUNICIPAL set FicMu_Nombre = 'MUNICIPIO DE QUITO', FicMu_Email = '', DivPo_Codigo = '1701'")
+        End Try
+    End Sub
+
+    Private Function NuevaParroquia(ByVal frm As Form, ByVal tipo As Integer, ByVal nombre As String) As List(Of String)
+        Clic(frm, "btn_nuevoParr")
+        CType(Ctl(frm, "cmb_tipoParroquia"), ComboBox).SelectedIndex = tipo
+        Ctl(frm, "Txt_Parrnom").Text = nombre
+        Return ConMensajes(Sub() Clic(frm, "btn_grabar"))
+    End Function
+
+    <Fact>
+    Public Sub DivisionPolitica_LaParroquiaNuevaTomaElCodigoSiguiente()
+        Dim frm As New Cat_ParamAdmDivPo(New Label)
+        Try
+            frm.Show()
+            Assert.Equal("QUITO", Ctl(frm, "Txt_Cantonom").Text)
+            NuevaParroquia(frm, 2, "NUEVA RURAL")
+            Dim fila = Consulta("select DivPo_Nombre, DivPo_CodigoPadre, DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = '170153'")
+            Assert.Equal("NUEVA RURAL", fila.Rows(0).Item(0))
+            Assert.Equal("1701", fila.Rows(0).Item(1))
+            Assert.Equal("R", fila.Rows(0).Item(2))
+            NuevaParroquia(frm, 1, "NUEVA URBANA")
+            Assert.Equal("U", Consulta("select DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = '170101'").Rows(0).Item(0))
+        Finally
+            Consulta("delete from DIVISION_POLITICA where DivPo_Codigo in ('170153', '170101')")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DivisionPolitica_RechazaLaParroquiaRepetidaYLaVacia()
+        Dim antes = Consulta("select count(*) from DIVISION_POLITICA").Rows(0).Item(0)
+        Dim frm As New Cat_ParamAdmDivPo(New Label)
+        frm.Show()
+        NuevaParroquia(frm, 2, "ALANGASÍ")
+        Assert.Contains("Llenar todos los campos", String.Join("/", NuevaParroquia(frm, 2, "")))
+        Assert.Equal(antes, Consulta("select count(*) from DIVISION_POLITICA").Rows(0).Item(0))
+        Assert.Equal("ALANGASÍ", Consulta("select DivPo_Nombre from DIVISION_POLITICA where DivPo_Codigo = '170151'").Rows(0).Item(0))
+    End Sub
+
+    <Fact>
+    Public Sub Auditoria_FiltraPorFechasYBorraElRango()
+        Dim accion = "PRUEBA FECHAS"
+        Consulta("delete from PISTA_AUDITORIA where PisAu_Acciones = ?", accion)
+        Consulta("insert into PISTA_AUDITORIA (PisAu_id, PisAu_Fecha, PisAu_Acciones, PisAu_Desc) values " & _
+                 "(90001, '2020-01-10 10:00', ?, 'a'), (90002, '2020-01-31 18:00', ?, 'b'), (90003, '2020-02-01 08:00', ?, 'c')", accion, accion, accion)
+        Dim frm As New Cat_Auditoria
+        frm.Show()
+        Ctl(frm, "txt_accion").Text = accion
+        CType(Ctl(frm, "dtp_desde"), DateTimePicker).Value = New Date(2020, 1, 10)
+        CType(Ctl(frm, "dtp_hasta"), DateTimePicker).Value = New Date(2020, 1, 31)
+        Clic(frm, "btn_consultar")
+        Assert.Equal(2, CType(CType(Ctl(frm, "Dtg_Pistas"), DataGrid).DataSource, DataTable).Rows.Count)
+        ConMensajes(Sub() Clic(frm, "btn_eliminar"))
+        Dim quedan = Consulta("select PisAu_Desc from PISTA_AUDITORIA where PisAu_Acciones = ?", accion)
+        Assert.Equal(1, quedan.Rows.Count)
+        Assert.Equal("c", quedan.Rows(0).Item(0))
+        Consulta("delete from PISTA_AUDITORIA where PisAu_Acciones = ?", accion)
+    End Sub
+
+    <Fact>
+    Public Sub ConsultasTecnicas_IngresaYConsultaUnFactor()
+        Consulta("delete from DESC_TERRENO where DesTe_Codigo in ('T9', 'T901')")
+        Consulta("insert into DESC_TERRENO (DesTe_Codigo, DesTe_CodigoPadre, DesTe_CodigoFicha, DesTe_Descripcion, DesTe_Coeficiente) values " & _
+                 "('T9', '', '9', 'TOPOGRAFIA', 0), ('T901', 'T9', '1', 'PLANA', 1.05)")
+        Try
+            Dim ing As New ConsT_ingreso
+            ing.Show()
+            Ctl(ing, "Txt_usuario").Text = "consultas"
+            Ctl(ing, "Txt_password").Text = "consultas"
+            Clic(ing, "Btn_ingreso")
+            Dim cons = ConsT_Consulta.DefInstance
+            Assert.True(cons.Visible)
+            CType(Ctl(cons, "cmb_consulta"), ComboBox).SelectedIndex = 2
+            Ctl(cons, "txt_codigo").Text = "T901"
+            Clic(cons, "btn_consultar")
+            Dim dt = CType(CType(Ctl(cons, "Dtg_Resultado"), DataGrid).DataSource, DataTable)
+            Assert.Equal("TOPOGRAFIA", dt.Rows(0).Item(0))
+            Assert.Equal("1. PLANA", dt.Rows(0).Item(1))
+            cons.Close()
+        Finally
+            Consulta("delete from DESC_TERRENO where DesTe_Codigo in ('T9', 'T901')")
         End Try
     End Sub
 
