@@ -265,7 +265,7 @@ Partial Public Class Bdd_Tesoreria
     ''' 9 base imponible, 10 impuesto, 11 solar no edificado, 12 tasa administrativa, 13 bomberos,
     ''' 14 valor emitido, 15 fecha de emisión, 16 estado, 17 rebaja hipotecaria, 18 construcción
     ''' obsoleta, 19 recargo del solar no edificado, 20 a 25 contribuyente y ubicación, 26 y 27
-    ''' valores adicionales, 28 a 32 lo cobrado. Parámetros: clave, año y dos estados.
+    ''' valores adicionales, 28 a 32 lo cobrado. Parámetros: clave, año y los dos estados que no se muestran.
     ''' </summary>
     Public Function sp_ConsultaTituloPredio() As String
         sentencia = New StringBuilder(String.Empty)
@@ -278,7 +278,7 @@ Partial Public Class Bdd_Tesoreria
         sentencia.Append(" TitPr_FechaRecaudacion ")
         sentencia.Append(" FROM TITULOS_PREDIO T LEFT JOIN " + UbicacionesPredio() + " P ON (T.Pre_CodigoCatastral = P.Pre_CodigoCatastral) ")
         sentencia.Append(" WHERE T.Pre_CodigoCatastral=? AND left(TitPr_NumTitulo,4)=? ")
-        sentencia.Append(" AND (TitPr_Estado=? OR TitPr_Estado=?) ")
+        sentencia.Append(" AND TitPr_Estado not in (?, ?) ")
         Return sentencia.ToString
     End Function
 
@@ -300,6 +300,26 @@ Partial Public Class Bdd_Tesoreria
         sentencia.Append(" WHERE (TitPr_Nombres=? OR TitPr_RUC_CI=?) AND RIGHT(TitPr_NumTitulo,1)=? ")
         sentencia.Append(" AND left(TitPr_NumTitulo,4)=? AND (TitPr_Estado=? OR TitPr_Estado=?) ")
         sentencia.Append(" ORDER BY T.Pre_CodigoCatastral ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' Títulos del predio (TITULOS_PREDIO, origen 'TITULO') y de la cartera vencida (origen
+    ''' 'CARTERA') cuya clave (campo 0), contribuyente (1) o RUC/CI (2) empieza con el texto buscado.
+    ''' Cada mitad toma el texto con %, la letra del tipo (U, R o %) y tres estados.
+    ''' </summary>
+    Public Function sp_BuscaTitulos(ByVal campo As Integer) As String
+        Dim columnasTitulo() As String = {"Pre_CodigoCatastral", "TitPr_Nombres", "TitPr_RUC_CI"}
+        Dim columnasCartera() As String = {"CV.Pre_CodigoCatastral", "Nombre", "RUC_CI"}
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" SELECT Pre_CodigoCatastral, TitPr_NumTitulo as NumTitulo, TitPr_Nombres as Nombre, TitPr_RUC_CI as RUC_CI, ")
+        sentencia.Append(" TitPr_ValorEmitido as ValorEmitido, TitPr_ValorTCobrado as ValorCobrado, TitPr_Estado as Estado, 'TITULO' as Origen ")
+        sentencia.Append(" FROM TITULOS_PREDIO WHERE " + columnasTitulo(campo) + " like ? AND RIGHT(TitPr_NumTitulo,1) like ? ")
+        sentencia.Append(" AND TitPr_Estado in (?, ?, ?) ")
+        sentencia.Append(" UNION ALL SELECT CV.Pre_CodigoCatastral, CarVe_NumTitulo, Nombre, RUC_CI, CarVe_ValorEmitido, CarVe_ValorTCobrado, ")
+        sentencia.Append(" CarVe_Estado, 'CARTERA' FROM CARTERA_VENCIDA CV JOIN " + VISTA_CARTERA_N_J() + " VC ON (CV.CarVe_NumTitulo = VC.NumTitulo) ")
+        sentencia.Append(" WHERE " + columnasCartera(campo) + " like ? AND RIGHT(CarVe_NumTitulo,1) like ? AND CarVe_Estado in (?, ?, ?) ")
+        sentencia.Append(" ORDER BY 1, 2 ")
         Return sentencia.ToString
     End Function
 

@@ -136,18 +136,30 @@ Public Class Clas_Titulo
     ''' <summary>
     ''' Graba el estado y lo cobrado de un título (sp_MarcaDesmarcaTitulo): MD 1 graba además sus
     ''' nueve valores (base imponible a recargo del solar no edificado). La fecha vacía queda nula y
-    ''' el título general vacío es el mismo número de título.
+    ''' el título general vacío es el mismo número de título. El segundo dividendo rural (título
+    ''' general terminado en "-D2") se suma a lo cobrado con el primero
+    ''' (sp_MarcaDesmarcaTituloDividendos) y deja los nueve valores como están.
     ''' </summary>
     Public Sub MarcarDesmarcaTitulo(ByVal clave As String, ByVal descuento As String, ByVal recargo As String, ByVal interes As String, ByVal totalCobrado As String, ByVal fecha As String, ByVal estado As String, ByVal numTitulo As String, ByVal MD As Integer, _
                                     Optional ByVal baseImponible As String = "", Optional ByVal rebajaHipotec As String = "", Optional ByVal ipu As String = "", Optional ByVal solNoEdif As String = "", Optional ByVal tasaAdministrativa As String = "", _
                                     Optional ByVal constObsoleta As String = "", Optional ByVal bomberos As String = "", Optional ByVal valorEmitido As String = "", Optional ByVal sneRecargo As String = "", Optional ByVal tituloGral As String = "")
+        Dim segundo As Boolean = tituloGral.EndsWith("-D2")
+        If segundo Then
+            For Each f As DataRow In CargaTituloPredio(clave).Rows
+                If f(1) = numTitulo Then
+                    baseImponible = DatoNulo(f(9)) : rebajaHipotec = DatoNulo(f(17)) : ipu = DatoNulo(f(10))
+                    solNoEdif = DatoNulo(f(11)) : tasaAdministrativa = DatoNulo(f(12)) : constObsoleta = DatoNulo(f(18))
+                    bomberos = DatoNulo(f(13)) : valorEmitido = DatoNulo(f(14)) : sneRecargo = DatoNulo(f(19))
+                End If
+            Next
+        End If
         Dim con As ado = Conexion()
         con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, estado)
         For Each valor As String In New String() {descuento, recargo, interes, totalCobrado}
             con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
         Next
         con.agregaParametro("@Fecha", OleDb.OleDbType.Date, If(fecha = "", CObj(DBNull.Value), CDate(fecha)))
-        If MD = 1 Then
+        If MD = 1 Or segundo Then
             For Each valor As String In New String() {baseImponible, rebajaHipotec, ipu, solNoEdif, tasaAdministrativa, constObsoleta, bomberos, valorEmitido, sneRecargo}
                 con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
             Next
@@ -155,7 +167,7 @@ Public Class Clas_Titulo
         con.agregaParametro("@TituloGral", OleDb.OleDbType.VarChar, If(tituloGral = "", numTitulo, tituloGral))
         con.agregaParametro("@Clave", OleDb.OleDbType.VarChar, clave)
         con.agregaParametro("@NumTitulo", OleDb.OleDbType.VarChar, numTitulo)
-        con.EjecutaNonQuery(Objbdd.sp_MarcaDesmarcaTitulo(MD))
+        con.EjecutaNonQuery(If(segundo, Objbdd.sp_MarcaDesmarcaTituloDividendos, Objbdd.sp_MarcaDesmarcaTitulo(MD)))
     End Sub
 
     ''' <summary>
@@ -181,7 +193,7 @@ Public Class Clas_Titulo
     ''' Cambia el estado de un título con sp_CambioEstadoTitPr, o con sp_CambioEstadoCarVe si es de
     ''' la cartera ("CARTERA" o "CARTERAANT"). Descuento, recargo, interés y total salen de las
     ''' columnas 24 a 27 de la fila del título en dt. tipoTransaccion: "BAJA" graba la observación,
-    ''' "COBRO" la fecha y el título general, "DESMARCA" borra la fecha.
+    ''' "COBRO" la fecha y el título general, "DESMARCA" borra la fecha y lo cobrado.
     ''' </summary>
     Public Sub fnc_CambioEstado(ByVal dt As DataTable, ByVal nuevoEstado As String, ByVal tipoTransaccion As String, ByVal tipoReporte As String, ByVal observacion As String, ByVal clave As String, ByVal titulo As String, ByVal tituloGral As String)
         Dim fila As DataRow = dt.Rows(0)
@@ -192,7 +204,7 @@ Public Class Clas_Titulo
         Dim con As ado = Conexion()
         con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, nuevoEstado)
         For i As Integer = If(cartera, 26, 24) To 27
-            con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(fila.Item(i))))
+            con.agregaParametro("@Valor", OleDb.OleDbType.Double, If(tipoTransaccion = "DESMARCA", 0.0, CDbl(DatoACero(fila.Item(i)))))
         Next
         If tipoTransaccion <> "DESMARCA" Then con.agregaParametro("@Fecha", OleDb.OleDbType.Date, Now)
         Select Case tipoTransaccion
@@ -209,6 +221,91 @@ Public Class Clas_Titulo
             con.EjecutaNonQuery(Objbdd.sp_CambioEstadoTitPr(tipoTransaccion))
         End If
     End Sub
+#End Region
+
+#Region " Pantallas de cobro "
+    ''' <summary>
+    ''' El título del año de trabajo de un predio (sp_ConsultaTituloPredio) que no está dado de baja
+    ''' ("B" o "J").
+    ''' </summary>
+    Public Function CargaTituloPredio(ByVal clave As String) As DataTable
+        Dim con As ado = Conexion()
+        For Each valor As String In New String() {clave, AñoTrabajo, "B", "J"}
+            con.agregaParametro("@Valor", OleDb.OleDbType.VarChar, valor)
+        Next
+        Return con.EjecutaDataTable(Objbdd.sp_ConsultaTituloPredio)
+    End Function
+
+    ''' <summary>
+    ''' Llena las etiquetas de una pantalla de cobro (los nombres lbl_ que comparten) con la fila 0
+    ''' de sp_ConsultaTituloPredio; la que la pantalla no tiene se salta.
+    ''' </summary>
+    Public Sub LlenaTitulo(ByVal frm As Form, ByVal dt As DataTable)
+        Dim f As DataRow = dt.Rows(0)
+        CargaParam(tipoUR)
+        Dim textos() As String = {"lbl_Municipio", NombreMunicipio, "lbl_ClaveCatastral", f(0), "lbl_NumeroTitulo", f(1), _
+            "lbl_FechaRecaudacion", Format(Now.Date, "d"), "lbl_fechaEmision", If(IsDate(f(15)), Format(CDate(f(15)), "d"), ""), _
+            "lbl_Procontribuyente", DatoNulo(f(20)), "lbl_Proruc_ci", DatoNulo(f(21)), "lbl_ProDir", DatoNulo(f(22)), _
+            "lbl_Presitio", DatoNulo(f(23)), "lbl_Precalle_Nombre", DatoNulo(f(24)), "lbl_preNumero", DatoNulo(f(25)), _
+            "lbl_valor1Text", valor1, "lbl_valor2Text", valor2}
+        For i As Integer = 0 To textos.Length - 1 Step 2
+            Poner(frm, textos(i), textos(i + 1))
+        Next
+        Dim valores() As Object = {"lbl_ValorTerreno", f(2), "lbl_ValorConstrucción", f(3), _
+            "lbl_ValorOInversiones", CDbl(DatoACero(f(4))) + CDbl(DatoACero(f(5))) + CDbl(DatoACero(f(6))) + CDbl(DatoACero(f(7))), _
+            "lbl_ValorPropiedad", f(8), "lbl_BaseImponible", f(9), "lbl_IPU", f(10), "lbl_SNEdificado", f(11), _
+            "lbl_ServAdministrativos", f(12), "lbl_Bomberos", f(13), "lbl_ValorEmitido", f(14), "lbl_RebajaHip", f(17), _
+            "lbl_ValConstObsoleta", f(18), "lbl_ValRecargoSNE", f(19), "lbl_valor1Val", f(26), "lbl_valor2Val", f(27)}
+        For i As Integer = 0 To valores.Length - 1 Step 2
+            Poner(frm, valores(i), Format(CDbl(DatoACero(valores(i + 1))), "n2"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Un título cobrado ("C" o "Q") se muestra cancelado con lo que
+    ''' se cobró, y no se vuelve a cobrar: devuelve True.
+    ''' </summary>
+    Public Function Cancelado(ByVal frm As Form, ByVal dt As DataTable) As Boolean
+        Dim f As DataRow = dt.Rows(0)
+        If f(16) <> "C" And f(16) <> "Q" Then Return False
+        Dim valores() As Object = {"lbl_descuentos", f(28), "lbl_Recargos", f(29), "lbl_Interes", f(30), "lbl_TotalCobrado", f(31), "lbl_TotalPagar", f(31)}
+        For i As Integer = 0 To valores.Length - 1 Step 2
+            Poner(frm, valores(i), Format(CDbl(DatoACero(valores(i + 1))), "n2"))
+        Next
+        Poner(frm, "lbl_Total", "CANCELADO  $: ")
+        Return True
+    End Function
+
+    Private Sub Poner(ByVal frm As Form, ByVal nombre As String, ByVal texto As String)
+        For Each c As Control In frm.Controls.Find(nombre, True)
+            c.Text = texto
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Títulos del año de trabajo del mismo contribuyente y tipo de predio
+    ''' (sp_ConsultaOtrosTitulos), con descuento, recargo e interés a la fecha en las columnas 22 a
+    ''' 24 y el total a pagar en la 3. El rural se cobra por dividendos hasta abril y anual después.
+    ''' </summary>
+    Public Function CargaOtros(ByVal nombre As String, ByVal rucCi As String, ByVal tipo As String, ByVal fecha As Date) As DataTable
+        Dim con As ado = Conexion()
+        For Each valor As String In New String() {nombre, rucCi, Left(tipo, 1), AñoTrabajo, "E", "N"}
+            con.agregaParametro("@Valor", OleDb.OleDbType.VarChar, valor)
+        Next
+        Dim dt As DataTable = con.EjecutaDataTable(Objbdd.sp_ConsultaOtrosTitulos)
+        For Each f As DataRow In dt.Rows
+            CalcularDescRec(f(6), f(7), tipo, fecha, "")
+            If tipo.ToUpper = "RURAL" And fecha.Month >= 5 Then
+                _descuento = 0
+                _recargo = 0
+            End If
+            f(22) = _descuento
+            f(23) = _recargo
+            f(24) = _interes
+            f(3) = Math.Round(CDbl(DatoACero(f(7))) - _descuento + _recargo + _interes, 2)
+        Next
+        Return dt
+    End Function
 #End Region
 
 #Region " Informes de títulos "
