@@ -38,6 +38,16 @@ INSERT INTO FICHA_MUNICIPAL VALUES
 
 -- ==== Datos: Tesorería: cobro de títulos ====
 
+-- Los predios de esos títulos, en el sitio 9901 (calle 990101).
+INSERT INTO UBICACION VALUES ('9901', '', 'LA MARISCAL', '170150'), ('990101', '9901', 'AV. AMAZONAS', '170150');
+INSERT INTO PREDIO (Pre_CodigoCatastral, DivPo_Codigo, Ubi_Codigo, Pre_Numero, Pro_RucPropietario, Ciu_Cedula, Pre_Tipo, Pre_Estado) VALUES
+    ('170150019900100100', '170150', '990101', 'N-100', '0000000000000', '1799999991', 'Urbano', 'A'),
+    ('170150019900100200', '170150', '990101', 'N-102', '0000000000000', '1799999991', 'Urbano', 'A'),
+    ('170150019900100300', '170150', '990101', 'N-104', '0000000000000', '1799999992', 'Urbano', 'A'),
+    ('170150019900100400', '170150', '990101', 'N-106', '0000000000000', '1799999992', 'Urbano', 'A'),
+    ('170150019900100500', '170150', '990101', 'N-108', '0000000000000', '1799999992', 'Urbano', 'A'),
+    ('170151519900100100', '170151', '990101', 'S/N', '0000000000000', '1799999991', 'Rural', 'A');
+
 -- Títulos emitidos (E), cobrados (C) y dados de baja (B) de los predios 1701500199001... (urbanos)
 -- y 1701515199001... (rural) de un contribuyente, y un título de 2025 en la cartera vencida.
 INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_NumTitulo, TitPr_Nombres, TitPr_RUC_CI, TitPr_DireccionCont,

@@ -23,7 +23,16 @@ Module MsjWin
     End Structure
 
     'Used for manipulate the tray icons
-    Declare Function Shell_NotifyIcon Lib "shell32.dll" Alias "Shell_NotifyIconA" (ByVal dwMessage As Integer, ByRef lpData As NOTIFYICONDATA) As Boolean
+    Private Declare Function NotifyIconA Lib "shell32.dll" Alias "Shell_NotifyIconA" (ByVal dwMessage As Integer, ByRef lpData As NOTIFYICONDATA) As Boolean
+
+    ' Sin shell32 (fuera de Windows) no hay icono ni aviso: no hace nada.
+    Function Shell_NotifyIcon(ByVal dwMessage As Integer, ByRef lpData As NOTIFYICONDATA) As Boolean
+        Try
+            Return NotifyIconA(dwMessage, lpData)
+        Catch ex As DllNotFoundException
+            Return False
+        End Try
+    End Function
 
     'Constants for NOTIFYICONDATA's uFlags field & Shell_NotifyIcon's dwMessage values
     Public Const NIF_MESSAGE As Integer = &H1 'The Message specified in the callbackMessage field of NOTIFYICONDATA will be applied to this icon's callback

@@ -55,4 +55,66 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
+    ' Abre la consulta como el menú, busca la clave y acepta el título encontrado.
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String) As CatTes_ConsultaUnica
+        Dim frm As New CatTes_ConsultaUnica
+        frm.tipoReporte = tipoReporte
+        frm.PredioUR = "U"
+        frm.Show()
+        Ctl(frm, "txt_Buscar").Text = clave
+        Pulsar(frm, "btn_Buscar")
+        Pulsar(frm, "btn_Aceptar")
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub Desmarca_DevuelveElTituloCobradoAEmitido()
+        Responder(Sub() Consultar("DESMARCA", "170150019900100300"), DialogResult.Yes, DialogResult.OK, DialogResult.OK)
+        Dim fila = Titulo("2026-990003-PU")
+        Assert.Equal("E", fila("TitPr_Estado"))
+        Assert.Equal(0, CDbl(fila("TitPr_ValorTCobrado")))
+        Assert.True(IsDBNull(fila("TitPr_FechaRecaudacion")))
+        Assert.True(Auditado("Desmarca título", "2026-990003-PU"))
+    End Sub
+
+    <Fact>
+    Public Sub Baja_ImprimeElTituloAnuladoYLoDaDeBaja()
+        Dim desde = Now
+        Responder(Sub()
+                      Consultar("BAJA", "170150019900100200")
+                      Dim baja = Abierto(Of CatTes_BajaTitulo)()
+                      Ctl(baja, "txt_Observaciones").Text = "TITULO DUPLICADO"
+                      Pulsar(baja, "btn_imprimir")
+                  End Sub, DialogResult.Yes, DialogResult.No)
+        Dim fila = Titulo("2026-990002-PU")
+        Assert.Equal("B", fila("TitPr_Estado"))
+        Assert.Equal("TITULO DUPLICADO", fila("TitPr_Observaciones"))
+        Assert.True(Auditado("Baja título", "2026-990002-PU"))
+        Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990002-PU") And t.Contains("ANULADO"))
+    End Sub
+
+    ' La copia se imprime desde la vista previa que abre la consulta.
+    Private Sub Copiar(ByVal tipoReporte As String, ByVal clave As String)
+        Consultar(tipoReporte, clave)
+        Pulsar(Abierto(Of CatTes_Titulo)(), "btn_imprimir")
+    End Sub
+
+    <Fact>
+    Public Sub CopiaBaja_ImprimeElTituloAnuladoYLaAudita()
+        Dim desde = Now
+        Responder(Sub() Copiar("COPIABAJA", "170150019900100500"), DialogResult.Yes)
+        Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990005-PU") And t.Contains("ANULADO"))
+        Assert.True(Auditado("COPIA BAJA", "2026-990005-PU"))
+    End Sub
+
+    <Fact>
+    Public Sub CopiaTitulo_ImprimeElTituloCobradoConLoCobrado()
+        Dim desde = Now
+        Responder(Sub() Copiar("COPIA", "170150019900100400"), DialogResult.Yes)
+        Dim copia = Impresos(desde).Single(Function(t) t.Contains("2026-990004-PU"))
+        Assert.Contains(vbTab & "65.0000" & vbTab, copia)
+        Assert.True(Auditado("COPIA TITULO", "2026-990004-PU"))
+        Assert.Equal("C", Titulo("2026-990004-PU")("TitPr_Estado"))
+    End Sub
+
 End Class
