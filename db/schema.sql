@@ -614,6 +614,16 @@ CREATE TABLE INTERES_FINANCIAMIENTO (
 
 -- ==== Tablas: Tesorería: reportes y cierres ====
 
+-- Parte diario contable: una fila por título y rubro contable (12 a 36) en cada cierre del día.
+CREATE TABLE PARTE_DIARIO (
+    pardi_numtitulo varchar(15) NULL,
+    rub_codigo int NULL,
+    pardi_valor numeric(18, 2) NULL,
+    pardi_fecha datetime NULL,
+    pardi_estado varchar(1) NULL,
+    pardi_situacion varchar(1) NULL
+);
+
 -- ==== Tablas: Reportes de catastro ====
 
 -- Vistas que el código lee por nombre (después de las tablas y de SOLO_TITULOS).

@@ -274,5 +274,59 @@ INSERT INTO ALICUOTA_PREDIO VALUES
 
 -- ==== Datos: Tesorería: reportes y cierres ====
 
+-- Último cierre contable del día (aaaammdd): '0601' urbano, '0602' rural.
+INSERT INTO PARAMETROS_GENERALES VALUES
+    ('0601', '', 'ULTIMO CIERRE CONTABLE URBANO', 'A', 20000101),
+    ('0602', '', 'ULTIMO CIERRE CONTABLE RURAL', 'A', 20000101);
+
+-- Predios con títulos cobrados, dados de baja y desmarcados: del 2 al 10 de marzo de 2026 y
+-- de hoy (cobros del recaudador y uno de tesorería, con su pista 'COBRO TITULO').
+INSERT INTO PREDIO (Pre_CodigoCatastral, Pre_FechaIngreso, DivPo_Codigo, Pre_Tipo) VALUES
+    ('170150913000010000', '2026-03-02 00:00:00', '170150', 'Urbano'),
+    ('170150913000020000', '2026-03-09 16:45:00', '170150', 'Urbano'),
+    ('170150913000030000', '2026-03-10 08:00:00', '170150', 'Urbano'),
+    ('170150913000040000', '2026-03-01 23:59:00', '170150', 'Urbano'),
+    ('170151913000050000', '2026-01-05 10:00:00', '170151', 'Rural'),
+    ('170150913000060000', '2026-01-05 10:00:00', '170150', 'Urbano'),
+    ('170150913000070000', '2026-01-05 10:00:00', '170150', 'Urbano'),
+    ('170150913000080000', '2026-01-05 10:00:00', '170150', 'Urbano');
+
+INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_NumTitulo, TitPr_Nombres, TitPr_RUC_CI, TitPr_Estado,
+    TitPr_FechaEmision, TitPr_FechaRecaudacion, TitPr_IPU, TitPr_TasaAdministrativa, TitPr_Bomberos,
+    TitPr_SolNoEdif, TitPr_SNERecargo, TitPr_ConstObsoleta, TitPr_Descuento, TitPr_Recargo, TitPr_Interes,
+    TitPr_ValorEmitido, TitPr_ValorTCobrado, TitPr_Valor1, TitPr_Valor2, TitPr_Observaciones) VALUES
+    ('170150913000010000', '2026-913001-PU', 'ANDRADE - LUIS', '1700000001', 'C', '2026-01-02 08:00:00', '2026-03-02 00:00:00',
+     10, 2, 1.5, 3, 0, 0, 0.5, 0, 0, 16.5, 16, 0, 0, NULL),
+    ('170150913000020000', '2026-913002-PU', 'BENITEZ - ANA', '1700000002', 'C', '2026-01-02 08:00:00', '2026-03-09 16:45:00',
+     20, 2, 2.5, 0, 0, 1, 0, 1, 0, 25.5, 26.5, 0, 0, NULL),
+    ('170150913000030000', '2026-913003-PU', 'CASTRO - JOSE', '1700000003', 'C', '2026-01-02 08:00:00', '2026-03-10 08:00:00',
+     30, 2, 3, 0, 0, 0, 1.5, 0, 0, 35, 33.5, 0, 0, NULL),
+    ('170150913000040000', '2026-913004-PU', 'DAVILA - ROSA', '1700000004', 'B', '2026-01-02 08:00:00', '2026-03-05 11:00:00',
+     15, 2, 1.5, 0, 0, 0, 0, 0, 0, 18.5, 0, 0, 0, 'TITULO EMITIDO POR ERROR'),
+    ('170151913000050000', '2026-913005-PR', 'ESPINOZA - JUAN', '1700000005', 'C', '2026-01-02 08:00:00', CURDATE() + INTERVAL 630 MINUTE,
+     8, 2, 1, 0, 0, 0, 0, 0, 0, 11, 11, 0, 0, NULL),
+    ('170150913000060000', '2026-913006-PU', 'FLORES - MARIA', '1700000006', 'C', '2026-01-02 08:00:00', CURDATE() + INTERVAL 555 MINUTE,
+     40, 2, 4, 5, 1, 0, 2, 0, 0, 52, 50, 0, 0, NULL),
+    ('170150913000070000', '2026-913007-PU', 'GUERRERO - PEDRO', '1700000007', 'E', '2026-03-09 18:00:00', NULL,
+     12, 2, 1, 0, 0, 0, 0, 0, 0, 15, 0, 0, 0, NULL),
+    ('170150913000080000', '2026-913008-PU', 'HIDALGO - LUZ', '1700000008', 'C', '2026-01-02 08:00:00', CURDATE() + INTERVAL 720 MINUTE,
+     6, 2, 1, 0, 0, 0, 0, 0, 0, 9, 9, 0, 0, NULL);
+
+INSERT INTO CARTERA_VENCIDA (Pre_CodigoCatastral, CarVe_NumTitulo, CarVe_Nombres, CarVe_CI, CarVe_Estado,
+    CarVe_FechaRecaudacion, CarVe_IPU, CarVe_TasaAdministrativa, CarVe_Bomberos, CarVe_SolNoEdif, CarVe_SNERecargo,
+    CarVe_ConstObsoleta, CarVe_Magisterio, CarVe_MedicinaRural, CarVe_EducacionElemental, CarVe_EstablecEducativos,
+    CarVe_ViviendaRural, CarVe_RecoleccionBasura, CarVe_OtrosAdicionales, CarVe_Interes, CarVe_ValorEmitido,
+    CarVe_ValorTCobrado, CarVe_Valor1, CarVe_Valor2) VALUES
+    ('170150913000010000', '2025-913010-PU', 'ANDRADE - LUIS', '1700000001', 'C', CURDATE() + INTERVAL 660 MINUTE,
+     9, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0.9, 11, 11.9, 0, 0);
+
+INSERT INTO PISTA_AUDITORIA VALUES
+    (91301, 5, 'RECAUDADOR', CURDATE() + INTERVAL 555 MINUTE, '127.0.0.1', 'CAJA1', 'COBRO TITULO', '170150913000060000', '2026-913006-PU'),
+    (91302, 5, 'RECAUDADOR', CURDATE() + INTERVAL 630 MINUTE, '127.0.0.1', 'CAJA1', 'COBRO TITULO', '170151913000050000', '2026-913005-PR'),
+    (91303, 5, 'RECAUDADOR', CURDATE() + INTERVAL 660 MINUTE, '127.0.0.1', 'CAJA1', 'COBRO TITULO', '170150913000010000', '2025-913010-PU'),
+    (91304, 6, 'TESORERÍA', '2026-03-04 12:00:00', '127.0.0.1', 'CAJA1', 'Desmarca título', '170150913000070000', '2026-913007-PU'),
+    (91305, 6, 'TESORERÍA', '2026-03-12 12:00:00', '127.0.0.1', 'CAJA1', 'Desmarca título', '170150913000030000', '2026-913003-PU'),
+    (91306, 6, 'TESORERÍA', CURDATE() + INTERVAL 720 MINUTE, '127.0.0.1', 'CAJA2', 'COBRO TITULO', '170150913000080000', '2026-913008-PU');
+
 -- ==== Datos: Reportes de catastro ====
 

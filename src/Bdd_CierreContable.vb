@@ -184,10 +184,16 @@ Public Class Bdd_CierreContable
         Return sentencia.ToString
     End Function
     ''' <summary>
-    ''' Returns a row only when a parte_diario object exists. This reads SQL Server's sysobjects.
+    ''' Returns a row only when a parte_diario object exists. This reads SQL Server's sysobjects;
+    ''' MySQL reads information_schema of the current database.
     ''' </summary>
     Public Function sp_ConsultaExisteTablas()
         sentencia = New StringBuilder(String.Empty)
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append("select table_name from information_schema.tables ")
+            sentencia.Append("where table_schema = database() and table_name = 'parte_diario' ")
+            Return sentencia.ToString
+        End If
         sentencia.Append("select name from dbo.sysobjects ")
         sentencia.Append("where id = object_id(N'[parte_diario]') ")
         Return sentencia.ToString

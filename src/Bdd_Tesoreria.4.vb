@@ -441,6 +441,30 @@ Partial Public Class Bdd_Tesoreria
 
 
     ''' <summary>
+    ''' Predios ingresados entre dos fechas, con su propietario. Toma desde y hasta.
+    ''' </summary>
+    Function sp_PrediosIngresadosRango() As String
+        sentencia = New System.Text.StringBuilder(String.Empty)
+        sentencia.Append(" SELECT P.Pre_CodigoCatastral, P.Pre_Tipo, VP.Nombre, VP.RUC_CI, P.Pre_FechaIngreso ")
+        sentencia.Append(" FROM PREDIO P LEFT JOIN VISTA_PREDIOS_N_J VP ON (P.Pre_CodigoCatastral=VP.Pre_CodigoCatastral) ")
+        sentencia.Append(" WHERE P.Pre_FechaIngreso BETWEEN ? AND ? ")
+        sentencia.Append(" ORDER BY P.Pre_FechaIngreso ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
+    ''' Títulos emitidos entre dos fechas, vigentes o pagados. Toma desde y hasta.
+    ''' </summary>
+    Function sp_TitulosEmitidosRango() As String
+        sentencia = New System.Text.StringBuilder(String.Empty)
+        sentencia.Append(" SELECT TitPr_NumTitulo, Pre_CodigoCatastral, TitPr_Nombres, TitPr_RUC_CI, TitPr_ValorEmitido, TitPr_FechaEmision ")
+        sentencia.Append(" FROM SOLO_TITULOS ")
+        sentencia.Append(" WHERE TitPr_FechaEmision BETWEEN ? AND ? ")
+        sentencia.Append(" ORDER BY TitPr_NumTitulo ")
+        Return sentencia.ToString
+    End Function
+
+    ''' <summary>
     ''' Collections of one day for the signed-in user. The user name is written into the text with
     ''' its quotes doubled, so each half binds only the type character, day, month and year, eight
     ''' values in all.
@@ -454,9 +478,9 @@ Partial Public Class Bdd_Tesoreria
         ' sums several more charges into them.
         sentencia.Append(" TitPr_IPU,TitPr_TasaAdministrativa ,TitPr_Bomberos as Ajenos ,(TitPr_SolNoEdif+TitPr_SNERecargo+TitPr_ConstObsoleta) as Otros, ")
         sentencia.Append(" TitPr_ValorEmitido,TitPr_Descuento, TitPr_Recargo,TitPr_Interes, TitPr_ValorTCobrado,TitPr_FechaRecaudacion,TitPr_Estado,left(TitPr_NumTitulo,4) as Año ")
-        sentencia.Append(" FROM SOLO_TITULOS ST LEFT JOIN ( " + bddV.VISTA_PREDIOS_NJ_TESO(año) + " VP JOIN PISTA_AUDITORIA  ")
+        sentencia.Append(" FROM SOLO_TITULOS ST LEFT JOIN ( " + bddV.VISTA_PREDIOS_NJ_TESO(año) + " VP JOIN PISTA_AUDITORIA ) ")
         sentencia.Append(" ON (TitPr_NumTitulo=left(pisau_desc2,14)) ")
-        sentencia.Append(" ON (ST.Pre_CodigoCatastral=VP.Pre_CodigoCatastral)  ")
+        sentencia.Append(" AND (ST.Pre_CodigoCatastral=VP.Pre_CodigoCatastral)  ")
         sentencia.Append(" WHERE (TitPr_Estado='C' ")
         sentencia.Append(" OR TitPr_Estado='Q') ")
         sentencia.Append(" AND RIGHT(TitPr_NumTitulo,1)=? ")

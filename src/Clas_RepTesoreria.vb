@@ -50,6 +50,89 @@ Public Class Clas_RepTesoreria
 
     End Function
 
+    ''' <summary>
+    ''' Ejecuta una consulta de reporte con sus valores en el orden de los ?: una fecha va como
+    ''' fecha, un entero como número y lo demás como texto. La tabla lleva el nombre dado.
+    ''' </summary>
+    Public Function ConsultaReporte(ByVal sentencia As String, ByVal nombre As String, ByVal ParamArray valores() As Object) As Data.DataTable
+        Dim ado As New ManipulaDatos.ado
+        Dim dt As Data.DataTable
+
+        ado.TipoBDD = Nombrebdd
+        ado.DataSource = servidor
+        ado.LimpiarParametro()
+        For Each valor As Object In valores
+            If TypeOf valor Is Date Then
+                ado.agregaParametro("@Fecha", OleDbType.Date, valor)
+            ElseIf TypeOf valor Is Integer Then
+                ado.agregaParametro("@Numero", OleDbType.Integer, valor)
+            Else
+                ado.agregaParametro("@Texto", OleDbType.VarChar, valor)
+            End If
+        Next
+        dt = ado.EjecutaDataTable(sentencia)
+        dt.TableName = nombre
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Informe de Crystal con las tablas de ds; sus parámetros son el municipio, el usuario y el
+    ''' período (desde, hasta).
+    ''' </summary>
+    Public Function CrearReporteCrystal(ByVal nombre As String, ByVal ds As DataSet, ByVal desde As Date, ByVal hasta As Date) As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rep As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+
+        rep.ResourceName = nombre
+        rep.SetDataSource(ds)
+        rep.SetParameterValue("Param_Municipio", NombreMunicipio.ToUpper)
+        rep.SetParameterValue("Param_Usuario", Usunombre)
+        rep.SetParameterValue("Param_Desde", Format(desde, "dd/MM/yyyy"))
+        rep.SetParameterValue("Param_Hasta", Format(hasta, "dd/MM/yyyy"))
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Reporte por fechas de CatTes_SeleccionFechas. La fecha final cuenta entera, hasta las
+    ''' 23:59:59. Los reportes de títulos traen una tabla por tipo de predio, según el último
+    ''' carácter del número de título (U urbano, R rural).
+    ''' </summary>
+    Public Function ReporteFechas(ByVal codigo As String, ByVal desde As Date, ByVal hasta As Date) As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim ds As New DataSet
+        Dim dt As Data.DataTable
+        Dim dia As Date
+        Dim fin As Date = hasta.Date.AddDays(1).AddSeconds(-1)
+
+        desde = desde.Date
+        Select Case codigo
+            Case "INGRESOS"
+                ds.Tables.Add(ConsultaReporte(ObjBdd.sp_PrediosIngresadosRango, "Predios", desde, fin))
+            Case "EMITIDOS"
+                ds.Tables.Add(ConsultaReporte(ObjBdd.sp_TitulosEmitidosRango, "Titulos", desde, fin))
+            Case "DESMARCADOS"
+                ds.Tables.Add(ConsultaReporte(ObjBdd.sp_ConsultaDesmarcadoRango(AñoTrabajo), "Desmarcados", desde, fin, desde, fin))
+            Case Else
+                For Each tipo As String In New String() {"U", "R"}
+                    Select Case codigo
+                        Case "COBRO_RANGO"
+                            ' La consulta es de un día: se repite para cada día del período.
+                            dt = New Data.DataTable("Cobrados " & tipo)
+                            dia = desde
+                            Do While dia <= fin
+                                dt.Merge(ConsultaReporte(ObjBdd.sp_CobradosCaja(AñoTrabajo), "Cobrados " & tipo, tipo, dia.Day, dia.Month, dia.Year, tipo, dia.Day, dia.Month, dia.Year))
+                                dia = dia.AddDays(1)
+                            Loop
+                            ds.Tables.Add(dt)
+                        Case "BAJAS_RANGO"
+                            ds.Tables.Add(ConsultaReporte(ObjBdd.sp_ConsultaBajasRango(AñoTrabajo), "Bajas " & tipo, tipo, desde, fin, tipo, desde, fin))
+                        Case "NO_COBRADOS"
+                            ds.Tables.Add(ConsultaReporte(ObjBdd.sp_NoCobrados(AñoTrabajo, desde), "No cobrados " & tipo, tipo, AñoTrabajo, tipo, AñoTrabajo))
+                            ds.Tables.Add(ConsultaReporte(ObjBdd.sp_NoCobradosCARTERA_VENCIDA(desde), "Cartera no cobrada " & tipo, tipo, AñoTrabajo, tipo, AñoTrabajo))
+                    End Select
+                Next
+        End Select
+        Return CrearReporteCrystal(codigo, ds, desde, hasta)
+    End Function
+
     Public Function CrearReporte(ByVal dt As Data.DataTable, Optional ByVal pgb As ProgressBar = Nothing, Optional ByVal stb As StatusBar = Nothing, Optional ByVal frm As Form = Nothing)
         Dim newEx As New ClasExcel.Application
         Dim NewLi As ClasExcel.Workbook

@@ -333,4 +333,111 @@ Public Class Clas_Titulo
     End Function
 #End Region
 
+#Region " Reportes diarios y de bajas "
+
+    ''' <summary>
+    ''' Reporte diario de todas las cajas (perfil Tesorería). "DIARIO_TDS_D" lista cada título
+    ''' cobrado hoy; "DIARIO_TDS_G" resume por año lo cobrado hoy ('C' y 'Q') y la cartera vencida
+    ''' cobrada hoy. predioUR "U" o "R" da solo ese tipo de predio; otro valor, los dos.
+    ''' </summary>
+    Public Function EjecutaRepDiarioTodos(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim hoy As Date = Date.Today
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            If tipoRep = "DIARIO_TDS_D" Then
+                ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioTodos(AñoTrabajo), "Titulos " & tipo, tipo.Substring(0, 1), hoy.Day, hoy.Month, hoy.Year))
+            Else
+                TablasResumenDiario(ds, tipo, "")
+            End If
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, hoy, hoy)
+    End Function
+
+    ''' <summary>
+    ''' El mismo reporte diario, solo con los cobros del usuario que ingresó (perfil Recaudador),
+    ''' según su pista 'COBRO TITULO'.
+    ''' </summary>
+    Public Function EjecutaRepDiarioTodosCaja(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim hoy As Date = Date.Today
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            If tipoRep = "DIARIO_TDS_D" Then
+                ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioTodosCaja(), "Titulos " & tipo, _
+                    Usunombre, tipo, hoy.Day, hoy.Month, hoy.Year, Usunombre, tipo, hoy.Day, hoy.Month, hoy.Year))
+            Else
+                TablasResumenDiario(ds, tipo, Usunombre)
+            End If
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, hoy, hoy)
+    End Function
+
+    ''' <summary>
+    ''' Totales de caja de un día de un usuario: fila 'HOY' con los títulos 'C' y 'NDIA' con los
+    ''' 'Q'. Sin usuario o sin fecha toma el usuario que ingresó y hoy; codDivPo va como parámetro
+    ''' del informe y bomberos pasa a la consulta.
+    ''' </summary>
+    Public Function fnc_EjecutaRepDiarioCaja(ByVal predioUR As String, ByVal codDivPo As String, ByVal usuario As Object, ByVal fecha As Object, ByVal bomberos As Object) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim rep As ReportDocument
+        Dim dia As Date
+        Dim letra As String
+
+        If usuario Is Nothing Then usuario = Usunombre
+        If fecha Is Nothing Then fecha = Date.Today
+        dia = CDate(fecha)
+        For Each tipo As String In TiposRepDiario(predioUR)
+            letra = tipo.Substring(0, 1)
+            ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioCaja(letra, bomberos), "Caja " & tipo, _
+                usuario, dia.Day, dia.Month, dia.Year, letra, usuario, dia.Day, dia.Month, dia.Year, letra))
+        Next
+        rep = objRep.CrearReporteCrystal("DIARIO_IMP", ds, dia, dia)
+        rep.SetParameterValue("Param_Division", codDivPo)
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Títulos dados de baja ('B' o 'J'); "BAJAS_D" y "BAJAS_G" leen los mismos datos.
+    ''' </summary>
+    Public Function EjecutaBajas(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaBajas(), "Bajas " & tipo, tipo))
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, Date.Today, Date.Today)
+    End Function
+
+    ''' <summary>
+    ''' Tipos de predio del reporte: "U" Urbano, "R" Rural; otro valor, los dos.
+    ''' </summary>
+    Private Function TiposRepDiario(ByVal predioUR As String) As String()
+        If predioUR = "U" Then Return New String() {"Urbano"}
+        If predioUR = "R" Then Return New String() {"Rural"}
+        Return New String() {"Urbano", "Rural"}
+    End Function
+
+    ''' <summary>
+    ''' Agrega a ds el resumen por año de lo cobrado hoy de un tipo de predio: títulos 'C' (DIA) y
+    ''' 'Q' (NDIA) en una tabla, cartera vencida 'C' en otra. Con usuario, solo sus cobros.
+    ''' </summary>
+    Private Sub TablasResumenDiario(ByVal ds As DataSet, ByVal tipo As String, ByVal usuario As String)
+        Dim objRep As New Clas_RepTesoreria
+        Dim hoy As Date = Date.Today
+        Dim letra As String = tipo.Substring(0, 1)
+        Dim dt As DataTable
+
+        dt = objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "DIA", DP, usuario), "Resumen " & tipo, letra, "C", hoy.Day, hoy.Month, hoy.Year)
+        dt.Merge(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "NDIA", DP, usuario), "Resumen " & tipo, letra, "Q", hoy.Day, hoy.Month, hoy.Year))
+        ds.Tables.Add(dt)
+        ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioCartera(tipo, "DIA", DP, usuario), "Cartera " & tipo, "C", hoy.Day, hoy.Month, hoy.Year, letra))
+    End Sub
+
+#End Region
+
 End Class

@@ -550,6 +550,47 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    Private Sub mnu_estadotitulos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_estadotitulos.Click, mnu_estadotitulosTeso.Click
+        Try
+            Dim frmEstado As New CatTes_EstadoTitulos
+            frmEstado.ControlBox = False
+            frmEstado.WindowState = FormWindowState.Normal
+            frmEstado.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    'Reportes contables diarios y cierre de caja: el perfil elige entre todas las cajas y la del usuario
+    Private Sub mnu_ResumenContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ResumenContable.Click, mnu_CajaResumenCobro.Click
+        Try
+            Dim frmRep As New CatTes_VerReportes("DIARIO_TDS_G")
+            frmRep.MdiParent = Me
+            frmRep.WindowState = FormWindowState.Maximized
+            frmRep.Show()
+        Catch ex As Exception
+            MsgBox("No se ha podido mostrar el Reporte, consulte con su administrador")
+        End Try
+    End Sub
+    Private Sub mnu_DetalleContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_DetalleContable.Click, mnu_CajaDetalleCobro.Click
+        Try
+            Dim frmRep As New CatTes_VerReportes("DIARIO_TDS_D")
+            frmRep.MdiParent = Me
+            frmRep.WindowState = FormWindowState.Maximized
+            frmRep.Show()
+        Catch ex As Exception
+            MsgBox("No se ha podido mostrar el Reporte, consulte con su administrador")
+        End Try
+    End Sub
+    Private Sub mnu_CierreContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_CierreContable.Click
+        Try
+            Dim frmCierre As New CatTes_CierreContable(tipoPredialArchivo)
+            frmCierre.ControlBox = False
+            frmCierre.WindowState = FormWindowState.Normal
+            frmCierre.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
 
 
 End Class
