@@ -140,3 +140,42 @@ INSERT INTO DESC_EDIF_BLOQUE VALUES ('170150010101001000', 1, '010101'), ('17015
 
 -- ==== Datos: Reportes de catastro ====
 
+
+-- Predios de los reportes: urbanos en la zona 09 de la parroquia 170150, rurales en 170152.
+INSERT IGNORE INTO CIUDADANO VALUES ('1700000091', 'ZAMBRANO RUIZ', 'ANA'), ('1700000092', 'ALVAREZ MORA', 'LUIS'),
+    ('1700000093', 'CORDERO PAZ', 'ROSA');
+INSERT IGNORE INTO PROPIETARIO VALUES ('0000000000000', '1700000091', 'QUITO', 'CALLE 9 N1', '022000091', ''),
+    ('0000000000000', '1700000092', 'QUITO', 'CALLE 9 N2', '022000092', ''),
+    ('0000000000000', '1700000093', 'SANGOLQUÍ', 'AV. RUMIÑAHUI', '022000093', '');
+INSERT INTO PREDIO (Pre_CodigoCatastral, Pre_FechaIngreso, DivPo_Codigo, Ubi_Codigo, Pre_Numero, Pro_RucPropietario, Ciu_Cedula,
+    Ciu_RepLegal, Pre_AreaTotalTer, Pre_AreaTotalConst, Pre_FrentePrincipal, Pre_Dominio, Pre_Tipo, Pre_PropiedadHorizontal,
+    Pre_Estado, Pre_UrbMarginal) VALUES
+    ('170150090101001000', '2026-01-10', '170150', '00010002', '10', '0000000000000', '1700000091', '0000000000', 300, 120, 12, '2', 'Urbano', '0', 'A', '0'),
+    ('170150090101002000', '2026-01-11', '170150', '00010002', '12', '0000000000000', '1700000092', '0000000000', 250, 0, 10, '2', 'Urbano', '0', 'A', '0'),
+    ('170150090201001000', '2026-01-12', '170150', '00010001', '3', '0000000000000', '1700000093', '0000000000', 0, 45, 0, '2', 'Urbano', '0', 'A', '0'),
+    ('170150090301001000', '2026-03-02', '170150', '00010001', '7', '0000000000000', '1700000093', '0000000000', 180, 0, 9, '2', 'Urbano', '0', 'A', '0'),
+    ('170152510101001000', '2026-02-01', '170152', NULL, '', '0000000000000', '1700000092', '0000000000', 50000, 0, 0, '2', 'Rural', '0', 'A', '0'),
+    ('170152510101002000', '2026-02-02', '170152', NULL, '', '0000000000000', '1700000093', '0000000000', 20000, 60, 0, '2', 'Rural', '0', 'A', '0');
+INSERT INTO BLOQUES_PREDIO VALUES ('170150090101001000', 1, 120, 0, 0, 0, 0, 5, 0, 2, '', 0);
+INSERT INTO VALORES_PREDIO (PerCa_Codigo, Pre_CodigoCatastral, ValPr_ValTotalTerrPredio, ValPr_ValTotalEdifPredio, ValPr_ValCultivos,
+    ValPr_ValForestales, ValPr_ValObrasInter, ValPr_ValOtrasInver, ValPr_ValComerPredio, ValPr_BaseImponible, ValPr_RebajaHipotec,
+    ValPr_IPU, ValPr_SolNoEdif, ValPr_SNERecargo, ValPr_ConstObsoleta, ValPr_Bomberos, ValPr_ValorEmitido, ValPr_Valor1, ValPr_Valor2) VALUES
+    (1, '170150090101001000', 15000, 30000, 0, 0, 0, 0, 45000, 45000, 0, 22.50, 0, 0, 0, 4.50, 29.00, 0, 0),
+    (1, '170150090101002000', 12500, 0, 0, 0, 0, 0, 12500, 12500, 0, 6.25, 12.50, 0, 0, 1.25, 22.00, 0, 0),
+    (1, '170150090301001000', 9000, 0, 0, 0, 0, 0, 9000, 9000, 0, 4.50, 9.00, 0, 0, 0.90, 16.40, 0, 0),
+    (1, '170152510101001000', 20000, 0, 5000, 1000, 0, 0, 26000, 26000, 0, 13.00, 0, 0, 0, 2.60, 17.60, 0, 0),
+    (1, '170152510101002000', 8000, 6000, 0, 0, 0, 0, 14000, 14000, 0, 7.00, 0, 0, 0, 1.40, 10.40, 0, 0);
+INSERT INTO PARAMETROS_DETERM_PREDIO (Pre_CodigoCatastral, ParDe_Codigo) VALUES
+    ('170150090101001000', '01'), ('170150090101002000', '01'), ('170152510101001000', '01');
+-- Títulos de la emisión 2027 (la del año siguiente al de trabajo): cerrada (E, C) y un nuevo
+-- ingreso (N); uno de 2025 ya cobrado.
+INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_Nombres, TitPr_RUC_CI, TitPr_ValTotalTerrPredio, TitPr_ValTotalEdifPredio,
+    TitPr_ValCultivos, TitPr_ValForestales, TitPr_ValObrasInter, TitPr_ValOtrasInver, TitPr_ValComerPredio, TitPr_RebajaHipotec,
+    TitPr_BaseImponible, TitPr_IPU, TitPr_SolNoEdif, TitPr_ConstObsoleta, TitPr_SNERecargo, TitPr_TasaAdministrativa, TitPr_Bomberos,
+    TitPr_ValorEmitido, TitPr_NumTitulo, TitPr_Estado, TitPr_Valor1, TitPr_Valor2, TitPr_Propietario, TitPr_Tipo) VALUES
+    ('170150090101001000', 'ZAMBRANO RUIZ - ANA', '1700000091', 15000, 30000, 0, 0, 0, 0, 45000, 0, 45000, 22.50, 0, 0, 0, 2.00, 4.50, 29.00, '2027-0000091-U', 'E', 0, 0, 'N', 'Urbano'),
+    ('170150090101002000', 'ALVAREZ MORA - LUIS', '1700000092', 12500, 0, 0, 0, 0, 0, 12500, 0, 12500, 6.25, 12.50, 0, 0, 2.00, 1.25, 22.00, '2027-0000092-U', 'C', 0, 0, 'N', 'Urbano'),
+    ('170150090301001000', 'CORDERO PAZ - ROSA', '1700000093', 9000, 0, 0, 0, 0, 0, 9000, 0, 9000, 4.50, 9.00, 0, 0, 2.00, 0.90, 16.40, '2027-0000094-U', 'N', 0, 0, 'N', 'Urbano'),
+    ('170150090101001000', 'ZAMBRANO RUIZ - ANA', '1700000091', 14000, 30000, 0, 0, 0, 0, 44000, 0, 44000, 22.00, 0, 0, 0, 2.00, 4.40, 28.40, '2025-0000091-U', 'C', 0, 0, 'N', 'Urbano'),
+    ('170152510101001000', 'ALVAREZ MORA - LUIS', '1700000092', 20000, 0, 5000, 1000, 0, 0, 26000, 0, 26000, 13.00, 0, 0, 0, 2.00, 2.60, 17.60, '2027-0000095-R', 'E', 0, 0, 'N', 'Rural'),
+    ('170152510101002000', 'CORDERO PAZ - ROSA', '1700000093', 8000, 6000, 0, 0, 0, 0, 14000, 0, 14000, 7.00, 0, 0, 0, 2.00, 1.40, 10.40, '2027-0000096-R', 'E', 0, 0, 'N', 'Rural');

@@ -311,12 +311,12 @@ Public Class Bdd_ReporteResumen
             sql.Append(" substring(p.Pre_codigoCatastral,1,15) + '000' = p.pre_codigoCatastral")
             sql.Append(" AND T.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
 
-        ElseIf Nombrebdd.ToUpper = "MySQL" Then
-            sql.Append(" SELECT DISTINCT concat(substring(p.Pre_codigoCatastral,1,15); '000') as ph   ")
+        ElseIf Nombrebdd.ToUpper = "MYSQL" Then
+            sql.Append(" SELECT DISTINCT concat(substring(p.Pre_codigoCatastral,1,15), '000') as ph   ")
             sql.Append(" from ")
             sql.Append(" alicuota_predio p, solo_titulos t")
             sql.Append(" where ")
-            sql.Append(" concat(substring(p.Pre_codigoCatastral,1,15); '000') = p.pre_codigoCatastral")
+            sql.Append(" concat(substring(p.Pre_codigoCatastral,1,15), '000') = p.pre_codigoCatastral")
             sql.Append(" AND T.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
 
         End If

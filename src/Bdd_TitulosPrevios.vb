@@ -104,6 +104,12 @@ Public Class Bdd_TitulosPrevios
             Else
                 sentencia.Append(" (SELECT VP.Pre_CodigoCatastral,(Calle & '-' & Sitio & '-' ) as Calles,'U'as Tipo, ")
             End If
+        ElseIf Nombrebdd.ToUpper = "MYSQL" Then
+            If TIPOUR = "URBANO" Then
+                sentencia.Append(" (SELECT VP.Pre_CodigoCatastral,concat(Calle, '-', Sitio, '-', Pre_Numero) as Calles,'U'as Tipo, ")
+            Else
+                sentencia.Append(" (SELECT VP.Pre_CodigoCatastral,concat(Calle, '-', Sitio, '-') as Calles,'U'as Tipo, ")
+            End If
         Else
             If TIPOUR = "URBANO" Then
                 sentencia.Append(" (SELECT VP.Pre_CodigoCatastral,(Calle + '-' + Sitio + '-' + Pre_Numero) as Calles,'U'as Tipo, ")
