@@ -39,11 +39,6 @@ Friend Module Dialogos
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ' Un control del formulario por su nombre (los controles son Friend del programa).
-    Function Ctl(ByVal frm As Form, ByVal nombre As String) As Control
-        Return frm.Controls.Find(nombre, True)(0)
-    End Function
-
     ' Pulsa un botón (o cualquier control) como lo hace el usuario.
     Sub Pulsar(ByVal frm As Form, ByVal nombre As String)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(frm, nombre), New Object() {EventArgs.Empty})
