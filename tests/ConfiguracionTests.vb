@@ -9,46 +9,6 @@ Public Class ConfiguracionTests
         Assert.True(New Frm_Ingreso().Ingresar("admin", "admin"))
     End Sub
 
-    Private Function Consulta(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim ado As New ado
-        ado.TipoBDD = Modulo.Nombrebdd
-        ado.DataSource = Modulo.servidor
-        For Each v In valores
-            ado.agregaParametro("@p", OleDb.OleDbType.VarChar, v)
-        Next
-        Return ado.EjecutaDataTable(sql)
-    End Function
-
-    Private Function Ctl(ByVal frm As Form, ByVal nombre As String) As Control
-        Return frm.Controls.Find(nombre, True)(0)
-    End Function
-
-    Private Sub Clic(ByVal frm As Form, ByVal boton As String)
-        CType(Ctl(frm, boton), Button).PerformClick()
-    End Sub
-
-    ' Corre la acción contestando con respuesta cada cuadro de mensaje que abra; devuelve sus textos.
-    Private Function ConMensajes(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.Yes) As List(Of String)
-        Dim textos As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
-                                           Dim campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                                           textos.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
-                                           f.DialogResult = respuesta
-                                       End If
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            accion()
-        Finally
-            reloj.Stop()
-        End Try
-        Return textos
-    End Function
-
     <Fact>
     Public Sub Respaldo_SeRecuperaConLasMismasFilas()
         Consulta("delete from USUARIO where Usu_Usuario in ('obrien', 'x')")
