@@ -179,7 +179,7 @@ Public Class TesoreriaReportesTests
     <Fact>
     Public Sub CierreContable_GrabaElDiaUnaVezPorRubroYNoRepite()
         Modulo.IntegradoArchivo = "B"
-        Consulta("delete from PARTE_DIARIO")
+        Consulta("delete from PARTE_DIARIO where pardi_fecha = CURDATE()")
         Dim cerrar = Function()
                          Dim frm As New CatTes_CierreContable(Modulo.tipoPredialArchivo)
                          frm.Show()
@@ -213,11 +213,11 @@ Public Class TesoreriaReportesTests
                                                       Assert.Equal(Date.Today, CDate(r(4)))
                                                       Assert.Equal("I", r(5))
                                                   End Sub)
-        Dim filas = Consulta("select count(*) from PARTE_DIARIO").Rows(0)(0)
+        Dim filas = Consulta("select count(*) from PARTE_DIARIO where pardi_fecha = CURDATE()").Rows(0)(0)
 
         ' Segundo cierre del mismo día: se rechaza y no graba nada.
         Assert.Equal(2, Split(cerrar(), "ya ha sido cerrado").Length - 1)
-        Assert.Equal(filas, Consulta("select count(*) from PARTE_DIARIO").Rows(0)(0))
+        Assert.Equal(filas, Consulta("select count(*) from PARTE_DIARIO where pardi_fecha = CURDATE()").Rows(0)(0))
     End Sub
 
     <Fact>
