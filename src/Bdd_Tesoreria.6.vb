@@ -313,11 +313,12 @@ Partial Public Class Bdd_Tesoreria
         Dim columnasCartera() As String = {"CV.Pre_CodigoCatastral", "Nombre", "RUC_CI"}
         sentencia = New StringBuilder(String.Empty)
         sentencia.Append(" SELECT Pre_CodigoCatastral, TitPr_NumTitulo as NumTitulo, TitPr_Nombres as Nombre, TitPr_RUC_CI as RUC_CI, ")
-        sentencia.Append(" TitPr_ValorEmitido as ValorEmitido, TitPr_ValorTCobrado as ValorCobrado, TitPr_Estado as Estado, 'TITULO' as Origen ")
+        sentencia.Append(" TitPr_ValorEmitido as ValorEmitido, TitPr_ValorTCobrado as ValorCobrado, TitPr_Estado as Estado, 'TITULO' as Origen, ")
+        sentencia.Append(" TitPr_DireccionCont as Direccion ")
         sentencia.Append(" FROM TITULOS_PREDIO WHERE " + columnasTitulo(campo) + " like ? AND RIGHT(TitPr_NumTitulo,1) like ? ")
         sentencia.Append(" AND TitPr_Estado in (?, ?, ?) ")
         sentencia.Append(" UNION ALL SELECT CV.Pre_CodigoCatastral, CarVe_NumTitulo, Nombre, RUC_CI, CarVe_ValorEmitido, CarVe_ValorTCobrado, ")
-        sentencia.Append(" CarVe_Estado, 'CARTERA' FROM CARTERA_VENCIDA CV JOIN " + VISTA_CARTERA_N_J() + " VC ON (CV.CarVe_NumTitulo = VC.NumTitulo) ")
+        sentencia.Append(" CarVe_Estado, 'CARTERA', CarVe_direccPropietario FROM CARTERA_VENCIDA CV JOIN " + VISTA_CARTERA_N_J() + " VC ON (CV.CarVe_NumTitulo = VC.NumTitulo) ")
         sentencia.Append(" WHERE " + columnasCartera(campo) + " like ? AND RIGHT(CarVe_NumTitulo,1) like ? AND CarVe_Estado in (?, ?, ?) ")
         sentencia.Append(" ORDER BY 1, 2 ")
         Return sentencia.ToString

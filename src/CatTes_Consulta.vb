@@ -2,10 +2,10 @@ Imports ManipulaDatos
 
 ''' <summary>
 ''' Busca los títulos por clave catastral, contribuyente o RUC/CI y abre el trabajo de tesorería
-''' que pide tipoReporte: "TITU" el cobro (la pantalla del título del predio, o la del
-''' contribuyente si se buscó por él), "BAJA" la baja, "DESMARCA" desmarca un título cobrado,
-''' "COPIA" y "COPIABAJA" la copia de un título cobrado o dado de baja. PredioUR "U" o "R" limita
-''' la búsqueda a los títulos urbanos o rurales.
+''' que pide tipoReporte: "TITU" el cobro (la pantalla del título del predio), "BAJA" la baja,
+''' "DESMARCA" desmarca un título cobrado, "COPIA" y "COPIABAJA" la copia de un título cobrado o
+''' dado de baja, "NOMBRES" corrige el contribuyente de sus títulos. PredioUR "U" o "R" limita la
+''' búsqueda a los títulos urbanos o rurales.
 ''' </summary>
 Public Class CatTes_Consulta
     Public tipoReporte As String = "TITU"
@@ -25,6 +25,8 @@ Public Class CatTes_Consulta
         Select Case tipoReporte
             Case "DESMARCA", "COPIA"
                 Return New String() {"C", "Q", "D"}
+            Case "NOMBRES"
+                Return New String() {"E", "N", "C"}
             Case "COPIABAJA"
                 Return New String() {"B", "J", "J"}
             Case "BAJA"
@@ -44,6 +46,8 @@ Public Class CatTes_Consulta
                 lbl_Titulo.Text = "Impresión de Títulos Cobrados"
             Case "COPIABAJA"
                 lbl_Titulo.Text = "Copia certificada de Bajas"
+            Case "NOMBRES"
+                lbl_Titulo.Text = "Corrección de Nombres"
             Case Else
                 lbl_Titulo.Text = "Cobro de Títulos de Crédito"
         End Select
@@ -99,6 +103,12 @@ Public Class CatTes_Consulta
                     Desmarcar(fila, clave, titulo)
                     btn_Buscar.PerformClick()
                     Exit Sub
+                Case "NOMBRES"
+                    Dim frmNombres As New CatModCed_Contribuyentes(Contribuyente(DatoNulo(fila("RUC_CI"))), Me)
+                    frmNombres.StartPosition = FormStartPosition.CenterScreen
+                    frmNombres.ShowDialog()
+                    btn_Buscar.PerformClick()
+                    Exit Sub
                 Case Else
                     frm = Copia(fila, clave, titulo)
             End Select
@@ -118,6 +128,21 @@ Public Class CatTes_Consulta
     Private Function TipoPropietario(ByVal rucCi As String) As String
         If rucCi.Trim("0"c) = "" Then Return "PD"
         Return If(rucCi.Length = 13, "J", "N")
+    End Function
+
+    ''' <summary>
+    ''' Los predios de los títulos encontrados del contribuyente, en las columnas que corrige
+    ''' CatModCed_Contribuyentes.
+    ''' </summary>
+    Private Function Contribuyente(ByVal rucCi As String) As DataTable
+        Dim datos As New DataTable
+        For Each columna As String In New String() {"Pre_CodigoCatastral", "Nombres", "RUC/CI", "Direccion", "Sitio", "Calle", "Pre_Numero", "Pr", "año"}
+            datos.Columns.Add(columna)
+        Next
+        For Each f As DataRow In DT_TITULOS.Rows
+            If DatoNulo(f("RUC_CI")) = rucCi Then datos.Rows.Add(f("Pre_CodigoCatastral"), f("Nombre"), f("RUC_CI"), f("Direccion"), "", "", "", Microsoft.VisualBasic.Right(f("NumTitulo"), 1), Microsoft.VisualBasic.Left(f("NumTitulo"), 4))
+        Next
+        Return datos
     End Function
 
     ''' <summary>

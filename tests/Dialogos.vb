@@ -1,16 +1,20 @@
-' Responde por el usuario los cuadros de mensaje que abre una acción, en el orden dado. Un cuadro
+' Responde por el usuario los cuadros de mensaje que abre una acción, en el orden dado: un
+' DialogResult para un cuadro de mensaje, un Action(Of Form) para otra ventana modal. Un cuadro
 ' de más se cierra con Aceptar y hace fallar la prueba con su mensaje.
 Friend Module Dialogos
 
-    Sub Responder(ByVal accion As Action, ByVal ParamArray respuestas() As DialogResult)
-        Dim pendientes As New Queue(Of DialogResult)(respuestas)
+    Sub Responder(ByVal accion As Action, ByVal ParamArray respuestas() As Object)
+        Dim pendientes As New Queue(Of Object)(respuestas)
         Dim demas As New List(Of String)
         Dim vistos As New HashSet(Of Form)
         Dim reloj As New Timer With {.Interval = 100}
         AddHandler reloj.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If Not f.GetType().Name.Contains("MessageBox") OrElse Not f.Visible OrElse Not vistos.Add(f) Then Continue For
-                                       If pendientes.Count > 0 Then
+                                       If Not f.Modal OrElse Not f.Visible OrElse vistos.Contains(f) Then Continue For
+                                       vistos.Add(f)
+                                       If Not f.GetType().Name.Contains("MessageBox") Then
+                                           f.BeginInvoke(CType(pendientes.Dequeue(), Action(Of Form)), f)
+                                       ElseIf pendientes.Count > 0 Then
                                            f.DialogResult = pendientes.Dequeue()
                                        Else
                                            demas.Add(f.Text & ": " & Texto(f))

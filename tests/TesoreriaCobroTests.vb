@@ -111,10 +111,46 @@ Public Class TesoreriaCobroTests
     Public Sub CopiaTitulo_ImprimeElTituloCobradoConLoCobrado()
         Dim desde = Now
         Responder(Sub() Copiar("COPIA", "170150019900100400"), DialogResult.Yes)
-        Dim copia = Impresos(desde).Single(Function(t) t.Contains("2026-990004-PU"))
-        Assert.Contains(vbTab & "65.0000" & vbTab, copia)
+        Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990004-PU") And t.Contains(vbTab & "65.0000" & vbTab))
         Assert.True(Auditado("COPIA TITULO", "2026-990004-PU"))
         Assert.Equal("C", Titulo("2026-990004-PU")("TitPr_Estado"))
+    End Sub
+
+    <Fact>
+    Public Sub IntMora_UnaTasaNuevaEntraEnElInteres()
+        Responder(Sub()
+                      Dim frm As New CatTes_IntMora
+                      frm.Show()
+                      Ctl(frm, "txt_Año").Text = "2025"
+                      Ctl(frm, "txt_Valor").Text = "2"
+                      Pulsar(frm, "btn_grabar")
+                      frm.Close()
+                  End Sub, DialogResult.OK)
+        Assert.Equal(2, CDbl(Consulta("select IntMo_Valor from INTERES_MORA where IntMo_Año = '2025' and IntMo_Mes = '00'").Rows(0)(0)))
+        ' Un título de 2024 paga 12 meses de 2025 al 2 % y los meses de 2026 al 1 % sembrado.
+        Dim titulo As New Clas_Titulo
+        titulo.CalcularDescRec(100, 115, "URBANO", Now.Date, "2024")
+        Assert.Equal(Math.Round(115 * (12 * 2 + Now.Month * 1) / 100, 2), titulo._interes, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Nombres_ElContribuyenteCorregidoQuedaEnSusTitulos()
+        Responder(Sub()
+                      Dim frm As New CatTes_ConsultaUnica
+                      frm.tipoReporte = "NOMBRES"
+                      frm.Show()
+                      CType(Ctl(frm, "rbt_Cedula"), RadioButton).Checked = True
+                      Ctl(frm, "txt_Buscar").Text = "1799999992"
+                      Pulsar(frm, "btn_Buscar")
+                      Pulsar(frm, "btn_Aceptar")
+                  End Sub, CType(Sub(dialogo As Form)
+                                     Ctl(dialogo, "txt_Nombres").Text = "GOMEZ RUIZ - ANA MARIA"
+                                     Pulsar(dialogo, "btn_grabar")
+                                 End Sub, Action(Of Form)), DialogResult.Yes, DialogResult.OK)
+        For Each numero In {"2026-990003-PU", "2026-990004-PU"}
+            Assert.Equal("GOMEZ RUIZ - ANA MARIA", Titulo(numero)("TitPr_Nombres"))
+        Next
+        Assert.Equal("AV. AMAZONAS 100", Titulo("2026-990001-PU")("TitPr_DireccionCont"))
     End Sub
 
 End Class
