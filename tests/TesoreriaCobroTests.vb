@@ -153,4 +153,61 @@ Public Class TesoreriaCobroTests
         Assert.Equal("AV. AMAZONAS 100", Titulo("2026-990001-PU")("TitPr_DireccionCont"))
     End Sub
 
+    ' Descuento (D) o recargo (R) de la fila del resultado: valor con signo, + recargo.
+    Private Function DescRec(ByVal res(,) As Object, ByVal fila As Integer) As Double
+        Return If(res(fila, 1) = "D", -1, If(res(fila, 1) = "R", 1, 0)) * CDbl(res(fila, 0))
+    End Function
+
+    <Fact>
+    Public Sub Urbano_DescuentaPorQuincenaHastaJunioYRecargaDesdeJulio()
+        Dim titulo As New Clas_Titulo
+        For Each caso In {({"2026-01-10", -10.0}), ({"2026-01-20", -9.0}), ({"2026-03-31", -5.0}), ({"2026-06-16", -1.0}), ({"2026-07-01", 0.83}), ({"2026-12-31", 5.0})}
+            Assert.Equal(caso(1), DescRec(titulo.CalcularDescRec(100, 115, "URBANO", CDate(caso(0)), "2026"), 0), 2)
+            Assert.Equal(0, DescRec(titulo.CalcularDescRec(100, 115, "URBANO", CDate(caso(0)), "2026"), 1))
+        Next
+        titulo.CalcularDescRec(100, 115, "URBANO", CDate("2026-02-01"), "2026")
+        Assert.Equal(8, titulo._descuento, 2)
+        Assert.Equal(0, titulo._interes)
+    End Sub
+
+    <Fact>
+    Public Sub Rural_CadaDividendoTieneSuDescuentoOSuRecargo()
+        Dim titulo As New Clas_Titulo
+        ' Vencen el 1 de marzo y el 1 de septiembre: 10 % de descuento hasta 15 días antes, después
+        ' 10 % anual por mes o fracción de atraso, sobre la mitad del impuesto (50 y 50).
+        Dim res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-02-10"), "2026")
+        Assert.Equal({-5.0, -5.0}, {DescRec(res, 0), DescRec(res, 1)})
+        res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-02-20"), "2026")
+        Assert.Equal({0.0, -5.0}, {DescRec(res, 0), DescRec(res, 1)})
+        res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-04-10"), "2026")
+        Assert.Equal({0.83, -5.0}, {DescRec(res, 0), DescRec(res, 1)})
+        res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-09-15"), "2026")
+        Assert.Equal({2.92, 0.42}, {DescRec(res, 0), DescRec(res, 1)})
+        Assert.Equal(3.34, titulo._recargo, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Rural_ElSegundoDividendoSeSumaAlPrimero()
+        Dim cobro As New Clas_Titulo
+        cobro.MarcarDesmarcaTitulo("170151519900100100", "2", "0", "0", "21.50", "2026-02-10", "D", "2026-990006-PR", 0, , , , , , , , , , "2026-990006-PR-D1")
+        Assert.Equal("D", Titulo("2026-990006-PR")("TitPr_Estado"))
+        cobro.MarcarDesmarcaTitulo("170151519900100100", "0", "1", "0", "24.50", "2026-10-10", "C", "2026-990006-PR", 0, , , , , , , , , , "2026-990006-PR-D2")
+        Dim fila = Titulo("2026-990006-PR")
+        Assert.Equal("C", fila("TitPr_Estado"))
+        Assert.Equal(46, CDbl(fila("TitPr_ValorTCobrado")), 2)
+        Assert.Equal({2.0, 1.0}, {CDbl(fila("TitPr_Descuento")), CDbl(fila("TitPr_Recargo"))})
+        Assert.Equal({40.0, 47.0}, {CDbl(fila("TitPr_IPU")), CDbl(fila("TitPr_ValorEmitido"))})
+        Assert.Equal("2026-990006-PR-D2", fila("TitPr_TituloGral"))
+    End Sub
+
+    <Fact>
+    Public Sub TituloCobrado_SeMuestraCanceladoYNoSeVuelveACobrar()
+        Dim frm As New CatTes_TituloUrbano("170150019900100400")
+        frm.Show()
+        Assert.Equal("CANCELADO  $: ", Ctl(frm, "lbl_Total").Text)
+        Assert.Equal("65.00", Ctl(frm, "lbl_TotalPagar").Text)
+        Assert.False(Ctl(frm, "btn_imprimir").Enabled)
+        frm.Close()
+    End Sub
+
 End Class
