@@ -145,4 +145,28 @@ Public Class ReportesCatastroTests
         Assert.Null(rep)
     End Sub
 
+    <Fact>
+    Public Sub RegistroGeneral_TomaLaEmisionCerradaOLosNuevosIngresosDelAño()
+        Dim titulo As New Clas_Titulo
+        Dim cerrada = Informe(titulo.EjecutaRegistroGeneral("URBANO", "CLAVE", "170150", New ProgressBar, New StatusBar, New Form, "1701500900000000000", _
+                                                            "1701500999999999999", "QUITO", "2027", True, "", "", "A4"))
+        Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(cerrada))
+        Assert.Contains({"Param_Titulo = REGISTRO CATASTRAL URBANO - QUITO"}, cerrada)
+        Dim nuevos = Informe(titulo.EjecutaRegistroGeneral("URBANO", "CLAVE", "170150", New ProgressBar, New StatusBar, New Form, "1701500900000000000", _
+                                                           "1701500999999999999", "QUITO", "2027", False, "", "", "A3"))
+        Assert.Equal({"170150090301001000"}, Claves(nuevos))
+        Assert.Equal("Informe: Crp_CatastroRA3.rpt", nuevos(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub RegistroGeneral_OrdenaPorNombreYLimitaElRangoDeValores()
+        Dim titulo As New Clas_Titulo
+        Dim alfabetico = Informe(titulo.EjecutaRegistroGeneral("URBANO", "ALFABETICO", "", New ProgressBar, New StatusBar, New Form, "", "", "", "2027", True, "", "", "A4"))
+        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(alfabetico))
+        Dim rango = Informe(titulo.EjecutaRegistroGeneral("URBANO", "VALOR", "", New ProgressBar, New StatusBar, New Form, "", "", "QUITO", "2027", True, "10000", "12500", "A4"))
+        Assert.Equal({"170150090101002000"}, Claves(rango))
+        Dim desde = Informe(titulo.EjecutaRegistroGeneral("RURAL", "VALOR", "", New ProgressBar, New StatusBar, New Form, "", "", "QUITO", "2027", True, "14000", "", "A4"))
+        Assert.Equal({"170152510101002000", "170152510101001000"}, Claves(desde))
+    End Sub
+
 End Class
