@@ -147,4 +147,17 @@ Public Class Bdd_Reportes
         Return sentencia.ToString
     End Function
 
+    ''' <summary>
+    ''' Predios valorados del tipo (primera marca) cuya clave empieza con la segunda marca o cuyo
+    ''' dueño contiene la tercera.
+    ''' </summary>
+    Public Function sp_BuscaPredios() As String
+        sentencia = New StringBuilder(String.Empty)
+        sentencia.Append(" select distinct N.Pre_CodigoCatastral, N.Nombre, N.RUC_CI, V.ValPr_ValComerPredio ")
+        sentencia.Append(" from VISTA_PREDIOS_N_J N inner join VALORES_PREDIO V on V.Pre_CodigoCatastral = N.Pre_CodigoCatastral ")
+        sentencia.Append(" where N.pre_tipo = ? and (N.Pre_CodigoCatastral like ? or N.Nombre like ?) ")
+        sentencia.Append(" order by N.Pre_CodigoCatastral ")
+        Return sentencia.ToString
+    End Function
+
 End Class

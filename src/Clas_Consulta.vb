@@ -11,13 +11,13 @@ Public Class Clas_Consulta
         listas.Items.Add("Ninguno")
         If tipo = "C" Then
             odt = oAdo.EjecutaDataTable(oC.sp_BuscaPropietarioC)
-            For i = 1 To odt.Rows.Count - 1
+            For i = 0 To odt.Rows.Count - 1
                 listas.Items.Add(odt.Rows(i).Item(1) & "  " & odt.Rows(i).Item(2))
             Next
             Return odt
         ElseIf tipo = "I" Then
             odt = oAdo.EjecutaDataTable(oC.sp_BuscaPropietarioI)
-            For i = 1 To odt.Rows.Count - 1
+            For i = 0 To odt.Rows.Count - 1
                 listas.Items.Add(odt.Rows(i).Item(1))
             Next
             Return odt

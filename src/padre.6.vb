@@ -384,6 +384,13 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    Private Sub mnu_valoresRango_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_valoresRango.Click
+        Try
+            Dim frmSelecParroq As New Cat_SelecParroquia("RVAL", "Valores Prediales por Rango")
+            frmSelecParroq.ShowDialog()
+        Catch ex2 As Exception
+        End Try
+    End Sub
     Private Sub mnu_consultas_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_consultas.Click
         Try
             ' Any failure opening this window is reported as a critical message, unlike the

@@ -169,4 +169,15 @@ Public Class ReportesCatastroTests
         Assert.Equal({"170152510101002000", "170152510101001000"}, Claves(desde))
     End Sub
 
+    <Fact>
+    Public Sub Consultas_MuestraLosPrediosDelPropietarioElegido()
+        Dim frm As New Cat_ConsultasReportes
+        frm.Show()
+        CType(frm.Controls("lst_Propietarios"), ListBox).SelectedItem = "ALVAREZ MORA  LUIS"
+        Assert.Equal("1700000092", frm.Controls("txt_Codigo").Text)
+        Dim predios As DataTable = CType(frm.Controls("dtg_Predios"), DataGrid).DataSource
+        Assert.Equal({"170150090101002000", "170152510101001000"}, predios.Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray)
+        frm.Close()
+    End Sub
+
 End Class
