@@ -1,6 +1,6 @@
 Imports ManipulaDatos
 
-' Ayudas que comparten las pruebas de las pantallas (Ctl está en Dialogos).
+' Ayudas que comparten las pruebas de las pantallas.
 Public Module Comunes
 
     ' Corre sql (consulta o no) con sus valores como texto, en el orden de los ?.
@@ -12,6 +12,11 @@ Public Module Comunes
             ado.agregaParametro("@p", OleDb.OleDbType.VarChar, v)
         Next
         Return ado.EjecutaDataTable(sql)
+    End Function
+
+    ' Un control del formulario por su nombre (los controles son Friend del programa).
+    Public Function Ctl(ByVal frm As Form, ByVal nombre As String) As Control
+        Return frm.Controls.Find(nombre, True)(0)
     End Function
 
     Public Sub Clic(ByVal frm As Form, ByVal boton As String)
