@@ -456,16 +456,6 @@ CREATE TABLE BLOQUES_PREDIO (
     BloPr_PorcentajeReparacion int NULL
 );
 
--- Como la reclama h07 (ficha rural); la ficha urbana la graba en propiedad horizontal.
-CREATE TABLE ALICUOTA_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL,
-    AliPr_TerrCom numeric(18, 4) NULL,
-    AliPr_TerrPriv numeric(18, 4) NULL,
-    AliPr_EdifCom numeric(18, 4) NULL,
-    AliPr_EdifPriv numeric(18, 4) NULL,
-    AliPr_General numeric(18, 4) NULL
-);
-
 CREATE TABLE DESC_INVERSIONES_PREDIO (
     Pre_CodigoCatastral varchar(18) NOT NULL,
     DesEd_Codigo varchar(10) NOT NULL,
@@ -507,7 +497,103 @@ CREATE TABLE DEPRECIACION (
 
 -- ==== Tablas: Parámetros de valoración ====
 
+-- Zonas homogéneas rurales de cada parroquia, sus clases de tierra y el valor de la hectárea
+-- por clase y rango de superficie; usos del suelo rural con su coeficiente (Cat_ParamTerRural).
+CREATE TABLE ZONA_HOMOGENEA (
+    ZonHo_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ZonHo_Descripcion varchar(100) NULL,
+    ZonHo_PrecioBase numeric(18, 4) NULL,
+    DivPo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE CLASE_TIERRAS (
+    ClaTi_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ClaTi_Descripcion varchar(100) NULL,
+    ZonHo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE USO_SUELO_RURAL (
+    UsoSuR_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    UsoSuR_Descripcion varchar(100) NULL,
+    UsoSuR_Coeficiente numeric(18, 4) NULL
+);
+
+-- Rangos de superficie en hectáreas: mayor que ValorIni y hasta ValorFin.
+CREATE TABLE SUPERFICIE_RURAL (
+    SupRu_Codigo int NOT NULL PRIMARY KEY,
+    SupRu_ValorIni numeric(18, 4) NULL,
+    SupRu_ValorFin numeric(18, 4) NULL
+);
+
+CREATE TABLE VALOR_APLIC_RURAL (
+    ClaTi_Codigo varchar(10) NOT NULL,
+    SupRu_Codigo int NOT NULL,
+    ValApR_ValorTerreno numeric(18, 4) NULL
+);
+
+-- Obras internas: los conceptos (TipObI_CodPadre vacío) y los materiales bajo cada concepto,
+-- con su valor (Cat_ParamOInt).
+CREATE TABLE TIPO_OBRAS_INTER (
+    TipObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    TipObI_CodPadre varchar(10) NULL,
+    TipObI_Descripcion varchar(100) NULL,
+    TipObI_Unidad varchar(20) NULL,
+    TipObI_Valor numeric(18, 4) NULL
+);
+
+-- Tablas de la ficha rural (h07) que estas pantallas consultan: los predios que usan una clase
+-- de tierra, un uso del suelo o una plantación, y la conservación de las obras internas con la
+-- que la valoración rural multiplica su valor.
+CREATE TABLE IF NOT EXISTS CONSERV_OBRAS_INTE (
+    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ConObI_Descripcion varchar(100) NULL,
+    ConObI_Coeficiente numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ClaTi_Codigo varchar(10) NOT NULL,
+    UsoSuR_Codigo varchar(10) NOT NULL,
+    TerRuP_Superficie numeric(18, 4) NULL,
+    TerRuP_ValUniHect numeric(18, 4) NULL,
+    TerRuP_ValSubTotal numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS CULTIVOS_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TipCu_Codigo varchar(10) NOT NULL,
+    ConCu_Tipo varchar(20) NULL,
+    CulInP_Superficie numeric(18, 4) NULL,
+    CulInP_PlantasxHa numeric(18, 4) NULL,
+    CulInP_Edad numeric(18, 4) NULL,
+    CulInP_Valor numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Procesos y determinación ====
+
+-- Totales de la emisión cerrada por división política (parroquia o cantón), año y tipo 'U'/'R'.
+CREATE TABLE EMISION_DIVISION_PERIODO (
+    PerCa_Codigo int NOT NULL,
+    DivPo_Codigo varchar(10) NOT NULL,
+    EmiDiP_IPUR numeric(18, 4) NULL,
+    EmiDiP_Bomberos numeric(18, 4) NULL,
+    EmiDiP_TasaAdministrativa numeric(18, 4) NULL,
+    EmiDiP_SolNoEdif numeric(18, 4) NULL,
+    EmiDiP_SNERecargo numeric(18, 4) NULL,
+    EmiDiP_ConstObsoleta numeric(18, 4) NULL,
+    EmiDiP_ValorEmitido numeric(18, 4) NULL,
+    EmiDiP_Tipo varchar(1) NOT NULL
+);
+
+-- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
+CREATE TABLE ALICUOTA_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL PRIMARY KEY,
+    AliPr_TerrCom numeric(18, 4) NULL,
+    AliPr_TerrPriv numeric(18, 4) NULL,
+    AliPr_EdifCom numeric(18, 4) NULL,
+    AliPr_EdifPriv numeric(18, 4) NULL,
+    AliPr_General numeric(18, 4) NULL
+);
 
 -- ==== Tablas: Tesorería: cobro de títulos ====
 
@@ -527,6 +613,16 @@ CREATE TABLE INTERES_FINANCIAMIENTO (
 );
 
 -- ==== Tablas: Tesorería: reportes y cierres ====
+
+-- Parte diario contable: una fila por título y rubro contable (12 a 36) en cada cierre del día.
+CREATE TABLE PARTE_DIARIO (
+    pardi_numtitulo varchar(15) NULL,
+    rub_codigo int NULL,
+    pardi_valor numeric(18, 2) NULL,
+    pardi_fecha datetime NULL,
+    pardi_estado varchar(1) NULL,
+    pardi_situacion varchar(1) NULL
+);
 
 -- ==== Tablas: Reportes de catastro ====
 

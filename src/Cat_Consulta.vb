@@ -515,7 +515,7 @@ Public Class Cat_Consulta
         Clicked(dtg_Predios)
     End Sub
 
-    Private Sub mnu_Titulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnu_Titulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Titulo.Click
         If p.Y > 19 Then
             Dim clave_cat As String = dtg_Predios.Item(dtg_Predios.CurrentCell.RowNumber, 1)
             Dim f As New CatDet_TituloAvaluo(clave_cat, Nothing, "")

@@ -136,18 +136,30 @@ Public Class Clas_Titulo
     ''' <summary>
     ''' Graba el estado y lo cobrado de un título (sp_MarcaDesmarcaTitulo): MD 1 graba además sus
     ''' nueve valores (base imponible a recargo del solar no edificado). La fecha vacía queda nula y
-    ''' el título general vacío es el mismo número de título.
+    ''' el título general vacío es el mismo número de título. El segundo dividendo rural (título
+    ''' general terminado en "-D2") se suma a lo cobrado con el primero
+    ''' (sp_MarcaDesmarcaTituloDividendos) y deja los nueve valores como están.
     ''' </summary>
     Public Sub MarcarDesmarcaTitulo(ByVal clave As String, ByVal descuento As String, ByVal recargo As String, ByVal interes As String, ByVal totalCobrado As String, ByVal fecha As String, ByVal estado As String, ByVal numTitulo As String, ByVal MD As Integer, _
                                     Optional ByVal baseImponible As String = "", Optional ByVal rebajaHipotec As String = "", Optional ByVal ipu As String = "", Optional ByVal solNoEdif As String = "", Optional ByVal tasaAdministrativa As String = "", _
                                     Optional ByVal constObsoleta As String = "", Optional ByVal bomberos As String = "", Optional ByVal valorEmitido As String = "", Optional ByVal sneRecargo As String = "", Optional ByVal tituloGral As String = "")
+        Dim segundo As Boolean = tituloGral.EndsWith("-D2")
+        If segundo Then
+            For Each f As DataRow In CargaTituloPredio(clave).Rows
+                If f(1) = numTitulo Then
+                    baseImponible = DatoNulo(f(9)) : rebajaHipotec = DatoNulo(f(17)) : ipu = DatoNulo(f(10))
+                    solNoEdif = DatoNulo(f(11)) : tasaAdministrativa = DatoNulo(f(12)) : constObsoleta = DatoNulo(f(18))
+                    bomberos = DatoNulo(f(13)) : valorEmitido = DatoNulo(f(14)) : sneRecargo = DatoNulo(f(19))
+                End If
+            Next
+        End If
         Dim con As ado = Conexion()
         con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, estado)
         For Each valor As String In New String() {descuento, recargo, interes, totalCobrado}
             con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
         Next
         con.agregaParametro("@Fecha", OleDb.OleDbType.Date, If(fecha = "", CObj(DBNull.Value), CDate(fecha)))
-        If MD = 1 Then
+        If MD = 1 Or segundo Then
             For Each valor As String In New String() {baseImponible, rebajaHipotec, ipu, solNoEdif, tasaAdministrativa, constObsoleta, bomberos, valorEmitido, sneRecargo}
                 con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(valor)))
             Next
@@ -155,7 +167,7 @@ Public Class Clas_Titulo
         con.agregaParametro("@TituloGral", OleDb.OleDbType.VarChar, If(tituloGral = "", numTitulo, tituloGral))
         con.agregaParametro("@Clave", OleDb.OleDbType.VarChar, clave)
         con.agregaParametro("@NumTitulo", OleDb.OleDbType.VarChar, numTitulo)
-        con.EjecutaNonQuery(Objbdd.sp_MarcaDesmarcaTitulo(MD))
+        con.EjecutaNonQuery(If(segundo, Objbdd.sp_MarcaDesmarcaTituloDividendos, Objbdd.sp_MarcaDesmarcaTitulo(MD)))
     End Sub
 
     ''' <summary>
@@ -181,7 +193,7 @@ Public Class Clas_Titulo
     ''' Cambia el estado de un título con sp_CambioEstadoTitPr, o con sp_CambioEstadoCarVe si es de
     ''' la cartera ("CARTERA" o "CARTERAANT"). Descuento, recargo, interés y total salen de las
     ''' columnas 24 a 27 de la fila del título en dt. tipoTransaccion: "BAJA" graba la observación,
-    ''' "COBRO" la fecha y el título general, "DESMARCA" borra la fecha.
+    ''' "COBRO" la fecha y el título general, "DESMARCA" borra la fecha y lo cobrado.
     ''' </summary>
     Public Sub fnc_CambioEstado(ByVal dt As DataTable, ByVal nuevoEstado As String, ByVal tipoTransaccion As String, ByVal tipoReporte As String, ByVal observacion As String, ByVal clave As String, ByVal titulo As String, ByVal tituloGral As String)
         Dim fila As DataRow = dt.Rows(0)
@@ -192,7 +204,7 @@ Public Class Clas_Titulo
         Dim con As ado = Conexion()
         con.agregaParametro("@Estado", OleDb.OleDbType.VarChar, nuevoEstado)
         For i As Integer = If(cartera, 26, 24) To 27
-            con.agregaParametro("@Valor", OleDb.OleDbType.Double, CDbl(DatoACero(fila.Item(i))))
+            con.agregaParametro("@Valor", OleDb.OleDbType.Double, If(tipoTransaccion = "DESMARCA", 0.0, CDbl(DatoACero(fila.Item(i)))))
         Next
         If tipoTransaccion <> "DESMARCA" Then con.agregaParametro("@Fecha", OleDb.OleDbType.Date, Now)
         Select Case tipoTransaccion
@@ -209,6 +221,91 @@ Public Class Clas_Titulo
             con.EjecutaNonQuery(Objbdd.sp_CambioEstadoTitPr(tipoTransaccion))
         End If
     End Sub
+#End Region
+
+#Region " Pantallas de cobro "
+    ''' <summary>
+    ''' El título del año de trabajo de un predio (sp_ConsultaTituloPredio) que no está dado de baja
+    ''' ("B" o "J").
+    ''' </summary>
+    Public Function CargaTituloPredio(ByVal clave As String) As DataTable
+        Dim con As ado = Conexion()
+        For Each valor As String In New String() {clave, AñoTrabajo, "B", "J"}
+            con.agregaParametro("@Valor", OleDb.OleDbType.VarChar, valor)
+        Next
+        Return con.EjecutaDataTable(Objbdd.sp_ConsultaTituloPredio)
+    End Function
+
+    ''' <summary>
+    ''' Llena las etiquetas de una pantalla de cobro (los nombres lbl_ que comparten) con la fila 0
+    ''' de sp_ConsultaTituloPredio; la que la pantalla no tiene se salta.
+    ''' </summary>
+    Public Sub LlenaTitulo(ByVal frm As Form, ByVal dt As DataTable)
+        Dim f As DataRow = dt.Rows(0)
+        CargaParam(tipoUR)
+        Dim textos() As String = {"lbl_Municipio", NombreMunicipio, "lbl_ClaveCatastral", f(0), "lbl_NumeroTitulo", f(1), _
+            "lbl_FechaRecaudacion", Format(Now.Date, "d"), "lbl_fechaEmision", If(IsDate(f(15)), Format(CDate(f(15)), "d"), ""), _
+            "lbl_Procontribuyente", DatoNulo(f(20)), "lbl_Proruc_ci", DatoNulo(f(21)), "lbl_ProDir", DatoNulo(f(22)), _
+            "lbl_Presitio", DatoNulo(f(23)), "lbl_Precalle_Nombre", DatoNulo(f(24)), "lbl_preNumero", DatoNulo(f(25)), _
+            "lbl_valor1Text", valor1, "lbl_valor2Text", valor2}
+        For i As Integer = 0 To textos.Length - 1 Step 2
+            Poner(frm, textos(i), textos(i + 1))
+        Next
+        Dim valores() As Object = {"lbl_ValorTerreno", f(2), "lbl_ValorConstrucción", f(3), _
+            "lbl_ValorOInversiones", CDbl(DatoACero(f(4))) + CDbl(DatoACero(f(5))) + CDbl(DatoACero(f(6))) + CDbl(DatoACero(f(7))), _
+            "lbl_ValorPropiedad", f(8), "lbl_BaseImponible", f(9), "lbl_IPU", f(10), "lbl_SNEdificado", f(11), _
+            "lbl_ServAdministrativos", f(12), "lbl_Bomberos", f(13), "lbl_ValorEmitido", f(14), "lbl_RebajaHip", f(17), _
+            "lbl_ValConstObsoleta", f(18), "lbl_ValRecargoSNE", f(19), "lbl_valor1Val", f(26), "lbl_valor2Val", f(27)}
+        For i As Integer = 0 To valores.Length - 1 Step 2
+            Poner(frm, valores(i), Format(CDbl(DatoACero(valores(i + 1))), "n2"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Un título cobrado ("C" o "Q") se muestra cancelado con lo que
+    ''' se cobró, y no se vuelve a cobrar: devuelve True.
+    ''' </summary>
+    Public Function Cancelado(ByVal frm As Form, ByVal dt As DataTable) As Boolean
+        Dim f As DataRow = dt.Rows(0)
+        If f(16) <> "C" And f(16) <> "Q" Then Return False
+        Dim valores() As Object = {"lbl_descuentos", f(28), "lbl_Recargos", f(29), "lbl_Interes", f(30), "lbl_TotalCobrado", f(31), "lbl_TotalPagar", f(31)}
+        For i As Integer = 0 To valores.Length - 1 Step 2
+            Poner(frm, valores(i), Format(CDbl(DatoACero(valores(i + 1))), "n2"))
+        Next
+        Poner(frm, "lbl_Total", "CANCELADO  $: ")
+        Return True
+    End Function
+
+    Private Sub Poner(ByVal frm As Form, ByVal nombre As String, ByVal texto As String)
+        For Each c As Control In frm.Controls.Find(nombre, True)
+            c.Text = texto
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Títulos del año de trabajo del mismo contribuyente y tipo de predio
+    ''' (sp_ConsultaOtrosTitulos), con descuento, recargo e interés a la fecha en las columnas 22 a
+    ''' 24 y el total a pagar en la 3. El rural se cobra por dividendos hasta abril y anual después.
+    ''' </summary>
+    Public Function CargaOtros(ByVal nombre As String, ByVal rucCi As String, ByVal tipo As String, ByVal fecha As Date) As DataTable
+        Dim con As ado = Conexion()
+        For Each valor As String In New String() {nombre, rucCi, Left(tipo, 1), AñoTrabajo, "E", "N"}
+            con.agregaParametro("@Valor", OleDb.OleDbType.VarChar, valor)
+        Next
+        Dim dt As DataTable = con.EjecutaDataTable(Objbdd.sp_ConsultaOtrosTitulos)
+        For Each f As DataRow In dt.Rows
+            CalcularDescRec(f(6), f(7), tipo, fecha, "")
+            If tipo.ToUpper = "RURAL" And fecha.Month >= 5 Then
+                _descuento = 0
+                _recargo = 0
+            End If
+            f(22) = _descuento
+            f(23) = _recargo
+            f(24) = _interes
+            f(3) = Math.Round(CDbl(DatoACero(f(7))) - _descuento + _recargo + _interes, 2)
+        Next
+        Return dt
+    End Function
 #End Region
 
 #Region " Informes de títulos "
@@ -330,6 +427,155 @@ Public Class Clas_Titulo
                            If(dt.Columns.Contains("valor1"), f("valor1"), ""), If(dt.Columns.Contains("valor2"), f("valor2"), ""))
         Next
         Return datos
+    End Function
+#End Region
+
+#Region " Reportes diarios y de bajas "
+
+    ''' <summary>
+    ''' Reporte diario de todas las cajas (perfil Tesorería). "DIARIO_TDS_D" lista cada título
+    ''' cobrado hoy; "DIARIO_TDS_G" resume por año lo cobrado hoy ('C' y 'Q') y la cartera vencida
+    ''' cobrada hoy. predioUR "U" o "R" da solo ese tipo de predio; otro valor, los dos.
+    ''' </summary>
+    Public Function EjecutaRepDiarioTodos(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim hoy As Date = Date.Today
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            If tipoRep = "DIARIO_TDS_D" Then
+                ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioTodos(AñoTrabajo), "Titulos " & tipo, tipo.Substring(0, 1), hoy.Day, hoy.Month, hoy.Year))
+            Else
+                TablasResumenDiario(ds, tipo, "")
+            End If
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, hoy, hoy)
+    End Function
+
+    ''' <summary>
+    ''' El mismo reporte diario, solo con los cobros del usuario que ingresó (perfil Recaudador),
+    ''' según su pista 'COBRO TITULO'.
+    ''' </summary>
+    Public Function EjecutaRepDiarioTodosCaja(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim hoy As Date = Date.Today
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            If tipoRep = "DIARIO_TDS_D" Then
+                ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioTodosCaja(), "Titulos " & tipo, _
+                    Usunombre, tipo, hoy.Day, hoy.Month, hoy.Year, Usunombre, tipo, hoy.Day, hoy.Month, hoy.Year))
+            Else
+                TablasResumenDiario(ds, tipo, Usunombre)
+            End If
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, hoy, hoy)
+    End Function
+
+    ''' <summary>
+    ''' Totales de caja de un día de un usuario: fila 'HOY' con los títulos 'C' y 'NDIA' con los
+    ''' 'Q'. Sin usuario o sin fecha toma el usuario que ingresó y hoy; codDivPo va como parámetro
+    ''' del informe y bomberos pasa a la consulta.
+    ''' </summary>
+    Public Function fnc_EjecutaRepDiarioCaja(ByVal predioUR As String, ByVal codDivPo As String, ByVal usuario As Object, ByVal fecha As Object, ByVal bomberos As Object) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+        Dim rep As ReportDocument
+        Dim dia As Date
+        Dim letra As String
+
+        If usuario Is Nothing Then usuario = Usunombre
+        If fecha Is Nothing Then fecha = Date.Today
+        dia = CDate(fecha)
+        For Each tipo As String In TiposRepDiario(predioUR)
+            letra = tipo.Substring(0, 1)
+            ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaDiarioCaja(letra, bomberos), "Caja " & tipo, _
+                usuario, dia.Day, dia.Month, dia.Year, letra, usuario, dia.Day, dia.Month, dia.Year, letra))
+        Next
+        rep = objRep.CrearReporteCrystal("DIARIO_IMP", ds, dia, dia)
+        rep.SetParameterValue("Param_Division", codDivPo)
+        Return rep
+    End Function
+
+    ''' <summary>
+    ''' Títulos dados de baja ('B' o 'J'); "BAJAS_D" y "BAJAS_G" leen los mismos datos.
+    ''' </summary>
+    Public Function EjecutaBajas(ByVal predioUR As String, ByVal tipoRep As String) As ReportDocument
+        Dim objRep As New Clas_RepTesoreria
+        Dim ds As New DataSet
+
+        For Each tipo As String In TiposRepDiario(predioUR)
+            ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ConsultaBajas(), "Bajas " & tipo, tipo))
+        Next
+        Return objRep.CrearReporteCrystal(tipoRep, ds, Date.Today, Date.Today)
+    End Function
+
+    ''' <summary>
+    ''' Tipos de predio del reporte: "U" Urbano, "R" Rural; otro valor, los dos.
+    ''' </summary>
+    Private Function TiposRepDiario(ByVal predioUR As String) As String()
+        If predioUR = "U" Then Return New String() {"Urbano"}
+        If predioUR = "R" Then Return New String() {"Rural"}
+        Return New String() {"Urbano", "Rural"}
+    End Function
+
+    ''' <summary>
+    ''' Agrega a ds el resumen por año de lo cobrado hoy de un tipo de predio: títulos 'C' (DIA) y
+    ''' 'Q' (NDIA) en una tabla, cartera vencida 'C' en otra. Con usuario, solo sus cobros.
+    ''' </summary>
+    Private Sub TablasResumenDiario(ByVal ds As DataSet, ByVal tipo As String, ByVal usuario As String)
+        Dim objRep As New Clas_RepTesoreria
+        Dim hoy As Date = Date.Today
+        Dim letra As String = tipo.Substring(0, 1)
+        Dim dt As DataTable
+
+        dt = objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "DIA", DP, usuario), "Resumen " & tipo, letra, "C", hoy.Day, hoy.Month, hoy.Year)
+        dt.Merge(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "NDIA", DP, usuario), "Resumen " & tipo, letra, "Q", hoy.Day, hoy.Month, hoy.Year))
+        ds.Tables.Add(dt)
+        ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioCartera(tipo, "DIA", DP, usuario), "Cartera " & tipo, "C", hoy.Day, hoy.Month, hoy.Year, letra))
+    End Sub
+#End Region
+
+#Region " Registro catastral general "
+    ''' <summary>
+    ''' Registro catastral de los títulos del año y tipo ("URBANO" o "RURAL"): los de la emisión
+    ''' cerrada o los nuevos ingresos, de la parroquia entre las claves desde y hasta, o de todo el
+    ''' cantón si codParroquia está vacío; con valorDesde o valorHasta, solo los de avalúo en ese
+    ''' rango. orden: "ALFABETICO", "CLAVE" o "VALOR". Formato "A3" usa Crp_CatastroRA3, con los
+    ''' nombres de los valores adicionales; otro, Crp_CatastroR.
+    ''' </summary>
+    Public Function EjecutaRegistroGeneral(ByVal tipo As String, ByVal orden As String, ByVal codParroquia As String, ByVal pgb As ProgressBar, ByVal stb As StatusBar, _
+                                           ByVal frm As Form, ByVal desde As String, ByVal hasta As String, ByVal nombre As String, ByVal año As String, _
+                                           ByVal emisionCerrada As Boolean, ByVal valorDesde As String, ByVal valorHasta As String, ByVal formato As String) As ReportDocument
+        Dim con As ado = Conexion()
+        Dim rep As ReportDocument
+        stb.Text = "Consultando títulos..."
+        frm.Refresh()
+        con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, Left(tipo.ToUpper, 1))
+        con.agregaParametro("@año", OleDb.OleDbType.VarChar, año)
+        If codParroquia <> "" Then
+            con.agregaParametro("@desde", OleDb.OleDbType.VarChar, desde)
+            con.agregaParametro("@hasta", OleDb.OleDbType.VarChar, hasta)
+        End If
+        If valorDesde <> "" Then con.agregaParametro("@valorDesde", OleDb.OleDbType.Double, valorDesde)
+        If valorHasta <> "" Then con.agregaParametro("@valorHasta", OleDb.OleDbType.Double, valorHasta)
+        Dim dt As DataTable = con.EjecutaDataTable(New Bdd_Reportes().sp_RegistroGeneral(emisionCerrada, codParroquia <> "", valorDesde, valorHasta, orden))
+        dt.TableName = "Registro"
+        If formato = "A3" Then
+            rep = New Crp_CatastroRA3
+            CargaParam(tipo)
+            rep.SetParameterValue("param_valor1", valor1)
+            rep.SetParameterValue("param_valor2", valor2)
+        Else
+            rep = New Crp_CatastroR
+        End If
+        rep.SetDataSource(dt)
+        rep.SetParameterValue("Param_Municipio", NombreMunicipio)
+        rep.SetParameterValue("Param_Año", año)
+        rep.SetParameterValue("Param_Titulo", If(orden = "VALOR", "VALORES PREDIALES ", "REGISTRO CATASTRAL ") & tipo.ToUpper & " - " & If(codParroquia = "", "TODAS LAS PARROQUIAS", nombre.ToUpper) & _
+                              If(emisionCerrada, "", " (NUEVOS INGRESOS)"))
+        stb.Text = dt.Rows.Count & " títulos"
+        Return rep
     End Function
 #End Region
 

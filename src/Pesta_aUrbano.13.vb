@@ -29,7 +29,7 @@ Partial Public Class PestañaUrbano
             arr.Add("Nombres Propietario: " + txt_ProApellidos.Text + " - " + txt_proNombres.Text)
             arr.Add("RUC/CI Propietario: " + txt_ProRuc.Text)
             arr.Add("Dirección Propietario: " + txt_ProDireccion.Text)
-            arr.Add("Ciudad Dom. Prop: " + txt_ProDireccion.Text)
+            arr.Add("Ciudad Dom. Prop: " + txt_ProCiudad.Text)
             arr.Add("Repre. Legal: " + txt_RlApellidos.Text + " - " + txt_Rlnombres.Text)
             arr.Add("CI Repre. Legal: " + txt_RlRuc.Text)
             arr.Add("Propietario Anterior: " + txt_ProANombres.Text)
@@ -64,9 +64,9 @@ Partial Public Class PestañaUrbano
             ' esCon stays Nothing when neither radio is checked, and concatenating Nothing yields
             ' just "Escritura: ".
             arr.Add("Escritura: " + esCon)
-            arr.Add("Notaría: " + txt_TransDominio.Text)
-            arr.Add("Lugar: " + txt_TransDominio.Text)
-            arr.Add("R. Prop.: " + txt_TransDominio.Text)
+            arr.Add("Notaría: " + txt_Notaria.Text)
+            arr.Add("Lugar: " + txt_Lugar.Text)
+            arr.Add("R. Prop.: " + txt_RPropiedad.Text)
             arr.Add("Fecha inscrip.: " + msk_FechaNotaria.Text)
             arr.Add("Fecha registro: " + msk_FechaProp.Text)
             arr.Add("Escritura NO: " + txt_EscrituraNo.Text)

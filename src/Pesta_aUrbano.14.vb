@@ -95,7 +95,7 @@ Partial Public Class PestañaUrbano
             .txt_Notaria = txt_Notaria.Text : .msk_FechaNotaria = msk_FechaNotaria.CtlText : .txt_Lugar = txt_Lugar.Text
             .txt_RPropiedad = txt_RPropiedad.Text : .msk_FechaProp = msk_FechaProp.CtlText
             .txt_Observaciones = txt_Observaciones.Text
-            .chk_Dimensiones = IIf(rbt_SupCart.Checked, "SI", IIf(rbt_supEscritura.Checked, "E", IIf(rbt_SupPropietario.Checked, "P", "")))
+            .chk_Dimensiones = IIf(rbt_SupCart.Checked, "C", IIf(rbt_supEscritura.Checked, "E", IIf(rbt_SupPropietario.Checked, "P", "")))
             .chk_OtraFuente = IIf(chk_OtraFuente.Checked, "SI", "NO")
             .chk_Desconoce = IIf(chk_Desconoce.Checked, "SI", "NO")
             .LinderosDef = IIf(chk_LindSi.Checked, "SI", IIf(chk_LindNo.Checked, "NO", ""))
