@@ -252,6 +252,18 @@ Public Class UrbanoTests
     End Sub
 
     <Fact>
+    Public Sub Nuevo_CambiaLaFichaPorUnaVaciaParaIngresar()
+        Dim f = Ficha("Ing")
+        Ctl(Of TextBox)(f, "txt_ProApellidos").Text = "BORRADOR"
+        Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_nuevo.PerformClick()
+        Assert.True(f.IsDisposed)
+        Dim otra = Application.OpenForms.OfType(Of PestañaUrbano)().Single()
+        Assert.Equal("", Ctl(Of TextBox)(otra, "txt_ProApellidos").Text)
+        Assert.False(Ctl(Of Uc_botonesU_R)(otra, "Uc_Cabecera1").btn_eliminar.Visible)
+        CerrarTodo()
+    End Sub
+
+    <Fact>
     Public Sub ModificacionGeneral_CambiaElCampoEnTodoElRango()
         Dim segundo = "170150010101002000"
         If Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", segundo).Rows.Count = 0 Then IngresarPredio(segundo)
