@@ -493,6 +493,40 @@ CREATE TABLE DEPRECIACION (
 
 -- ==== Tablas: Ficha rural ====
 
+-- Lotes de terreno rural por clase de tierra y uso, con su valor por hectárea y subtotal.
+CREATE TABLE TERRENO_RURAL_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ClaTi_Codigo varchar(10) NOT NULL,
+    UsoSuR_Codigo varchar(10) NOT NULL,
+    TerRuP_Superficie numeric(18, 4) NULL,
+    TerRuP_ValUniHect numeric(18, 4) NULL,
+    TerRuP_ValSubTotal numeric(18, 4) NULL
+);
+
+-- Cultivos y forestales del predio; ConCu_Tipo es el estado (Crecimiento, Producción, ...).
+CREATE TABLE CULTIVOS_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TipCu_Codigo varchar(10) NOT NULL,
+    ConCu_Tipo varchar(20) NULL,
+    CulInP_Superficie numeric(18, 4) NULL,
+    CulInP_PlantasxHa numeric(18, 4) NULL,
+    CulInP_Edad numeric(18, 4) NULL,
+    CulInP_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE CONSERV_OBRAS_INTE (
+    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ConObI_Descripcion varchar(100) NULL,
+    ConObI_Coeficiente numeric(18, 4) NULL
+);
+
+CREATE TABLE OBRAS_INT_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ConObI_Codigo varchar(10) NULL,
+    TipObI_Codigo varchar(10) NOT NULL,
+    ObInIP_Valor numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Configuración y utilitarios ====
 
 -- ==== Tablas: Parámetros de valoración ====
@@ -719,9 +753,9 @@ SELECT G.*,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
          WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '12') AS DREN,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS VIAS,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS VIAS,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS RIEGO,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS RIEGO,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
          WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
 FROM VISTA_PREDIO_GENERAL G;

@@ -128,6 +128,18 @@ INSERT INTO DESC_EDIF_BLOQUE VALUES ('170150010101001000', 1, '010101'), ('17015
 
 -- ==== Datos: Ficha rural ====
 
+-- Zona homogénea del cantón 1701 (la ficha rural lista las zonas del cantón) y sus clases de
+-- tierra; los usos, rangos y valores de la hectárea son los de Parámetros de valoración.
+INSERT INTO ZONA_HOMOGENEA VALUES ('ZH01', 'ZONA CANTONAL', 0, '1701');
+INSERT INTO CLASE_TIERRAS VALUES ('C1', 'CLASE I CANTONAL', 'ZH01'), ('C2', 'CLASE II CANTONAL', 'ZH01');
+
+-- Servicios básicos de la ficha rural (grupo 08 de INFRA_SERV).
+INSERT IGNORE INTO INFRA_SERV VALUES
+    ('0801', '08', '01', 'AGUA', 1.00, 'A', 'R'), ('0802', '08', '02', 'LUZ ELÉCTRICA', 1.00, 'A', 'R');
+
+-- Estado de conservación de las obras internas.
+INSERT INTO CONSERV_OBRAS_INTE VALUES ('01', 'BUENO', 1.0), ('02', 'REGULAR', 0.8), ('03', 'MALO', 0.5);
+
 -- ==== Datos: Configuración y utilitarios ====
 
 -- ==== Datos: Parámetros de valoración ====

@@ -124,9 +124,8 @@ Public Class Clas_ModificacionRural
     End Sub
 
     ''' <summary>
-    ''' Observaciones y de dónde se tomó la superficie: Pre_DimTomadoPlanos "SI" marca la opción de
-    ''' planos (rbtPlanos, si la ficha la tiene), "E" la escritura y otro valor lo que dijo el
-    ''' propietario.
+    ''' Observaciones y de dónde se tomó la superficie: Pre_DimTomadoPlanos "E" escritura, "C"
+    ''' cartografía (rbtPlanos, si la ficha la tiene) y otro valor lo que dijo el propietario.
     ''' </summary>
     Public Sub Cons_Observ(ByVal txtObservaciones As TextBox, ByVal rbtEscritura As RadioButton, ByVal rbtPropietario As RadioButton, _
                            ByVal rbtPlanos As Object)
@@ -134,7 +133,7 @@ Public Class Clas_ModificacionRural
         If dt.Rows.Count = 0 Then Exit Sub
         txtObservaciones.Text = DatoNulo(dt.Rows(0).Item(0))
         Select Case DatoNulo(dt.Rows(0).Item(1)).Trim.ToUpper
-            Case "SI"
+            Case "C"
                 If Not rbtPlanos Is Nothing Then rbtPlanos.Checked = True
             Case "E"
                 rbtEscritura.Checked = True

@@ -174,8 +174,8 @@ Partial Public Class PestañaRural
             lst_RRiego.Items.Clear() : ckl_ServBasicos.Items.Clear()
             'se llenan las listas de GB INFRAESTRUCTURA RURAL
             Rdt6 = LISTAS.llenarlistas(lst_RPoblaciones, "11", "R", "I", "00", "")
-            Rdt7 = LISTAS.llenarlistas(lst_RVias, "06", "R", "I", "00", "")
-            Rdt8 = LISTAS.llenarlistas(lst_RRiego, "07", "R", "I", "00", "")
+            Rdt7 = LISTAS.llenarlistas(lst_RVias, "07", "R", "I", "00", "")
+            Rdt8 = LISTAS.llenarlistas(lst_RRiego, "06", "R", "I", "00", "")
 
             Rdt9 = LISTAS.llenarlistas(ckl_ServBasicos, "08", "R", "I", "00", "")
 

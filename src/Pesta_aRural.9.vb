@@ -1,0 +1,943 @@
+Imports System.Drawing.Printing
+
+Partial Public Class PestañaRural
+    Inherits System.Windows.Forms.Form
+
+#Region "Carga de la ficha"
+    ''' <summary>
+    ''' Crea las clases de la ficha, carga las listas (loadRural) y, al modificar o consultar, el
+    ''' predio ClaveCatastralModi (loadRuralModif). En consulta todas las páginas quedan sin
+    ''' edición y sólo se imprime.
+    ''' </summary>
+    Private Sub PestañaRural_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' La acción se copia al abrir la ficha: los cambios posteriores de AcciónPredialFicha no
+        ' la afectan.
+        Local_AcciónPredialFicha = AcciónPredialFicha
+        AcciónPredialFicha_local = AcciónPredialFicha
+        tipoPredio = "Rural"
+        con = New ManipulaDatos.ado
+        SP = New Bdd_DatosPrincipalesI
+        Objlistas = New Clas_UrbanoRural
+        ObjModi = New Clas_ModificacionUrbano
+        MODIFICAR = New Clas_ModificacionRural
+        ObjEd = New Clas_Edificacion
+        ObjLLenarGrillaresumen = New Clas_Edificacion
+        AUDITORIA = New Clas_Auditoria
+        ArrOriginal = New ArrayList
+        ArrTipoconstr = New String(20) {}
+        flagbloque = True
+        indexTempBloque = 1
+        Uc_Cabecera1.btn_imprimir.Visible = False
+
+        loadRural(sender, e)
+        If Local_AcciónPredialFicha = "Ing" Then
+            txt_ProRuc.Enabled = True
+        ElseIf Local_AcciónPredialFicha = "Modi" Or Local_AcciónPredialFicha = "Cons" Then
+            loadRuralModif(sender, e)
+            If Local_AcciónPredialFicha = "Modi" Then
+                Uc_Cabecera1.btn_eliminar.Visible = perfil <> "Consultas"
+                btn_ModificarClave.Visible = perfil <> "Consultas"
+            Else
+                pag_DatosI.Enabled = False
+                pag_DatosII.Enabled = False
+                pag_TerrenoInfra.Enabled = False
+                pag_Inversiones.Enabled = False
+                TabPage2.Enabled = False
+                TabPage3.Enabled = False
+                grp_Instalaciones.Enabled = False
+                gpb_TipoConst.Enabled = False
+                pag_OtrasInver.Enabled = False
+                Uc_Cabecera1.btn_nuevo.Visible = False
+                Uc_Cabecera1.btn_grabar.Visible = False
+                Uc_Cabecera1.btn_eliminar.Visible = False
+                Uc_Cabecera1.btn_imprimir.Visible = True
+            End If
+            validarTodos(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Arma la clave con la parroquia y los cinco códigos. Al ingresar un predio, una clave
+    ''' completa (18 dígitos) que ya existe se borra para volver a ingresarla; completa pide
+    ''' además la clave entera (al salir del sitio).
+    ''' </summary>
+    Private Function Valida_Clave(Optional ByVal completa As Boolean = False) As Boolean
+        CodigoPredial = Div_Politica1.txt_parrq.Text & txt_zona.Text & txt_sector.Text & txt_manzana.Text & txt_predio.Text & txt_PHorz.Text
+        lbl_claveCatastralVisible.Text = CodigoPredial
+        If Local_AcciónPredialFicha <> "Ing" Then Return True
+        If CodigoPredial.Length < 18 Then
+            If completa Then MsgBox(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", MsgBoxStyle.Information)
+            Return Not completa
+        End If
+        If New Clas_SeleccionDatos1().confirmar_codigo(CodigoPredial) Then
+            MsgBox(" Error: Clave Duplicada, Ingrese una nueva clave ", MsgBoxStyle.Critical)
+            txt_zona.Text = ""
+            txt_sector.Text = ""
+            txt_manzana.Text = ""
+            txt_predio.Text = ""
+            txt_PHorz.Text = ""
+            txt_zona.Focus()
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub Valida_todo(ByVal txt As TextBox, ByVal tañ As Short)
+        If ValidarTxtVacioClave(txt, ErrorVacio) And ValidarTxttañ(txt, tañ) Then
+            Valida_Clave()
+        End If
+    End Sub
+#End Region
+
+#Region "Edificación"
+    ''' <summary>
+    ''' Carga los bloques en el combo y las listas de la edificación rural; DtEdificacion empieza
+    ''' vacía.
+    ''' </summary>
+    Private Sub Carga_Edificaciones()
+        Dim listas() As CheckedListBox = {ckl_estruc2, ckl_estruc3, ckl_estruc4, ckl_estruc5, ckl_estruc6, _
+            ckl_acab1, ckl_acab2, ckl_acab3, ckl_acab4, ckl_acab5, ckl_acab6, ckl_acab7, ckl_acab8, ckl_acab9, ckl_acab10, _
+            ckl_inst1, ckl_inst2, ckl_inst3}
+        Dim codigos() As String = {"0202", "0203", "0204", "0205", "0206", _
+            "0301", "0302", "0303", "0304", "0305", "0306", "0307", "0308", "0309", "0310", _
+            "0401", "0402", "0403"}
+        Dim i As Integer
+        If txt_NBloques.Text = "" Then txt_NBloques.Text = 0
+        If CDbl(txt_NBloques.Text) > 0 Then
+            Pag_edificacion.Enabled = True
+            cmb_Edbloques.Items.Clear()
+            For i = 0 To CInt(txt_NBloques.Text) - 1
+                cmb_Edbloques.Items.Add(dtBloques.Rows(i).Item(0))
+            Next
+            Objlistas.TIPOPredial = "R"
+            ckl_EEstructura.Items.Clear()
+            ckl_EEstConserv.Items.Clear()
+            EddtEstructura = Objlistas.llenarlistas(ckl_EEstructura, "0101", "Ed", "Ed", "00", "")
+            EddtEstconserv = Objlistas.llenarlistas(ckl_EEstConserv, "0103", "Ed", "Ed", "00", "")
+            EddtEdadConst = Objlistas.llenarlistas("0102", "Ed", "Ed")
+            EddtReparacion = Objlistas.llenarlistas("0104", "Ed", "Ed")
+            EddtNumPisos = Objlistas.llenarlistas("0105", "Ed", "Ed")
+
+            Eddtotros = New DataTable()
+            Eddtotros.Columns.Add("codigo")
+            Eddtotros.Columns.Add("CodigoFicha")
+            Eddtotros.Columns.Add("Descripcion")
+            Eddtotros.Columns.Add("coeficiente")
+            Eddtotros.Columns.Add("codPadre")
+            ' Las columnas (0201) dependen del tipo de estructura: las carga DespliegaColumnas.
+            ckl_estruc1.Items.Clear()
+            For i = 0 To listas.Length - 1
+                listas(i).Items.Clear()
+                dtTemp = Objlistas.llenarlistas(listas(i), codigos(i), "Ed", "Ed", "00", "")
+                Eddtotros = ObjEd.TableMerge(dtTemp, Eddtotros, cmb_Edbloques.Text)
+            Next
+
+            DtEdificacion = New DataTable()
+            DtEdificacion.Columns.Add("codigo")
+            DtEdificacion.Columns.Add("nombre")
+            DtEdificacion.Columns.Add("coeficiente")
+            DtEdificacion.Columns.Add("bloque")
+            DtEdificacion.Columns.Add("nombreLista")
+
+            cmb_Edbloques.Text = dtBloques.Rows(0).Item(0)
+            cmb_RTipoConst.SelectedIndex = 0
+        Else
+            Pag_edificacion.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Deja sin marcar las listas del bloque; las cajas de edad, pisos y reparación se limpian,
+    ''' salvo una vez después de cargarlas (flagModiNpisos).
+    ''' </summary>
+    Private Sub EnceraCombos_edificacion()
+        If flagModiNpisos = "" Then
+            txt_EAños.Text = ""
+            txt_Npisos.Text = ""
+            txt_EdReparacion.Text = ""
+            txt_porcAReparar.Text = ""
+        Else
+            flagModiNpisos = ""
+        End If
+        ckl_estruc1.Items.Clear()
+        For Each ckl As CheckedListBox In New CheckedListBox() {ckl_EEstructura, ckl_EEstConserv, _
+            ckl_estruc2, ckl_estruc3, ckl_estruc4, ckl_estruc5, ckl_estruc6, _
+            ckl_acab1, ckl_acab2, ckl_acab3, ckl_acab4, ckl_acab5, ckl_acab6, ckl_acab7, ckl_acab8, ckl_acab9, ckl_acab10, _
+            ckl_inst1, ckl_inst2, ckl_inst3}
+            LimpiaListas(ckl)
+        Next
+    End Sub
+
+    Private Sub txt_NBloques_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_NBloques.Click
+        txt_NBloques.SelectAll()
+    End Sub
+
+    Private Sub txt_NBloques_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_NBloques.GotFocus
+        txt_NBloques.SelectAll()
+        If txt_NBloques.Text <> "" Then numFilasAnt = CShort(txt_NBloques.Text)
+    End Sub
+
+    Private Sub txt_NBloques_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_NBloques.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    ''' <summary>
+    ''' Rehace la tabla de bloques con el número escrito; el área de construcción es la suma de
+    ''' las áreas de los bloques.
+    ''' </summary>
+    Private Sub txt_NBloques_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_NBloques.KeyUp
+        If e.KeyCode <> Keys.Tab And e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Right Then
+            dtg_Bloques.TableStyles.Clear()
+            If txt_NBloques.Text <> "" And txt_NBloques.Text <> "0" Then
+                dtBloques = DATOSII.CrearBloque(CInt(txt_NBloques.Text), dtBloques, numFilasAnt)
+                DATOSII.Estilo_GrillaBloque(dtg_Bloques, dtBloques)
+                dtg_Bloques.DataSource = dtBloques
+                txt_AreaConst.Text = Format(DATOSII.AreaConstruccion(dtBloques), "n4")
+                dtg_Bloques.Enabled = True
+                nup_Ampliacion.Minimum = 1
+                nup_Ampliacion.Maximum = CInt(txt_NBloques.Text)
+            Else
+                DATOSII.Estilo_GrillaBloque(dtg_Bloques, dtBloques)
+                dtg_Bloques.DataSource = DATOSII.CrearBloque(0)
+                dtg_Bloques.Enabled = False
+                txt_AreaConst.Text = Format(0, "n4")
+                nup_Ampliacion.Minimum = 0
+                nup_Ampliacion.Maximum = 0
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Con bloques, habilita la página de edificación (la primera vez carga sus listas); sin
+    ''' bloques, la deshabilita y borra la edificación.
+    ''' </summary>
+    Private Sub txt_NBloques_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_NBloques.LostFocus
+        If txt_NBloques.Text = "" Then txt_NBloques.Text = 0
+        If CDbl(txt_NBloques.Text) > 0 Then
+            bloques = txt_NBloques.Text
+            If numFilasAnt = 0 Then Carga_Edificaciones()
+            cmb_Edbloques.Items.Clear()
+            For i As Integer = 0 To CInt(txt_NBloques.Text) - 1
+                cmb_Edbloques.Items.Add(dtBloques.Rows(i).Item(0))
+            Next
+            cmb_Edbloques.Text = dtBloques.Rows(0).Item(0)
+            Pag_edificacion.Enabled = True
+        Else
+            cmb_Edbloques.Items.Clear()
+            EnceraCombos_edificacion()
+            DtEdificacion = Nothing
+            Pag_edificacion.Enabled = False
+        End If
+    End Sub
+
+    Private Sub dtg_Bloques_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Bloques.CurrentCellChanged
+        Try
+            dtBloques = dtg_Bloques.DataSource
+            For Each fila As DataRow In dtBloques.Rows
+                If DatoNulo(fila.Item(1)) = "" Then fila.Item(1) = 0
+            Next
+            txt_AreaConst.Text = Format(DATOSII.AreaConstruccion(dtBloques), "n4")
+            If dtg_Bloques.CurrentRowIndex >= CInt(txt_NBloques.Text) Then txt_LNorte.Focus()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub dtg_Bloques_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Bloques.Enter
+        dtg_Bloques.CurrentCell = New DataGridCell(0, 1)
+    End Sub
+
+    Private Sub dtg_Bloques_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Bloques.Leave
+        Dim dgCol As DataGridColumnStyle = dtg_Bloques.TableStyles(0).GridColumnStyles(1)
+        For i As Integer = 0 To dtBloques.Rows.Count - 1
+            dtg_Bloques.EndEdit(dgCol, i, False)
+            If DatoNulo(dtBloques.Rows(i).Item(1)) = "" Then dtBloques.Rows(i).Item(1) = 0
+        Next
+        dtBloques = dtg_Bloques.DataSource
+        txt_AreaConst.Text = Format(DATOSII.AreaConstruccion(dtBloques), "n4")
+        txt_LNorte.Focus()
+    End Sub
+
+    Private Sub txt_EAños_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_EAños.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_Npisos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Npisos.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_EdReparacion_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_EdReparacion.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_porcAReparar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_porcAReparar.KeyPress
+        Validarnumeros(e)
+    End Sub
+#End Region
+
+#Region "Datos I: clave y propietario"
+    Private Sub txt_zona_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_zona.KeyUp
+        If txt_zona.Text.Length = 2 Then txt_sector.Focus()
+    End Sub
+
+    Private Sub txt_sector_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sector.KeyUp
+        If txt_sector.Text.Length = 2 Then txt_manzana.Focus()
+    End Sub
+
+    Private Sub txt_manzana_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_manzana.KeyUp
+        If txt_manzana.Text.Length = 2 Then txt_predio.Focus()
+    End Sub
+
+    Private Sub txt_predio_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_predio.KeyUp
+        If txt_predio.Text.Length = 3 Then txt_PHorz.Focus()
+    End Sub
+
+    Private Sub txt_PHorz_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_PHorz.KeyUp
+        If txt_PHorz.Text.Length = 3 Then txt_CodAnterior.Focus()
+    End Sub
+
+    Private Sub cmb_tipoOrg_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_tipoOrg.SelectedIndexChanged
+        txt_auxPro.Text = ""
+        txt_proNombres.Text = ""
+        txt_ProApellidos.Text = ""
+        txt_ProCiudad.Text = ""
+        txt_ProDireccion.Text = ""
+        txt_ProMail.Text = ""
+        txt_ProRuc.Text = ""
+        txt_ProTelf.Text = ""
+    End Sub
+
+    Private Sub txt_Nombre_Calle_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Nombre_Calle.GotFocus
+        lst_Sitio.Visible = False
+    End Sub
+
+    Private Sub txt_Nombre_Calle_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Nombre_Calle.Validated
+        ValidarTxtVacio(txt_Nombre_Calle, ErrorVacio)
+    End Sub
+
+    Private Sub txt_numeroU_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_numeroU.GotFocus
+        lst_calle.Visible = False
+    End Sub
+
+    Private Sub txt_proNombres_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_proNombres.GotFocus
+        lst_ProApellidos.Visible = False
+    End Sub
+
+    Private Sub txt_Rlnombres_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Rlnombres.GotFocus
+        lst_Rlapellidos.Visible = False
+    End Sub
+
+    Private Sub txt_ProRuc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_ProRuc.GotFocus
+        lst_ProNombre.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Sugiere representantes legales (ciudadanos) por apellido; flecha abajo entra a la lista.
+    ''' </summary>
+    Private Sub txt_RlApellidos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_RlApellidos.KeyUp
+        If txt_RlApellidos.Text = "" Then
+            txt_RlDireccion.Text = ""
+            txt_Rlnombres.Text = ""
+            txt_RlRuc.Text = ""
+            btn_Mod_CedRL.Enabled = False
+            txt_RlRuc.Enabled = True
+            txt_auxReL.Text = ""
+        End If
+        dv_RLApellido = New Clas_SeleccionDatos1().llenarlistaProCiudadano(txt_RlApellidos.Text, lst_Rlapellidos, txt_RlApellidos)
+        If e.KeyCode = Keys.Down Then
+            lst_Rlapellidos.Focus()
+            lst_Rlapellidos.SelectedIndex = 0
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' El elemento es "cédula - apellidos nombres": la fila de esa cédula llena el representante.
+    ''' </summary>
+    Private Sub lst_RlapellidosSeleccion()
+        Dim cedula As String
+        Try
+            cedula = lst_Rlapellidos.GetItemText(lst_Rlapellidos.SelectedItem)
+            cedula = cedula.Substring(0, cedula.IndexOf("-") - 1)
+            For Each fila As DataRow In dv_RLApellido.Table.Rows
+                If fila.Item(0) = cedula Then
+                    txt_RlRuc.Text = fila.Item(0)
+                    txt_RlApellidos.Text = fila.Item(1)
+                    txt_Rlnombres.Text = fila.Item(2)
+                    txt_RlDireccion.Text = DatoNulo(fila.Item(4))
+                    Exit For
+                End If
+            Next
+            lst_Rlapellidos.Visible = False
+            txt_RlRuc.Enabled = False
+            btn_Mod_CedRL.Enabled = True
+            Temp_Cedularl = ""
+            txt_ProANombres.Focus()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub lst_Rlapellidos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_Rlapellidos.Click
+        lst_RlapellidosSeleccion()
+    End Sub
+
+    Private Sub lst_Rlapellidos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_Rlapellidos.KeyUp
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then lst_RlapellidosSeleccion()
+    End Sub
+
+    Private Sub lst_Rlapellidos_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_Rlapellidos.LostFocus
+        lst_RlapellidosSeleccion()
+    End Sub
+
+    Private Sub txt_Rlnombres_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Rlnombres.KeyUp
+        If txt_Rlnombres.Text = "" Then
+            txt_RlRuc.Enabled = True
+            btn_Mod_CedRL.Enabled = False
+            txt_RlRuc.Text = ""
+            Temp_Cedularl = ""
+            txt_auxReL.Text = ""
+        End If
+    End Sub
+#End Region
+
+#Region "Datos II: superficies, linderos, dominio y escritura"
+    Private Sub txt_AreaTotal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaTotal.Click
+        txt_AreaTotal.SelectAll()
+    End Sub
+
+    Private Sub txt_AreaTotal_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaTotal.GotFocus
+        txt_AreaTotal.SelectAll()
+    End Sub
+
+    Private Sub txt_AreaTotal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_AreaTotal.KeyPress
+        ValidarDecimales(e, txt_AreaTotal.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Fondo relativo = área / frente, como en la ficha urbana; en la rural el frente es 0 y el
+    ''' fondo queda vacío.
+    ''' </summary>
+    Private Sub txt_AreaTotal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_AreaTotal.KeyUp, txt_FrentePrincipal.KeyUp
+        If IsNumeric(txt_FrentePrincipal.Text) And IsNumeric(txt_AreaTotal.Text) AndAlso CDbl(txt_FrentePrincipal.Text) <> 0 And CDbl(txt_AreaTotal.Text) <> 0 Then
+            txt_FondoRelativo.Text = Format(CDbl(txt_AreaTotal.Text) / CDbl(txt_FrentePrincipal.Text), "n2")
+        Else
+            txt_FondoRelativo.Text = ""
+            txt_FactorFf.Text = ""
+        End If
+    End Sub
+
+    Private Sub txt_AreaTotal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaTotal.LostFocus
+        LlenarDecimales(txt_AreaTotal)
+    End Sub
+
+    Private Sub txt_AreaTotal_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaTotal.Validated
+        ValidarTxtVacio(txt_AreaTotal, ErrorVacio)
+    End Sub
+
+    Private Sub txt_FrentePrincipal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_FrentePrincipal.Click, txt_FrentePrincipal.GotFocus
+        txt_FrentePrincipal.SelectAll()
+    End Sub
+
+    Private Sub txt_FrentePrincipal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_FrentePrincipal.KeyPress
+        ValidarDecimales(e, txt_FrentePrincipal.Text)
+    End Sub
+
+    Private Sub txt_FrentePrincipal_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_FrentePrincipal.Validated
+        ValidarTxtVacio(txt_FrentePrincipal, ErrorVacio)
+    End Sub
+
+    Private Sub txt_FondoRelativo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_FondoRelativo.TextChanged
+        If IsNumeric(txt_FondoRelativo.Text) And IsNumeric(txt_FrentePrincipal.Text) AndAlso CDbl(txt_FrentePrincipal.Text) <> 0 Then
+            txt_FactorFf.Text = Format(CDbl(txt_FrentePrincipal.Text) / CDbl(txt_FondoRelativo.Text), "n2")
+        Else
+            txt_FactorFf.Text = ""
+        End If
+    End Sub
+
+    Private Sub txt_AreaConst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_AreaConst.KeyPress
+        ValidarDecimales(e, txt_AreaConst.Text)
+    End Sub
+
+    Private Sub txt_AreaConst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaConst.LostFocus
+        LlenarDecimales(txt_AreaConst)
+    End Sub
+
+    Private Sub txt_OcupacionPB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_OcupacionPB.Click, txt_OcupacionPB.GotFocus
+        txt_OcupacionPB.SelectAll()
+    End Sub
+
+    Private Sub txt_OcupacionPB_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_OcupacionPB.KeyPress
+        ValidarDecimales(e, txt_OcupacionPB.Text)
+    End Sub
+
+    Private Sub txt_OcupacionPB_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_OcupacionPB.LostFocus
+        LlenarDecimales(txt_OcupacionPB)
+    End Sub
+
+    Private Sub txt_OcupacionPB_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_OcupacionPB.Validated
+        ValidarTxtVacio(txt_OcupacionPB, ErrorVacio)
+    End Sub
+
+    Private Sub txt_CoordEste_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_CoordEste.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_CoordNorte_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_CoordNorte.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_LNorte_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_LNorte.Validated
+        ValidarTxtVacio(txt_LNorte, ErrorVacio)
+    End Sub
+
+    Private Sub txt_LSur_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_LSur.Validated
+        ValidarTxtVacio(txt_LSur, ErrorVacio)
+    End Sub
+
+    Private Sub txt_LEste_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_LEste.Validated
+        ValidarTxtVacio(txt_LEste, ErrorVacio)
+    End Sub
+
+    Private Sub txt_LOeste_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_LOeste.Validated
+        ValidarTxtVacio(txt_LOeste, ErrorVacio)
+    End Sub
+
+    Private Sub txt_LOeste_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_LOeste.LostFocus
+        rbt_Publico.Focus()
+    End Sub
+
+    Private Sub rbt_Publico_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbt_Publico.CheckedChanged
+        If rbt_Publico.Checked Then txt_Dominio.Text = "1"
+    End Sub
+
+    Private Sub rbt_Privado_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbt_Privado.CheckedChanged
+        If rbt_Privado.Checked Then txt_Dominio.Text = "2"
+    End Sub
+
+    Private Sub txt_Dominio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Dominio.TextChanged
+        ValidarTxtVacio(txt_Dominio, ErrorVacio)
+    End Sub
+
+    ''' <summary>
+    ''' El elemento empieza con el código de la ficha hasta el primer espacio.
+    ''' </summary>
+    Private Sub lst_TrasDominio_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_TrasDominio.SelectedIndexChanged
+        Try
+            txt_TransDominio.Text = CStr(lst_TrasDominio.SelectedItem).Substring(0, InStr(CStr(lst_TrasDominio.SelectedItem), " "))
+            SAVE_RURAL.TrasDominio = dtTrasDomino.Rows(lst_TrasDominio.SelectedIndex).Item(0)
+        Catch ex As Exception
+            txt_TransDominio.Text = ""
+        End Try
+    End Sub
+
+    Private Sub txt_TransDominio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_TransDominio.TextChanged
+        ValidarTxtVacio(txt_TransDominio, ErrorVacio)
+    End Sub
+
+    Private Sub frm_Escritura_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_Escritura.Click
+        If frm_Escritura.Enabled = False Then MsgBox("Seleccione SI o NO en la opción Escritura", , Nothing)
+    End Sub
+
+    Private Sub rbt_EscrSi_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbt_EscrSi.CheckedChanged
+        If Not rbt_EscrSi.Checked Then Exit Sub
+        frmEscSi.Visible = True
+        frmEscSi.Enabled = True
+        frmEscNo.Visible = False
+        txt_EscrituraNo.Text = ""
+        lst_EscrNO.ClearSelected()
+        txt_Escritura.Text = "SI"
+    End Sub
+
+    Private Sub rbt_EscrNo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbt_EscrNo.CheckedChanged
+        If Not rbt_EscrNo.Checked Then Exit Sub
+        frmEscSi.Visible = False
+        frmEscNo.Visible = True
+        txt_Escritura.Text = "NO"
+        msk_FechaNotaria.CtlText = "__/__/____"
+        msk_FechaProp.CtlText = "__/__/____"
+        txt_Lugar.Text = ""
+        txt_Notaria.Text = ""
+        txt_RPropiedad.Text = ""
+    End Sub
+
+    Private Sub txt_Escritura_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Escritura.TextChanged
+        ValidarTxtVacio(txt_Escritura, ErrorVacio)
+    End Sub
+
+    Private Sub lst_EscrNO_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_EscrNO.SelectedIndexChanged
+        Try
+            txt_EscrituraNo.Text = CStr(lst_EscrNO.SelectedItem).Substring(0, InStr(CStr(lst_EscrNO.SelectedItem), " "))
+            SAVE_RURAL.Escritura = dtEscritura.Rows(lst_EscrNO.SelectedIndex).Item(0)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub txt_EscrituraNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_EscrituraNo.TextChanged
+        If rbt_EscrNo.Checked Then ValidarTxtVacio(txt_EscrituraNo, ErrorVacio)
+    End Sub
+
+    Private Sub txt_Notaria_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Notaria.KeyPress
+        ValidarDecimales(e, txt_Notaria.Text)
+    End Sub
+
+    Private Sub txt_RPropiedad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_RPropiedad.KeyPress
+        ValidarDecimales(e, txt_RPropiedad.Text)
+    End Sub
+
+    Private Sub txt_Notaria_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Notaria.Validated
+        ValidarEscritura(txt_Notaria)
+    End Sub
+
+    Private Sub txt_Lugar_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Lugar.Validated
+        ValidarEscritura(txt_Lugar)
+    End Sub
+
+    Private Sub txt_RPropiedad_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RPropiedad.Validated
+        ValidarEscritura(txt_RPropiedad)
+    End Sub
+
+    ''' <summary>
+    ''' Notaría, lugar y registro son obligatorios sólo con escritura.
+    ''' </summary>
+    Private Sub ValidarEscritura(ByVal txt As TextBox)
+        If rbt_EscrSi.Checked Then
+            ValidarTxtVacio(txt, ErrorVacio)
+        Else
+            ErrorVacio.SetError(txt, "")
+        End If
+    End Sub
+
+    Private Sub msk_FechaNotaria_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles msk_FechaNotaria.Validated
+        If rbt_EscrSi.Checked Then ValidarMskVacio(msk_FechaNotaria, ErrorVacio)
+    End Sub
+
+    Private Sub msk_FechaProp_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles msk_FechaProp.Validated
+        If rbt_EscrSi.Checked Then ValidarMskVacio(msk_FechaProp, ErrorVacio)
+    End Sub
+
+    ''' <summary>
+    ''' Un solo calendario sirve a las dos fechas: fecha 1 es la de inscripción, 2 la de registro.
+    ''' </summary>
+    Private Sub btn_Mas1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Mas1.Click
+        cal_Escritura.Visible = True
+        cal_Escritura.BringToFront()
+        fecha = 1
+    End Sub
+
+    Private Sub btn_Mas2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Mas2.Click
+        cal_Escritura.Visible = True
+        cal_Escritura.BringToFront()
+        fecha = 2
+    End Sub
+
+    Private Sub cal_Escritura_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles cal_Escritura.DateSelected
+        If fecha = 1 Then
+            msk_FechaNotaria.CtlText = Format(e.Start, "dd/MM/yyyy")
+        ElseIf fecha = 2 Then
+            msk_FechaProp.CtlText = Format(e.Start, "dd/MM/yyyy")
+        End If
+        cal_Escritura.Visible = False
+    End Sub
+#End Region
+
+#Region "Terreno e infraestructura"
+    Private Sub cmb_ZonaHomo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_ZonaHomo.SelectedIndexChanged
+        Dim Bdd As New Bdd_SeleccionDatos1R
+        cmb_CSuelo.Items.Clear()
+        If cmb_ZonaHomo.SelectedIndex < 0 Then Exit Sub
+        con.LimpiarParametro()
+        con.agregaParametro("@ZonHo", OleDb.OleDbType.VarChar, RdvZonaHomo(cmb_ZonaHomo.SelectedIndex)("ZonHo_Codigo"))
+        RdtCaliSuelo = con.EjecutaDataTable(Bdd.sp_Combo_CalidadSuelo)
+        For Each fila As DataRow In RdtCaliSuelo.Rows
+            cmb_CSuelo.Items.Add(fila("ClaTi_Descripcion"))
+        Next
+    End Sub
+
+    Private Sub txt_RSuperficie_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_RSuperficie.KeyPress
+        ValidarDecimales(e, txt_RSuperficie.Text)
+    End Sub
+
+    Private Sub txt_RSuperficie_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RSuperficie.LostFocus
+        LlenarDecimales(txt_RSuperficie)
+    End Sub
+
+    ''' <summary>
+    ''' Agrega un lote (sector homogéneo, clase de tierra, superficie y uso); una clase y un uso
+    ''' ya ingresados juntos se rechazan. El primer lote vacía la grilla.
+    ''' </summary>
+    Private Sub btn_AgrTerreno_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_AgrTerreno.Click
+        Dim clase, uso As String
+        If cmb_CSuelo.SelectedIndex < 0 Or cmb_RUsoSuelo.SelectedIndex < 0 Or Not IsNumeric(txt_RSuperficie.Text) OrElse CDbl(txt_RSuperficie.Text) = 0 Then
+            MsgBox("Datos Incompletos")
+            Exit Sub
+        End If
+        clase = RdtCaliSuelo.Rows(cmb_CSuelo.SelectedIndex)(0)
+        uso = RdtUSuelo.Rows(cmb_RUsoSuelo.SelectedIndex)(0)
+        If gridIni = 0 Then
+            RdtTerreno.Rows.Clear()
+            gridIni = 1
+        End If
+        If RdtTerreno.Select("CS_cod = '" & Replace(clase, "'", "''") & "' and US_cod = '" & Replace(uso, "'", "''") & "'").Length > 0 Then
+            MsgBox("No se pueden ingresar datos repetidos")
+            Exit Sub
+        End If
+        RdtTerreno.Rows.Add(cmb_ZonaHomo.Text, clase, cmb_CSuelo.Text, CDbl(txt_RSuperficie.Text), uso, cmb_RUsoSuelo.Text)
+        dtg_RTerreno.DataSource = RdtTerreno
+        txt_RTotalSup.Text = SumaSuperficie(RdtTerreno)
+        txt_RSuperficie.Text = ""
+    End Sub
+
+    Private Sub dtg_RTerreno_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_RTerreno.Click
+        If BorrarFila(dtg_RTerreno, RdtTerreno) Then txt_RTotalSup.Text = SumaSuperficie(RdtTerreno)
+    End Sub
+
+    Private Sub dtg_RTerreno_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_RTerreno.CurrentCellChanged
+        If dtg_RTerreno.CurrentRowIndex >= RdtTerreno.Rows.Count Then SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>
+    ''' Si hay filas marcadas en la grilla y el usuario lo confirma, borra la fila actual.
+    ''' </summary>
+    Private Function BorrarFila(ByVal dtg As DataGrid, ByVal dt As DataTable) As Boolean
+        Dim marcada As Boolean = False
+        For i As Integer = 0 To dt.Rows.Count - 1
+            If dtg.IsSelected(i) Then marcada = True
+        Next
+        If Not marcada OrElse dtg.CurrentRowIndex >= dt.Rows.Count Then Return False
+        If MsgBox("¿Está seguro que desea eliminar la fila?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Return False
+        For i As Integer = 0 To dt.Rows.Count - 1
+            dtg.UnSelect(i)
+        Next
+        dt.Rows.RemoveAt(dtg.CurrentRowIndex)
+        Return True
+    End Function
+
+    Private Function SumaSuperficie(ByVal dt As DataTable) As Double
+        Dim total As Double = 0
+        For Each fila As DataRow In dt.Rows
+            total += CDbl(DatoACero(fila("Superficie")))
+        Next
+        Return total
+    End Function
+
+    Private Sub lst_RTopografía_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RTopografía.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RTopografia, lst_RTopografía, Rdt1)
+    End Sub
+
+    Private Sub lst_RTipoRiesgos_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RTipoRiesgos.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RTipoRiesgos, lst_RTipoRiesgos, Rdt2)
+    End Sub
+
+    Private Sub lst_RFormaPredio_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RFormaPredio.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RFormaPredio, lst_RFormaPredio, Rdt3)
+    End Sub
+
+    Private Sub lst_RErosion_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RErosion.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RErosion, lst_RErosion, Rdt4)
+    End Sub
+
+    Private Sub lst_RDrenaje_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RDrenaje.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RDrenaje, lst_RDrenaje, Rdt5)
+    End Sub
+
+    Private Sub lst_RPoblaciones_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RPoblaciones.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RPoblaciones, lst_RPoblaciones, Rdt6)
+    End Sub
+
+    Private Sub lst_RVias_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RVias.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RVias, lst_RVias, Rdt7)
+    End Sub
+
+    Private Sub lst_RRiego_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RRiego.SelectedIndexChanged
+        LISTAS.SelectIndexChanged(txt_RRiego, lst_RRiego, Rdt8)
+    End Sub
+
+    ''' <summary>
+    ''' Cada descripción del terreno y de la infraestructura es obligatoria.
+    ''' </summary>
+    Private Sub txt_RTopografia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RTopografia.TextChanged
+        ValidarTxtVacio(txt_RTopografia, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RTipoRiesgos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RTipoRiesgos.TextChanged
+        ValidarTxtVacio(txt_RTipoRiesgos, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RFormaPredio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RFormaPredio.TextChanged
+        ValidarTxtVacio(txt_RFormaPredio, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RErosion_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RErosion.TextChanged
+        ValidarTxtVacio(txt_RErosion, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RDrenaje_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RDrenaje.TextChanged
+        ValidarTxtVacio(txt_RDrenaje, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RPoblaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RPoblaciones.TextChanged
+        ValidarTxtVacio(txt_RPoblaciones, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RVias_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RVias.TextChanged
+        ValidarTxtVacio(txt_RVias, ErrorVacio)
+    End Sub
+
+    Private Sub txt_RRiego_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_RRiego.TextChanged
+        ValidarTxtVacio(txt_RRiego, ErrorVacio)
+    End Sub
+
+    Private Sub ckl_ServBasicos_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckl_ServBasicos.SelectedIndexChanged
+        ValidarChLstVacio(ckl_ServBasicos, ErrorVacio)
+    End Sub
+#End Region
+
+#Region "Inversiones: cultivos y obras internas"
+    ''' <summary>
+    ''' El código del cultivo (p. ej. 03FR44) lleva el de su grupo (03) y el de su clasificación
+    ''' (03FR).
+    ''' </summary>
+    Private Sub cmb_MCDenominacion_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_MCDenominacion.SelectedIndexChanged
+        Dim codigo As String
+        If cmb_MCDenominacion.SelectedIndex < 0 Then Exit Sub
+        codigo = RdtDenomin.Rows(cmb_MCDenominacion.SelectedIndex)("TipCu_Codigo")
+        txt_MCGrupo.Text = DescripcionCultivo(RdtGrupo, codigo.Substring(0, 2))
+        txt_MCClasificacion.Text = DescripcionCultivo(RdtClasif, codigo.Substring(0, 4))
+    End Sub
+
+    Private Function DescripcionCultivo(ByVal dt As DataTable, ByVal codigo As String) As String
+        Dim filas() As DataRow = dt.Select("TipCu_Codigo = '" & Replace(codigo, "'", "''") & "'")
+        If filas.Length = 0 Then Return ""
+        Return filas(0)("TipCu_Descripcion")
+    End Function
+
+    Private Sub txt_MCDenominacion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_MCDenominacion.Click, txt_MCDenominacion.GotFocus
+        txt_MCDenominacion.SelectAll()
+    End Sub
+
+    ''' <summary>
+    ''' Lo escrito busca el primer cultivo que empieza así.
+    ''' </summary>
+    Private Sub txt_MCDenominacion_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_MCDenominacion.KeyUp
+        Dim i As Integer = cmb_MCDenominacion.FindString(txt_MCDenominacion.Text)
+        If i >= 0 Then cmb_MCDenominacion.SelectedIndex = i
+    End Sub
+
+    Private Sub txt_MCDenominacion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_MCDenominacion.LostFocus
+        txt_MCDenominacion.Text = cmb_MCDenominacion.Text
+    End Sub
+
+    Private Sub txt_MCSuperficie_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_MCSuperficie.KeyPress
+        ValidarDecimales(e, txt_MCSuperficie.Text)
+    End Sub
+
+    Private Sub txt_MCSuperficie_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_MCSuperficie.LostFocus
+        LlenarDecimales(txt_MCSuperficie)
+    End Sub
+
+    Private Sub txt_MCPlantasHa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_MCPlantasHa.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub txt_MCEdad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_MCEdad.KeyPress
+        Validarnumeros(e)
+    End Sub
+
+    Private Sub lst_MCConservacion_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_MCConservacion.SelectedIndexChanged
+        txt_MCConservacion.Text = CStr(lst_MCConservacion.SelectedItem)
+    End Sub
+
+    ''' <summary>
+    ''' Agrega un cultivo con su superficie, plantas por hectárea, edad y conservación; un cultivo
+    ''' con la misma conservación ya ingresado se rechaza. El primero vacía la grilla.
+    ''' </summary>
+    Private Sub btn_MCAgregar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_MCAgregar.Click
+        Dim codigo As String
+        If cmb_MCDenominacion.SelectedIndex < 0 Or txt_MCConservacion.Text = "" Or Not IsNumeric(txt_MCSuperficie.Text) OrElse CDbl(txt_MCSuperficie.Text) = 0 Then
+            MsgBox("Datos Incompletos")
+            Exit Sub
+        End If
+        codigo = RdtDenomin.Rows(cmb_MCDenominacion.SelectedIndex)("TipCu_Codigo")
+        If gridInMC = 0 Then
+            RdtCultivos.Rows.Clear()
+            gridInMC = 1
+        End If
+        If RdtCultivos.Select("Codigo = '" & Replace(codigo, "'", "''") & "' and Conservacion_desc = '" & Replace(txt_MCConservacion.Text, "'", "''") & "'").Length > 0 Then
+            MsgBox("No se pueden ingresar datos repetidos")
+            Exit Sub
+        End If
+        RdtCultivos.Rows.Add(codigo, cmb_MCDenominacion.Text, CDbl(txt_MCSuperficie.Text), CDbl(DatoACero(txt_MCPlantasHa.Text)), _
+                             CDbl(DatoACero(txt_MCEdad.Text)), txt_MCConservacion.Text)
+        dtg_Cultivos.DataSource = RdtCultivos
+        txt_MCTotalSup.Text = SumaSuperficie(RdtCultivos)
+        txt_MCSuperficie.Text = ""
+        txt_MCPlantasHa.Text = ""
+        txt_MCEdad.Text = ""
+    End Sub
+
+    Private Sub dtg_Cultivos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Cultivos.Click
+        If BorrarFila(dtg_Cultivos, RdtCultivos) Then txt_MCTotalSup.Text = SumaSuperficie(RdtCultivos)
+    End Sub
+
+    Private Sub dtg_Cultivos_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Cultivos.CurrentCellChanged
+        If dtg_Cultivos.CurrentRowIndex >= RdtCultivos.Rows.Count Then SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>
+    ''' Un concepto carga sus materiales y su unidad.
+    ''' </summary>
+    Private Sub cmb_OIConcepto_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_OIConcepto.SelectedIndexChanged
+        If cmb_OIConcepto.SelectedIndex < 0 Then Exit Sub
+        With RdtConcepto.Rows(cmb_OIConcepto.SelectedIndex)
+            txt_OIConcepto.Text = .Item("TipObI_Codigo")
+            lbl_OIUnidad.Text = DatoNulo(.Item("TipObI_Unidad"))
+            RdtMaterial = INVERSIONES.TipoObraInt(.Item("TipObI_Codigo"), cmb_OIMateriales, "M")
+        End With
+        txt_OIMateriales.Text = ""
+    End Sub
+
+    Private Sub cmb_OIMateriales_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_OIMateriales.SelectedIndexChanged
+        If cmb_OIMateriales.SelectedIndex >= 0 Then txt_OIMateriales.Text = RdtMaterial.Rows(cmb_OIMateriales.SelectedIndex)("TipObI_Codigo")
+    End Sub
+
+    Private Sub lst_OIConservacion_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_OIConservacion.SelectedIndexChanged
+        txt_OIConservacion.Text = CStr(lst_OIConservacion.SelectedItem)
+    End Sub
+
+    Private Sub txt_OICantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_OICantidad.LostFocus
+        LlenarDecimales(txt_OICantidad)
+    End Sub
+
+    ''' <summary>
+    ''' Agrega una obra interna (material, cantidad y conservación "código  descripción"); un
+    ''' material ya ingresado se rechaza. La primera vacía la grilla.
+    ''' </summary>
+    Private Sub btn_OIAgregar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_OIAgregar.Click
+        Dim conservacion As String = txt_OIConservacion.Text
+        If txt_OIMateriales.Text = "" Or conservacion = "" Or Not IsNumeric(txt_OICantidad.Text) OrElse CDbl(txt_OICantidad.Text) = 0 Then
+            MsgBox("Datos Incompletos")
+            Exit Sub
+        End If
+        If gridInOI = 0 Then
+            RdtObrasInt.Rows.Clear()
+            gridInOI = 1
+        End If
+        If RdtObrasInt.Select("Codigo = '" & Replace(txt_OIMateriales.Text, "'", "''") & "'").Length > 0 Then
+            MsgBox("No se pueden ingresar datos repetidos")
+            Exit Sub
+        End If
+        RdtObrasInt.Rows.Add(txt_OIMateriales.Text, cmb_OIConcepto.Text, cmb_OIMateriales.Text, CDbl(txt_OICantidad.Text), lbl_OIUnidad.Text, _
+                             conservacion.Substring(0, conservacion.IndexOf("  ")), conservacion.Substring(conservacion.IndexOf("  ") + 2))
+        dtg_ObrasInternas.DataSource = RdtObrasInt
+        txt_OICantidad.Text = ""
+    End Sub
+
+    Private Sub dtg_ObrasInternas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_ObrasInternas.Click
+        BorrarFila(dtg_ObrasInternas, RdtObrasInt)
+    End Sub
+
+    Private Sub dtg_ObrasInternas_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_ObrasInternas.CurrentCellChanged
+        If dtg_ObrasInternas.CurrentRowIndex >= RdtObrasInt.Rows.Count Then SendKeys.Send("{TAB}")
+    End Sub
+#End Region
+
+End Class
