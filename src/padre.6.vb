@@ -354,6 +354,40 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    Private Sub mnu_paramGeneral_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_paramGeneral.Click
+        Try
+            Dim frmParam As New CatDet_Parametros
+            frmParam.MdiParent = Me
+            frmParam.Show()
+        Catch ex2 As Exception
+        End Try
+    End Sub
+    Private Sub mnu_ConsultaVal_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ConsultaVal.Click
+        Try
+            Dim frmExenciones As New CatDet_Exenciones
+            frmExenciones.MdiParent = Me
+            frmExenciones.WindowState = FormWindowState.Maximized
+            frmExenciones.Show()
+        Catch ex2 As Exception
+        End Try
+    End Sub
+    Private Sub mnu_UrbMarginal_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UrbMarginal.Click
+        Try
+            Dim frmMarginal As New CatDet_UrbanoMarginal
+            frmMarginal.MdiParent = Me
+            frmMarginal.WindowState = FormWindowState.Maximized
+            frmMarginal.Show()
+        Catch ex2 As Exception
+        End Try
+    End Sub
+    Private Sub mnu_valoresadicionales_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_valoresadicionales.Click
+        Try
+            Dim frmValores As New CatDet_ValoresAdicionales
+            frmValores.MdiParent = Me
+            frmValores.Show()
+        Catch ex2 As Exception
+        End Try
+    End Sub
     Private Sub mnu_VisualizacionTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_VisualizacionTitulo.Click
         Try
             Dim frmResult As New CatRep_Consulta

@@ -2,7 +2,8 @@
 ' (Microsoft.Office.Interop.Excel y Microsoft.Office.Interop.Word): una versión sencilla escrita a
 ' partir de quien la llama, con sólo los miembros que usa el programa. Excel guarda las celdas que
 ' se escriben y, cuando el libro se muestra (Visible = True), escribe cada hoja como CSV en la
-' carpeta temporal; Word lee el documento que abre y copia su texto para pegarlo en Excel.
+' carpeta temporal, y un libro que se abre toma las celdas de ese CSV; Word lee el documento que
+' abre y copia su texto para pegarlo en Excel.
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.InteropServices
@@ -87,10 +88,25 @@ Namespace Microsoft.Office.Interop.Excel
             Return l
         End Function
 
-        ' El archivo no se lee: queda un libro vacío con su nombre.
+        ' Un libro con el nombre del archivo; si el archivo existe, su primera hoja toma las celdas
+        ' del CSV que escriben estos libros (una fila por línea, campos separados por comas).
         Public Function Open(ByVal Filename As String) As Workbook
             Dim l As Workbook = Add()
             l.Worksheets(1).Name = Path.GetFileNameWithoutExtension(Filename.Substring(Filename.LastIndexOfAny({"\"c, "/"c}) + 1))
+            If File.Exists(Filename) Then
+                Using lector As New Global.Microsoft.VisualBasic.FileIO.TextFieldParser(Filename, Encoding.UTF8)
+                    lector.SetDelimiters(",")
+                    lector.HasFieldsEnclosedInQuotes = True
+                    Dim fila As Integer = 0
+                    While Not lector.EndOfData
+                        Dim campos() As String = lector.ReadFields()
+                        fila += 1
+                        For c As Integer = 0 To campos.Length - 1
+                            If campos(c) <> "" Then l.Worksheets(1).Celdas((fila, c + 1)) = campos(c)
+                        Next
+                    End While
+                End Using
+            End If
             Return l
         End Function
 
