@@ -406,11 +406,168 @@ CREATE TABLE PRESTAMOS_HIPOTECARIOS (
 
 -- ==== Tablas: Ficha urbana ====
 
+-- Uso del suelo urbano: categorías 1 a 4 (producción, consumo, intercambio, gestión), sus grupos
+-- (los combos de la ficha) y los usos de cada grupo (las listas).
+CREATE TABLE USO_SUELO (
+    UsoSu_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    UsoSu_CodigoPadre varchar(10) NULL,
+    UsuSu_Descripcion varchar(100) NULL,
+    UsoSu_Coeficiente numeric(18, 4) NULL,
+    UsoSu_Estado varchar(1) NULL
+);
+
+CREATE TABLE USO_SUELO_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    UsoSu_Codigo varchar(10) NOT NULL
+);
+
+-- Rubros de edificación por grupos (0101 estructura ... 0403) y otras inversiones (05, sus tipos
+-- de 4 dígitos y sus rubros). DesEd_Unidad: la estructura de las columnas 0201 o la unidad de la
+-- inversión. DesEd_CodigoFicha son los dos últimos dígitos del código.
+CREATE TABLE DESC_EDIFICACION (
+    DesEd_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    DesEd_CodigoPadre varchar(10) NULL,
+    DesEd_CodigoFicha varchar(10) NULL,
+    DesEd_Descripcion varchar(100) NULL,
+    DesEd_CoefUrb numeric(18, 4) NULL,
+    DesEd_CoefRur numeric(18, 4) NULL,
+    DesEd_Unidad varchar(10) NULL,
+    DesEd_Estado varchar(1) NULL
+);
+
+CREATE TABLE DESC_EDIF_BLOQUE (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    BloPr_Numero int NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL
+);
+
+CREATE TABLE BLOQUES_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    BloPr_Numero int NOT NULL,
+    BloPr_SuperfConstr numeric(18, 4) NULL,
+    BloPr_SumatIndic numeric(18, 4) NULL,
+    BloPr_ValM2Reps numeric(18, 4) NULL,
+    BloPr_ValComerM2 numeric(18, 4) NULL,
+    BloPr_ValComerEdifBlo numeric(18, 4) NULL,
+    BloPr_EdadConstr int NULL,
+    BloPr_EdadReparacion int NULL,
+    BloPr_NumPisos int NULL,
+    BloPr_RTipoConstr varchar(50) NULL,
+    BloPr_PorcentajeReparacion int NULL
+);
+
+CREATE TABLE DESC_INVERSIONES_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    DesEd_Codigo varchar(10) NOT NULL,
+    DesInP_NumeroArea numeric(18, 4) NULL
+);
+
+-- Valoración urbana: precio del m2 por manzana, factor frente/fondo, valor del m2 de reposición
+-- por rango de la suma de índices (FacRa_Tipo 'U' o 'R') y depreciación por edad.
+CREATE TABLE PRECIO_BASE (
+    DivPo_Codigo varchar(10) NOT NULL,
+    PreBa_Zona varchar(2) NOT NULL,
+    PreBa_Sector varchar(2) NOT NULL,
+    PreBa_Manzana varchar(2) NOT NULL,
+    PreBa_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE FRENTE_FONDO (
+    FreFo_Desde numeric(18, 4) NOT NULL,
+    FreFo_Hasta numeric(18, 4) NOT NULL,
+    FreFo_Factor numeric(18, 4) NULL
+);
+
+CREATE TABLE FACTORES_RANGOS (
+    FacRa_Tipo varchar(1) NOT NULL,
+    FacRa_Desde numeric(18, 4) NOT NULL,
+    FacRa_Hasta numeric(18, 4) NOT NULL,
+    FacRa_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE DEPRECIACION (
+    Dep_EdadDesde int NOT NULL,
+    Dep_EdadHasta int NOT NULL,
+    Dep_Factor numeric(18, 4) NULL
+);
+
 -- ==== Tablas: Ficha rural ====
 
 -- ==== Tablas: Configuración y utilitarios ====
 
 -- ==== Tablas: Parámetros de valoración ====
+
+-- Zonas homogéneas rurales de cada parroquia, sus clases de tierra y el valor de la hectárea
+-- por clase y rango de superficie; usos del suelo rural con su coeficiente (Cat_ParamTerRural).
+CREATE TABLE ZONA_HOMOGENEA (
+    ZonHo_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ZonHo_Descripcion varchar(100) NULL,
+    ZonHo_PrecioBase numeric(18, 4) NULL,
+    DivPo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE CLASE_TIERRAS (
+    ClaTi_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ClaTi_Descripcion varchar(100) NULL,
+    ZonHo_Codigo varchar(10) NULL
+);
+
+CREATE TABLE USO_SUELO_RURAL (
+    UsoSuR_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    UsoSuR_Descripcion varchar(100) NULL,
+    UsoSuR_Coeficiente numeric(18, 4) NULL
+);
+
+-- Rangos de superficie en hectáreas: mayor que ValorIni y hasta ValorFin.
+CREATE TABLE SUPERFICIE_RURAL (
+    SupRu_Codigo int NOT NULL PRIMARY KEY,
+    SupRu_ValorIni numeric(18, 4) NULL,
+    SupRu_ValorFin numeric(18, 4) NULL
+);
+
+CREATE TABLE VALOR_APLIC_RURAL (
+    ClaTi_Codigo varchar(10) NOT NULL,
+    SupRu_Codigo int NOT NULL,
+    ValApR_ValorTerreno numeric(18, 4) NULL
+);
+
+-- Obras internas: los conceptos (TipObI_CodPadre vacío) y los materiales bajo cada concepto,
+-- con su valor (Cat_ParamOInt).
+CREATE TABLE TIPO_OBRAS_INTER (
+    TipObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    TipObI_CodPadre varchar(10) NULL,
+    TipObI_Descripcion varchar(100) NULL,
+    TipObI_Unidad varchar(20) NULL,
+    TipObI_Valor numeric(18, 4) NULL
+);
+
+-- Tablas de la ficha rural (h07) que estas pantallas consultan: los predios que usan una clase
+-- de tierra, un uso del suelo o una plantación, y la conservación de las obras internas con la
+-- que la valoración rural multiplica su valor.
+CREATE TABLE IF NOT EXISTS CONSERV_OBRAS_INTE (
+    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ConObI_Descripcion varchar(100) NULL,
+    ConObI_Coeficiente numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ClaTi_Codigo varchar(10) NOT NULL,
+    UsoSuR_Codigo varchar(10) NOT NULL,
+    TerRuP_Superficie numeric(18, 4) NULL,
+    TerRuP_ValUniHect numeric(18, 4) NULL,
+    TerRuP_ValSubTotal numeric(18, 4) NULL
+);
+
+CREATE TABLE IF NOT EXISTS CULTIVOS_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TipCu_Codigo varchar(10) NOT NULL,
+    ConCu_Tipo varchar(20) NULL,
+    CulInP_Superficie numeric(18, 4) NULL,
+    CulInP_PlantasxHa numeric(18, 4) NULL,
+    CulInP_Edad numeric(18, 4) NULL,
+    CulInP_Valor numeric(18, 4) NULL
+);
 
 -- ==== Tablas: Procesos y determinación ====
 
@@ -440,7 +597,32 @@ CREATE TABLE ALICUOTA_PREDIO (
 
 -- ==== Tablas: Tesorería: cobro de títulos ====
 
+-- Tasas mensuales en porcentaje por año y mes; la mora guarda la tasa del año en el mes '00'.
+CREATE TABLE INTERES_MORA (
+    IntMo_Año varchar(4) NOT NULL,
+    IntMo_Mes varchar(2) NOT NULL,
+    IntMo_Valor numeric(18, 4) NULL,
+    PRIMARY KEY (IntMo_Año, IntMo_Mes)
+);
+
+CREATE TABLE INTERES_FINANCIAMIENTO (
+    IntFi_Año varchar(4) NOT NULL,
+    IntFi_Mes varchar(2) NOT NULL,
+    IntFi_Valor numeric(18, 4) NULL,
+    PRIMARY KEY (IntFi_Año, IntFi_Mes)
+);
+
 -- ==== Tablas: Tesorería: reportes y cierres ====
+
+-- Parte diario contable: una fila por título y rubro contable (12 a 36) en cada cierre del día.
+CREATE TABLE PARTE_DIARIO (
+    pardi_numtitulo varchar(15) NULL,
+    rub_codigo int NULL,
+    pardi_valor numeric(18, 2) NULL,
+    pardi_fecha datetime NULL,
+    pardi_estado varchar(1) NULL,
+    pardi_situacion varchar(1) NULL
+);
 
 -- ==== Tablas: Reportes de catastro ====
 

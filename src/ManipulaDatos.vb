@@ -180,6 +180,52 @@ Namespace Global.ManipulaDatos
 
 #End Region
 
+#Region "Respaldos"
+
+        ''' <summary>
+        ''' Vuelca la base (tablas, vistas y datos) en un archivo de sentencias SQL, con
+        ''' MySqlBackup.NET.
+        ''' </summary>
+        Public Sub Respaldar(ByVal archivo As String)
+            Using cn As New MySqlConnection(CadenaConexion())
+                Using cmd As New MySqlCommand()
+                    cmd.Connection = cn
+                    cn.Open()
+                    Using mb As New MySqlBackup(cmd)
+                        ' len() es del esquema y queda en la base: su definición, escrita en modo
+                        ' MSSQL ("comillas dobles"), no se vuelve a leer en el modo del volcado.
+                        mb.ExportInfo.ExportFunctions = False
+                        mb.ExportToFile(archivo)
+                    End Using
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Ejecuta sobre la base un archivo escrito por Respaldar: deja las tablas como estaban.
+        ''' </summary>
+        Public Sub Restaurar(ByVal archivo As String)
+            Dim cadena As New MySqlConnectionStringBuilder(CadenaConexion())
+            cadena.NoBackslashEscapes = False
+            Using cn As New MySqlConnection(cadena.ConnectionString)
+                Using cmd As New MySqlCommand()
+                    cmd.Connection = cn
+                    cn.Open()
+                    ' El volcado escapa las comillas con \ y nombra con `comillas`: se lee sin el
+                    ' modo MSSQL ni NO_BACKSLASH_ESCAPES, en el servidor y en la conexión.
+                    cmd.CommandText = "SET SESSION sql_mode = 'NO_AUTO_VALUE_ON_ZERO'"
+                    cmd.ExecuteNonQuery()
+                    Using mb As New MySqlBackup(cmd)
+                        mb.ImportInfo.IgnoreSqlError = False
+                        mb.ImportFromFile(archivo)
+                        If mb.LastError IsNot Nothing Then Throw mb.LastError
+                    End Using
+                End Using
+            End Using
+        End Sub
+
+#End Region
+
         Private Function Llenar(ByVal cmd As MySqlCommand) As DataTable
             Dim tabla As New DataTable
             Using da As New MySqlDataAdapter(cmd)
