@@ -3,6 +3,7 @@ Imports ManipulaDatos
 ' Tesorería: cobro, desmarca, baja y copias de los títulos, interés por mora y nombres, sobre los
 ' títulos sembrados en db/seed.sql (sección Tesorería: cobro de títulos).
 Public Class TesoreriaCobroTests
+    Implements IDisposable
 
     Public Sub New()
         Modulo.CargarConfiguracion()
@@ -10,17 +11,32 @@ Public Class TesoreriaCobroTests
         ' Lo que padre_Load lee de PARAMETROS_GENERALES y FICHA_MUNICIPAL.
         Modulo.AñoTrabajo = "2026"
         Modulo.NombreMunicipio = "MUNICIPIO DE QUITO"
+        RecargarDatos()
     End Sub
 
-    Private Function Consulta(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim con As New ado
-        con.TipoBDD = Modulo.Nombrebdd
-        con.DataSource = Modulo.servidor
-        For Each v In valores
-            con.agregaParametro("@v", OleDb.OleDbType.VarChar, v)
+    ' Cierra las pantallas que abrió la prueba.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            frm.Close()
         Next
-        Return con.EjecutaDataTable(sql)
-    End Function
+    End Sub
+
+    ' Vuelve a cargar los datos de esta área desde db/seed.sql: las pruebas los cambian, y las de
+    ' otras áreas también (el asistente de cambio de año pasa los títulos del año a la cartera).
+    Private Shared Sub RecargarDatos()
+        Dim seed = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "db", "seed.sql"))
+        Dim inicio = seed.IndexOf("-- ==== Datos: Tesorería: cobro de títulos ====")
+        Dim seccion = seed.Substring(inicio, seed.IndexOf("-- ====", inicio + 1) - inicio)
+        Consulta("delete from UBICACION where Ubi_Codigo in ('9901', '990101')")
+        Consulta("delete from PREDIO where Pre_CodigoCatastral like '17015___99001%'")
+        Consulta("delete from TITULOS_PREDIO where TitPr_NumTitulo like '%-9900%'")
+        Consulta("delete from CARTERA_VENCIDA where CarVe_NumTitulo like '%-9900%'")
+        Consulta("delete from INTERES_MORA where IntMo_Mes = '00'")
+        Dim lineas = seccion.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--"))
+        For Each sentencia In String.Join(ControlChars.Lf, lineas).Split(";"c)
+            If sentencia.Trim <> "" Then Consulta(sentencia)
+        Next
+    End Sub
 
     Private Function Titulo(ByVal numero As String) As DataRow
         Return Consulta("select * from TITULOS_PREDIO where TitPr_NumTitulo = ?", numero).Rows(0)
