@@ -127,6 +127,26 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    ' Consultas Técnicas tiene su propio ingreso de usuario, que abre la consulta.
+    Private Sub mnu_consTecnicas_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_consTecnicas.Click
+        Try
+            Dim frmCT As New ConsT_ingreso
+            frmCT.MdiParent = Me
+            frmCT.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    ' Seguridad: los usuarios del sistema, sus claves y perfiles.
+    Private Sub MenuItem8_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem8.Click
+        Try
+            Dim frmPU As New Cat_ParamUsu
+            frmPU.MdiParent = Me
+            frmPU.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
 
     Private Sub mnu_cambioanioemision_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_cambioanioemision.Click
         Try
@@ -224,6 +244,16 @@ Partial Public Class padre
     Private Sub mnu_Descteu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_Descteu.Click
         Try
             Dim frmIPU As New Cat_ParamDesTerU
+            frmIPU.MdiParent = Me
+            frmIPU.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub mnu_deprec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_deprec.Click
+        Try
+            Dim frmIPU As New Cat_ParamDepreciacion
             frmIPU.MdiParent = Me
             frmIPU.Show()
         Catch ex As Exception
@@ -545,6 +575,47 @@ Partial Public Class padre
             frmCr.WindowState = FormWindowState.Maximized
             frmCr.Show()
         Catch ex2 As Exception
+        End Try
+    End Sub
+    Private Sub mnu_estadotitulos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_estadotitulos.Click, mnu_estadotitulosTeso.Click
+        Try
+            Dim frmEstado As New CatTes_EstadoTitulos
+            frmEstado.ControlBox = False
+            frmEstado.WindowState = FormWindowState.Normal
+            frmEstado.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    'Reportes contables diarios y cierre de caja: el perfil elige entre todas las cajas y la del usuario
+    Private Sub mnu_ResumenContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ResumenContable.Click, mnu_CajaResumenCobro.Click
+        Try
+            Dim frmRep As New CatTes_VerReportes("DIARIO_TDS_G")
+            frmRep.MdiParent = Me
+            frmRep.WindowState = FormWindowState.Maximized
+            frmRep.Show()
+        Catch ex As Exception
+            MsgBox("No se ha podido mostrar el Reporte, consulte con su administrador")
+        End Try
+    End Sub
+    Private Sub mnu_DetalleContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_DetalleContable.Click, mnu_CajaDetalleCobro.Click
+        Try
+            Dim frmRep As New CatTes_VerReportes("DIARIO_TDS_D")
+            frmRep.MdiParent = Me
+            frmRep.WindowState = FormWindowState.Maximized
+            frmRep.Show()
+        Catch ex As Exception
+            MsgBox("No se ha podido mostrar el Reporte, consulte con su administrador")
+        End Try
+    End Sub
+    Private Sub mnu_CierreContable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_CierreContable.Click
+        Try
+            Dim frmCierre As New CatTes_CierreContable(tipoPredialArchivo)
+            frmCierre.ControlBox = False
+            frmCierre.WindowState = FormWindowState.Normal
+            frmCierre.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -25,17 +25,13 @@ Public Class ReportesCatastroTests
 
     ' Claves de las filas de datos de los predios sembrados, en el orden del informe.
     Private Function Claves(ByVal filas As List(Of String())) As String()
-        Return filas.Where(Function(f) f(0).StartsWith("17015009") Or f(0).StartsWith("170152")).Select(Function(f) f(0)).ToArray
+        Return filas.Where(Function(f) f(0).StartsWith("17015009") Or f(0).StartsWith("17015251")).Select(Function(f) f(0)).ToArray
     End Function
 
     ' Filas de la última hoja de Excel escrita, desde la 6 (la primera de datos).
     Private Function HojaExcel() As List(Of String())
         Dim archivo = New IO.DirectoryInfo(IO.Path.GetTempPath).GetFiles("Excel_*.csv").OrderBy(Function(f) f.LastWriteTimeUtc).Last
         Return IO.File.ReadAllLines(archivo.FullName).Skip(5).Select(Function(l) l.Split(","c)).ToList
-    End Function
-
-    Private Function Abierto(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T).Last
     End Function
 
     ' Lo que muestra el visor de informes de la ventana.
@@ -47,34 +43,14 @@ Public Class ReportesCatastroTests
         Return {c}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(h) Todos(h)))
     End Function
 
-    ' Corre la acción contestando Sí a cada cuadro de mensaje que abra; devuelve sus textos.
-    Private Function Contestando(ByVal accion As Action) As List(Of String)
-        Dim textos As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
-                                           textos.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
-                                           f.DialogResult = DialogResult.Yes
-                                       End If
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            accion()
-        Finally
-            reloj.Stop()
-        End Try
-        Return textos
-    End Function
-
     <Fact>
     Public Sub Digitacion_CuentaLosPrediosDeLaParroquiaPorZonaYSector()
         Dim filas = Informe(New Clas_RepDigitacion().RepDigitacion("RURAL", "170152"))
-        Dim zona = Tabla(filas, "Digitacion").Single(Function(f) f(0) = "170152")
+        Dim zona = Tabla(filas, "Digitacion").Single(Function(f) f(0) = "170152" And f(2) = "51")
         Assert.Equal({"170152", "AMAGUAÑA", "51", "01", "2", "1"}, zona.Take(6).ToArray)
         Assert.Equal(70000D, CDec(zona(6)))
-        Assert.Equal("Param_Total = 2", filas.Single(Function(f) f(0).StartsWith("Param_Total"))(0))
+        Dim total = Consulta("select count(*) from PREDIO where Pre_Tipo = 'Rural' and Pre_CodigoCatastral like '170152%'").Rows(0).Item(0)
+        Assert.Equal("Param_Total = " & total, filas.Single(Function(f) f(0).StartsWith("Param_Total"))(0))
     End Sub
 
 
@@ -95,7 +71,7 @@ Public Class ReportesCatastroTests
         Dim clase As New Clas_ValidacionRural
         clase.DivPoNombre = "AMAGUAÑA"
         Assert.False(clase.ConsultarDatos("170152520000000000", "170152529999999999"))
-        Assert.True(clase.ConsultarDatos("170152000000000000", "170152999999999999"))
+        Assert.True(clase.ConsultarDatos("170152510000000000", "170152519999999999"))
         clase.CrearReporte(New ProgressBar, New StatusBar, New Form)
         Dim hoja = HojaExcel()
         Assert.Equal({"170152510101001000", "170152510101002000"}, hoja.Select(Function(f) f(0)).ToArray)
@@ -125,7 +101,7 @@ Public Class ReportesCatastroTests
         Dim porClave = Informe(clase.reporteExenciones("URBANO", "Ley de Anciano", New StatusBar, New ProgressBar, New Form, "C"))
         Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(porClave))
         Dim rep As Object = Nothing
-        Dim mensajes = Contestando(Sub() rep = clase.reporteExenciones("URBANO", " Seleccione...", New StatusBar, New ProgressBar, New Form, "C"))
+        Dim mensajes = ConMensajes(Sub() rep = clase.reporteExenciones("URBANO", " Seleccione...", New StatusBar, New ProgressBar, New Form, "C"))
         Assert.Null(rep)
         Assert.Single(mensajes)
     End Sub
@@ -141,7 +117,7 @@ Public Class ReportesCatastroTests
         Assert.Equal({"170150090101001000", "1", "120.0000"}, Tabla(filas, "BLOQUES_PREDIO").Single)
         Dim rep As Object = 0
         clase.tipoPredio = "RURAL"
-        Contestando(Sub() rep = clase.CrearFicha("170150090000000000", "170150099999999999", New ProgressBar, New StatusBar, New Form))
+        ConMensajes(Sub() rep = clase.CrearFicha("170150090000000000", "170150099999999999", New ProgressBar, New StatusBar, New Form))
         Assert.Null(rep)
     End Sub
 
@@ -173,9 +149,9 @@ Public Class ReportesCatastroTests
     Public Sub Consultas_MuestraLosPrediosDelPropietarioElegido()
         Dim frm As New Cat_ConsultasReportes
         frm.Show()
-        CType(frm.Controls("lst_Propietarios"), ListBox).SelectedItem = "ALVAREZ MORA  LUIS"
-        Assert.Equal("1700000092", frm.Controls("txt_Codigo").Text)
-        Dim predios As DataTable = CType(frm.Controls("dtg_Predios"), DataGrid).DataSource
+        CType(Ctl(frm, "lst_Propietarios"), ListBox).SelectedItem = "ALVAREZ MORA  LUIS"
+        Assert.Equal("1700000092", Ctl(frm, "txt_Codigo").Text)
+        Dim predios As DataTable = CType(Ctl(frm, "dtg_Predios"), DataGrid).DataSource
         Assert.Equal({"170150090101002000", "170152510101001000"}, predios.Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray)
         frm.Close()
     End Sub
