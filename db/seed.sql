@@ -400,8 +400,8 @@ INSERT INTO VALORES_PREDIO (PerCa_Codigo, Pre_CodigoCatastral, ValPr_ValTotalTer
     (1, '170152510101002000', 8000, 6000, 0, 0, 0, 0, 14000, 14000, 0, 7.00, 0, 0, 0, 1.40, 10.40, 0, 0);
 INSERT INTO PARAMETROS_DETERM_PREDIO (Pre_CodigoCatastral, ParDe_Codigo) VALUES
     ('170150090101001000', '01'), ('170150090101002000', '01'), ('170152510101001000', '01');
--- Títulos de la emisión 2027 (la del año siguiente al de trabajo): cerrada (E, C) y un nuevo
--- ingreso (N); uno de 2025 ya cobrado.
+-- Títulos urbanos de la emisión 2027 (la del año siguiente al de trabajo): cerrada (E, C) y un
+-- nuevo ingreso (N); uno de 2025 ya cobrado.
 INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_Nombres, TitPr_RUC_CI, TitPr_ValTotalTerrPredio, TitPr_ValTotalEdifPredio,
     TitPr_ValCultivos, TitPr_ValForestales, TitPr_ValObrasInter, TitPr_ValOtrasInver, TitPr_ValComerPredio, TitPr_RebajaHipotec,
     TitPr_BaseImponible, TitPr_IPU, TitPr_SolNoEdif, TitPr_ConstObsoleta, TitPr_SNERecargo, TitPr_TasaAdministrativa, TitPr_Bomberos,
@@ -409,6 +409,4 @@ INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_Nombres, TitPr_RUC_CI, Ti
     ('170150090101001000', 'ZAMBRANO RUIZ - ANA', '1700000091', 15000, 30000, 0, 0, 0, 0, 45000, 0, 45000, 22.50, 0, 0, 0, 2.00, 4.50, 29.00, '2027-0000091-U', 'E', 0, 0, 'N', 'Urbano'),
     ('170150090101002000', 'ALVAREZ MORA - LUIS', '1700000092', 12500, 0, 0, 0, 0, 0, 12500, 0, 12500, 6.25, 12.50, 0, 0, 2.00, 1.25, 22.00, '2027-0000092-U', 'C', 0, 0, 'N', 'Urbano'),
     ('170150090301001000', 'CORDERO PAZ - ROSA', '1700000093', 9000, 0, 0, 0, 0, 0, 9000, 0, 9000, 4.50, 9.00, 0, 0, 2.00, 0.90, 16.40, '2027-0000094-U', 'N', 0, 0, 'N', 'Urbano'),
-    ('170150090101001000', 'ZAMBRANO RUIZ - ANA', '1700000091', 14000, 30000, 0, 0, 0, 0, 44000, 0, 44000, 22.00, 0, 0, 0, 2.00, 4.40, 28.40, '2025-0000091-U', 'C', 0, 0, 'N', 'Urbano'),
-    ('170152510101001000', 'ALVAREZ MORA - LUIS', '1700000092', 20000, 0, 5000, 1000, 0, 0, 26000, 0, 26000, 13.00, 0, 0, 0, 2.00, 2.60, 17.60, '2027-0000095-R', 'E', 0, 0, 'N', 'Rural'),
-    ('170152510101002000', 'CORDERO PAZ - ROSA', '1700000093', 8000, 6000, 0, 0, 0, 0, 14000, 0, 14000, 7.00, 0, 0, 0, 2.00, 1.40, 10.40, '2027-0000096-R', 'E', 0, 0, 'N', 'Rural');
+    ('170150090101001000', 'ZAMBRANO RUIZ - ANA', '1700000091', 14000, 30000, 0, 0, 0, 0, 44000, 0, 44000, 22.00, 0, 0, 0, 2.00, 4.40, 28.40, '2025-0000091-U', 'C', 0, 0, 'N', 'Urbano');

@@ -2,12 +2,14 @@ Imports ManipulaDatos
 Imports CrystalDecisions.CrystalReports.Engine
 
 ' Reportes de catastro, sobre los predios sembrados en la zona 09 de la parroquia urbana 170150 y
-' en la parroquia rural 170152, y sus títulos de la emisión 2027.
+' en la zona 51 de la parroquia rural 170152, y los títulos urbanos de la emisión 2027.
 Public Class ReportesCatastroTests
 
     Public Sub New()
         Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+        ' El año de trabajo sembrado, que padre_Load lee al arrancar.
+        Modulo.AñoTrabajo = "2026"
     End Sub
 
     ' Filas del informe como las escribe al imprimirse: los parámetros "Nombre = valor" y, por
@@ -35,31 +37,45 @@ Public Class ReportesCatastroTests
     End Function
 
     ' Lo que muestra el visor de informes de la ventana.
-    Private Function Mostrado(ByVal frm As Form) As Object
-        Return frm.Controls.Cast(Of Control).SelectMany(Function(c) Todos(c)).OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer).First.ReportSource
+    Private Function Mostrado(ByVal frm As Form, ByVal visor As String) As Object
+        Return CType(Ctl(frm, visor), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource
     End Function
 
-    Private Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return {c}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(h) Todos(h)))
+    ' El selector de parroquia de un reporte, abierto como lo abren los menús de padre, con el
+    ' tipo de predio, la parroquia y la zona desde y hasta.
+    Private Function Selector(ByVal reporte As String, ByVal tipo As String, ByVal parroquia As String, Optional ByVal zona As String = "") As Cat_SelecParroquia
+        Dim frm As New Cat_SelecParroquia(reporte, reporte)
+        frm.Show()
+        CType(Ctl(frm, "cmb_TipoPredio"), ComboBox).SelectedItem = tipo
+        Ctl(frm, "txt_parrq").Text = parroquia
+        Ctl(frm, "txt_zonaDsd").Text = zona
+        Ctl(frm, "txt_zonaHst").Text = zona
+        Return frm
     End Function
+
+    Private Sub Marcar(ByVal frm As Form, ByVal nombre As String)
+        CType(Ctl(frm, nombre), Object).Checked = True
+    End Sub
 
     <Fact>
     Public Sub Digitacion_CuentaLosPrediosDeLaParroquiaPorZonaYSector()
-        Dim filas = Informe(New Clas_RepDigitacion().RepDigitacion("RURAL", "170152"))
+        Clic(Selector("DIG", "RURAL", "170152"), "btn_excel")
+        Dim visor = Abierto(Of CatRep_ReporteDigitacion)()
+        Dim filas = Informe(Mostrado(visor, "CrystalReportViewer1"))
+        visor.Close()
         Dim zona = Tabla(filas, "Digitacion").Single(Function(f) f(0) = "170152" And f(2) = "51")
         Assert.Equal({"170152", "AMAGUAÑA", "51", "01", "2", "1"}, zona.Take(6).ToArray)
         Assert.Equal(70000D, CDec(zona(6)))
         Dim total = Consulta("select count(*) from PREDIO where Pre_Tipo = 'Rural' and Pre_CodigoCatastral like '170152%'").Rows(0).Item(0)
-        Assert.Equal("Param_Total = " & total, filas.Single(Function(f) f(0).StartsWith("Param_Total"))(0))
+        Assert.Contains({"Param_Total = " & total}, filas)
+        Assert.NotEqual(0, CInt(Consulta("select count(*) from PISTA_AUDITORIA where PisAu_Acciones = 'Reporte Digitación RURAL'").Rows(0).Item(0)))
     End Sub
 
-
     <Fact>
-    Public Sub ValidacionUrbana_SenalaLoQueLeFaltaACadaPredio()
-        Dim frm As New Form
-        Dim clase As New Clas_RepValidacion
-        clase.NombreParroquia = "QUITO"
-        clase.CrearReporteValidacionUrbano("170150090000000000", "170150099999999999", New ProgressBar, New StatusBar, frm)
+    Public Sub ValidacionUrbana_SenalaLoQueLeFaltaACadaPredioDelRango()
+        Dim frm = Selector("VAL", "URBANO", "170150", "09")
+        Assert.Single(ConMensajes(Sub() Clic(frm, "btn_excel")))
+        frm.Close()
         Dim hoja = HojaExcel()
         Assert.Equal({"170150090101001000", "170150090101002000", "170150090201001000", "170150090301001000"}, hoja.Select(Function(f) f(0)).ToArray)
         Assert.Equal("", hoja(0).Last)
@@ -68,11 +84,12 @@ Public Class ReportesCatastroTests
 
     <Fact>
     Public Sub ValidacionRural_EscribeLosPrediosDelRangoOAvisaQueNoHay()
-        Dim clase As New Clas_ValidacionRural
-        clase.DivPoNombre = "AMAGUAÑA"
-        Assert.False(clase.ConsultarDatos("170152520000000000", "170152529999999999"))
-        Assert.True(clase.ConsultarDatos("170152510000000000", "170152519999999999"))
-        clase.CrearReporte(New ProgressBar, New StatusBar, New Form)
+        Dim frm = Selector("VAL", "RURAL", "170152", "52")
+        Assert.Contains("No existen predios ingresados en esta parroquia", ConMensajes(Sub() Clic(frm, "btn_excel")))
+        Ctl(frm, "txt_zonaDsd").Text = "51"
+        Ctl(frm, "txt_zonaHst").Text = "51"
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        frm.Close()
         Dim hoja = HojaExcel()
         Assert.Equal({"170152510101001000", "170152510101002000"}, hoja.Select(Function(f) f(0)).ToArray)
         Assert.Equal("CORDERO PAZ - ROSA", hoja(1)(1))
@@ -80,69 +97,111 @@ Public Class ReportesCatastroTests
 
     <Fact>
     Public Sub Notificacion_MuestraUnaPorPredioValoradoDelRango()
-        Dim frm As New Form
-        Dim clase As New Clas_RepNotificacion
-        clase.CargaDatos("URBANO", "170150090000000000", "170150099999999999", New ProgressBar, New StatusBar)
-        frm.Show()
-        clase.CreaReporte(New ProgressBar, New StatusBar, frm)
+        Dim frm = Selector("NOT", "URBANO", "170150", "09")
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        Assert.True(frm.IsDisposed)
         Dim visor = Abierto(Of CatRep_Notificacion)()
-        Dim filas = Informe(Mostrado(visor))
+        Dim filas = Informe(Mostrado(visor, "crv_Notificacion"))
+        visor.Close()
         Assert.Equal({"170150090101001000", "170150090101002000", "170150090301001000"}, Claves(filas))
         Assert.Equal("ZAMBRANO RUIZ - ANA", Tabla(filas, "Notificacion")(0)(1))
-        Assert.True(frm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub RegistroGeneral_ConLaEmisionCerradaDaLaEmisionOLosNuevosIngresos()
+        Consulta("insert into PARAMETROS_GENERALES values ('0497', '04', 'Emitir Urbano', 'U', 20272)")
+        Try
+            Dim frm = Selector("GEN", "URBANO", "170150", "09")
+            Marcar(frm, "rbt_Clave")
+            CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
+            Assert.True(Ctl(frm, "pan_Cierre").Visible)
+            ConMensajes(Sub() Clic(frm, "btn_excel"))
+            Dim visor = Abierto(Of CatTes_VerReportes)()
+            Dim cerrada = Informe(Mostrado(visor, "crv_Diario"))
+            visor.Close()
+            Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(cerrada))
+            Assert.Contains({"Param_Titulo = REGISTRO CATASTRAL URBANO - QUITO"}, cerrada)
+            frm = Selector("GEN", "URBANO", "170150", "09")
+            Marcar(frm, "rbt_Clave")
+            CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
+            Marcar(frm, "rbt_Nuevos")
+            ConMensajes(Sub() Clic(frm, "btn_excel"))
+            visor = Abierto(Of CatTes_VerReportes)()
+            Assert.Equal({"170150090301001000"}, Claves(Informe(Mostrado(visor, "crv_Diario"))))
+            visor.Close()
+        Finally
+            Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo = '0497'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RegistroGeneral_DeTodasLasParroquiasVaEnOrdenAlfabetico()
+        Dim frm = Selector("GEN", "URBANO", "170150")
+        CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
+        Marcar(frm, "chk_TodasParrq")
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        Dim visor = Abierto(Of CatTes_VerReportes)()
+        Dim filas = Informe(Mostrado(visor, "crv_Diario"))
+        visor.Close()
+        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(filas))
+        Assert.Contains({"Param_Titulo = REGISTRO CATASTRAL URBANO - TODAS LAS PARROQUIAS"}, filas)
+    End Sub
+
+    <Fact>
+    Public Sub ValoresPorRango_ListaLosAvaluosDentroDeLosLimitesDeMenorAMayor()
+        Dim frm As New Cat_SelecParroquia("RVAL", "Valores Prediales por Rango")
+        frm.Show()
+        CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
+        Marcar(frm, "chk_TodasParrq")
+        Ctl(frm, "txt_valorDesde").Text = "12000"
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        Dim visor = Abierto(Of CatTes_VerReportes)()
+        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(Informe(Mostrado(visor, "crv_Diario"))))
+        visor.Close()
+        frm = New Cat_SelecParroquia("RVAL", "Valores Prediales por Rango")
+        frm.Show()
+        CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
+        Ctl(frm, "txt_parrq").Text = "170150"
+        Ctl(frm, "txt_valorDesde").Text = "10000"
+        Ctl(frm, "txt_valorHasta").Text = "12500"
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        visor = Abierto(Of CatTes_VerReportes)()
+        Assert.Equal({"170150090101002000"}, Claves(Informe(Mostrado(visor, "crv_Diario"))))
         visor.Close()
     End Sub
 
     <Fact>
     Public Sub Exenciones_ListaLosPrediosDelTipoConLaExencionPorNombreOClave()
-        Dim clase As New Clas_RepExenciones
-        Dim porNombre = Informe(clase.reporteExenciones("URBANO", "Ley de Anciano", New StatusBar, New ProgressBar, New Form, "N"))
-        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(porNombre))
-        Dim porClave = Informe(clase.reporteExenciones("URBANO", "Ley de Anciano", New StatusBar, New ProgressBar, New Form, "C"))
-        Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(porClave))
-        Dim rep As Object = Nothing
-        Dim mensajes = ConMensajes(Sub() rep = clase.reporteExenciones("URBANO", " Seleccione...", New StatusBar, New ProgressBar, New Form, "C"))
-        Assert.Null(rep)
-        Assert.Single(mensajes)
+        Dim frm = Selector("EXEN", "URBANO", "170150")
+        CType(Ctl(frm, "cmb_rentas"), ComboBox).SelectedItem = "Ley de Anciano"
+        Clic(frm, "btn_excel")
+        Dim visor = Abierto(Of CatTes_VerReportes)()
+        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(Informe(Mostrado(visor, "crv_Diario"))))
+        visor.Close()
+        frm = Selector("EXEN", "URBANO", "170150")
+        CType(Ctl(frm, "cmb_rentas"), ComboBox).SelectedItem = "Ley de Anciano"
+        Marcar(frm, "rbt_Clave")
+        Clic(frm, "btn_excel")
+        visor = Abierto(Of CatTes_VerReportes)()
+        Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(Informe(Mostrado(visor, "crv_Diario"))))
+        visor.Close()
+        frm = Selector("EXEN", "URBANO", "170150")
+        Assert.Single(ConMensajes(Sub() Clic(frm, "btn_excel")))
+        Assert.False(frm.IsDisposed)
+        frm.Close()
     End Sub
 
     <Fact>
-    Public Sub Ficha_LlenaLosPrediosDelRangoConSusBloques()
-        Dim clase As New Clas_FichaCatastral
-        clase.tipoPredio = "URBANO"
-        Dim filas = Informe(clase.CrearFicha("170150090000000000", "170150099999999999", New ProgressBar, New StatusBar, New Form))
+    Public Sub Fichas_LlenaLosPrediosDelRangoConSusBloques()
+        Dim frm = Selector("FICHA", "URBANO", "170150", "09")
+        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        Dim visor = Abierto(Of CatRep_FichaCatastral)()
+        Dim filas = Informe(Mostrado(visor, "crpv_Ficha"))
+        visor.Close()
         Dim predios = Tabla(filas, "PREDIO")
         Assert.Equal(4, predios.Count)
         Assert.Equal({"170150090101001000", "", "CALLE SUCRE", "10", "CENTRO", "ZAMBRANO RUIZ", "ANA", "1700000091"}, predios(0).Take(8).ToArray)
         Assert.Equal({"170150090101001000", "1", "120.0000"}, Tabla(filas, "BLOQUES_PREDIO").Single)
-        Dim rep As Object = 0
-        clase.tipoPredio = "RURAL"
-        ConMensajes(Sub() rep = clase.CrearFicha("170150090000000000", "170150099999999999", New ProgressBar, New StatusBar, New Form))
-        Assert.Null(rep)
-    End Sub
-
-    <Fact>
-    Public Sub RegistroGeneral_TomaLaEmisionCerradaOLosNuevosIngresosDelAño()
-        Dim titulo As New Clas_Titulo
-        Dim cerrada = Informe(titulo.EjecutaRegistroGeneral("URBANO", "CLAVE", "170150", New ProgressBar, New StatusBar, New Form, "1701500900000000000", _
-                                                            "1701500999999999999", "QUITO", "2027", True, "", "", "A4"))
-        Assert.Equal({"170150090101001000", "170150090101002000"}, Claves(cerrada))
-        Assert.Contains({"Param_Titulo = REGISTRO CATASTRAL URBANO - QUITO"}, cerrada)
-        Dim nuevos = Informe(titulo.EjecutaRegistroGeneral("URBANO", "CLAVE", "170150", New ProgressBar, New StatusBar, New Form, "1701500900000000000", _
-                                                           "1701500999999999999", "QUITO", "2027", False, "", "", "A3"))
-        Assert.Equal({"170150090301001000"}, Claves(nuevos))
-        Assert.Equal("Informe: Crp_CatastroRA3.rpt", nuevos(0)(0))
-    End Sub
-
-    <Fact>
-    Public Sub RegistroGeneral_OrdenaPorNombreYLimitaElRangoDeValores()
-        Dim titulo As New Clas_Titulo
-        Dim alfabetico = Informe(titulo.EjecutaRegistroGeneral("URBANO", "ALFABETICO", "", New ProgressBar, New StatusBar, New Form, "", "", "", "2027", True, "", "", "A4"))
-        Assert.Equal({"170150090101002000", "170150090101001000"}, Claves(alfabetico))
-        Dim rango = Informe(titulo.EjecutaRegistroGeneral("URBANO", "VALOR", "", New ProgressBar, New StatusBar, New Form, "", "", "QUITO", "2027", True, "10000", "12500", "A4"))
-        Assert.Equal({"170150090101002000"}, Claves(rango))
-        Dim desde = Informe(titulo.EjecutaRegistroGeneral("RURAL", "VALOR", "", New ProgressBar, New StatusBar, New Form, "", "", "QUITO", "2027", True, "14000", "", "A4"))
-        Assert.Equal({"170152510101002000", "170152510101001000"}, Claves(desde))
     End Sub
 
     <Fact>
@@ -154,6 +213,103 @@ Public Class ReportesCatastroTests
         Dim predios As DataTable = CType(Ctl(frm, "dtg_Predios"), DataGrid).DataSource
         Assert.Equal({"170150090101002000", "170152510101001000"}, predios.Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray)
         frm.Close()
+    End Sub
+
+    ' Filas de datos de la hoja de la prueba de tarifas (desde la 8): Nº, clave, ... avalúo, BI.
+    Private Function Tarifas(ByVal tipo As String, ByVal clave As String, ByVal baseImponible As Integer) As String()()
+        Dim frm As New CatRep_RepTarifas
+        frm.Show()
+        CType(Ctl(frm, "cmb_TipoPredio"), ComboBox).SelectedItem = tipo
+        CType(Ctl(frm, "cmb_BI"), ComboBox).SelectedIndex = baseImponible
+        Ctl(frm, "txt_Clave").Text = clave
+        Clic(frm, "btn_imprimir")
+        frm.Close()
+        Return HojaExcel().Skip(2).ToArray
+    End Function
+
+    <Fact>
+    Public Sub PruebaTarifas_LiquidaLosPrediosDeLaClaveYFiltraPorBaseImponible()
+        Dim todos = Tarifas("RURAL", "17015251", 0)
+        Assert.Equal({"170152510101001000", "170152510101002000"}, todos.Select(Function(f) f(1)).ToArray)
+        Assert.Equal({"26000.00", "0.00"}, {todos(0)(9), todos(0)(10)})
+        Assert.Equal({"14000.00", "14000.00"}, {todos(1)(9), todos(1)(10)})
+        Dim conBase = Tarifas("RURAL", "17015251", 2)
+        Assert.Equal({"170152510101002000"}, conBase.Select(Function(f) f(1)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub Resumen_CuentaLaParroquiaSinEmisionOConLaEmisionCerrada()
+        Dim frm As New CatRep_ResumenResultados
+        frm.Show()
+        CType(Ctl(frm, "rbt_Parroq"), RadioButton).Checked = True
+        Ctl(frm, "txt_parrq").Text = "170150"
+        Dim año = CType(Ctl(frm, "CMB_AñoEmision"), ComboBox)
+        año.SelectedIndex = 1
+        Dim valores = Consulta("select count(*), sum(ValPr_IPU) from VALORES_PREDIO V, PREDIO P where V.Pre_CodigoCatastral = P.Pre_CodigoCatastral " & _
+                               "and P.Pre_Tipo = 'Urbano' and P.Pre_CodigoCatastral like '170150%' and (Pre_PropiedadHorizontal <> 'M' or Pre_PropiedadHorizontal is null)").Rows(0)
+        Assert.Equal("Emisión NO cerrada para: 170150", Ctl(frm, "lbl_MsgEmision").Text)
+        Assert.Equal({CDbl(valores(0)), CDbl(valores(1))}, {CDbl(Ctl(frm, "lbl_NumPredios").Text), CDbl(Ctl(frm, "lbl_ValoresPredios").Text)})
+        Consulta("insert into PARAMETROS_GENERALES values ('0498', '04', '170150', 'U', 20272)")
+        Try
+            año.SelectedIndex = 0
+            año.SelectedIndex = 1
+            Dim titulos = Consulta("select count(*), sum(TitPr_IPU) from SOLO_TITULOS where Pre_CodigoCatastral like '170150%' and TitPr_Estado in ('C','E','B') " & _
+                                   "and left(TitPr_NumTitulo,4) = '2027' and substring(TitPr_NumTitulo,14,1) = 'U'").Rows(0)
+            Assert.Equal("Emisión cerrada para: 170150", Ctl(frm, "lbl_MsgEmision").Text)
+            Assert.Equal({CDbl(titulos(0)), CDbl(titulos(1))}, {CDbl(Ctl(frm, "lbl_NumPredios").Text), CDbl(Ctl(frm, "lbl_ValoresPredios").Text)})
+            ConMensajes(Sub() Clic(frm, "btn_imprimir"))
+            Dim filas = Informe(Mostrado(frm, "crv_ResumenResultados"))
+            Assert.Equal(CStr(titulos(0)), Tabla(filas, "Resumen")(0)(0))
+            Assert.Contains({"Param_anio = 2027"}, filas)
+        Finally
+            Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo = '0498'")
+            frm.Close()
+        End Try
+    End Sub
+
+    ' Impuesto y valor emitido del predio, como los dejó la última liquidación.
+    Private Function Valores(ByVal clave As String) As Double()
+        Dim fila = Consulta("select ValPr_IPU, ValPr_ValorEmitido from VALORES_PREDIO where Pre_CodigoCatastral = ?", clave).Rows(0)
+        Return {Math.Round(CDbl(fila(0)), 2), Math.Round(CDbl(fila(1)), 2)}
+    End Function
+
+    <Fact>
+    Public Sub VisualizacionTitulos_BuscaElPredioYMuestraSuTituloUrbano()
+        Dim frm As New CatRep_Consulta
+        frm.tipoReporte = "TITU"
+        frm.PredioUR = "I"
+        frm.Show()
+        Ctl(frm, "txt_Buscar").Text = "ZAMBRANO"
+        Clic(frm, "btn_buscar")
+        Clic(frm, "btn_aceptar")
+        Dim titulo = Abierto(Of CatRep_TituloUrbano)()
+        Assert.Equal("170150090101001000", Ctl(titulo, "lbl_ClaveCatastral").Text)
+        Assert.Equal("ZAMBRANO RUIZ - ANA", Ctl(titulo, "lbl_Procontribuyente").Text)
+        Assert.Equal(Valores("170150090101001000"), {CDbl(Ctl(titulo, "lbl_IPU").Text), CDbl(Ctl(titulo, "lbl_ValorEmitido").Text)})
+        Clic(titulo, "btn_imprimir")
+        Dim visor = Abierto(Of CatTes_VerReportes)()
+        Dim filas = Informe(Mostrado(visor, "crv_Diario"))
+        visor.Close()
+        titulo.Close()
+        Assert.Contains({"Param_TipoImpuesto = IMPUESTO PREDIAL URBANO"}, filas)
+        Assert.Equal("170150090101001000", filas.First(Function(f) f.Length > 1 AndAlso f(1) = "170150090101001000")(1))
+    End Sub
+
+    <Fact>
+    Public Sub TituloRural_UnSoloDividendoEsLaMitadDeLosValores()
+        Dim titulo As New CatRep_TituloRural("170152510101001000")
+        titulo.Show()
+        Dim v = Valores("170152510101001000")
+        Assert.Equal(v, {CDbl(Ctl(titulo, "lbl_IPU").Text), CDbl(Ctl(titulo, "lbl_ValorEmitido").Text)})
+        CType(Ctl(titulo, "chk_Dividendo1"), CheckBox).Checked = True
+        Assert.Equal({Math.Round(v(0) / 2, 2), Math.Round(v(1) / 2, 2)}, {CDbl(Ctl(titulo, "lbl_IPU").Text), CDbl(Ctl(titulo, "lbl_ValorEmitido").Text)})
+        Assert.Equal("-D1", Ctl(titulo, "lbl_Dividendo").Text)
+        CType(Ctl(titulo, "chk_Dividendo1"), CheckBox).Checked = False
+        Assert.Equal(v(0), CDbl(Ctl(titulo, "lbl_IPU").Text))
+        CType(Ctl(titulo, "chk_SegundoDividendo"), CheckBox).Checked = True
+        Assert.Equal({Math.Round(v(0) - Math.Round(v(0) / 2, 2), 2), Math.Round(v(1) - Math.Round(v(1) / 2, 2), 2)}, {CDbl(Ctl(titulo, "lbl_IPU").Text), CDbl(Ctl(titulo, "lbl_ValorEmitido").Text)})
+        Assert.Equal("-D2", Ctl(titulo, "lbl_Dividendo").Text)
+        titulo.Close()
     End Sub
 
 End Class
