@@ -456,7 +456,7 @@ CREATE TABLE BLOQUES_PREDIO (
     BloPr_PorcentajeReparacion int NULL
 );
 
--- Como la reclama h07 (ficha rural); la ficha urbana la graba en propiedad horizontal.
+-- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
 CREATE TABLE ALICUOTA_PREDIO (
     Pre_CodigoCatastral varchar(18) NOT NULL,
     AliPr_TerrCom numeric(18, 4) NULL,
@@ -585,34 +585,6 @@ CREATE TABLE TIPO_OBRAS_INTER (
     TipObI_Valor numeric(18, 4) NULL
 );
 
--- Tablas de la ficha rural (h07) que estas pantallas consultan: los predios que usan una clase
--- de tierra, un uso del suelo o una plantación, y la conservación de las obras internas con la
--- que la valoración rural multiplica su valor.
-CREATE TABLE IF NOT EXISTS CONSERV_OBRAS_INTE (
-    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
-    ConObI_Descripcion varchar(100) NULL,
-    ConObI_Coeficiente numeric(18, 4) NULL
-);
-
-CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL,
-    ClaTi_Codigo varchar(10) NOT NULL,
-    UsoSuR_Codigo varchar(10) NOT NULL,
-    TerRuP_Superficie numeric(18, 4) NULL,
-    TerRuP_ValUniHect numeric(18, 4) NULL,
-    TerRuP_ValSubTotal numeric(18, 4) NULL
-);
-
-CREATE TABLE IF NOT EXISTS CULTIVOS_INVER_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL,
-    TipCu_Codigo varchar(10) NOT NULL,
-    ConCu_Tipo varchar(20) NULL,
-    CulInP_Superficie numeric(18, 4) NULL,
-    CulInP_PlantasxHa numeric(18, 4) NULL,
-    CulInP_Edad numeric(18, 4) NULL,
-    CulInP_Valor numeric(18, 4) NULL
-);
-
 -- ==== Tablas: Procesos y determinación ====
 
 -- Totales de la emisión cerrada por división política (parroquia o cantón), año y tipo 'U'/'R'.
@@ -627,16 +599,6 @@ CREATE TABLE EMISION_DIVISION_PERIODO (
     EmiDiP_ConstObsoleta numeric(18, 4) NULL,
     EmiDiP_ValorEmitido numeric(18, 4) NULL,
     EmiDiP_Tipo varchar(1) NOT NULL
-);
-
--- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
-CREATE TABLE ALICUOTA_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL PRIMARY KEY,
-    AliPr_TerrCom numeric(18, 4) NULL,
-    AliPr_TerrPriv numeric(18, 4) NULL,
-    AliPr_EdifCom numeric(18, 4) NULL,
-    AliPr_EdifPriv numeric(18, 4) NULL,
-    AliPr_General numeric(18, 4) NULL
 );
 
 -- ==== Tablas: Tesorería: cobro de títulos ====
