@@ -15,15 +15,15 @@ Public Class Bdd_Reportes
 
     ''' <summary>
     ''' Predios con su RUC/CI y nombre (columnas 0, 1 y 2) para la prueba de tarifas. La clave es
-    ''' un prefijo; "TODOS" no filtra el tipo ni el dominio ('1' público, '2' privado). No lleva
-    ''' marcas: quien la llama no agrega parámetros.
+    ''' un prefijo; "TODOS" no filtra el tipo ni el dominio ('1' público, '2' privado). Marcas: la
+    ''' clave seguida de %, y el tipo y el dominio cuando filtran.
     ''' </summary>
     Public Function sp_PrediosNJ(ByVal clave As String, ByVal tipo As String, ByVal dominio As String) As String
         sentencia = New StringBuilder(String.Empty)
         sentencia.Append(" select Pre_CodigoCatastral, RUC_CI, Nombre from VISTA_PREDIOS_N_J ")
-        sentencia.Append(" where Pre_CodigoCatastral like '" & Replace(clave, "'", "''") & "%' ")
-        If tipo <> "TODOS" Then sentencia.Append(" and pre_tipo = '" & Replace(tipo, "'", "''") & "' ")
-        If dominio <> "TODOS" Then sentencia.Append(" and pre_dominio = '" & Replace(dominio, "'", "''") & "' ")
+        sentencia.Append(" where Pre_CodigoCatastral like ? ")
+        If tipo <> "TODOS" Then sentencia.Append(" and pre_tipo = ? ")
+        If dominio <> "TODOS" Then sentencia.Append(" and pre_dominio = ? ")
         sentencia.Append(" order by Pre_CodigoCatastral ")
         Return sentencia.ToString
     End Function

@@ -46,6 +46,9 @@ Public Class CatRep_RepTarifas
             con.TipoBDD = Nombrebdd
             con.DataSource = servidor
             con.LimpiarParametro()
+            con.agregaParametro("@clave", OleDb.OleDbType.VarChar, CLAVE & "%")
+            If TipoPredio <> "TODOS" Then con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, TipoPredio)
+            If dominio <> "TODOS" Then con.agregaParametro("@dominio", OleDb.OleDbType.VarChar, dominio)
             pgb_Valorando.Minimum = 0
             dt_PrediosNJ = con.EjecutaDataTable(re.sp_PrediosNJ(CLAVE, TipoPredio, dominio))
             ' The bar counts three passes over the records: one step per record in Emitir, one per

@@ -430,52 +430,6 @@ Public Class Clas_Titulo
     End Function
 #End Region
 
-<<<<<<< HEAD
-#Region " Registro catastral general "
-    ''' <summary>
-    ''' Registro catastral de los títulos del año y tipo ("URBANO" o "RURAL"): los de la emisión
-    ''' cerrada o los nuevos ingresos, de la parroquia entre las claves desde y hasta, o de todo el
-    ''' cantón si codParroquia está vacío; con valorDesde o valorHasta, solo los de avalúo en ese
-    ''' rango. orden: "ALFABETICO", "CLAVE" o "VALOR". Formato "A3" usa Crp_CatastroRA3, con los
-    ''' nombres de los valores adicionales; otro, Crp_CatastroR.
-    ''' </summary>
-    Public Function EjecutaRegistroGeneral(ByVal tipo As String, ByVal orden As String, ByVal codParroquia As String, ByVal pgb As ProgressBar, ByVal stb As StatusBar, _
-                                           ByVal frm As Form, ByVal desde As String, ByVal hasta As String, ByVal nombre As String, ByVal año As String, _
-                                           ByVal emisionCerrada As Boolean, ByVal valorDesde As String, ByVal valorHasta As String, ByVal formato As String) As ReportDocument
-        Dim con As ado = Conexion()
-        Dim rep As ReportDocument
-        stb.Text = "Consultando títulos..."
-        frm.Refresh()
-        con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, Left(tipo.ToUpper, 1))
-        con.agregaParametro("@año", OleDb.OleDbType.VarChar, año)
-        If codParroquia <> "" Then
-            con.agregaParametro("@desde", OleDb.OleDbType.VarChar, desde)
-            con.agregaParametro("@hasta", OleDb.OleDbType.VarChar, hasta)
-        End If
-        If valorDesde <> "" Then con.agregaParametro("@valorDesde", OleDb.OleDbType.Double, valorDesde)
-        If valorHasta <> "" Then con.agregaParametro("@valorHasta", OleDb.OleDbType.Double, valorHasta)
-        Dim dt As DataTable = con.EjecutaDataTable(New Bdd_Reportes().sp_RegistroGeneral(emisionCerrada, codParroquia <> "", valorDesde, valorHasta, orden))
-        dt.TableName = "Registro"
-        If formato = "A3" Then
-            rep = New Crp_CatastroRA3
-            CargaParam(tipo)
-            rep.SetParameterValue("param_valor1", valor1)
-            rep.SetParameterValue("param_valor2", valor2)
-        Else
-            rep = New Crp_CatastroR
-        End If
-        rep.SetDataSource(dt)
-        rep.SetParameterValue("Param_Municipio", NombreMunicipio)
-        rep.SetParameterValue("Param_Año", año)
-        rep.SetParameterValue("Param_Titulo", If(orden = "VALOR", "VALORES PREDIALES ", "REGISTRO CATASTRAL ") & tipo.ToUpper & " - " & If(codParroquia = "", "TODAS LAS PARROQUIAS", nombre.ToUpper) & _
-                              If(emisionCerrada, "", " (NUEVOS INGRESOS)"))
-        stb.Text = dt.Rows.Count & " títulos"
-        Return rep
-    End Function
-#End Region
-
-=======
->>>>>>> h14
 #Region " Reportes diarios y de bajas "
 
     ''' <summary>
@@ -580,9 +534,8 @@ Public Class Clas_Titulo
         ds.Tables.Add(dt)
         ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioCartera(tipo, "DIA", DP, usuario), "Cartera " & tipo, "C", hoy.Day, hoy.Month, hoy.Year, letra))
     End Sub
+#End Region
 
-<<<<<<< HEAD
-=======
 #Region " Registro catastral general "
     ''' <summary>
     ''' Registro catastral de los títulos del año y tipo ("URBANO" o "RURAL"): los de la emisión
@@ -624,7 +577,6 @@ Public Class Clas_Titulo
         stb.Text = dt.Rows.Count & " títulos"
         Return rep
     End Function
->>>>>>> h14
 #End Region
 
 End Class
