@@ -629,21 +629,23 @@ CREATE TABLE PARTE_DIARIO (
 -- Vistas que el código lee por nombre (después de las tablas y de SOLO_TITULOS).
 
 -- Propietario de cada predio: 'N' ciudadano, 'J' institución, 'PD' las dos claves en ceros.
+-- El tipo va con CAST: un literal de la vista compararía mal ('Illegal mix of collations') con uno
+-- de la conexión, que tiene otra intercalación (Propietario <> 'X' en Bdd_Determinacion).
 CREATE VIEW VISTA_PREDIOS_N_J AS
 SELECT Pr.Pre_CodigoCatastral, C.Ciu_Cedula AS RUC_CI, CONCAT(C.Ciu_Apellidos, ' - ', C.Ciu_Nombres) AS Nombre,
-       Pr.Pre_Tipo AS pre_tipo, Pr.Pre_Dominio AS pre_dominio, P.Pro_DireccionDomicilio, 'N' AS Propietario
+       Pr.Pre_Tipo AS pre_tipo, Pr.Pre_Dominio AS pre_dominio, P.Pro_DireccionDomicilio, CAST('N' AS CHAR(2)) AS Propietario
 FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr
 WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula
   AND C.Ciu_Cedula <> '0000000000'
 UNION
 SELECT Pr.Pre_CodigoCatastral, Pr.Pro_RucPropietario AS RUC_CI, CONCAT(T.TipOr_Descripcion, ' - ', I.Ins_Nombre) AS Nombre,
-       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, 'J'
+       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, CAST('J' AS CHAR(2))
 FROM INSTITUCION I, PROPIETARIO P, TIPO_ORGANIZACION T, PREDIO Pr
 WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ins_Ruc = I.Ins_Ruc
   AND T.TipOr_Codigo = I.TipOr_Codigo AND Pr.Pro_RucPropietario <> '0000000000000'
 UNION
 SELECT Pr.Pre_CodigoCatastral, C.Ciu_Cedula, CONCAT(C.Ciu_Apellidos, ' - ', C.Ciu_Nombres),
-       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, 'PD'
+       Pr.Pre_Tipo, Pr.Pre_Dominio, P.Pro_DireccionDomicilio, CAST('PD' AS CHAR(2))
 FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr
 WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula
   AND Pr.Pro_RucPropietario = '0000000000000' AND Pr.Ciu_Cedula = '0000000000';

@@ -22,6 +22,10 @@ Partial Class CatDet_ProcesoEmitir
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Public WithEvents btn_emitir As System.Windows.Forms.Button
     Public WithEvents btn_salir As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbt_Todas As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt_Parroq As System.Windows.Forms.RadioButton
+    Friend WithEvents Uc_DivPo As SisCatastro.Uc_DivPolitica
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
 
@@ -40,6 +44,11 @@ Partial Class CatDet_ProcesoEmitir
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.btn_emitir = New System.Windows.Forms.Button()
         Me.btn_salir = New System.Windows.Forms.Button()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.rbt_Todas = New System.Windows.Forms.RadioButton()
+        Me.rbt_Parroq = New System.Windows.Forms.RadioButton()
+        Me.Uc_DivPo = New SisCatastro.Uc_DivPolitica()
+        Me.GroupBox3.SuspendLayout()
         CType(Me.StatusBarPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -89,9 +98,53 @@ Partial Class CatDet_ProcesoEmitir
         Me.cmb_anio.Size = New System.Drawing.Size(72, 24)
         Me.cmb_anio.TabIndex = 3
         '
+        'GroupBox3
+        '
+        Me.GroupBox3.BackColor = System.Drawing.Color.Transparent
+        Me.GroupBox3.Controls.Add(Me.rbt_Todas)
+        Me.GroupBox3.Controls.Add(Me.rbt_Parroq)
+        Me.GroupBox3.Controls.Add(Me.Uc_DivPo)
+        Me.GroupBox3.Font = New System.Drawing.Font("Verdana", 8.0!)
+        Me.GroupBox3.Location = New System.Drawing.Point(8, 92)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(440, 104)
+        Me.GroupBox3.TabIndex = 4
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "CODIGO LOCAL"
+        '
+        'rbt_Todas
+        '
+        Me.rbt_Todas.Checked = True
+        Me.rbt_Todas.Font = New System.Drawing.Font("Verdana", 8.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rbt_Todas.ForeColor = System.Drawing.Color.FromArgb(CType(CType(22, Byte), Integer), CType(CType(22, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.rbt_Todas.Location = New System.Drawing.Point(46, 10)
+        Me.rbt_Todas.Name = "rbt_Todas"
+        Me.rbt_Todas.Size = New System.Drawing.Size(160, 24)
+        Me.rbt_Todas.TabIndex = 0
+        Me.rbt_Todas.TabStop = True
+        Me.rbt_Todas.Text = "Todas las Parroquias"
+        '
+        'rbt_Parroq
+        '
+        Me.rbt_Parroq.Font = New System.Drawing.Font("Verdana", 8.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rbt_Parroq.ForeColor = System.Drawing.Color.FromArgb(CType(CType(22, Byte), Integer), CType(CType(22, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.rbt_Parroq.Location = New System.Drawing.Point(272, 10)
+        Me.rbt_Parroq.Name = "rbt_Parroq"
+        Me.rbt_Parroq.Size = New System.Drawing.Size(144, 24)
+        Me.rbt_Parroq.TabIndex = 1
+        Me.rbt_Parroq.Text = "Por Parroquia"
+        '
+        'Uc_DivPo
+        '
+        Me.Uc_DivPo.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.Uc_DivPo.Location = New System.Drawing.Point(54, 21)
+        Me.Uc_DivPo.Name = "Uc_DivPo"
+        Me.Uc_DivPo.Size = New System.Drawing.Size(330, 80)
+        Me.Uc_DivPo.TabIndex = 2
+        '
         'pgb_Valorando
         '
-        Me.pgb_Valorando.Location = New System.Drawing.Point(8, 92)
+        Me.pgb_Valorando.Location = New System.Drawing.Point(8, 204)
         Me.pgb_Valorando.Name = "pgb_Valorando"
         Me.pgb_Valorando.Size = New System.Drawing.Size(440, 16)
         Me.pgb_Valorando.TabIndex = 5
@@ -101,7 +154,7 @@ Partial Class CatDet_ProcesoEmitir
         Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox1.Controls.Add(Me.btn_emitir)
         Me.GroupBox1.Controls.Add(Me.btn_salir)
-        Me.GroupBox1.Location = New System.Drawing.Point(8, 108)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 220)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(440, 59)
         Me.GroupBox1.TabIndex = 6
@@ -131,7 +184,7 @@ Partial Class CatDet_ProcesoEmitir
         'stb_Cantidad
         '
         Me.stb_Cantidad.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.stb_Cantidad.Location = New System.Drawing.Point(0, 172)
+        Me.stb_Cantidad.Location = New System.Drawing.Point(0, 284)
         Me.stb_Cantidad.Name = "stb_Cantidad"
         Me.stb_Cantidad.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.StatusBarPanel1})
         Me.stb_Cantidad.ShowPanels = True
@@ -147,11 +200,12 @@ Partial Class CatDet_ProcesoEmitir
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(181, Byte), Integer), CType(CType(203, Byte), Integer), CType(CType(217, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(456, 196)
+        Me.ClientSize = New System.Drawing.Size(456, 308)
         Me.Controls.Add(Me.lbl_Titulo)
         Me.Controls.Add(Me.lbl_TipoPredio)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.cmb_anio)
+        Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.pgb_Valorando)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.stb_Cantidad)
@@ -161,6 +215,7 @@ Partial Class CatDet_ProcesoEmitir
         Me.Text = "Emitir Títulos - SIC"
         CType(Me.StatusBarPanel1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

@@ -62,7 +62,8 @@ Public Class Clas_Determinacion
     End Function
 
     Private Shared Function Redondear(ByVal valor As Double) As Double
-        Return Math.Round(valor, 2, MidpointRounding.AwayFromZero)
+        ' En decimal: 1,005 en double es 1,00499...
+        Return CDbl(Math.Round(CDec(valor), 2, MidpointRounding.AwayFromZero))
     End Function
 
     Private Shared Function Marca(ByVal fila As DataRow, ByVal columna As String) As Boolean
@@ -301,20 +302,22 @@ Public Class Clas_Determinacion
     End Function
 
     ''' <summary>
-    ''' Emite un título por predio del tipo para el año, con los valores liquidados en ese momento.
+    ''' Emite un título por predio del tipo cuya clave empieza con codigo ("" todo el cantón) para el
+    ''' año, con los valores liquidados en ese momento.
     ''' Un título ya emitido ('E') se actualiza; uno cobrado o dado de baja queda. No emite con la
-    ''' emisión del cantón cerrada, ni en las parroquias cerradas.
+    ''' emisión del cantón cerrada, ni en las parroquias cerradas. Número: año, secuencia del año y
+    ''' del tipo, y tipo, como 2026-000001-PU (la letra 14 es U o R).
     ''' </summary>
-    Public Function EmitirTitulos(ByVal stb As StatusBar, ByVal pgb As ProgressBar, ByVal año As String) As Boolean
+    Public Function EmitirTitulos(ByVal stb As StatusBar, ByVal pgb As ProgressBar, ByVal codigo As String, ByVal año As String) As Boolean
         Dim dtEmitidos, dtPropietarios, dt As DataTable
         Dim sufijo As String
         Dim numero As Long = 1
-        If Cerrada("", año) Then
+        If Cerrada(codigo, año) Then
             MsgBox("La emisión " & año & " está cerrada", MsgBoxStyle.Information)
             Return False
         End If
-        If Not CargarDTs1("", año) Then Return False
-        sufijo = If(Urbano, "IPU", "IPR")
+        If Not CargarDTs1(codigo, año) Then Return False
+        sufijo = If(Urbano, "-PU", "-PR")
         con.LimpiarParametro()
         dt = con.EjecutaDataTable(Objsp.sp_generaClave(sufijo, año))
         If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)(0)) Then numero = CLng(dt.Rows(0)(0))
