@@ -4,7 +4,12 @@ Public Class Bdd_PropiedadHorizontal
         Dim sentencia As New Text.StringBuilder(String.Empty)
         sentencia.Append(" select C.codigo, N.Nombre ")
         sentencia.Append(" from ")
-        sentencia.Append(" (select  distinct  left(Pre_Codigocatastral,15) + '000' as [codigo]")
+        ' MariaDB no une textos con +.
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" (select  distinct  concat(left(Pre_Codigocatastral,15), '000') as [codigo]")
+        Else
+            sentencia.Append(" (select  distinct  left(Pre_Codigocatastral,15) + '000' as [codigo]")
+        End If
         sentencia.Append(" from PREDIO ")
         sentencia.Append(" where  right(Pre_Codigocatastral,3) <> '000' ")
         sentencia.Append(" and Pre_PropiedadHorizontal = '" + Replace(tipoPH, "'", "''") + "' ")
@@ -19,7 +24,12 @@ Public Class Bdd_PropiedadHorizontal
         Dim sentencia As New Text.StringBuilder(String.Empty)
         sentencia.Append(" select C.codigo, N.Nombre ")
         sentencia.Append(" from ")
-        sentencia.Append(" (select  distinct  left(Pre_Codigocatastral,15) + '000' as [codigo]")
+        ' MariaDB no une textos con +.
+        If Nombrebdd = "MySQL" Then
+            sentencia.Append(" (select  distinct  concat(left(Pre_Codigocatastral,15), '000') as [codigo]")
+        Else
+            sentencia.Append(" (select  distinct  left(Pre_Codigocatastral,15) + '000' as [codigo]")
+        End If
         sentencia.Append(" from PREDIO ")
         sentencia.Append(" where  right(Pre_Codigocatastral,3) <> '000' ")
         sentencia.Append(" and Pre_Tipo = ?) as C, ")
