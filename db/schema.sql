@@ -456,6 +456,16 @@ CREATE TABLE BLOQUES_PREDIO (
     BloPr_PorcentajeReparacion int NULL
 );
 
+-- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
+CREATE TABLE ALICUOTA_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    AliPr_TerrCom numeric(18, 4) NULL,
+    AliPr_TerrPriv numeric(18, 4) NULL,
+    AliPr_EdifCom numeric(18, 4) NULL,
+    AliPr_EdifPriv numeric(18, 4) NULL,
+    AliPr_General numeric(18, 4) NULL
+);
+
 CREATE TABLE DESC_INVERSIONES_PREDIO (
     Pre_CodigoCatastral varchar(18) NOT NULL,
     DesEd_Codigo varchar(10) NOT NULL,
@@ -492,6 +502,40 @@ CREATE TABLE DEPRECIACION (
 );
 
 -- ==== Tablas: Ficha rural ====
+
+-- Lotes de terreno rural por clase de tierra y uso, con su valor por hectárea y subtotal.
+CREATE TABLE TERRENO_RURAL_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ClaTi_Codigo varchar(10) NOT NULL,
+    UsoSuR_Codigo varchar(10) NOT NULL,
+    TerRuP_Superficie numeric(18, 4) NULL,
+    TerRuP_ValUniHect numeric(18, 4) NULL,
+    TerRuP_ValSubTotal numeric(18, 4) NULL
+);
+
+-- Cultivos y forestales del predio; ConCu_Tipo es el estado (Crecimiento, Producción, ...).
+CREATE TABLE CULTIVOS_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    TipCu_Codigo varchar(10) NOT NULL,
+    ConCu_Tipo varchar(20) NULL,
+    CulInP_Superficie numeric(18, 4) NULL,
+    CulInP_PlantasxHa numeric(18, 4) NULL,
+    CulInP_Edad numeric(18, 4) NULL,
+    CulInP_Valor numeric(18, 4) NULL
+);
+
+CREATE TABLE CONSERV_OBRAS_INTE (
+    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
+    ConObI_Descripcion varchar(100) NULL,
+    ConObI_Coeficiente numeric(18, 4) NULL
+);
+
+CREATE TABLE OBRAS_INT_INVER_PREDIO (
+    Pre_CodigoCatastral varchar(18) NOT NULL,
+    ConObI_Codigo varchar(10) NULL,
+    TipObI_Codigo varchar(10) NOT NULL,
+    ObInIP_Valor numeric(18, 4) NULL
+);
 
 -- ==== Tablas: Configuración y utilitarios ====
 
@@ -541,34 +585,6 @@ CREATE TABLE TIPO_OBRAS_INTER (
     TipObI_Valor numeric(18, 4) NULL
 );
 
--- Tablas de la ficha rural (h07) que estas pantallas consultan: los predios que usan una clase
--- de tierra, un uso del suelo o una plantación, y la conservación de las obras internas con la
--- que la valoración rural multiplica su valor.
-CREATE TABLE IF NOT EXISTS CONSERV_OBRAS_INTE (
-    ConObI_Codigo varchar(10) NOT NULL PRIMARY KEY,
-    ConObI_Descripcion varchar(100) NULL,
-    ConObI_Coeficiente numeric(18, 4) NULL
-);
-
-CREATE TABLE IF NOT EXISTS TERRENO_RURAL_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL,
-    ClaTi_Codigo varchar(10) NOT NULL,
-    UsoSuR_Codigo varchar(10) NOT NULL,
-    TerRuP_Superficie numeric(18, 4) NULL,
-    TerRuP_ValUniHect numeric(18, 4) NULL,
-    TerRuP_ValSubTotal numeric(18, 4) NULL
-);
-
-CREATE TABLE IF NOT EXISTS CULTIVOS_INVER_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL,
-    TipCu_Codigo varchar(10) NOT NULL,
-    ConCu_Tipo varchar(20) NULL,
-    CulInP_Superficie numeric(18, 4) NULL,
-    CulInP_PlantasxHa numeric(18, 4) NULL,
-    CulInP_Edad numeric(18, 4) NULL,
-    CulInP_Valor numeric(18, 4) NULL
-);
-
 -- ==== Tablas: Procesos y determinación ====
 
 -- Totales de la emisión cerrada por división política (parroquia o cantón), año y tipo 'U'/'R'.
@@ -583,16 +599,6 @@ CREATE TABLE EMISION_DIVISION_PERIODO (
     EmiDiP_ConstObsoleta numeric(18, 4) NULL,
     EmiDiP_ValorEmitido numeric(18, 4) NULL,
     EmiDiP_Tipo varchar(1) NOT NULL
-);
-
--- Alícuotas (porcentajes) de cada unidad de una propiedad horizontal o división.
-CREATE TABLE ALICUOTA_PREDIO (
-    Pre_CodigoCatastral varchar(18) NOT NULL PRIMARY KEY,
-    AliPr_TerrCom numeric(18, 4) NULL,
-    AliPr_TerrPriv numeric(18, 4) NULL,
-    AliPr_EdifCom numeric(18, 4) NULL,
-    AliPr_EdifPriv numeric(18, 4) NULL,
-    AliPr_General numeric(18, 4) NULL
 );
 
 -- ==== Tablas: Tesorería: cobro de títulos ====
@@ -721,9 +727,9 @@ SELECT G.*,
        (SELECT MAX(D.DesTe_Descripcion) FROM DESC_TERRENO_PREDIO DP JOIN DESC_TERRENO D ON D.DesTe_Codigo = DP.DesTe_Codigo
          WHERE DP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND D.DesTe_CodigoPadre = '12') AS DREN,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS VIAS,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS VIAS,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
-         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '07') AS RIEGO,
+         WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '06') AS RIEGO,
        (SELECT MAX(I.InfSe_Descripcion) FROM INFRA_SERV_PREDIO IP JOIN INFRA_SERV I ON I.InfSe_Codigo = IP.InfSe_Codigo
          WHERE IP.Pre_CodigoCatastral = G.Pre_CodigoCatastral AND I.InfSe_CodigoPadre = '11') AS POBL
 FROM VISTA_PREDIO_GENERAL G;
