@@ -207,6 +207,19 @@ Partial Public Class Bdd_Tesoreria
     End Property
 
     ''' <summary>
+    ''' Cambia el valor de un parámetro general (la duración de un impuesto): el valor, luego el
+    ''' código.
+    ''' </summary>
+    Public ReadOnly Property sp_ActualizaImpuesto() As String
+        Get
+            sentencia = New StringBuilder(String.Empty)
+            sentencia.Append(" update PARAMETROS_GENERALES set CoeDeE_Valor = ? ")
+            sentencia.Append(" where CoeDeE_Codigo = ? ")
+            Return sentencia.ToString
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Avalúo e impuesto del título vigente de un predio (un parámetro, la clave catastral), en el
     ''' orden que lee el certificado: 1 terreno, 2 edificación, 3 y 5 otras inversiones, 4 valor
     ''' comercial, 6 cultivos, 7 número de título, 8 tasa administrativa, 9 impuesto, 10 solar no
