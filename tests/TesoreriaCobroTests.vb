@@ -226,4 +226,12 @@ Public Class TesoreriaCobroTests
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub CertificadoAvaluo_MuestraElAvaluoYElImpuestoDelTitulo()
+        Dim frm As New CatDet_TituloAvaluo("170150019900100100")
+        frm.Show()
+        Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
+        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
+    End Sub
+
 End Class
