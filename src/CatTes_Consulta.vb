@@ -2,10 +2,11 @@ Imports ManipulaDatos
 
 ''' <summary>
 ''' Busca los títulos por clave catastral, contribuyente o RUC/CI y abre el trabajo de tesorería
-''' que pide tipoReporte: "TITU" el cobro (la pantalla del título del predio), "BAJA" la baja,
-''' "DESMARCA" desmarca un título cobrado, "COPIA" y "COPIABAJA" la copia de un título cobrado o
-''' dado de baja, "NOMBRES" corrige el contribuyente de sus títulos. PredioUR "U" o "R" limita la
-''' búsqueda a los títulos urbanos o rurales.
+''' que pide tipoReporte: "TITU" el cobro (la pantalla del título del predio, o la del
+''' contribuyente si se lo buscó por nombre o RUC/CI), "BAJA" la baja, "DESMARCA" desmarca un
+''' título cobrado, "COPIA" y "COPIABAJA" la copia de un título cobrado o dado de baja, "NOMBRES"
+''' corrige el contribuyente de sus títulos. PredioUR "U" o "R" limita la búsqueda a los títulos
+''' urbanos o rurales.
 ''' </summary>
 Public Class CatTes_Consulta
     Public tipoReporte As String = "TITU"
@@ -92,7 +93,9 @@ Public Class CatTes_Consulta
         Try
             Select Case tipoReporte
                 Case "TITU"
-                    If titulo.EndsWith("R") Then
+                    If Not rbt_Clave.Checked Then
+                        frm = New CatTes_CobroTitulos(DatoNulo(fila("Nombre")), DatoNulo(fila("RUC_CI")), If(rbt_Nombre.Checked, 1, 2), TipoPropietario(DatoNulo(fila("RUC_CI"))), clave)
+                    ElseIf titulo.EndsWith("R") Then
                         frm = New CatTes_TituloRural(clave)
                     Else
                         frm = New CatTes_TituloUrbano(clave)

@@ -132,21 +132,41 @@ Public Class TesoreriaCobroTests
         Assert.Equal("C", Titulo("2026-990004-PU")("TitPr_Estado"))
     End Sub
 
+    ' Elige la fila de la grilla como el usuario (clic en ella).
+    Private Sub Elegir(ByVal frm As Form, ByVal grilla As String, ByVal fila As Integer)
+        CType(Ctl(frm, grilla), DataGrid).CurrentRowIndex = fila
+        Pulsar(frm, grilla)
+    End Sub
+
     <Fact>
-    Public Sub IntMora_UnaTasaNuevaEntraEnElInteres()
+    Public Sub IntMora_LaTasaNuevaEntraEnElInteresDeLaCarteraCobrada()
         Responder(Sub()
-                      Dim frm As New CatTes_IntMora
-                      frm.Show()
-                      Ctl(frm, "txt_Año").Text = "2025"
-                      Ctl(frm, "txt_Valor").Text = "2"
-                      Pulsar(frm, "btn_grabar")
-                      frm.Close()
-                  End Sub, DialogResult.OK)
-        Assert.Equal(2, CDbl(Consulta("select IntMo_Valor from INTERES_MORA where IntMo_Año = '2025' and IntMo_Mes = '00'").Rows(0)(0)))
-        ' Un título de 2024 paga 12 meses de 2025 al 2 % y los meses de 2026 al 1 % sembrado.
-        Dim titulo As New Clas_Titulo
-        titulo.CalcularDescRec(100, 115, "URBANO", Now.Date, "2024")
-        Assert.Equal(Math.Round(115 * (12 * 2 + Now.Month * 1) / 100, 2), titulo._interes, 2)
+                      Dim tasas As New CatTes_IntMora
+                      tasas.Show()
+                      Ctl(tasas, "txt_Año").Text = "2026"
+                      Ctl(tasas, "txt_Valor").Text = "2"
+                      Pulsar(tasas, "btn_grabar")
+                      tasas.Close()
+                      Dim consulta As New CatTes_Consulta
+                      consulta.Show()
+                      CType(Ctl(consulta, "rbt_Cedula"), RadioButton).Checked = True
+                      Ctl(consulta, "txt_Buscar").Text = "1799999991"
+                      Pulsar(consulta, "btn_Buscar")
+                      Pulsar(consulta, "btn_Aceptar")
+                      Dim cobro = Abierto(Of CatTes_CobroTitulos)()
+                      CType(Ctl(cobro, "cmb_TipoPredio"), ComboBox).SelectedItem = "Urbano"
+                      Elegir(cobro, "dtg_OtrasProp", 0)
+                      Elegir(cobro, "dtg_Cartera", 0)
+                      Pulsar(cobro, "btn_Crear")
+                      Pulsar(cobro, "btn_imprimir")
+                  End Sub, DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+        Dim interes = Math.Round(115 * 2 * Now.Month / 100, 2)
+        Dim cartera = Consulta("select * from CARTERA_VENCIDA where CarVe_NumTitulo = '2025-990001-PU'").Rows(0)
+        Assert.Equal("C", cartera("CarVe_Estado"))
+        Assert.Equal(interes, CDbl(cartera("CarVe_Interes")), 2)
+        Assert.Equal(115 + interes, CDbl(cartera("CarVe_ValorTCobrado")), 2)
+        Assert.Equal("C", Titulo("2026-990001-PU")("TitPr_Estado"))
+        Assert.Equal("E", Titulo("2026-990002-PU")("TitPr_Estado"))
     End Sub
 
     <Fact>
