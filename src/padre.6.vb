@@ -570,6 +570,46 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
+    Private Sub mnu_RBajaTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RBajaTitulo.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "BAJA", "R")
+    End Sub
+    Private Sub mnu_RepTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RepTitulo.Click
+        AbrirConsultaTitulos(New CatTes_Consulta, "TITU", "U")
+    End Sub
+    Private Sub mnu_RTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RTitulo.Click
+        AbrirConsultaTitulos(New CatTes_Consulta, "TITU", "R")
+    End Sub
+    Private Sub mnu_UDesmarcar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UDesmarcar.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "DESMARCA", "U")
+    End Sub
+    Private Sub mnu_RDesmarcar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RDesmarcar.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "DESMARCA", "R")
+    End Sub
+    Private Sub mnu_CopiaBaja_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_CopiaBaja.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "COPIABAJA", "")
+    End Sub
+    Private Sub mnu_UImpresion_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UImpresion.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "COPIA", "U")
+    End Sub
+    Private Sub mnu_RImpresion_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RImpresion.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "COPIA", "R")
+    End Sub
+    Private Sub mnu_NombresCartera_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_NombresCartera.Click
+        AbrirConsultaTitulos(New CatTes_ConsultaUnica, "NOMBRES", "")
+    End Sub
+    ''' <summary>
+    ''' Opens the treasury title query for one job, configured before Show as in mnu_BajaTitulo.
+    ''' </summary>
+    Private Sub AbrirConsultaTitulos(ByVal frmCr As CatTes_Consulta, ByVal tipoReporte As String, ByVal PredioUR As String)
+        Try
+            frmCr.MdiParent = Me
+            frmCr.tipoReporte = tipoReporte
+            frmCr.PredioUR = PredioUR
+            frmCr.WindowState = FormWindowState.Maximized
+            frmCr.Show()
+        Catch ex2 As Exception
+        End Try
+    End Sub
     Private Sub mnu_estadotitulos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_estadotitulos.Click, mnu_estadotitulosTeso.Click
         Try
             Dim frmEstado As New CatTes_EstadoTitulos

@@ -57,8 +57,8 @@ Public Class TesoreriaCobroTests
         Dim esperado As New Clas_Titulo
         esperado.CalcularDescRec(100, 115, "URBANO", Now.Date, "")
         Responder(Sub()
-                      Dim frm As New CatTes_TituloUrbano("170150019900100100")
-                      frm.Show()
+                      Consultar("TITU", "170150019900100100", New CatTes_Consulta)
+                      Dim frm = Abierto(Of CatTes_TituloUrbano)()
                       Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
                       Pulsar(frm, "btn_imprimir")
                       Pulsar(Abierto(Of CatTes_Titulo)(), "btn_imprimir")
@@ -71,9 +71,9 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
-    ' Abre la consulta como el menú, busca la clave y acepta el título encontrado.
-    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String) As CatTes_ConsultaUnica
-        Dim frm As New CatTes_ConsultaUnica
+    ' Abre la consulta como el menú (padre.6), busca la clave y acepta el título encontrado.
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing) As CatTes_Consulta
+        If frm Is Nothing Then frm = New CatTes_ConsultaUnica
         frm.tipoReporte = tipoReporte
         frm.PredioUR = "U"
         frm.Show()
