@@ -97,7 +97,7 @@ Partial Public Class CatTes_SeleccionTitulo
         p = New Point(e.X, e.Y)
     End Sub
 
-    Private Sub CatTes_SeleccionTitulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CatTes_SeleccionTitulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' From May to December the screen starts on annual payment, and from January to April
             ' on instalments.
@@ -129,16 +129,16 @@ Partial Public Class CatTes_SeleccionTitulo
 
     End Sub
 
-    Private Sub btn_salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_salir.Click
         Me.Close()
     End Sub
 
 
-    Private Sub tmr_Hora_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmr_Hora_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr_Hora.Tick
         lbl_Hora.Text = Format(CDate(Date.Now.TimeOfDay.ToString), "H:mm:ss")
     End Sub
 
-    Private Sub btn_imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_imprimir.Click
         Dim nombre_imp As String = ""
         Dim psj As String
 

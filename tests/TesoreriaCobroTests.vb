@@ -254,4 +254,18 @@ Public Class TesoreriaCobroTests
         Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
     End Sub
 
+    <Fact>
+    Public Sub SeleccionTitulo_CobraElTituloDelPredioConSuRecargo()
+        Dim esperado As New Clas_Titulo
+        esperado.CalcularDescRec(60, 71, "URBANO", Now.Date, "")
+        Responder(Sub()
+                      Dim frm As New CatTes_SeleccionTitulo("170150019900100200")
+                      frm.Show()
+                      Pulsar(frm, "btn_imprimir")
+                  End Sub, DialogResult.Yes, DialogResult.OK)
+        Dim fila = Titulo("2026-990002-PU")
+        Assert.Equal("C", fila("TitPr_Estado"))
+        Assert.Equal(Math.Round(71 - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+    End Sub
+
 End Class
