@@ -70,6 +70,8 @@ Partial Public Class Bdd_Tesoreria
                 ' upper-cased, so any casing of "Access" takes the first form.
                 If Nombrebdd.ToUpper = "ACCESS" Then
                     sentencia.Append(" , (Titpr_tipo & st.Pre_CodigoCatastral) as parq ")
+                ElseIf Nombrebdd = "MySQL" Then
+                    sentencia.Append(" , concat(Titpr_tipo, st.Pre_CodigoCatastral) as parq ")
                 Else
                     sentencia.Append(" , (Titpr_tipo + st.Pre_CodigoCatastral) as parq ")
                 End If
@@ -102,6 +104,8 @@ Partial Public Class Bdd_Tesoreria
                 sentencia.Append(" TitPr_ValorTCobrado, TitPr_FechaRecaudacion, TitPr_Estado, TitPr_TituloGral, Titpr_tipo AS tipoPredio, left(TitPr_NumTitulo,4) as Año, Titpr_valor1 as valor1, Titpr_valor2  as valor2")
                 If Nombrebdd.ToUpper = "ACCESS" Then
                     sentencia.Append(" , (Titpr_tipo & st.Pre_CodigoCatastral) as parq ")
+                ElseIf Nombrebdd = "MySQL" Then
+                    sentencia.Append(" , concat(Titpr_tipo, st.Pre_CodigoCatastral) as parq ")
                 Else
                     sentencia.Append(" , (Titpr_tipo + st.Pre_CodigoCatastral) as parq ")
                 End If
@@ -131,6 +135,8 @@ Partial Public Class Bdd_Tesoreria
                 sentencia.Append(" TitPr_ValorTCobrado, TitPr_FechaRecaudacion, TitPr_Estado, TitPr_TituloGral, Titpr_tipo AS tipoPredio, left(TitPr_NumTitulo,4) as Año, Titpr_valor1  as valor1, Titpr_valor2 as valor2 ")
                 If Nombrebdd.ToUpper = "ACCESS" Then
                     sentencia.Append(" , (Titpr_tipo & st.Pre_CodigoCatastral) as parq ")
+                ElseIf Nombrebdd = "MySQL" Then
+                    sentencia.Append(" , concat(Titpr_tipo, st.Pre_CodigoCatastral) as parq ")
                 Else
                     sentencia.Append(" , (Titpr_tipo + st.Pre_CodigoCatastral) as parq ")
                 End If
@@ -164,6 +170,8 @@ Partial Public Class Bdd_Tesoreria
                     ' Here parq is prefixed with the last character of the title number rather
                     ' than Titpr_tipo.
                     sentencia.Append(" , (Right(TitPr_NumTitulo,1) & st.Pre_CodigoCatastral) as parq ")
+                ElseIf Nombrebdd = "MySQL" Then
+                    sentencia.Append(" , concat(Right(TitPr_NumTitulo,1), st.Pre_CodigoCatastral) as parq ")
                 Else
                     sentencia.Append(" , (Right(TitPr_NumTitulo,1) + st.Pre_CodigoCatastral) as parq ")
                 End If

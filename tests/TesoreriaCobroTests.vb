@@ -72,10 +72,10 @@ Public Class TesoreriaCobroTests
     End Sub
 
     ' Abre la consulta como el menú (padre.6), busca la clave y acepta el título encontrado.
-    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing) As CatTes_Consulta
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U") As CatTes_Consulta
         If frm Is Nothing Then frm = New CatTes_ConsultaUnica
         frm.tipoReporte = tipoReporte
-        frm.PredioUR = "U"
+        frm.PredioUR = predioUR
         frm.Show()
         Ctl(frm, "txt_Buscar").Text = clave
         Pulsar(frm, "btn_Buscar")
@@ -266,6 +266,22 @@ Public Class TesoreriaCobroTests
         Dim fila = Titulo("2026-990002-PU")
         Assert.Equal("C", fila("TitPr_Estado"))
         Assert.Equal(Math.Round(71 - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+    End Sub
+
+    <Fact>
+    Public Sub Cobro_RuralAnualODosDividendosSegunElMes()
+        Dim esperado As New Clas_Titulo
+        esperado.CalcularDescRec(40, 47, "RURAL", Now.Date, "")
+        ' Hasta abril se cobra por dividendos (los dos, con su descuento o recargo); desde mayo, anual.
+        Dim total = If(Now.Month >= 5, 47, Math.Round(47 - esperado._descuento + esperado._recargo, 2))
+        Responder(Sub()
+                      Consultar("TITU", "170151519900100100", New CatTes_Consulta, "R")
+                      Pulsar(Abierto(Of CatTes_TituloRural)(), "btn_imprimir")
+                      Pulsar(Abierto(Of CatTes_Titulo)(), "btn_imprimir")
+                  End Sub, DialogResult.Yes, DialogResult.No)
+        Dim fila = Titulo("2026-990006-PR")
+        Assert.Equal("C", fila("TitPr_Estado"))
+        Assert.Equal(total, CDbl(fila("TitPr_ValorTCobrado")), 2)
     End Sub
 
 End Class
