@@ -57,8 +57,8 @@ Public Class TesoreriaCobroTests
         Dim esperado As New Clas_Titulo
         esperado.CalcularDescRec(100, 115, "URBANO", Now.Date, "")
         Responder(Sub()
-                      Dim frm As New CatTes_TituloUrbano("170150019900100100")
-                      frm.Show()
+                      Consultar("TITU", "170150019900100100", New CatTes_Consulta)
+                      Dim frm = Abierto(Of CatTes_TituloUrbano)()
                       Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
                       Pulsar(frm, "btn_imprimir")
                       Pulsar(Abierto(Of CatTes_Titulo)(), "btn_imprimir")
@@ -71,11 +71,11 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
-    ' Abre la consulta como el menú, busca la clave y acepta el título encontrado.
-    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String) As CatTes_ConsultaUnica
-        Dim frm As New CatTes_ConsultaUnica
+    ' Abre la consulta como el menú (padre.6), busca la clave y acepta el título encontrado.
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U") As CatTes_Consulta
+        If frm Is Nothing Then frm = New CatTes_ConsultaUnica
         frm.tipoReporte = tipoReporte
-        frm.PredioUR = "U"
+        frm.PredioUR = predioUR
         frm.Show()
         Ctl(frm, "txt_Buscar").Text = clave
         Pulsar(frm, "btn_Buscar")
@@ -132,21 +132,41 @@ Public Class TesoreriaCobroTests
         Assert.Equal("C", Titulo("2026-990004-PU")("TitPr_Estado"))
     End Sub
 
+    ' Elige la fila de la grilla como el usuario (clic en ella).
+    Private Sub Elegir(ByVal frm As Form, ByVal grilla As String, ByVal fila As Integer)
+        CType(Ctl(frm, grilla), DataGrid).CurrentRowIndex = fila
+        Pulsar(frm, grilla)
+    End Sub
+
     <Fact>
-    Public Sub IntMora_UnaTasaNuevaEntraEnElInteres()
+    Public Sub IntMora_LaTasaNuevaEntraEnElInteresDeLaCarteraCobrada()
         Responder(Sub()
-                      Dim frm As New CatTes_IntMora
-                      frm.Show()
-                      Ctl(frm, "txt_Año").Text = "2025"
-                      Ctl(frm, "txt_Valor").Text = "2"
-                      Pulsar(frm, "btn_grabar")
-                      frm.Close()
-                  End Sub, DialogResult.OK)
-        Assert.Equal(2, CDbl(Consulta("select IntMo_Valor from INTERES_MORA where IntMo_Año = '2025' and IntMo_Mes = '00'").Rows(0)(0)))
-        ' Un título de 2024 paga 12 meses de 2025 al 2 % y los meses de 2026 al 1 % sembrado.
-        Dim titulo As New Clas_Titulo
-        titulo.CalcularDescRec(100, 115, "URBANO", Now.Date, "2024")
-        Assert.Equal(Math.Round(115 * (12 * 2 + Now.Month * 1) / 100, 2), titulo._interes, 2)
+                      Dim tasas As New CatTes_IntMora
+                      tasas.Show()
+                      Ctl(tasas, "txt_Año").Text = "2026"
+                      Ctl(tasas, "txt_Valor").Text = "2"
+                      Pulsar(tasas, "btn_grabar")
+                      tasas.Close()
+                      Dim consulta As New CatTes_Consulta
+                      consulta.Show()
+                      CType(Ctl(consulta, "rbt_Cedula"), RadioButton).Checked = True
+                      Ctl(consulta, "txt_Buscar").Text = "1799999991"
+                      Pulsar(consulta, "btn_Buscar")
+                      Pulsar(consulta, "btn_Aceptar")
+                      Dim cobro = Abierto(Of CatTes_CobroTitulos)()
+                      CType(Ctl(cobro, "cmb_TipoPredio"), ComboBox).SelectedItem = "Urbano"
+                      Elegir(cobro, "dtg_OtrasProp", 0)
+                      Elegir(cobro, "dtg_Cartera", 0)
+                      Pulsar(cobro, "btn_Crear")
+                      Pulsar(cobro, "btn_imprimir")
+                  End Sub, DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+        Dim interes = Math.Round(115 * 2 * Now.Month / 100, 2)
+        Dim cartera = Consulta("select * from CARTERA_VENCIDA where CarVe_NumTitulo = '2025-990001-PU'").Rows(0)
+        Assert.Equal("C", cartera("CarVe_Estado"))
+        Assert.Equal(interes, CDbl(cartera("CarVe_Interes")), 2)
+        Assert.Equal(115 + interes, CDbl(cartera("CarVe_ValorTCobrado")), 2)
+        Assert.Equal("C", Titulo("2026-990001-PU")("TitPr_Estado"))
+        Assert.Equal("E", Titulo("2026-990002-PU")("TitPr_Estado"))
     End Sub
 
     <Fact>
@@ -224,6 +244,44 @@ Public Class TesoreriaCobroTests
         Assert.Equal("65.00", Ctl(frm, "lbl_TotalPagar").Text)
         Assert.False(Ctl(frm, "btn_imprimir").Enabled)
         frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CertificadoAvaluo_MuestraElAvaluoYElImpuestoDelTitulo()
+        Dim frm As New CatDet_TituloAvaluo("170150019900100100")
+        frm.Show()
+        Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
+        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
+    End Sub
+
+    <Fact>
+    Public Sub SeleccionTitulo_CobraElTituloDelPredioConSuRecargo()
+        Dim esperado As New Clas_Titulo
+        esperado.CalcularDescRec(60, 71, "URBANO", Now.Date, "")
+        Responder(Sub()
+                      Dim frm As New CatTes_SeleccionTitulo("170150019900100200")
+                      frm.Show()
+                      Pulsar(frm, "btn_imprimir")
+                  End Sub, DialogResult.Yes, DialogResult.OK)
+        Dim fila = Titulo("2026-990002-PU")
+        Assert.Equal("C", fila("TitPr_Estado"))
+        Assert.Equal(Math.Round(71 - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+    End Sub
+
+    <Fact>
+    Public Sub Cobro_RuralAnualODosDividendosSegunElMes()
+        Dim esperado As New Clas_Titulo
+        esperado.CalcularDescRec(40, 47, "RURAL", Now.Date, "")
+        ' Hasta abril se cobra por dividendos (los dos, con su descuento o recargo); desde mayo, anual.
+        Dim total = If(Now.Month >= 5, 47, Math.Round(47 - esperado._descuento + esperado._recargo, 2))
+        Responder(Sub()
+                      Consultar("TITU", "170151519900100100", New CatTes_Consulta, "R")
+                      Pulsar(Abierto(Of CatTes_TituloRural)(), "btn_imprimir")
+                      Pulsar(Abierto(Of CatTes_Titulo)(), "btn_imprimir")
+                  End Sub, DialogResult.Yes, DialogResult.No)
+        Dim fila = Titulo("2026-990006-PR")
+        Assert.Equal("C", fila("TitPr_Estado"))
+        Assert.Equal(total, CDbl(fila("TitPr_ValorTCobrado")), 2)
     End Sub
 
 End Class
