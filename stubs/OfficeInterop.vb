@@ -2,7 +2,8 @@
 ' (Microsoft.Office.Interop.Excel y Microsoft.Office.Interop.Word): una versión sencilla escrita a
 ' partir de quien la llama, con sólo los miembros que usa el programa. Excel guarda las celdas que
 ' se escriben y, cuando el libro se muestra (Visible = True), escribe cada hoja como CSV en la
-' carpeta temporal; Word lee el documento que abre y copia su texto para pegarlo en Excel.
+' carpeta temporal, y un libro que se abre toma las celdas de ese CSV; Word lee el documento que
+' abre y copia su texto para pegarlo en Excel.
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.InteropServices
@@ -87,10 +88,25 @@ Namespace Microsoft.Office.Interop.Excel
             Return l
         End Function
 
-        ' El archivo no se lee: queda un libro vacío con su nombre.
+        ' Un libro con el nombre del archivo; si el archivo existe, su primera hoja toma las celdas
+        ' del CSV que escriben estos libros (una fila por línea, campos separados por comas).
         Public Function Open(ByVal Filename As String) As Workbook
             Dim l As Workbook = Add()
             l.Worksheets(1).Name = Path.GetFileNameWithoutExtension(Filename.Substring(Filename.LastIndexOfAny({"\"c, "/"c}) + 1))
+            If File.Exists(Filename) Then
+                Using lector As New Global.Microsoft.VisualBasic.FileIO.TextFieldParser(Filename, Encoding.UTF8)
+                    lector.SetDelimiters(",")
+                    lector.HasFieldsEnclosedInQuotes = True
+                    Dim fila As Integer = 0
+                    While Not lector.EndOfData
+                        Dim campos() As String = lector.ReadFields()
+                        fila += 1
+                        For c As Integer = 0 To campos.Length - 1
+                            If campos(c) <> "" Then l.Worksheets(1).Celdas((fila, c + 1)) = campos(c)
+                        Next
+                    End While
+                End Using
+            End If
             Return l
         End Function
 
@@ -367,14 +383,29 @@ Namespace Microsoft.Office.Interop.Word
 
     <ProgId("Word.Application")>
     Public Class Application
+        Private mVisible As Boolean
         Public Property DisplayAlerts() As WdAlertLevel
-        Public Property Visible() As Boolean
         Public ReadOnly Property Documents() As Documents
         Public ReadOnly Property Selection() As New Selection
 
         Public Sub New()
             Documents = New Documents(Me)
         End Sub
+
+        ' Al mostrarse, los documentos se escriben como texto en la carpeta temporal.
+        Public Property Visible() As Boolean
+            Get
+                Return mVisible
+            End Get
+            Set(ByVal value As Boolean)
+                mVisible = value
+                If value Then
+                    For Each d As Document In Documents.Lista
+                        d.Guardar()
+                    Next
+                End If
+            End Set
+        End Property
 
         Public Sub Quit()
             Documents.Lista.Clear()
@@ -389,6 +420,14 @@ Namespace Microsoft.Office.Interop.Word
             App = a
         End Sub
 
+        ' Documento vacío; lo que se escribe con Selection.TypeText va a él.
+        Public Function Add() As Document
+            Dim d As New Document(App, "")
+            Lista.Add(d)
+            App.Selection.Documento = d
+            Return d
+        End Function
+
         ' Lee el archivo como texto.
         Public Function Open(ByVal FileName As Object) As Document
             Dim d As New Document(App, File.ReadAllText(CStr(FileName)))
@@ -398,12 +437,20 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class Document
+        Private Shared Contador As Integer
         Private ReadOnly App As Application
-        Private ReadOnly Texto As String
+        Friend Texto As String
+        Private ReadOnly Numero As Integer
 
         Friend Sub New(ByVal a As Application, ByVal t As String)
             App = a
             Texto = t
+            Contador += 1
+            Numero = Contador
+        End Sub
+
+        Friend Sub Guardar()
+            File.WriteAllText(Path.Combine(Path.GetTempPath(), "Word_Documento" & Numero & ".txt"), Texto, Encoding.UTF8)
         End Sub
 
         Public Sub [Select]()
@@ -417,6 +464,12 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Selection
         Friend Texto As String
+        Friend Documento As Document
+
+        ' Escribe el texto al final del documento agregado.
+        Public Sub TypeText(ByVal Text As String)
+            If Not Documento Is Nothing Then Documento.Texto &= Text
+        End Sub
 
         Public Sub [Select]()
         End Sub

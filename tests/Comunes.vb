@@ -14,6 +14,7 @@ Public Module Comunes
         Return ado.EjecutaDataTable(sql)
     End Function
 
+    ' Un control del formulario por su nombre (los controles son Friend del programa).
     Public Function Ctl(ByVal frm As Form, ByVal nombre As String) As Control
         Return frm.Controls.Find(nombre, True)(0)
     End Function
