@@ -1,6 +1,6 @@
 ' Responde por el usuario los cuadros de mensaje que abre una acción, en el orden dado: un
 ' DialogResult para un cuadro de mensaje, un Action(Of Form) para otra ventana modal. Un cuadro
-' de más se cierra con Aceptar y hace fallar la prueba con su mensaje.
+' o ventana de más se cierra con Aceptar y hace fallar la prueba con su mensaje.
 Friend Module Dialogos
 
     Sub Responder(ByVal accion As Action, ByVal ParamArray respuestas() As Object)
@@ -12,9 +12,11 @@ Friend Module Dialogos
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If Not f.Modal OrElse Not f.Visible OrElse vistos.Contains(f) Then Continue For
                                        vistos.Add(f)
-                                       If Not f.GetType().Name.Contains("MessageBox") Then
+                                       Dim siguiente = If(pendientes.Count > 0, pendientes.Peek(), Nothing)
+                                       Dim esMensaje = f.GetType().Name.Contains("MessageBox")
+                                       If Not esMensaje And TypeOf siguiente Is Action(Of Form) Then
                                            f.BeginInvoke(CType(pendientes.Dequeue(), Action(Of Form)), f)
-                                       ElseIf pendientes.Count > 0 Then
+                                       ElseIf esMensaje And TypeOf siguiente Is DialogResult Then
                                            f.DialogResult = pendientes.Dequeue()
                                        Else
                                            demas.Add(f.Text & ": " & Texto(f))
