@@ -287,6 +287,20 @@ INSERT INTO ALICUOTA_PREDIO VALUES
     ('170153111001004001', 0, 0, 0, 0, 0),
     ('170153111001004002', 0, 0, 0, 0, 0);
 
+-- Un predio urbano para la valoración general, como el ejemplo de la ficha urbana: manzana
+-- 170153 11 10 02 a 50 el m2, 200 m2 con frente/fondo 0,5 y un bloque de 80 m2 con los mismos
+-- rubros; el bloque tiene 19 años.
+INSERT IGNORE INTO PRECIO_BASE VALUES ('170153', '11', '10', '02', 50.0000);
+INSERT INTO PREDIO (Pre_CodigoCatastral, DivPo_Codigo, Pro_RucPropietario, Ciu_Cedula, Pre_AreaTotalTer, Pre_AreaTotalConst,
+        Pre_FrentePrincipal, Pre_FondoRelativo, Pre_FrenteFondo, Pre_Dominio, Pre_Tipo, Pre_PropiedadHorizontal, Pre_UrbMarginal) VALUES
+    ('170153111002001000', '170153', '0000000000000', '1799110001', 200, 80, 10, 20, 0.5, '2', 'Urbano', NULL, '0');
+INSERT INTO BLOQUES_PREDIO VALUES ('170153111002001000', 1, 80, 0, 0, 0, 0, 19, 0, 1, '', 0);
+INSERT INTO DESC_EDIF_BLOQUE VALUES ('170153111002001000', 1, '010101'), ('170153111002001000', 1, '010202'),
+    ('170153111002001000', 1, '010301'), ('170153111002001000', 1, '010501'), ('170153111002001000', 1, '020101'),
+    ('170153111002001000', 1, '020201'), ('170153111002001000', 1, '020301'), ('170153111002001000', 1, '020401'),
+    ('170153111002001000', 1, '020501'), ('170153111002001000', 1, '020602'), ('170153111002001000', 1, '030101'),
+    ('170153111002001000', 1, '030401'), ('170153111002001000', 1, '040101');
+
 -- ==== Datos: Tesorería: cobro de títulos ====
 
 -- Los predios de esos títulos, en el sitio 9901 (calle 990101).

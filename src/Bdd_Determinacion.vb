@@ -1231,6 +1231,23 @@ Public Class Bdd_Determinacion
         Return consulta.ToString
     End Function
 
+
+    ''' <summary>
+    ''' Código y coeficiente de cada descripción del terreno grabada de un predio: la clave, luego el
+    ''' tipo de predio ('U' o 'R').
+    ''' </summary>
+    Function sp_CoeficientesTerrenoPredio() As String
+        Dim consulta As New System.Text.StringBuilder(String.Empty)
+
+        consulta.Append(" select D.DesTe_Codigo, D.DesTe_Coeficiente ")
+        consulta.Append(" from DESC_TERRENO D, DESC_TERRENO_PREDIO DP ")
+        consulta.Append(" where D.DesTe_Codigo = DP.DesTe_Codigo ")
+        consulta.Append(" and DP.Pre_CodigoCatastral = ? ")
+        consulta.Append(" and D.DesTe_TipoPredio = ? ")
+
+        Return consulta.ToString
+    End Function
+
 #End Region
 
 End Class
