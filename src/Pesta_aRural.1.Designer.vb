@@ -720,6 +720,7 @@ Partial Public Class PestañaRural
         Me.btn_ModificarClave.Name = "btn_ModificarClave"
         Me.btn_ModificarClave.TabIndex = 6
         Me.btn_ModificarClave.Text = "Modificar Clave"
+        Me.btn_ModificarClave.Visible = False
         '
         'lbl_ClaveAnterior
         '
@@ -1603,7 +1604,6 @@ Partial Public Class PestañaRural
         Me.txt_AreaConst.Size = New System.Drawing.Size(100, 22)
         Me.txt_AreaConst.Name = "txt_AreaConst"
         Me.txt_AreaConst.TabIndex = 1
-        Me.txt_AreaConst.ReadOnly = True
         '
         'lbl_UConstruc
         '
@@ -2707,6 +2707,7 @@ Partial Public Class PestañaRural
         Me.lst_MCConservacion.Size = New System.Drawing.Size(150, 64)
         Me.lst_MCConservacion.Name = "lst_MCConservacion"
         Me.lst_MCConservacion.TabIndex = 8
+        Me.lst_MCConservacion.Items.AddRange(New Object() {"Crecimiento", "Decrecimiento", "Produccion"})
         '
         'btn_MCAgregar
         '
@@ -2947,6 +2948,7 @@ Partial Public Class PestañaRural
         Me.cmb_RTipoConst.Size = New System.Drawing.Size(280, 21)
         Me.cmb_RTipoConst.Name = "cmb_RTipoConst"
         Me.cmb_RTipoConst.TabIndex = 0
+        Me.cmb_RTipoConst.Items.AddRange(New Object() {"VIVIENDA", "BODEGA", "GALPÓN", "ESTABLO", "OTROS"})
         '
         'GradientPanelXP4
         '

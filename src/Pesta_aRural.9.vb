@@ -58,17 +58,14 @@ Partial Public Class PestañaRural
 
     ''' <summary>
     ''' Arma la clave con la parroquia y los cinco códigos. Al ingresar un predio, una clave
-    ''' completa (18 dígitos) que ya existe se borra para volver a ingresarla; completa pide
-    ''' además la clave entera (al salir del sitio).
+    ''' completa (18 dígitos) que ya existe se borra para volver a ingresarla; con completa una
+    ''' clave incompleta tampoco vale.
     ''' </summary>
     Private Function Valida_Clave(Optional ByVal completa As Boolean = False) As Boolean
         CodigoPredial = Div_Politica1.txt_parrq.Text & txt_zona.Text & txt_sector.Text & txt_manzana.Text & txt_predio.Text & txt_PHorz.Text
         lbl_claveCatastralVisible.Text = CodigoPredial
         If Local_AcciónPredialFicha <> "Ing" Then Return True
-        If CodigoPredial.Length < 18 Then
-            If completa Then MsgBox(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", MsgBoxStyle.Information)
-            Return Not completa
-        End If
+        If CodigoPredial.Length < 18 Then Return Not completa
         If New Clas_SeleccionDatos1().confirmar_codigo(CodigoPredial) Then
             MsgBox(" Error: Clave Duplicada, Ingrese una nueva clave ", MsgBoxStyle.Critical)
             txt_zona.Text = ""
@@ -937,6 +934,262 @@ Partial Public Class PestañaRural
 
     Private Sub dtg_ObrasInternas_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_ObrasInternas.CurrentCellChanged
         If dtg_ObrasInternas.CurrentRowIndex >= RdtObrasInt.Rows.Count Then SendKeys.Send("{TAB}")
+    End Sub
+#End Region
+
+#Region "Grabar, eliminar, nuevo e imprimir"
+    ''' <summary>
+    ''' Páginas que se revisan antes de grabar, como al cambiar de página; una propiedad
+    ''' horizontal de tipo "1" sólo revisa el propietario y las alícuotas.
+    ''' </summary>
+    Public Function ValidarFicha() As Boolean
+        If Local_AcciónPredialFicha = "Ing" AndAlso Not Valida_Clave(True) Then
+            If CodigoPredial.Length < 18 Then MsgBox(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", MsgBoxStyle.Information)
+            Return False
+        End If
+        validarTodos(Me, EventArgs.Empty)
+        If PropHorizontal And TipoPH = "1" Then
+            Return ValidarOtrasInver() And valida_DatosI_Pestaña()
+        End If
+        Return valida_DatosI_Pestaña() AndAlso validarDatosII() AndAlso validarRural1() AndAlso validarInvPermanentes() _
+            AndAlso valida_Edificacion_Pestaña() AndAlso ValidarOtrasInver()
+    End Function
+
+    ''' <summary>
+    ''' Código (columna 0 de su tabla) del elemento elegido en la lista, o Nothing.
+    ''' </summary>
+    Private Function CodigoElegido(ByVal lst As ListBox, ByVal dt As DataTable) As Object
+        If lst.SelectedIndex < 0 Then Return Nothing
+        Return dt.Rows(lst.SelectedIndex).Item(0)
+    End Function
+
+    Private Sub EjecutarRural(ByVal sentencia As String, ByVal ParamArray valores() As Object)
+        Clas_IngresoU_R.Parametros(con, valores)
+        con.EjecutaNonQueryTrans(sentencia)
+    End Sub
+
+    ''' <summary>
+    ''' Borra lo que el predio (por su clave anterior, si cambió) tiene en las tablas de la ficha
+    ''' rural (Bdd_Rural) y graba lo que
+    ''' muestra la ficha: localización, traslados y motivo sin escritura, descripción del terreno,
+    ''' infraestructura, lotes, cultivos, obras internas, otras inversiones, bloques y alícuotas.
+    ''' </summary>
+    Private Sub GrabarRural(ByVal claveAnterior As String, ByVal clave As String)
+        Dim sp As New Bdd_Rural
+        For Each borrar As String In New String() {sp.sp_BorrarLocalizacion, sp.sp_BorrarTrasDominio, sp.sp_BorrarDescTerreno, _
+            sp.sp_BorrarInfraServ, sp.sp_BorrarTerrenos, sp.sp_BorrarCultivos, sp.sp_BorrarObrasInter, sp.sp_BorrarOtrasInver, _
+            sp.sp_BorrarBloque, sp.sp_BorrarAlicuotas}
+            EjecutarRural(borrar, If(claveAnterior = "", clave, claveAnterior))
+        Next
+        EjecutarRural(sp.sp_Grabar_LocPredio, clave, txt_CTopografica.Text, txt_FotoAerea.Text, txt_Otros.Text, _
+                      CDbl(DatoACero(txt_CoordEste.Text)), CDbl(DatoACero(txt_CoordNorte.Text)), txt_LNorte.Text, txt_LSur.Text, txt_LEste.Text, txt_LOeste.Text)
+        For Each codigo As Object In New Object() {CodigoElegido(lst_TrasDominio, dtTrasDomino), If(rbt_EscrNo.Checked, CodigoElegido(lst_EscrNO, dtEscritura), Nothing)}
+            If Not codigo Is Nothing Then EjecutarRural(sp.sp_Grabar_TrasDominio, clave, codigo)
+        Next
+        For Each par As Object() In New Object()() {New Object() {lst_RTopografía, Rdt1}, New Object() {lst_RTipoRiesgos, Rdt2}, _
+            New Object() {lst_RFormaPredio, Rdt3}, New Object() {lst_RErosion, Rdt4}, New Object() {lst_RDrenaje, Rdt5}}
+            If CType(par(0), ListBox).SelectedIndex >= 0 Then EjecutarRural(sp.sp_Grabar_DescTerreno, clave, CodigoElegido(par(0), par(1)))
+        Next
+        For Each par As Object() In New Object()() {New Object() {lst_RPoblaciones, Rdt6}, New Object() {lst_RVias, Rdt7}, New Object() {lst_RRiego, Rdt8}}
+            If CType(par(0), ListBox).SelectedIndex >= 0 Then EjecutarRural(sp.sp_Grabar_InfraServ, clave, CodigoElegido(par(0), par(1)))
+        Next
+        For Each i As Integer In ckl_ServBasicos.CheckedIndices
+            EjecutarRural(sp.sp_Grabar_InfraServ, clave, Rdt9.Rows(i).Item(0))
+        Next
+        For Each fila As DataRow In RdtTerreno.Rows
+            EjecutarRural(sp.sp_Grabar_Terrenos, clave, fila("CS_cod"), fila("US_cod"), CDbl(DatoACero(fila("Superficie"))))
+        Next
+        For Each fila As DataRow In RdtCultivos.Rows
+            EjecutarRural(sp.sp_Grabar_Cultivos, clave, fila("Codigo"), fila("Conservacion_desc"), CDbl(DatoACero(fila("Superficie"))), _
+                          CDbl(DatoACero(fila("NumPlantas"))), CDbl(DatoACero(fila("Edad"))))
+        Next
+        For Each fila As DataRow In RdtObrasInt.Rows
+            EjecutarRural(sp.sp_Grabar_ObrasInter, clave, fila("Conservacion_cod"), fila("Codigo"), CDbl(DatoACero(fila("Cantidad"))))
+        Next
+        For Each fila As DataRow In RdtOtrasInver.Rows
+            If DatoNulo(fila(3)) <> "" Then EjecutarRural(sp.sp_Grabar_OtrasInver, clave, fila(3), CDbl(DatoACero(fila(2))))
+        Next
+        If CDbl(DatoACero(txt_NBloques.Text)) > 0 Then
+            For Each fila As DataRow In dtBloques.Rows
+                EjecutarRural(sp.sp_Grabar_Bloques, clave, CDbl(fila(0)), CDbl(DatoACero(fila(1))), 0.0, 0.0, 0.0, 0.0)
+            Next
+        End If
+        If PropHorizontal Then
+            EjecutarRural(sp.sp_Grabar_Alicuotas, clave, CDbl(DatoACero(txt_ALTerrCompar.Text)), CDbl(DatoACero(txt_ALTerrPrivado.Text)), _
+                          CDbl(DatoACero(txt_ALEdifCompar.Text)), CDbl(DatoACero(txt_ALEdifPrivado.Text)), _
+                          If(cmb_Alicuotas.SelectedIndex = 2, CDbl(DatoACero(txt_ALTerrPrivado.Text)), 0.0))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Pasa los datos de la ficha a SAVE_RURAL, como la ficha urbana a su Objgrab. En la rural la
+    ''' calle es el nombre del predio y el frente principal guarda la ocupación en planta baja.
+    ''' </summary>
+    Private Sub PasarDatos(ByVal clave As String)
+        With SAVE_RURAL
+            .CodigoPredial = clave
+            .Div_Politica1 = Div_Politica1.txt_parrq.Text
+            .txt_CodAnterior = txt_CodAnterior.Text
+            .Sitio = txt_sitio.Text : .SitioCodigo = txt_Auxsitio.Text
+            .Calle = txt_Nombre_Calle.Text : .txt_auxCalle = txt_auxCalle.Text
+            .txt_numeroU = ""
+            .txt_Nombre = txt_Nombre_Calle.Text
+            .Apellidos = txt_ProApellidos.Text : .Nombres = txt_proNombres.Text
+            If rbt_org1.Checked Then
+                .RucInstitucion = txt_ProRuc.Text : .CedCiudadano = "" : .RucAnterior = Temp_RUC
+                .TipoOrganizacion = txt_auxPro.Text : .TipoOrgPadre = CStr(cmb_tipoOrg.SelectedValue)
+            Else
+                .RucInstitucion = "" : .CedCiudadano = txt_ProRuc.Text : .CedulaAnterior = Temp_Cedula
+            End If
+            .txt_ProTelf = txt_ProTelf.Text : .txt_ProMail = txt_ProMail.Text
+            .txt_ProCiudad = txt_ProCiudad.Text : .txt_ProDireccion = txt_ProDireccion.Text
+            .txt_ProANombres = txt_ProANombres.Text
+            .txt_RlRuc = IIf(rbt_org1.Checked, txt_RlRuc.Text, "") : .CedulaRlAnterior = Temp_Cedularl
+            .RlApellidos = txt_RlApellidos.Text : .RlNombres = txt_Rlnombres.Text : .RlDireccion = txt_RlDireccion.Text
+            .txt_AreaTotal = txt_AreaTotal.Text : .txt_AreaConst = txt_AreaConst.Text
+            .txt_FrentePrincipal = txt_OcupacionPB.Text : .txt_FondoRelativo = txt_FondoRelativo.Text : .FrenteFondo = txt_FactorFf.Text
+            .Dominio = txt_Dominio.Text
+            If rbt_EscrSi.Checked Then .Escritura = "SI"
+            If rbt_EscrNo.Checked And txt_EscrituraNo.Text = "" Then .Escritura = ""
+            .txt_Notaria = txt_Notaria.Text : .msk_FechaNotaria = msk_FechaNotaria.CtlText : .txt_Lugar = txt_Lugar.Text
+            .txt_RPropiedad = txt_RPropiedad.Text : .msk_FechaProp = msk_FechaProp.CtlText
+            .txt_Observaciones = txt_Observaciones.Text
+            .chk_Dimensiones = IIf(rbt_SupCart.Checked, "C", IIf(rbt_supEscritura.Checked, "E", IIf(rbt_SupPropietario.Checked, "P", "")))
+            .chk_OtraFuente = IIf(chk_OtraFuente.Checked, "SI", "NO")
+            .chk_Desconoce = IIf(chk_Desconoce.Checked, "SI", "NO")
+            .LinderosDef = IIf(chk_LindSi.Checked, "SI", IIf(chk_LindNo.Checked, "NO", ""))
+            .txt_NuevoBloque = txt_NuevoBloque.Text
+            .nup_Ampliacion = IIf(chk_Ampliacion.Checked, CStr(nup_Ampliacion.Value), "0")
+            .Tipopredio = tipoPredio
+            .PHorizontal = If(TipoPH, "0")
+            .Estado = "A"
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Botón grabar: revisa la ficha y, en una transacción, graba el predio (ubicación,
+    ''' propietario y la fila de PREDIO, con SAVE_RURAL) y sus tablas rurales. Al modificar deja
+    ''' en la pista de auditoría cada dato cambiado; al ingresar abre una ficha nueva.
+    ''' </summary>
+    Public Sub grabar(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not ValidarFicha() Then Exit Sub
+        Dim clave As String = Div_Politica1.txt_parrq.Text & txt_zona.Text & txt_sector.Text & txt_manzana.Text & txt_predio.Text & txt_PHorz.Text
+        Dim claveAnterior As String = IIf(Local_AcciónPredialFicha = "Ing", "", ClaveCatastralModi)
+        PasarDatos(clave)
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        If Not con.FncConexion() Then
+            MsgBox("La ficha no se grabó: no hay conexión con la base de datos", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim trans = con.IniciaTrans()
+        Try
+            SAVE_RURAL.GrabarDatosPrincipales(con, claveAnterior)
+            GrabarRural(claveAnterior, clave)
+            trans.Commit()
+        Catch ex As Exception
+            trans.Rollback()
+            MsgBox("La ficha no se grabó: " & ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        Finally
+            con.FncCierreConexion()
+        End Try
+        If claveAnterior = "" Then
+            AUDITORIA.PistaAuditoria("INGRESO FICHA RURAL", clave, "")
+        Else
+            If clave <> claveAnterior Then AUDITORIA.PistaAuditoria("MODIFICACION CLAVE CATASTRAL", claveAnterior, clave)
+            Dim copia As New Clas_RepGeneralurbano
+            Dim cambios As New Clas_ModificacionesValores
+            ArrCambios = New ArrayList
+            datatablemodis(ArrCambios)
+            cambios.ComparacionModificaciones(ArrOriginal, ArrCambios, "MODIFICACION FICHA RURAL", clave, _
+                dtEdifOrig, copia.CopiarDataTable("EdifCambios", DtEdificacion), dtOInvOrig, copia.CopiarDataTable("otrasInver", RdtOtrasInver), _
+                dtbloqOrig, copia.CopiarDataTable("bloques", dtBloques))
+            cambios.PistasComparacionModificacionesRural("MODIFICACION FICHA RURAL", clave, dtTerrOrig, RdtTerreno, _
+                dtCultivOrig, RdtCultivos, dtObIntOrig, RdtObrasInt)
+            ClaveCatastralModi = clave
+            lbl_claveCatastralVisible.Text = clave
+            ArrOriginal = ArrCambios
+            dtEdifOrig = copia.CopiarDataTable("EdifOriginal", DtEdificacion)
+            dtOInvOrig = copia.CopiarDataTable("OinvOriginal", RdtOtrasInver)
+            dtbloqOrig = copia.CopiarDataTable("bloques", dtBloques)
+            dtTerrOrig = copia.CopiarDataTable("TerrRuralOriginal", RdtTerreno)
+            dtCultivOrig = copia.CopiarDataTable("CultivosOriginal", RdtCultivos)
+            dtObIntOrig = copia.CopiarDataTable("ObrasInterOriginal", RdtObrasInt)
+        End If
+        MsgBox("Ficha catastral grabada: " & clave, MsgBoxStyle.Information)
+        If claveAnterior = "" Then
+            Local_AcciónPredialFicha = "Modi"
+            nuevo(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Botón eliminar: con confirmación borra el predio y todo lo de su ficha rural.
+    ''' </summary>
+    Public Sub eliminar(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim sp As New Bdd_Rural
+        If MsgBox("¿Está seguro que desea eliminar el predio " & ClaveCatastralModi & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        If Not con.FncConexion() Then
+            MsgBox("El predio no se eliminó: no hay conexión con la base de datos", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim trans = con.IniciaTrans()
+        Try
+            For Each borrar As String In New String() {sp.sp_BorrarLocalizacion, sp.sp_BorrarTrasDominio, sp.sp_BorrarDescTerreno, _
+                sp.sp_BorrarInfraServ, sp.sp_BorrarTerrenos, sp.sp_BorrarCultivos, sp.sp_BorrarObrasInter, sp.sp_BorrarOtrasInver, _
+                sp.sp_BorrarBloque, sp.sp_BorrarAlicuotas, sp.sp_BorrarPredio}
+                EjecutarRural(borrar, ClaveCatastralModi)
+            Next
+            trans.Commit()
+        Catch ex As Exception
+            trans.Rollback()
+            MsgBox("El predio no se eliminó: " & ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        Finally
+            con.FncCierreConexion()
+        End Try
+        AUDITORIA.PistaAuditoria("ELIMINACION FICHA RURAL", ClaveCatastralModi, "")
+        MsgBox("Predio eliminado: " & ClaveCatastralModi, MsgBoxStyle.Information)
+        salir(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Botón nuevo: abre una ficha rural vacía en la misma ventana principal y cierra ésta.
+    ''' </summary>
+    Public Sub nuevo(ByVal sender As Object, ByVal e As System.EventArgs)
+        Modulo.AcciónPredialFicha = "Ing"
+        Dim ficha As New PestañaRural(Nothing)
+        ficha.MdiParent = Me.MdiParent
+        ficha.Show()
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Botón salir: al modificar o consultar vuelve a la búsqueda de Cat_Consulta.
+    ''' </summary>
+    Public Sub salir(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim volver As Boolean = Local_AcciónPredialFicha <> "Ing"
+        Me.Close()
+        If volver AndAlso Not PantallaModificar Is Nothing AndAlso Not PantallaModificar.IsDisposed Then PantallaModificar.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Botón imprimir (consulta): imprime la página visible de la ficha.
+    ''' </summary>
+    Public Sub imprimir(ByVal sender As Object, ByVal e As System.EventArgs)
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim pagina As TabPage = TabControl1.SelectedTab
+        Using imagen As New Bitmap(pagina.Width, pagina.Height)
+            pagina.DrawToBitmap(imagen, New Rectangle(0, 0, pagina.Width, pagina.Height))
+            e.Graphics.DrawString(Me.Text & "   " & lbl_claveCatastralVisible.Text, Me.Font, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top - 20)
+            e.Graphics.DrawImage(imagen, e.MarginBounds.Left, e.MarginBounds.Top, e.MarginBounds.Width, CInt(e.MarginBounds.Width * pagina.Height / pagina.Width))
+        End Using
     End Sub
 #End Region
 
