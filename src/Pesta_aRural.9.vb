@@ -394,6 +394,148 @@ Partial Public Class PestañaRural
             txt_auxReL.Text = ""
         End If
     End Sub
+
+    ''' <summary>
+    ''' Sitio y nombre del predio: ofrecen los que empiezan por lo escrito (flecha abajo entra a la
+    ''' lista), como en la ficha urbana.
+    ''' </summary>
+    Private Sub txt_sitio_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sitio.KeyUp
+        If e.KeyCode = Keys.Down Then
+            Bajar(lst_Sitio)
+        Else
+            txt_Auxsitio.Text = ""
+            dv_ubicacion = Sugerencias(SP.sp_BuscaUbicacion(txt_sitio.Text, "", "4"), Div_Politica1.txt_parrq.Text, lst_Sitio, txt_sitio, 0)
+        End If
+    End Sub
+
+    Private Sub txt_Nombre_Calle_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Nombre_Calle.KeyUp
+        If e.KeyCode = Keys.Down Then
+            Bajar(lst_calle)
+        Else
+            txt_auxCalle.Text = ""
+            dv_calle = Sugerencias(SP.sp_BuscaUbicacion(txt_Nombre_Calle.Text, txt_Auxsitio.Text, "8"), Div_Politica1.txt_parrq.Text, lst_calle, txt_Nombre_Calle, 0)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Apellidos del propietario (persona) o tipo de institución (persona jurídica); vaciarlo
+    ''' libera la cédula o el RUC.
+    ''' </summary>
+    Private Sub txt_ProApellidos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_ProApellidos.KeyUp
+        If e.KeyCode = Keys.Down Then
+            Bajar(lst_ProApellidos)
+            Exit Sub
+        End If
+        txt_auxPro.Text = ""
+        If txt_ProApellidos.Text = "" Then
+            txt_ProRuc.Text = ""
+            txt_ProRuc.Enabled = True
+            btn_ModiCedula.Enabled = False
+        End If
+        If rbt_org1.Checked Then
+            dv_ProApellido = Sugerencias(SP.sp_BuscaTipoOrganizacion(txt_ProApellidos.Text), CStr(cmb_tipoOrg.SelectedValue), lst_ProApellidos, txt_ProApellidos, 0)
+        Else
+            dv_ProApellido = New Clas_SeleccionDatos1().llenarlistaProCiudadano(txt_ProApellidos.Text, lst_ProApellidos, txt_ProApellidos)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Nombre de la institución del tipo elegido.
+    ''' </summary>
+    Private Sub txt_proNombres_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_proNombres.KeyUp
+        If Not rbt_org1.Checked Then Exit Sub
+        If e.KeyCode = Keys.Down Then
+            Bajar(lst_ProNombre)
+        Else
+            dv_ProNombre = Sugerencias(SP.sp_BuscaInstitucion(txt_proNombres.Text), txt_auxPro.Text, lst_ProNombre, txt_proNombres, 1)
+        End If
+    End Sub
+
+    Private Sub lst_Sugerencias_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_ProApellidos.Click, lst_ProApellidos.LostFocus, _
+            lst_ProNombre.Click, lst_ProNombre.LostFocus, lst_Sitio.Click, lst_Sitio.LostFocus, lst_calle.Click, lst_calle.LostFocus
+        Seleccion(CType(sender, ListBox))
+    End Sub
+
+    Private Sub lst_Sugerencias_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_ProApellidos.KeyUp, _
+            lst_ProNombre.KeyUp, lst_Sitio.KeyUp, lst_calle.KeyUp
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then Seleccion(CType(sender, ListBox))
+    End Sub
+
+    ''' <summary>
+    ''' Pasa a las cajas la fila elegida en una lista de sugerencias y la oculta.
+    ''' </summary>
+    Private Sub Seleccion(ByVal lst As ListBox)
+        If Not lst.Visible Or lst.SelectedIndex < 0 Then Exit Sub
+        lst.Visible = False
+        Dim i As Integer = lst.SelectedIndex
+        Select Case lst.Name
+            Case "lst_Sitio"
+                txt_sitio.Text = CStr(dv_ubicacion(i)(0))
+                txt_Auxsitio.Text = CStr(dv_ubicacion(i)(1))
+                txt_Nombre_Calle.Focus()
+            Case "lst_calle"
+                txt_Nombre_Calle.Text = CStr(dv_calle(i)(0))
+                con.LimpiarParametro()
+                For Each valor As String In New String() {txt_Nombre_Calle.Text, Div_Politica1.txt_parrq.Text, txt_Auxsitio.Text}
+                    con.agregaParametro("@p", OleDb.OleDbType.VarChar, valor)
+                Next
+                con.agregaParametro("@p", OleDb.OleDbType.Integer, 8)
+                Dim dt As DataTable = con.EjecutaDataTable(New Bdd_IngresoUrbano().sp_IUSelectSitio())
+                If dt.Rows.Count > 0 Then txt_auxCalle.Text = CStr(dt.Rows(0)(0))
+                txt_CodAnterior.Focus()
+            Case "lst_ProApellidos"
+                If rbt_org1.Checked Then
+                    txt_ProApellidos.Text = CStr(dv_ProApellido(i)(0))
+                    txt_auxPro.Text = CStr(dv_ProApellido(i)(1))
+                    txt_proNombres.Focus()
+                Else
+                    Propietario(dv_ProApellido(i), New TextBox() {txt_ProApellidos, txt_proNombres, txt_ProCiudad, txt_ProDireccion, txt_ProTelf, txt_ProMail})
+                    Temp_Cedula = ""
+                End If
+            Case "lst_ProNombre"
+                Propietario(dv_ProNombre(i), New TextBox() {txt_proNombres, txt_ProCiudad, txt_ProDireccion, txt_ProTelf, txt_ProMail})
+                Temp_RUC = ""
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' La fila (cédula o RUC primero) va a las cajas dadas, en su orden; la clave queda fija.
+    ''' </summary>
+    Private Sub Propietario(ByVal fila As DataRowView, ByVal cajas() As TextBox)
+        txt_ProRuc.Text = CStr(fila(0))
+        For c As Integer = 0 To cajas.Length - 1
+            cajas(c).Text = DatoNulo(fila(c + 1))
+        Next
+        txt_ProRuc.Enabled = False
+        btn_ModiCedula.Enabled = True
+        txt_ProTelf.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Llena la lista con una columna de las filas de la sentencia (un parámetro) y la muestra
+    ''' mientras la caja tenga texto y haya filas.
+    ''' </summary>
+    Private Function Sugerencias(ByVal sentencia As String, ByVal parametro As String, ByVal lst As ListBox, ByVal txt As TextBox, ByVal columna As Integer) As DataView
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        con.LimpiarParametro()
+        con.agregaParametro("@p", OleDb.OleDbType.VarChar, parametro)
+        Dim dv As DataView = con.EjecutaDataViewR(sentencia)
+        lst.Items.Clear()
+        For Each fila As DataRowView In dv
+            lst.Items.Add(fila(columna))
+        Next
+        lst.Visible = txt.Text <> "" And dv.Count > 0
+        lst.BringToFront()
+        Return dv
+    End Function
+
+    Private Sub Bajar(ByVal lst As ListBox)
+        If lst.Visible And lst.Items.Count > 0 Then
+            lst.Focus()
+            lst.SelectedIndex = 0
+        End If
+    End Sub
 #End Region
 
 #Region "Datos II: superficies, linderos, dominio y escritura"
