@@ -50,6 +50,7 @@ Partial Class Cat_Consulta
 		Me.dtg_Predios = New System.Windows.Forms.DataGrid
 		Me.ctm_Menu = New System.Windows.Forms.ContextMenu
 		Me.MenuItem1 = New System.Windows.Forms.MenuItem
+		Me.mnu_Titulo = New System.Windows.Forms.MenuItem
 		Me.btn_salir = New System.Windows.Forms.Button
 		Me.Label9 = New System.Windows.Forms.Label
 		Me.Label10 = New System.Windows.Forms.Label
@@ -400,12 +401,17 @@ Partial Class Cat_Consulta
 		'
 		'ctm_Menu
 		'
-		Me.ctm_Menu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1})
+		Me.ctm_Menu.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.mnu_Titulo})
 		'
 		'MenuItem1
 		'
 		Me.MenuItem1.Index = 0
 		Me.MenuItem1.Text = "Visualizar ficha"
+		'
+		'mnu_Titulo
+		'
+		Me.mnu_Titulo.Index = 1
+		Me.mnu_Titulo.Text = "Certificado de Avalúo"
 		'
 		'btn_salir
 		'
@@ -652,6 +658,7 @@ Partial Class Cat_Consulta
 	Friend WithEvents grp_TipoPredio As System.Windows.Forms.GroupBox
 	Friend WithEvents Label1 As System.Windows.Forms.Label
 	Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+	Friend WithEvents mnu_Titulo As System.Windows.Forms.MenuItem
 	Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
 	Friend WithEvents rbt_PersonDesconocida As System.Windows.Forms.RadioButton
 	Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
