@@ -26,6 +26,9 @@ Public Class Clas_ValoracionU
     Public DTvalEdificacion As DataTable            ' rubros de los bloques
     Public DtEdBloque As DataTable                  ' Bloque, Area
     Public DTOtrasInver As DataTable
+    ' Valoración general (Cat_ValoracionBloque): tipoVal "Bl" empieza un bienio; el año que se valora.
+    Public tipoVal As String = ""
+    Public añoValoracionCombo As String = ""
 
     ' Resultados.
     Public PrecioBase As Double

@@ -137,19 +137,22 @@ Public Class ConfiguracionTests
 
     <Fact>
     Public Sub DivisionPolitica_LaParroquiaNuevaTomaElCodigoSiguiente()
+        ' La rural toma el código que sigue al mayor de las rurales (51 a 99) del cantón.
+        Dim rural = "1701" & Format(CInt(Consulta("select max(cast(right(DivPo_Codigo, 2) as int)) from DIVISION_POLITICA " & _
+            "where DivPo_CodigoPadre = '1701' and right(DivPo_Codigo, 2) >= '51'").Rows(0).Item(0)) + 1, "00")
         Dim frm As New Cat_ParamAdmDivPo(New Label)
         Try
             frm.Show()
             Assert.Equal("QUITO", Ctl(frm, "Txt_Cantonom").Text)
             NuevaParroquia(frm, 2, "NUEVA RURAL")
-            Dim fila = Consulta("select DivPo_Nombre, DivPo_CodigoPadre, DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = '170153'")
+            Dim fila = Consulta("select DivPo_Nombre, DivPo_CodigoPadre, DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = ?", rural)
             Assert.Equal("NUEVA RURAL", fila.Rows(0).Item(0))
             Assert.Equal("1701", fila.Rows(0).Item(1))
             Assert.Equal("R", fila.Rows(0).Item(2))
             NuevaParroquia(frm, 1, "NUEVA URBANA")
             Assert.Equal("U", Consulta("select DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = '170101'").Rows(0).Item(0))
         Finally
-            Consulta("delete from DIVISION_POLITICA where DivPo_Codigo in ('170153', '170101')")
+            Consulta("delete from DIVISION_POLITICA where DivPo_Codigo in (?, '170101')", rural)
         End Try
     End Sub
 
