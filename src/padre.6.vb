@@ -692,6 +692,25 @@ Partial Public Class padre
             MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
+    'Menú prueba
+    Private Sub MenuItem2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem2.Click
+        Try
+            Dim frmProto As New prototipo2
+            frmProto.MdiParent = Me
+            frmProto.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    Private Sub MenuItem5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem5.Click
+        Try
+            Dim frmPrueba As New prueba
+            frmPrueba.MdiParent = Me
+            frmPrueba.Show()
+        Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
 
 
 End Class

@@ -18,7 +18,7 @@ Public Class prueba
 
 
         ado.TipoBDD = "GarbeTro"
-        ado.DataSource = "."
+        ado.DataSource = servidor
         ado.dt = ado.EjecutaDataTable(SQL.sp_TipoOrg)
         llenarEdif(ado.dt)
     End Sub
