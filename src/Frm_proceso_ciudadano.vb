@@ -140,6 +140,21 @@ Public Class Frm_proceso_ciudadano
     End Sub
     Private Function sp_consultacontribuyente() As String
         Dim consulta As New System.Text.StringBuilder(String.Empty)
+        ' MariaDB junta los textos con concat (+ los suma como números).
+        If Nombrebdd = "MySQL" Then
+            consulta.Append(" SELECT Pre_CodigoCatastral, C.Ciu_Cedula AS RUC_CI, concat(Ciu_Apellidos, ' - ', Ciu_Nombres) AS Nombre, pre_tipo, Pro_DireccionDomicilio, 'N' AS Propietario")
+            consulta.Append(" FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr")
+            consulta.Append(" WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula AND C.Ciu_Cedula <> '0000000000'")
+            consulta.Append(" UNION")
+            consulta.Append(" SELECT Pre_CodigoCatastral, Pr.Pro_RucPropietario AS RUC_CI, concat(TipOr_Descripcion, ' - ', Ins_Nombre) AS Nombre, pre_tipo, Pro_DireccionDomicilio, 'J' AS Propietario")
+            consulta.Append(" FROM INSTITUCION I, PROPIETARIO P, PREDIO Pr, Tipo_organizacion T")
+            consulta.Append(" WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ins_Ruc = I.Ins_Ruc AND T.TipOr_Codigo = I.TipOr_Codigo AND Pr.Pro_RucPropietario <> '0000000000000'")
+            consulta.Append(" UNION")
+            consulta.Append(" SELECT Pre_CodigoCatastral, C.Ciu_Cedula AS RUC_CI, concat(Ciu_Apellidos, ' - ', Ciu_Nombres) AS Nombre, pre_tipo, Pro_DireccionDomicilio, 'PD' AS Propietario")
+            consulta.Append(" FROM CIUDADANO C, PROPIETARIO P, PREDIO Pr")
+            consulta.Append(" WHERE Pr.Ciu_Cedula = P.Ciu_Cedula AND Pr.Pro_RucPropietario = P.Ins_Ruc AND P.Ciu_Cedula = C.Ciu_Cedula AND Pr.Pro_RucPropietario = '0000000000000' AND Pr.Ciu_Cedula = '0000000000'")
+            Return consulta.ToString
+        End If
         ' The three branches are told apart by Propietario: 'N' for owners from CIUDADANO, 'J' for
         ' owners from INSTITUCION plus their organization type, and 'PD' for the branch with both
         ' fixed keys. 'PD' fits the varchar(2) column. UNION drops only exact duplicate rows.
@@ -162,6 +177,10 @@ Public Class Frm_proceso_ciudadano
     End Function
     Private Function sp_consultaCollate() As String
         Dim consulta As New System.Text.StringBuilder(String.Empty)
+        If Nombrebdd = "MySQL" Then
+            consulta.Append(" select distinct collation_name from information_schema.columns where table_schema = database() and column_name = 'TitPr_TituloGral' ")
+            Return consulta.ToString
+        End If
         ' Reads the collation from a column that already exists in TITULOS_PREDIO.
         consulta.Append(vbTab & "select distinct collation from syscolumns where name = 'TitPr_TituloGral' ")
         Return consulta.ToString
