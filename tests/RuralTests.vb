@@ -1,7 +1,8 @@
 ' Ficha catastral rural (PestañaRural) abierta como la abren los menús de padre: Ingreso con
 ' AcciónPredialFicha "Ing" y New PestañaRural(Nothing); Modificación y Consultas con "Modi" /
-' "Cons" y la clave en ClaveCatastralModi, como la abre Cat_Consulta.
+' "Cons" y tipoPredial "Rural" desde Cat_Consulta.
 Public Class RuralTests
+    Implements IDisposable
 
     ' Clave propia de estas pruebas: parroquia 170151, zona rural 59, sector 97.
     Private Const Clave As String = "170151599701001000"
@@ -10,6 +11,14 @@ Public Class RuralTests
         Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         Borrar()
+    End Sub
+
+    ' Las demás pruebas no heredan la ficha abierta ni el tipo de predio.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cerrar()
+        Modulo.tipoPredial = ""
+        Modulo.AcciónPredialFicha = ""
+        Modulo.ClaveCatastralModi = ""
     End Sub
 
     Private Shared Sub Borrar()
@@ -24,13 +33,32 @@ Public Class RuralTests
         Consulta("delete from PISTA_AUDITORIA where PisAu_Desc like ? or PisAu_Desc2 like ?", Clave & "%", Clave & "%")
     End Sub
 
+    ' Ingreso abre la ficha vacía; Modificación y Consultas la abren desde Cat_Consulta con su
+    ' "Visualizar ficha" sobre la fila del predio.
     Private Shared Function Abrir(ByVal accion As String) As PestañaRural
         Modulo.AcciónPredialFicha = accion
-        Modulo.ClaveCatastralModi = Clave
-        Dim frm As New PestañaRural(Nothing)
-        frm.Show()
-        Return frm
+        If accion = "Ing" Then
+            Dim frm As New PestañaRural(Nothing)
+            frm.Show()
+            Return frm
+        End If
+        Modulo.tipoPredial = "Rural"
+        Dim busqueda As New Cat_Consulta
+        busqueda.Show()
+        Ctl(busqueda, "txt_Clave").Text = Clave.Substring(4)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(busqueda, "txt_Clave"), New Object() {New KeyEventArgs(Keys.Enter)})
+        Dim grilla = CType(Ctl(busqueda, "dtg_Predios"), DataGrid)
+        Dim filas = CType(grilla.DataSource, DataTable)
+        grilla.CurrentCell = New DataGridCell(filas.Rows.IndexOf(filas.Select(filas.Columns(1).ColumnName & " = '" & Clave & "'")(0)), 1)
+        CType(GetType(Cat_Consulta).GetProperty("MenuItem1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(busqueda), MenuItem).PerformClick()
+        Return Abierto(Of PestañaRural)()
     End Function
+
+    Private Shared Sub Cerrar()
+        For Each frm In Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is PestañaRural Or TypeOf f Is Cat_Consulta).ToList()
+            frm.Close()
+        Next
+    End Sub
 
     Private Shared Sub Elegir(ByVal frm As Form, ByVal nombre As String, Optional ByVal texto As String = Nothing)
         Dim lista As Object = Ctl(frm, nombre)
@@ -76,9 +104,7 @@ Public Class RuralTests
             Llenar(frm)
             Grabar(frm)
         Finally
-            For Each ficha In Application.OpenForms.OfType(Of PestañaRural)().ToList()
-                ficha.Close()
-            Next
+            Cerrar()
         End Try
     End Sub
 
@@ -111,7 +137,7 @@ Public Class RuralTests
             Ctl(frm, "txt_LNorte").Text = "QUEBRADA"
             Grabar(frm)
         Finally
-            frm.Close()
+            Cerrar()
         End Try
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'QUEBRADA'", Clave).Rows.Count)
         Dim pista = Consulta("select PisAu_Desc from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA RURAL' and PisAu_Desc2 = ?", Clave & " Colin N: QUEBRADA")
@@ -132,7 +158,7 @@ Public Class RuralTests
             Assert.False(Ctl(frm, "btn_nuevo").Visible)
             Assert.True(Ctl(frm, "btn_imprimir").Visible)
         Finally
-            frm.Close()
+            Cerrar()
             Borrar()
         End Try
     End Sub
@@ -164,7 +190,7 @@ Public Class RuralTests
                                                   v.Close()
                                               End Sub))
             Finally
-                frm.Close()
+                Cerrar()
             End Try
             Assert.Equal(Format(terreno, "n2"), leidos("lbl_VTA"))
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
