@@ -201,6 +201,22 @@ Public Class RuralTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Eliminar_BorraElPredioYSuFichaRural()
+        Ingresar()
+        Dim frm = Abrir("Modi")
+        Try
+            Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
+        Finally
+            Cerrar()
+        End Try
+        For Each tabla In {"PREDIO", "TERRENO_RURAL_PREDIO", "CULTIVOS_INVER_PREDIO", "LOCALIZACION_PREDIO", "INFRA_SERV_PREDIO"}
+            Assert.Equal(0, Consulta("select * from " & tabla & " where Pre_CodigoCatastral = ?", Clave).Rows.Count)
+        Next
+        Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'ELIMINACION FICHA RURAL' and PisAu_Desc = ?", Clave).Rows.Count)
+        Borrar()
+    End Sub
+
     ' Los lotes no pueden pasar del área del terreno ni los cultivos tampoco: la página avisa.
     <Fact>
     Public Sub Areas_LotesYCultivosNoPasanDelAreaDelTerreno()
