@@ -10,15 +10,19 @@ Public Class Frm_Ingreso
 
     End Sub
 
-    ' Inicio del sistema: lee la configuración, pide el usuario y abre la ventana principal.
+    ' Inicio del sistema: lee la configuración, pide el usuario y abre la ventana principal. Si la
+    ' ventana se cierra para cambiar de usuario (Retry), vuelve a pedirlo.
     <STAThread()> _
     Public Shared Sub Main()
         Application.EnableVisualStyles()
         Modulo.CargarConfiguracion()
-        Dim frmIngreso As New Frm_Ingreso
-        If frmIngreso.ShowDialog() = DialogResult.OK Then
-            Application.Run(New padre)
-        End If
+        Dim ventana As padre
+        Do
+            Dim frmIngreso As New Frm_Ingreso
+            If frmIngreso.ShowDialog() <> DialogResult.OK Then Exit Sub
+            ventana = New padre
+            Application.Run(ventana)
+        Loop While ventana.DialogResult = DialogResult.Retry
     End Sub
 
     ' Comprueba el usuario y la clave contra la tabla de usuarios; si son correctos

@@ -25,6 +25,8 @@ Partial Public Class padre
         ' dates. From here on, 5 March 2024 formats as 05/03/2024, and date text is parsed day
         ' first. Format(Now.Date, "D") further down therefore also prints dd/MM/yyyy.
         Application.CurrentCulture = Xcultura
+        ' Bajo Mono Application.CurrentCulture no cambia la del hilo; se fija también aquí.
+        Threading.Thread.CurrentThread.CurrentCulture = Xcultura
 
         Dim dtlista As DataTable
         Dim DtDivisionPolitica As DataTable
@@ -277,6 +279,11 @@ Partial Public Class padre
             Catch ex As Exception
             End Try
 
+            ' En MariaDB information_schema.columns tiene las columnas de todas las bases del
+            ' servidor: las consultas de abajo se limitan a la base del sistema.
+            Dim esquema As String = ""
+            If Modulo.Nombrebdd = "MySQL" Then esquema = " and table_schema = database()"
+
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
@@ -284,7 +291,7 @@ Partial Public Class padre
                 ' Each upgrade checks information_schema.columns before ALTER TABLE, so running it
                 ' on every start adds a column only once. Each upgrade has its own Try, so one
                 ' failure does not stop the others.
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'PREDIO' and Column_name = 'Pre_Urbmarginal'")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'PREDIO' and Column_name = 'Pre_Urbmarginal'" & esquema)
                 If tipodato.Rows.Count = 0 Then
                     actualiza_tipo = myadop.EjecutaNonQuery("ALTER TABLE PREDIO ADD Pre_Urbmarginal Varchar(1)")
                 End If
@@ -304,7 +311,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'VALORES_PREDIO' and Column_name = 'ValPr_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'VALORES_PREDIO' and Column_name = 'ValPr_Valor1' " & esquema)
                 ' Only the first column is checked, so the two columns are expected to exist
                 ' together.
                 If tipodato.Rows.Count = 0 Then
@@ -321,12 +328,12 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_predio' and Column_name = 'TitPr_Valor2'")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_predio' and Column_name = 'TitPr_Valor2'" & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_predio ADD TitPr_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_predio ADD TitPr_Valor2 " + tipo_dato)
                 End If
-                myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor1 = 0 WHERE TitPr_Valor2 IS NULL")
+                myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor1 = 0 WHERE TitPr_Valor1 IS NULL")
                 myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor2 = 0 WHERE TitPr_Valor2 IS NULL")
             Catch ex As Exception
             End Try
@@ -334,7 +341,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_pAGADOS' and Column_name = 'TitPa_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_pAGADOS' and Column_name = 'TitPa_Valor1' " & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_pAGADOS ADD TitPa_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_pAGADOS ADD TitPa_Valor2 " + tipo_dato)
@@ -348,7 +355,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'Cartera_vencida' and Column_name = 'Carve_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'Cartera_vencida' and Column_name = 'Carve_Valor1' " & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE Cartera_vencida ADD Carve_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE Cartera_vencida ADD Carve_Valor2 " + tipo_dato)
@@ -586,6 +593,30 @@ Partial Public Class padre
         Catch ex As Exception
         End Try
 
+    End Sub
+
+    ' Acerca de: producto, versión y derechos que cApp lee del ejecutable.
+    Private Sub mnu_AcercaD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_AcercaD.Click
+        Dim app As New cApp(Me.GetType)
+        MessageBox.Show(app.ProductName & " - " & app.Comments & vbCrLf & "Versión " & app.FileVersion & vbCrLf & app.LegalCopyright, _
+                        "Acerca de " & app.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ' Cierra la ventana con Retry: Frm_Ingreso.Main vuelve a pedir el usuario y abre otra ventana
+    ' principal con los menús de su perfil.
+    Private Sub mnu_cambiousuario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_cambiousuario.Click
+        Me.DialogResult = DialogResult.Retry
+        Me.Close()
+    End Sub
+
+    ' La ventana no tiene botón de cerrar: se sale del sistema por este menú.
+    Private Sub mnu_salirSistema_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_salirSistema.Click
+        Me.Close()
+    End Sub
+
+    ' El reloj de la barra de estado, cada segundo.
+    Private Sub tmr_Hora_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmr_Hora.Tick
+        Me.stb_Usuario.Panels(3).Text = "Fecha: " + Format(Now.Date, "D") + "  " + Format(DateTime.Now, "Medium " + "Time")
     End Sub
 #End Region
 End Class
