@@ -6,8 +6,7 @@ Imports System.Text
 ''' Sentencias de las pantallas de parámetros: ficha municipal y división política, y los
 ''' parámetros de valoración (plantaciones forestales y perennes, obras internas, descripción del
 ''' terreno, edificación, precio base, depreciación y sectores homogéneos rurales). Los valores van
-''' como parámetros (?) que el llamador agrega en el orden de los argumentos, salvo donde la
-''' función los recibe.
+''' como parámetros (?) que el llamador agrega en el orden de los ?.
 ''' </summary>
 Public Class Bdd_Parametros
     Dim sentencia As StringBuilder
@@ -46,16 +45,16 @@ Public Class Bdd_Parametros
 
 #Region " División política "
     ''' <summary>
-    ''' Siguiente número de parroquia del cantón dp: las urbanas van de 01 a 49 (la 50 es la cabecera
-    ''' cantonal) y las rurales de 51 a 99. Devuelve '' si el cantón aún no tiene parroquias de ese tipo. Un parámetro: el largo
-    ''' del código de parroquia (6).
+    ''' Siguiente número de parroquia del cantón: las urbanas van de 01 a 49 (la 50 es la cabecera
+    ''' cantonal) y las rurales de 51 a 99. Devuelve '' si el cantón aún no tiene parroquias de ese tipo. Parámetros: el largo
+    ''' del código de parroquia (6) y el cantón.
     ''' </summary>
     Public Function sp_GenerarCodigo(ByVal tipo As String, ByVal dp As String) As String
         sentencia = New StringBuilder(String.Empty)
         sentencia.Append(" select coalesce(concat('', max(cast(right(DivPo_Codigo, 2) as int)) + 1), '') ")
         sentencia.Append(" from DIVISION_POLITICA ")
         sentencia.Append(" where len(DivPo_Codigo) = ? ")
-        sentencia.Append(" and DivPo_Codigo like '" & Replace(dp, "'", "''") & "%' ")
+        sentencia.Append(" and DivPo_Codigo like concat(?, '%') ")
         If tipo = "Urbano" Then
             sentencia.Append(" and right(DivPo_Codigo, 2) < '50' ")
         Else
@@ -64,12 +63,13 @@ Public Class Bdd_Parametros
         Return sentencia.ToString
     End Function
 
-    ' Parroquias (Codigo, Nombre) del cantón dp cuyo código tiene tañ caracteres.
+    ' Parroquias (Codigo, Nombre) de un cantón cuyo código tiene un largo dado. Parámetros: el
+    ' cantón y el largo.
     Public Function sp_cargarparroquia(ByVal dp As String, ByVal tañ As Integer) As String
         sentencia = New StringBuilder(String.Empty)
         sentencia.Append(" select DivPo_Codigo as Codigo, DivPo_Nombre as Nombre ")
         sentencia.Append(" from DIVISION_POLITICA ")
-        sentencia.Append(" where DivPo_Codigo like '" & Replace(dp, "'", "''") & "%' and len(DivPo_Codigo) = " & tañ)
+        sentencia.Append(" where DivPo_Codigo like concat(?, '%') and len(DivPo_Codigo) = ? ")
         sentencia.Append(" order by DivPo_Codigo ")
         Return sentencia.ToString
     End Function
@@ -114,20 +114,15 @@ Public Class Bdd_Parametros
 #End Region
 
 #Region " Plantaciones forestales y perennes "
-    ' Texto listo para ir entre comillas simples.
-    Private Function Texto(ByVal dato As String) As String
-        Return "'" & Replace(dato, "'", "''") & "'"
-    End Function
-
     ''' <summary>
     ''' Especies con valores en FORESTALES: código, descripción y el valor de cada rango de edad de
-    ''' Clas_Forestal, como texto y "0" donde falta el rango.
+    ''' Clas_Forestal, como texto y "0" donde falta el rango. Un parámetro por rango: su edad desde.
     ''' </summary>
     Public Function sp_llenar_gridfores() As String
         Dim cadena As New System.Text.StringBuilder("select T.TipCu_Codigo, T.TipCu_Descripcion")
         For Each desde As Integer In Clas_Forestal.EdadDesde
             cadena.Append(", coalesce((select cast(max(F.For_Valor) as char) from FORESTALES F where F.TipCu_Codigo = T.TipCu_Codigo")
-            cadena.Append(" and F.For_EdadDesde = " & desde & "), '0')")
+            cadena.Append(" and F.For_EdadDesde = ?), '0')")
         Next
         cadena.Append(" from TIPO_CULTIVO T")
         cadena.Append(" where exists (select * from FORESTALES F where F.TipCu_Codigo = T.TipCu_Codigo)")
@@ -137,13 +132,14 @@ Public Class Bdd_Parametros
 
     ''' <summary>
     ''' Especies con valores en CONSERV_CULTIVOS: código, descripción, crecimiento, producción y
-    ''' decrecimiento, como texto y "0" donde falta el valor.
+    ''' decrecimiento, como texto y "0" donde falta el valor. Un parámetro por tipo de
+    ''' Clas_Plantaciones.TiposConservacion: el tipo.
     ''' </summary>
     Public Function sp_llenar_gridplantaciones() As String
         Dim cadena As New System.Text.StringBuilder("select T.TipCu_Codigo, T.TipCu_Descripcion")
         For Each tipo As String In Clas_Plantaciones.TiposConservacion
             cadena.Append(", coalesce((select cast(max(C.ConCu_Valor) as char) from CONSERV_CULTIVOS C where C.TipCu_Codigo = T.TipCu_Codigo")
-            cadena.Append(" and left(C.ConCu_Tipo, 3) = '" & Left(tipo, 3) & "'), '0')")
+            cadena.Append(" and left(C.ConCu_Tipo, 3) = left(?, 3)), '0')")
         Next
         cadena.Append(" from TIPO_CULTIVO T")
         cadena.Append(" where exists (select * from CONSERV_CULTIVOS C where C.TipCu_Codigo = T.TipCu_Codigo)")
@@ -179,20 +175,22 @@ Public Class Bdd_Parametros
                "from (select ? c, ? p, ? d) n left join TIPO_CULTIVO h on h.TipCu_CodPadre = n.p group by n.c, n.p, n.d"
     End Function
 
+    ' Especie por su descripción (?).
     Public Function sp_comprobar_plantacion(ByVal descripcion As String) As String
-        Return "select TipCu_Codigo from TIPO_CULTIVO where TipCu_Descripcion = " & Texto(descripcion)
+        Return "select TipCu_Codigo from TIPO_CULTIVO where TipCu_Descripcion = ?"
     End Function
 
-    ' Solo especies: un grupo (código de cuatro caracteres o menos) no se borra.
+    ' Por su descripción (?); solo especies: un grupo (código de cuatro caracteres o menos) no se borra.
     Public Function sp_quitar_plantacion(ByVal descripcion As String) As String
-        Return "delete from TIPO_CULTIVO where TipCu_Descripcion = " & Texto(descripcion) & " and len(TipCu_Codigo) > 4"
+        Return "delete from TIPO_CULTIVO where TipCu_Descripcion = ? and len(TipCu_Codigo) > 4"
     End Function
 
     ''' <summary>
-    ''' La especie está en uso si tiene valores en tablaValores o algún predio la tiene.
+    ''' La especie (?, su descripción) está en uso si tiene valores en tablaValores o algún predio
+    ''' la tiene.
     ''' </summary>
     Private Function UtilizaPlantacion(ByVal descripcion As String, ByVal tablaValores As String) As String
-        Return "select T.TipCu_Codigo from TIPO_CULTIVO T where T.TipCu_Descripcion = " & Texto(descripcion) & _
+        Return "select T.TipCu_Codigo from TIPO_CULTIVO T where T.TipCu_Descripcion = ?" & _
                " and (exists (select * from " & tablaValores & " V where V.TipCu_Codigo = T.TipCu_Codigo)" & _
                " or exists (select * from CULTIVOS_INVER_PREDIO P where P.TipCu_Codigo = T.TipCu_Codigo))"
     End Function
@@ -205,9 +203,9 @@ Public Class Bdd_Parametros
         Return UtilizaPlantacion(descripcion, "FORESTALES")
     End Function
 
-    ' Mayor código de especie bajo el grupo.
+    ' Mayor código de especie bajo el grupo (?).
     Public Function Obtenermaximo_plantacion(ByVal codigoPadre As String) As String
-        Return "select max(TipCu_Codigo) from TIPO_CULTIVO where TipCu_CodPadre = " & Texto(codigoPadre)
+        Return "select max(TipCu_Codigo) from TIPO_CULTIVO where TipCu_CodPadre = ?"
     End Function
 
     ' Guardar_forestal y Guardar_Plantaciones reescriben toda la tabla de valores.

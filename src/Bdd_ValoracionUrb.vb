@@ -8,14 +8,13 @@ Public Class Bdd_ValoracionUrb
     Private sentencia As System.Text.StringBuilder
 
     ''' <summary>
-    ''' Precio del m2 de terreno de cada manzana de la parroquia. La parroquia llega como texto y
-    ''' va entre comillas, con sus comillas dobladas.
+    ''' Precio del m2 de terreno de cada manzana de la parroquia (?).
     ''' </summary>
     Public Function sp_VBPrecioBase(ByVal parroquia As String) As String
         sentencia = New System.Text.StringBuilder(String.Empty)
         sentencia.Append("select PreBa_Zona, PreBa_Sector, PreBa_Manzana, PreBa_Valor ")
         sentencia.Append(" from PRECIO_BASE ")
-        sentencia.Append(" where DivPo_Codigo = '" & Replace(parroquia, "'", "''") & "'")
+        sentencia.Append(" where DivPo_Codigo = ? ")
         sentencia.Append(" order by PreBa_Zona, PreBa_Sector, PreBa_Manzana")
         Return sentencia.ToString
     End Function
@@ -34,14 +33,14 @@ Public Class Bdd_ValoracionUrb
     End Property
 
     ''' <summary>
-    ''' Valor del m2 de reposición por rango de la suma de índices de un bloque; tipo "U" urbano o
-    ''' "R" rural.
+    ''' Valor del m2 de reposición por rango de la suma de índices de un bloque. Un parámetro: el
+    ''' tipo, "U" urbano o "R" rural.
     ''' </summary>
     Public Function sp_VBfactoresDrangos(ByVal tipo As String) As String
         sentencia = New System.Text.StringBuilder(String.Empty)
         sentencia.Append("select FacRa_Desde, FacRa_Hasta, FacRa_Valor ")
         sentencia.Append(" from FACTORES_RANGOS ")
-        sentencia.Append(" where FacRa_Tipo = '" & Replace(tipo, "'", "''") & "'")
+        sentencia.Append(" where FacRa_Tipo = ? ")
         sentencia.Append(" order by FacRa_Desde")
         Return sentencia.ToString
     End Function

@@ -221,6 +221,7 @@ Public Class Cat_ParamAdmDivPo
             'para este caso usaremos siempre el servidor cargado en una var global
             ado.DataSource = Modulo.servidor
             ado.agregaParametro("@tamaño", OleDb.OleDbType.VarChar, 6)
+            ado.agregaParametro("@dp", OleDb.OleDbType.VarChar, Modulo.DP)
             ds = ado.EjecutaDataTable(sp.sp_GenerarCodigo(cmb_tipoParroquia.Text, Modulo.DP))
             ' With no rows returned, the code box keeps its previous value.
             If ds.Rows.Count > 0 Then 'si existe localidad

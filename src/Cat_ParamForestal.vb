@@ -81,6 +81,9 @@ Public Class Cat_ParamForestal
         DTgrid2.Columns.Add("15 a 20 años", GetType(System.Double))
         DTgrid2.Columns.Add("20 a mas", GetType(System.Double))
         Dim m As String = objplan.sp_llenar_gridfores()
+        For Each desde As Integer In Clas_Forestal.EdadDesde
+            conect.agregaParametro("@desde", OleDb.OleDbType.Integer, desde)
+        Next
         DTgrid = conect.EjecutaDataTable(m)
         Dtg_Forestal.DataSource = DTgrid
         ObjLista.CheckedList(Ckl_Forestal, DTgrid)
@@ -182,10 +185,13 @@ Public Class Cat_ParamForestal
         conec.TipoBDD = Nombrebdd
         conec.DataSource = servidor
         Try
+            conec.agregaParametro("@descripcion", OleDb.OleDbType.VarChar, Txt_descripcion.Text)
             uti = conec.EjecutaDataViewR(objlim.sp_utilizaarbol_forestal(Txt_descripcion.Text))
             If uti.Table.Rows.Count = 0 Then
                 delete = objlim.sp_quitar_plantacion(Txt_descripcion.Text)
                 Dim valor As Integer
+                conec.LimpiarParametro()
+                conec.agregaParametro("@descripcion", OleDb.OleDbType.VarChar, Txt_descripcion.Text)
                 valor = conec.EjecutaNonQuery(delete)
                 Dim fuente, Pistaauditoria As Object
                 fuente = "Eliminar Arbol"
@@ -212,6 +218,10 @@ Public Class Cat_ParamForestal
             Dim m As String
             m = objlim.sp_llenar_gridfores()
 
+            conec.LimpiarParametro()
+            For Each desde As Integer In Clas_Forestal.EdadDesde
+                conec.agregaParametro("@desde", OleDb.OleDbType.Integer, desde)
+            Next
             DTgrid = conec.EjecutaDataTable(m)
             Dtg_Forestal.DataSource = DTgrid
             ObjLista.CheckedList(Ckl_Forestal, DTgrid)
@@ -325,6 +335,9 @@ Public Class Cat_ParamForestal
         DTgrid2.Columns.Add("15 a 20 años", GetType(System.Double))
         DTgrid2.Columns.Add("20 a mas", GetType(System.Double))
         m = objplan.sp_llenar_gridfores()
+        For Each desde As Integer In Clas_Forestal.EdadDesde
+            conect.agregaParametro("@desde", OleDb.OleDbType.Integer, desde)
+        Next
         DTgrid = conect.EjecutaDataTable(m)
 
         Dtg_Forestal.DataSource = DTgrid
@@ -374,7 +387,9 @@ Public Class Cat_ParamForestal
         conec.DataSource = servidor
         conec.TipoBDD = Nombrebdd
         especial = "07BA"
+        conec.agregaParametro("@descripcion", OleDb.OleDbType.VarChar, Txt_descripcion.Text)
         consulta = conec.EjecutaDataViewR(objauditoria.sp_comprobar_plantacion(Txt_descripcion.Text))
+        conec.LimpiarParametro()
         existe = consulta.Table.Rows.Count <> 0
         If Txt_descripcion.Text = "" Or existe = True Then
             MsgBox("Ingrese el nombre de un Arbol no existente", 64)

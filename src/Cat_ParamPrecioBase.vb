@@ -32,7 +32,7 @@ Public Class Cat_ParamPrecioBase
         ts.AllowSorting = False
         Dtg_PrecioBase.TableStyles.Add(ts)
 
-        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_cargarparroquia(DP, 6)))
+        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_cargarparroquia(DP, 6), DP, 6))
         AsignarEventos(Me)
         AddHandler Uc_CabeceraP1.btn_buscar.Click, AddressOf buscar
     End Sub

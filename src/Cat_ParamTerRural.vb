@@ -47,7 +47,7 @@ Public Class Cat_ParamTerRural
         ts.GridColumnStyles.Add(crep.Columnavalida("UsoSuR_Coeficiente", "Coeficiente", 90, "n4", 1, 20))
         Dtg_UsoSuelo.TableStyles.Add(ts)
 
-        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_cargarparroquia(DP, 6)))
+        objParam.LlenarLista(lst_parroquia, objParam.Consultar(bdd.sp_cargarparroquia(DP, 6), DP, 6))
         buscar(sender, e)
         AsignarEventos(Me)
         AddHandler Uc_CabeceraP1.btn_buscar.Click, AddressOf buscar

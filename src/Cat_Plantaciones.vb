@@ -67,6 +67,9 @@ Public Class Cat_Plantaciones
             DTgrid2.Columns.Add("Produccion", GetType(Double))
             DTgrid2.Columns.Add("Decrecimiento", GetType(Double))
             CodValorZona = clasa.sp_llenar_gridplantaciones
+            For Each tipo As String In Clas_Plantaciones.TiposConservacion
+                Ado.agregaParametro("@tipo", OleDbType.VarChar, tipo)
+            Next
             DTgrid = Ado.EjecutaDataTable(CodValorZona)
 
             Me.ObjLista.CheckedList(Ckl_Plantaciones, DTgrid)
@@ -128,9 +131,12 @@ Public Class Cat_Plantaciones
         Try
             Dim Comprobarvalor As String 'sirve para comprobar si una especie ya tiene valores
             Comprobarvalor = clases.sp_utiliza_plantacion(Txt_descripcion.Text)
+            ado.agregaParametro("@descripcion", OleDbType.VarChar, Txt_descripcion.Text)
             dv = ado.EjecutaDataViewR(Comprobarvalor)
             If dv.Table.Rows.Count = 0 Then 'si la especie no ha sido valorizada, entonces se borra de la lista
                 clave = clases.sp_quitar_plantacion(Txt_descripcion.Text)
+                ado.LimpiarParametro()
+                ado.agregaParametro("@descripcion", OleDbType.VarChar, Txt_descripcion.Text)
                 row = ado.EjecutaNonQuery(clave)
                 Dim accion, descripcion As Object
                 accion = "Eliminar Plantación"
@@ -155,6 +161,10 @@ Public Class Cat_Plantaciones
 
             Dim llenarplantaciones As String
             llenarplantaciones = clases.sp_llenar_gridplantaciones
+            ado.LimpiarParametro()
+            For Each tipo As String In Clas_Plantaciones.TiposConservacion
+                ado.agregaParametro("@tipo", OleDbType.VarChar, tipo)
+            Next
             DTgrid = ado.EjecutaDataTable(llenarplantaciones)
 
             Dtg_Plantaciones.DataSource = DTgrid
@@ -261,6 +271,9 @@ Public Class Cat_Plantaciones
 
         Dim llenarplantaciones As String
             llenarplantaciones = clases.sp_llenar_gridplantaciones
+        For Each tipo As String In Clas_Plantaciones.TiposConservacion
+            ado.agregaParametro("@tipo", OleDbType.VarChar, tipo)
+        Next
         DTgrid = ado.EjecutaDataTable(llenarplantaciones)
         Dtg_Plantaciones.DataSource = DTgrid
 
@@ -310,6 +323,7 @@ Public Class Cat_Plantaciones
         'Aqui comprobara que la plantacion no exista en la lista, sólo debido a sustitución sino para su despliegue
         Dim buscaplantacion As String
         buscaplantacion = clases.sp_comprobar_plantacion(Txt_descripcion.Text)
+        Ado.agregaParametro("@descripcion", OleDbType.VarChar, Txt_descripcion.Text)
         dv = Ado.EjecutaDataViewR(buscaplantacion)
         bandera = dv.Table.Rows.Count
         If Cmb_Codpadre.Text = "" Or Cmb_Descripcion.Text = "" Or Txt_descripcion.Text = "" Or bandera Then
@@ -324,7 +338,10 @@ Public Class Cat_Plantaciones
 
                 Dim sqlcma As String
                 sqlcma = clases.Obtenermaximo_plantacion(codigo)
+                Ado.LimpiarParametro()
+                Ado.agregaParametro("@codpadre", OleDbType.VarChar, codigo)
                 dv = Ado.EjecutaDataViewR(sqlcma)
+                Ado.LimpiarParametro()
                 maximo1 = dv.Table.Rows(0).Item(0)
                 codigo = Strings.Left(maximo1, 4)
 

@@ -786,6 +786,8 @@ Public Class Cat_SelecParroquia
             Dim dBddParam As New Bdd_Parametros()
             d.TipoBDD = Modulo.Nombrebdd
             d.DataSource = Modulo.servidor
+            d.agregaParametro("@dp", OleDb.OleDbType.VarChar, Modulo.DP)
+            d.agregaParametro("@tamaño", OleDb.OleDbType.Integer, 6)
             dtConsulta = d.EjecutaDataTable(dBddParam.sp_cargarparroquia(Modulo.DP, 6)) 'Todo
 
             Dim dts As New DataGridTableStyle

@@ -30,7 +30,10 @@ Public Class Clas_AdmDivPo
 
     ' Parroquias del cantón DP en la grilla: columna 0 el código, 1 el nombre.
     Public Sub llenarparroquia(ByVal grilla As DataGrid)
-        grilla.DataSource = Conexion().EjecutaDataTable(sp.sp_cargarparroquia(DP, 6))
+        Dim con As ado = Conexion()
+        con.agregaParametro("@dp", OleDb.OleDbType.VarChar, DP)
+        con.agregaParametro("@tamaño", OleDb.OleDbType.Integer, 6)
+        grilla.DataSource = con.EjecutaDataTable(sp.sp_cargarparroquia(DP, 6))
     End Sub
 
     Public Sub actcanton(ByVal codigo As String, ByVal nombre As String)

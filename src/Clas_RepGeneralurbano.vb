@@ -112,8 +112,12 @@ Public Class Clas_RepGeneralurbano
         Select Case otros
             Case "V. Terreno = 0" : sql.Append(" and VP.ValPr_ValTotalTerrPredio = 0")
             Case "V. Edificación = 0" : sql.Append(" and VP.ValPr_ValTotalEdifPredio = 0")
-            Case "V. Comercial Predio <= Mínimo Establecido" : sql.Append(" and VP.ValPr_ValComerPredio <= " & Minimo)
-            Case "V. Comercial Predio > Mínimo Establecido" : sql.Append(" and VP.ValPr_ValComerPredio > " & Minimo)
+            Case "V. Comercial Predio <= Mínimo Establecido"
+                sql.Append(" and VP.ValPr_ValComerPredio <= ?")
+                con.agregaParametro("@minimo", OleDb.OleDbType.Double, Minimo)
+            Case "V. Comercial Predio > Mínimo Establecido"
+                sql.Append(" and VP.ValPr_ValComerPredio > ?")
+                con.agregaParametro("@minimo", OleDb.OleDbType.Double, Minimo)
             Case "Urbano Marginales" : sql.Append(" and P.Pre_UrbMarginal = '1'")
             Case "PROPIEDAD HORIZONTAL", "DIVISION" : sql.Append(" and P.Pre_PropiedadHorizontal not in ('', '0')")
         End Select
@@ -211,13 +215,13 @@ Public Class Clas_RepGeneralurbano
     End Function
 
     ' Valor comercial mínimo: 25 remuneraciones básicas (PARAMETROS_GENERALES '0205').
-    Private Function Minimo() As String
+    Private Function Minimo() As Double
         Dim con As New ado
         con.TipoBDD = Nombrebdd
         con.DataSource = servidor
         con.LimpiarParametro()
         Dim dt As DataTable = con.EjecutaDataTable("select CoeDeE_Valor from PARAMETROS_GENERALES where CoeDeE_Codigo = '0205'")
-        If dt.Rows.Count = 0 Then Return "0"
-        Return (25 * CDbl(DatoACero(dt.Rows(0)(0)))).ToString(Globalization.CultureInfo.InvariantCulture)
+        If dt.Rows.Count = 0 Then Return 0
+        Return 25 * CDbl(DatoACero(dt.Rows(0)(0)))
     End Function
 End Class

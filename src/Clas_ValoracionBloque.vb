@@ -77,11 +77,15 @@ Public Class Clas_ValoracionBloque
         con.TipoBDD = Nombrebdd
         con.DataSource = servidor
         con.LimpiarParametro()
+        con.agregaParametro("@tipo", OleDbType.VarChar, tipo)
         Objval.Dt_factoresRangos = con.EjecutaDataTable(Objsp.sp_VBfactoresDrangos(tipo))
+        con.LimpiarParametro()
         Objval.DT_DepreciacionT = con.EjecutaDataTable(Objsp.sp_Depreciacion)
         If tipo = "U" Then
             Objval.DT_FrenteFondo = con.EjecutaDataSet(Objsp.sp_FrenteFondo)
+            con.agregaParametro("@parroquia", OleDbType.VarChar, Mid(codigo, 1, 6))
             Objval.Dt_PrecioBaseTotal = con.EjecutaDataSet(Objsp.sp_VBPrecioBase(Mid(codigo, 1, 6)))
+            con.LimpiarParametro()
         End If
         Valores = New DataTable("Valores")
         For Each columna As String In New String() {"Pre_CodigoCatastral", "CoefAfecTerr", "ValM2TerrAfec", "ValTerreno", "ValEdificacion", _

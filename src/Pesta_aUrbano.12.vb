@@ -459,8 +459,13 @@ Partial Public Class PestañaUrbano
                     Objval.DtEdBloque = dtBloques
                 End If
 
+                con.LimpiarParametro()
+                con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, "U")
                 Objval.Dt_factoresRangos = con.EjecutaDataTable(ObjBDD.sp_VBfactoresDrangos("U"))
+                con.LimpiarParametro()
+                con.agregaParametro("@parroquia", OleDb.OleDbType.VarChar, div_Politica1.txt_parrq.Text)
                 Objval.Dt_PrecioBaseTotal = con.EjecutaDataSet(ObjBDD.sp_VBPrecioBase(div_Politica1.txt_parrq.Text))
+                con.LimpiarParametro()
 
                 Objval.DTOtrasInver = RdtOtrasInver
 

@@ -397,8 +397,11 @@ Partial Public Class PestañaRural
         Dim Bdd_valUrbano As New Bdd_ValoracionUrb
         ' con is not assigned in this method and must already hold an open data source. The "R"
         ' argument is used for both the building factors and the property factors.
+        con.LimpiarParametro()
+        con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, "R")
         VAL_RURAL.objedif.Dt_factoresRangos = con.EjecutaDataTable(Bdd_valUrbano.sp_VBfactoresDrangos("R"))
         VAL_RURAL.Dt_factoresRangos = con.EjecutaDataTable(Bdd_valUrbano.sp_VBfactoresDrangos("R"))
+        con.LimpiarParametro()
         VAL_RURAL.objedif.DT_DepreciacionT = con.EjecutaDataTable(Bdd_valUrbano.sp_Depreciacion())
 
         ' A blank or non-numeric land area throws here, before the valuation runs.

@@ -98,8 +98,12 @@ Public Class ParametrosValoracionTests
         Next
         objval.DTvalEdificacion.Rows.Add("020101", "", "0.6", "1", "")
         objval.DTvalEdificacion.Rows.Add("010201", "", "1", "1", CStr(edad))
+        con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, "U")
         objval.Dt_factoresRangos = con.EjecutaDataTable(bdd.sp_VBfactoresDrangos("U"))
+        con.LimpiarParametro()
+        con.agregaParametro("@parroquia", OleDb.OleDbType.VarChar, Left(clave, 6))
         objval.Dt_PrecioBaseTotal = con.EjecutaDataSet(bdd.sp_VBPrecioBase(Left(clave, 6)))
+        con.LimpiarParametro()
         objval.DT_DepreciacionT = con.EjecutaDataTable(bdd.sp_Depreciacion)
         objval.Valoracion("ind", 2)
         Return objval
@@ -264,7 +268,7 @@ Public Class ParametrosValoracionTests
         Pulsar(frm, "btn_Deshacer")
         Assert.Equal(0, Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
         Assert.Equal(especie, MarcarEspecie(lista))
-        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie), especie).Rows(0)(0)
         Try
             Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
             For j = 2 To 6
@@ -283,7 +287,7 @@ Public Class ParametrosValoracionTests
     Public Sub Plantaciones_LaValoracionRuralTomaElValorDeSuConservacion()
         Dim frm = Abrir(New Cat_Plantaciones)
         Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
-        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie), especie).Rows(0)(0)
         Try
             Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Plantaciones")).Select("Descripcion = '" & especie & "'")(0)
             fila(2) = 0.11
@@ -412,9 +416,9 @@ Public Class ParametrosValoracionTests
                 Control(Of TextBox)(frm, "Txt_descripcion").Text = especie
                 Pulsar(frm, "btn_eliminar")
             Next
-            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada)).Rows.Count)
-            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO")).Rows.Count)
-            Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE")).Rows.Count)
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada), valorada).Rows.Count)
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO"), "PRUEBA PREDIO").Rows.Count)
+            Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE"), "PRUEBA LIBRE").Rows.Count)
 
             Dim rural = Abrir(New Cat_ParamDescTerR)
             Dim grilla = Control(Of DataGrid)(rural, "Dtg_topografiaR")
