@@ -148,6 +148,7 @@ Partial Public Class padre
                     mnu_Tesorería.Visible = False
                     mnu_determinacion.Visible = False
                 Case "Recaudador"
+                    mnu_Tesorería.Visible = True
                     mnu_RDesmarcar.Visible = False
                     mnu_UDesmarcar.Visible = False
                     Mnu_FichaCatastral.Visible = False
@@ -158,7 +159,6 @@ Partial Public Class padre
                     Mnu_ParamValor.Visible = False
                     Mnu_Configuracion.Visible = False
                     Mnu_Procesos.Visible = False
-                    mnu_Tesorería.Visible = True
                     mnu_BajaTitulo.Visible = False
                     mnu_RBajaTitulo.Visible = False
                     mnu_determinacion.Visible = False
@@ -189,13 +189,13 @@ Partial Public Class padre
                     mnu_Tesorería.Visible = True
                     mnu_determinacion.Visible = False
                     Mnu_Reportes.Visible = False
+                    mnu_CierreTeso.Visible = True
                     If IntegradoArchivo = "B" Then
                         mnu_CierreContable.Visible = True
                     Else
                         mnu_CierreContable.Visible = False
                     End If
                     mnu_CierreRec.Visible = True
-                    mnu_CierreTeso.Visible = True
                     mnu_ReportesTesoreria.Visible = True
                     mnu_ImpresionFichas.Visible = False
                     ''''''''''''''''''''''''''''''''''''''''''
@@ -210,8 +210,8 @@ Partial Public Class padre
                     Mnu_Procesos.Visible = False
                     mnu_determinacion.Visible = False
                     Mnu_Reportes.Visible = False
-                    mnu_CierreContable.Visible = False
                     mnu_CierreTeso.Visible = True
+                    mnu_CierreContable.Visible = False
                     mnu_ReportesTesoreria.Visible = True
                 Case "Rentas"
                     Mnu_FichaCatastral.Visible = False
@@ -239,6 +239,12 @@ Partial Public Class padre
                     mnu_RepNotificacion.Visible = False
                     mnu_ImpresionFichas.Visible = False
             End Select
+            ' Bajo Mono, mostrar un menú muestra también todos sus submenús (en .NET cada uno guarda
+            ' el suyo): por eso cada perfil muestra su menú antes de ocultar lo que hay dentro, y los
+            ' submenús de Tesorería que el diseñador oculta para todos se vuelven a ocultar aquí.
+            For Each oculto As MenuItem In New MenuItem() {mnu_TesoUrbano, mnu_TesoRural, MenuItem9, MenuItem11, mnu_NombresCartera}
+                oculto.Visible = False
+            Next
 
             ' "U" hides the rural menus and "R" hides the urban ones. Any other value leaves both
             ' sets visible.

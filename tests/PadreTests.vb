@@ -41,6 +41,16 @@ Public Class PadreTests
             Assert.Equal({"Tesorería", "Reportes", "Reportes Contables Diarios", "Cierre de Caja", "Acerca de", "Salir"}, _
                          Visibles(ventana.Menu.MenuItems))
             Assert.Equal("Perfil: Tesorería", CType(Ctl(ventana, "stb_Usuario"), StatusBar).Panels(1).Text)
+            ' Lo que el diseñador oculta y lo que el perfil oculta dentro de un menú que muestra.
+            Assert.True(Opcion(ventana, "mnu_UDesmarcar").Visible)
+            Assert.False(Opcion(ventana, "mnu_TesoRural").Visible)
+            Assert.False(Opcion(ventana, "mnu_CierreContable").Visible)
+        End Using
+        Using ventana = Abrir("recaudador")
+            Assert.Equal({"Tesorería", "Cierre de Caja", "Acerca de", "Salir"}, Visibles(ventana.Menu.MenuItems))
+            Assert.True(Opcion(ventana, "mnu_RepTitulo").Visible)
+            Assert.False(Opcion(ventana, "mnu_UDesmarcar").Visible)
+            Assert.False(Opcion(ventana, "mnu_NombresCartera").Visible)
         End Using
     End Sub
 
