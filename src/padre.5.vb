@@ -239,11 +239,11 @@ Partial Public Class padre
                     mnu_RepNotificacion.Visible = False
                     mnu_ImpresionFichas.Visible = False
             End Select
-            ' Bajo Mono, Visible = True en un menú oculto muestra también todos sus submenús (.NET no
-            ' los toca): cada perfil muestra su menú antes de ocultar opciones de él, y las que el
-            ' diseñador oculta a todos se ocultan otra vez.
-            For Each mnu As MenuItem In New MenuItem() {mnu_TesoUrbano, mnu_TesoRural, MenuItem9, MenuItem11, mnu_NombresCartera}
-                mnu.Visible = False
+            ' Bajo Mono, mostrar un menú muestra también todos sus submenús (en .NET cada uno guarda
+            ' el suyo): por eso cada perfil muestra su menú antes de ocultar lo que hay dentro, y los
+            ' submenús de Tesorería que el diseñador oculta para todos se vuelven a ocultar aquí.
+            For Each oculto As MenuItem In New MenuItem() {mnu_TesoUrbano, mnu_TesoRural, MenuItem9, MenuItem11, mnu_NombresCartera}
+                oculto.Visible = False
             Next
 
             ' "U" hides the rural menus and "R" hides the urban ones. Any other value leaves both
