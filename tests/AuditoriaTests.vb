@@ -2,9 +2,9 @@ Imports ManipulaDatos
 
 ' Pista de auditoría: cada acción deja su fila con el usuario que ingresó.
 Public Class AuditoriaTests
+    Inherits Prueba
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
     End Sub
 

@@ -19,30 +19,160 @@ Public Module Comunes
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 
+    Public Function Ctl(Of T As Control)(ByVal frm As Form, ByVal nombre As String) As T
+        Return CType(Ctl(frm, nombre), T)
+    End Function
+
     Public Sub Clic(ByVal frm As Form, ByVal boton As String)
         CType(Ctl(frm, boton), Button).PerformClick()
     End Sub
 
+    ' Pulsa un botón (o cualquier control) como lo hace el usuario.
+    Public Sub Pulsar(ByVal frm As Form, ByVal nombre As String)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(frm, nombre), New Object() {EventArgs.Empty})
+    End Sub
+
+    ' El formulario abierto del tipo pedido (el último que se abrió).
+    Public Function Abierto(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+#Region "Cuadros de mensaje y ventanas modales"
+    ' Mono corre cada MsgBox y cada ShowDialog en un ciclo de mensajes propio que no vuelve hasta
+    ' que la ventana se cierra. El reloj de estas ayudas hace de usuario desde ese ciclo: contesta
+    ' la ventana modal de encima (ShowDialog deshabilita todas las demás), una sola vez cada una.
+    ' Lo que la respuesta hace corre aparte, con BeginInvoke: mientras un Tick no vuelve, Mono no
+    ' corre ese reloj otra vez y su ciclo da vueltas sin esperar. Una ventana que nadie espera se
+    ' cierra con Cancelar y la prueba falla con su texto, en lugar de quedar esperando.
+
+    ' Solo contesta la ayuda más interna (la acción de una ayuda puede llamar a otra).
+    Private nivel As Integer
+    ' Errores de los manejadores que corren en el ciclo de mensajes (sin quien los reciba, Mono los
+    ' muestra en una ventana modal) y de las respuestas a las ventanas.
+    Private ReadOnly errores As New List(Of Exception)
+
+    ' Corre la acción contestando en orden lo que abra: un DialogResult para cada cuadro de mensaje,
+    ' un Action(Of Form) para cada otra ventana modal (debe cerrarla). Devuelve los textos de los
+    ' cuadros; falta o sobra una respuesta, la prueba falla.
+    Public Function Responder(ByVal accion As Action, ByVal ParamArray respuestas() As Object) As List(Of String)
+        Dim pendientes As New Queue(Of Object)(respuestas)
+        Dim textos = Contestar(accion, pendientes, Nothing)
+        Assert.Empty(pendientes)
+        Return textos
+    End Function
+
     ' Corre la acción contestando con respuesta cada cuadro de mensaje que abra; devuelve sus textos.
+    ' Otra ventana modal hace fallar la prueba.
     Public Function ConMensajes(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.Yes) As List(Of String)
-        Dim textos As New List(Of String)
+        Return Contestar(accion, New Queue(Of Object), respuesta)
+    End Function
+
+    Private Function Contestar(ByVal accion As Action, ByVal pendientes As Queue(Of Object), ByVal porDefecto As Object) As List(Of String)
+        Dim textos As New List(Of String), inesperadas As New List(Of String)
+        Dim vistas As New HashSet(Of Form)
+        nivel += 1
+        Dim miNivel = nivel
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
-                                           Dim campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                                           textos.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
-                                           f.DialogResult = respuesta
-                                       End If
-                                   Next
+                                   If nivel <> miNivel Then Return
+                                   Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(v) v.Modal AndAlso v.Visible AndAlso v.Enabled)
+                                   If f Is Nothing OrElse Not vistas.Add(f) Then Return
+                                   Dim esMensaje = f.GetType.Name = "MessageBoxForm"
+                                   Dim siguiente = If(pendientes.Count > 0, pendientes.Peek, porDefecto)
+                                   Dim respuesta As MethodInvoker
+                                   If esMensaje And TypeOf siguiente Is DialogResult Then
+                                       textos.Add(Texto(f))
+                                       respuesta = Sub() f.DialogResult = CType(siguiente, DialogResult)
+                                   ElseIf Not esMensaje And TypeOf siguiente Is Action(Of Form) Then
+                                       respuesta = Sub() Atender(f, CType(siguiente, Action(Of Form)), inesperadas)
+                                   Else
+                                       inesperadas.Add(f.Text & ": " & Texto(f))
+                                       respuesta = Sub() f.DialogResult = DialogResult.Cancel
+                                       siguiente = Nothing
+                                   End If
+                                   If siguiente IsNot Nothing And pendientes.Count > 0 Then pendientes.Dequeue()
+                                   f.BeginInvoke(respuesta)
                                End Sub
         reloj.Start()
         Try
             accion()
         Finally
-            reloj.Stop()
+            reloj.Dispose()
+            nivel -= 1
         End Try
+        Revisar()
+        Assert.Empty(inesperadas)
         Return textos
     End Function
 
+    ' Corre la respuesta a la ventana; si la deja abierta, la cierra y lo anota.
+    Private Sub Atender(ByVal f As Form, ByVal respuesta As Action(Of Form), ByVal inesperadas As List(Of String))
+        Try
+            respuesta(f)
+        Catch ex As Exception
+            errores.Add(ex)
+        End Try
+        If f.Visible And f.DialogResult = DialogResult.None Then
+            inesperadas.Add(f.Text & ": quedó abierta")
+            f.DialogResult = DialogResult.Cancel
+        End If
+    End Sub
+
+    ' El texto del cuadro de mensaje (el de Mono lo guarda en un campo); de otra ventana, nada.
+    Private Function Texto(ByVal f As Form) As String
+        Dim campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return If(campo Is Nothing, "", CStr(campo.GetValue(f)))
+    End Function
+
+    Friend Sub Fallo(ByVal ex As Exception)
+        errores.Add(ex)
+    End Sub
+
+    ' Hace fallar la prueba con el primer error anotado.
+    Friend Sub Revisar()
+        If errores.Count = 0 Then Return
+        Dim ex = errores(0)
+        errores.Clear()
+        Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex).Throw()
+    End Sub
+
+    ' Cierra las ventanas que quedaron abiertas, las últimas primero, sin sus eventos de cierre.
+    Public Sub CerrarVentanas()
+        ConMensajes(Sub()
+                        For Each f In Application.OpenForms.Cast(Of Form).Reverse.ToList
+                            f.Dispose()
+                        Next
+                    End Sub, DialogResult.Cancel)
+    End Sub
+#End Region
+
 End Module
+
+' Base de las clases de prueba. Cada prueba empieza sin ventanas abiertas, con las variables
+' globales del programa como al arrancar y la configuración leída; al terminar, se cierran las
+' ventanas que dejó.
+Public MustInherit Class Prueba
+    Implements IDisposable
+
+    Private Shared ReadOnly globales As Dictionary(Of Reflection.FieldInfo, Object) = _
+        GetType(Modulo).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static) _
+        .Where(Function(c) Not c.IsLiteral And Not c.IsInitOnly).ToDictionary(Function(c) c, Function(c) c.GetValue(Nothing))
+    Private Shared ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Shared Sub New()
+        AddHandler Application.ThreadException, Sub(o, e) Fallo(e.Exception)
+    End Sub
+
+    Protected Sub New()
+        CerrarVentanas()
+        For Each g In globales
+            g.Key.SetValue(Nothing, g.Value)
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+        Modulo.CargarConfiguracion()
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        CerrarVentanas()
+    End Sub
+End Class

@@ -3,9 +3,9 @@ Imports ManipulaDatos
 ' Configuración y utilitarios: usuarios, municipio, división política, auditoría, respaldos,
 ' consultas técnicas y el asistente de cambio de año.
 Public Class ConfiguracionTests
+    Inherits Prueba
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("admin", "admin"))
     End Sub
 

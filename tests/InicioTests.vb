@@ -5,10 +5,7 @@ Imports ManipulaDatos
 
 ' Inicio del sistema: el ingreso de usuario y el acceso a datos sobre la base de pruebas.
 Public Class InicioTests
-
-    Public Sub New()
-        Modulo.CargarConfiguracion()
-    End Sub
+    Inherits Prueba
 
     Private Function NuevoAdo() As ado
         Dim ado As New ado

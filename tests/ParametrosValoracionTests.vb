@@ -3,19 +3,13 @@ Imports ManipulaDatos
 ' Parámetros de valoración: cada pantalla se abre como la abre su menú en padre.6.vb y se usa
 ' con sus botones. Las filas de prueba se borran al final.
 Public Class ParametrosValoracionTests
-    Implements IDisposable
+    Inherits Prueba
 
     Private principal As New padre
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         principal.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        principal.Close()
-        principal.Dispose()
     End Sub
 
     Private Function Abrir(Of T As Form)(ByVal frm As T) As T
@@ -25,24 +19,9 @@ Public Class ParametrosValoracionTests
         Return frm
     End Function
 
-    Private Function Control(Of T As Windows.Forms.Control)(ByVal frm As Form, ByVal nombre As String) As T
-        Return CType(frm.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    ' Pulsa el botón y acepta los mensajes que muestre.
-    Private Sub Pulsar(ByVal frm As Form, ByVal boton As String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If f.GetType.Name.Contains("MessageBox") Then
-                                           f.Close()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        reloj.Start()
-        Control(Of Button)(frm, boton).PerformClick()
-        reloj.Stop()
+    ' Pulsa el botón y acepta los avisos que muestre.
+    Private Sub Aceptar(ByVal frm As Form, ByVal boton As String)
+        ConMensajes(Sub() Clic(frm, boton), DialogResult.OK)
     End Sub
 
     Private Function Tabla(ByVal grilla As DataGrid) As DataTable
@@ -52,16 +31,6 @@ Public Class ParametrosValoracionTests
     Private Function Consultar(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
         Return New Clas_ParamGenerales().Consultar(sql, valores)
     End Function
-
-    Private Sub Ejecutar(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Dim con As New ado
-        con.TipoBDD = Modulo.Nombrebdd
-        con.DataSource = Modulo.servidor
-        For Each valor As Object In valores
-            con.agregaParametro("@valor", OleDb.OleDbType.VarChar, valor)
-        Next
-        con.EjecutaNonQuery(sql)
-    End Sub
 
     ' Siguiente código de dos dígitos bajo el prefijo, según el mayor de la consulta.
     Private Function Siguiente(ByVal prefijo As String, ByVal maximo As String, ByVal mas As Integer) As String
@@ -140,17 +109,17 @@ Public Class ParametrosValoracionTests
         Dim frm = Abrir(New Cat_ParamPrecioBase)
         Try
             Dim previas = Pistas("Parámetros Precio Base", "170150 09 09 91").Rows.Count
-            Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170150"
-            Pulsar(frm, "btn_nuevo")
-            Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_PrecioBase"))
+            Ctl(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170150"
+            Aceptar(frm, "btn_nuevo")
+            Dim dt = Tabla(Ctl(Of DataGrid)(frm, "Dtg_PrecioBase"))
             Dim fila = dt.Rows(dt.Rows.Count - 1)
             fila("PreBa_Zona") = "09"
             fila("PreBa_Sector") = "09"
             fila("PreBa_Manzana") = "91"
             fila("PreBa_Valor") = 75
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             fila("PreBa_Valor") = 80
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             Dim valoracion = ValorarUrbano("170150090991001000", 0)
             Assert.Equal(80.0, valoracion.PrecioBase)
             Assert.Equal(8000.0, valoracion.ValorTerreno)
@@ -158,7 +127,7 @@ Public Class ParametrosValoracionTests
             Assert.Equal(previas + 2, pista.Rows.Count)
             Assert.StartsWith("170150 09 09 91 75", pista.Rows(previas + 1)("PisAu_Desc"))
         Finally
-            Ejecutar("delete from PRECIO_BASE where PreBa_Manzana = '91'")
+            Consulta("delete from PRECIO_BASE where PreBa_Manzana = '91'")
         End Try
     End Sub
 
@@ -167,16 +136,16 @@ Public Class ParametrosValoracionTests
     Public Sub DescTerrenoUrbano_AgregaRubrosConLosCodigosSiguientesDelGrupo()
         Dim frm = Abrir(New Cat_ParamDesTerU)
         Try
-            Control(Of ListBox)(frm, "lst_grupo").SelectedIndex = 4
+            Ctl(Of ListBox)(frm, "lst_grupo").SelectedIndex = 4
             Dim maximo = New Bdd_Parametros().sp_DescTerreno("T")(3)
             Dim primero = Siguiente("05", maximo, 1), segundo = Siguiente("05", maximo, 2)
-            Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_Valores"))
-            Pulsar(frm, "btn_nuevo")
+            Dim dt = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Valores"))
+            Aceptar(frm, "btn_nuevo")
             dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA UNO"
             dt.Rows(dt.Rows.Count - 1)("Valor") = 0.8
-            Pulsar(frm, "btn_nuevo")
+            Aceptar(frm, "btn_nuevo")
             dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA DOS"
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             ' La ficha urbana llena su lista de forma con el grupo y su coeficiente.
             Dim ficha = New Clas_UrbanoRural().llenarlistas("05", "U", "T").Select("desTe_Descripcion like 'PRUEBA%'", "desTe_codigo")
             Assert.Equal(2, ficha.Length)
@@ -185,7 +154,7 @@ Public Class ParametrosValoracionTests
             Assert.Equal(0.8D, CDec(ficha(0)(3)))
             Assert.Equal(segundo, ficha(1)(0))
         Finally
-            Ejecutar("delete from DESC_TERRENO where DesTe_Descripcion like 'PRUEBA%'")
+            Consulta("delete from DESC_TERRENO where DesTe_Descripcion like 'PRUEBA%'")
         End Try
     End Sub
 
@@ -193,41 +162,41 @@ Public Class ParametrosValoracionTests
     Public Sub EdificacionUrbana_GrabaElRubroNuevoConSoloElCoeficienteUrbano()
         Dim frm = Abrir(New Cat_ParamEdificacion("U"))
         Try
-            Control(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
-            Dim grilla = Control(Of DataGrid)(frm, "Dtg_Edificacion")
+            Ctl(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
+            Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_Edificacion")
             Assert.False(grilla.TableStyles(0).GridColumnStyles.Contains("DesEd_CoefRur"))
-            Pulsar(frm, "btn_nuevo")
+            Aceptar(frm, "btn_nuevo")
             Dim dt = Tabla(grilla)
             dt.Rows(dt.Rows.Count - 1)("DesEd_Descripcion") = "PRUEBA EDIF"
             dt.Rows(dt.Rows.Count - 1)("DesEd_CoefUrb") = 1.45
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             ' La ficha urbana llena la lista de paredes con el coeficiente urbano.
             Dim rubro = New Clas_UrbanoRural().llenarlistas("0204", "U", "Ed").Select("DesEd_Descripcion = 'PRUEBA EDIF'")
             Assert.Equal(1, rubro.Length)
             Assert.Equal(1.45D, CDec(rubro(0)(3)))
             Assert.True(IsDBNull(Consultar("select DesEd_CoefRur from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'").Rows(0)(0)))
         Finally
-            Ejecutar("delete from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'")
+            Consulta("delete from DESC_EDIFICACION where DesEd_Descripcion = 'PRUEBA EDIF'")
         End Try
     End Sub
 
     <Fact>
     Public Sub SectoresHomogeneos_LaValoracionRuralTomaElValorDeLaClaseYElCoeficienteDelUso()
         Dim frm = Abrir(New Cat_ParamTerRural)
-        Dim usos = Tabla(Control(Of DataGrid)(frm, "Dtg_UsoSuelo"))
+        Dim usos = Tabla(Ctl(Of DataGrid)(frm, "Dtg_UsoSuelo"))
         Dim uso = usos.Rows(0)(0), coeficiente = usos.Rows(0)(2)
         Try
-            Control(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170151"
-            Dim zona = CStr(Tabla(Control(Of DataGrid)(frm, "Dtg_Zonas")).DefaultView(0)(0))
-            Dim clases = Control(Of DataGrid)(frm, "Dtg_Clases")
+            Ctl(Of ListBox)(frm, "lst_parroquia").SelectedValue = "170151"
+            Dim zona = CStr(Tabla(Ctl(Of DataGrid)(frm, "Dtg_Zonas")).DefaultView(0)(0))
+            Dim clases = Ctl(Of DataGrid)(frm, "Dtg_Clases")
             clases.Focus()
-            Pulsar(frm, "btn_nuevo")
+            Aceptar(frm, "btn_nuevo")
             Dim fila = Tabla(clases).Rows(Tabla(clases).Rows.Count - 1)
             fila("ClaTi_Descripcion") = "CLASE PRUEBA"
             fila("R1") = 3100
             fila("R2") = 2900
-            Tabla(Control(Of DataGrid)(frm, "Dtg_UsoSuelo")).Rows(0)(2) = 0.5
-            Pulsar(frm, "btn_grabar")
+            Tabla(Ctl(Of DataGrid)(frm, "Dtg_UsoSuelo")).Rows(0)(2) = 0.5
+            Aceptar(frm, "btn_grabar")
             Dim codigo = Consultar("select ClaTi_Codigo, ZonHo_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
             Assert.Equal(1, codigo.Rows.Count)
             Assert.Equal(zona, codigo.Rows(0)(1))
@@ -237,9 +206,9 @@ Public Class ParametrosValoracionTests
             Assert.Equal(3100.0, ValorarRural("PRUEBA", 3, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado)
             Assert.Equal(2900.0, ValorarRural("PRUEBA", 10, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado)
         Finally
-            Ejecutar("update USO_SUELO_RURAL set UsoSuR_Coeficiente = " & CDec(coeficiente).ToString(Globalization.CultureInfo.InvariantCulture) & " where UsoSuR_Codigo = ?", uso)
-            Ejecutar("delete from VALOR_APLIC_RURAL where ClaTi_Codigo in (select ClaTi_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA')")
-            Ejecutar("delete from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
+            Consulta("update USO_SUELO_RURAL set UsoSuR_Coeficiente = " & CDec(coeficiente).ToString(Globalization.CultureInfo.InvariantCulture) & " where UsoSuR_Codigo = ?", uso)
+            Consulta("delete from VALOR_APLIC_RURAL where ClaTi_Codigo in (select ClaTi_Codigo from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA')")
+            Consulta("delete from CLASE_TIERRAS where ClaTi_Descripcion = 'CLASE PRUEBA'")
         End Try
     End Sub
 
@@ -258,42 +227,42 @@ Public Class ParametrosValoracionTests
     <Fact>
     Public Sub Forestal_LaValoracionRuralTomaElValorDelRangoDeEdad()
         Dim frm = Abrir(New Cat_ParamForestal)
-        Dim lista = Control(Of CheckedListBox)(frm, "Ckl_Forestal")
+        Dim lista = Ctl(Of CheckedListBox)(frm, "Ckl_Forestal")
         Dim especie = MarcarEspecie(lista)
         ' Deshacer vuelve a la matriz grabada.
-        Pulsar(frm, "btn_Deshacer")
-        Assert.Equal(0, Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
+        Aceptar(frm, "btn_Deshacer")
+        Assert.Equal(0, Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
         Assert.Equal(especie, MarcarEspecie(lista))
         Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
         Try
-            Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
+            Dim fila = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
             For j = 2 To 6
                 fila(j) = j / 10
             Next
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             ' 10 años cae en el rango de 6 a 15 (0,4 por planta): 100 plantas por hectárea en 2 ha.
             Dim cultivo = New Object()() {New Object() {codigo, "", 10, 100, 2}}
             Assert.Equal(80.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Forestales, 6)
         Finally
-            Ejecutar("delete from FORESTALES where TipCu_Codigo = ?", codigo)
+            Consulta("delete from FORESTALES where TipCu_Codigo = ?", codigo)
         End Try
     End Sub
 
     <Fact>
     Public Sub Plantaciones_LaValoracionRuralTomaElValorDeSuConservacion()
         Dim frm = Abrir(New Cat_Plantaciones)
-        Dim especie = MarcarEspecie(Control(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
+        Dim especie = MarcarEspecie(Ctl(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
         Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
         Try
-            Dim fila = Tabla(Control(Of DataGrid)(frm, "Dtg_Plantaciones")).Select("Descripcion = '" & especie & "'")(0)
+            Dim fila = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Plantaciones")).Select("Descripcion = '" & especie & "'")(0)
             fila(2) = 0.11
             fila(3) = 0.33
             fila(4) = 0.22
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             Dim cultivo = New Object()() {New Object() {codigo, "Produccion", 0, 100, 2}}
             Assert.Equal(66.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Cultivos, 6)
         Finally
-            Ejecutar("delete from CONSERV_CULTIVOS where TipCu_Codigo = ?", codigo)
+            Consulta("delete from CONSERV_CULTIVOS where TipCu_Codigo = ?", codigo)
         End Try
     End Sub
 
@@ -304,41 +273,41 @@ Public Class ParametrosValoracionTests
         Dim uso = Consultar("select UsoSuR_Codigo, UsoSuR_Coeficiente from USO_SUELO_RURAL").Rows(0)
         Dim lote = New Object()() {New Object() {clase(0), uso(0), 1}}
         Try
-            Dim grilla = Control(Of DataGrid)(frm, "Dtg_Erosion")
+            Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_Erosion")
             grilla.Focus()
-            Pulsar(frm, "btn_nuevo")
+            Aceptar(frm, "btn_nuevo")
             Assert.False(grilla.ReadOnly)
             Dim dt = Tabla(grilla)
             dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA EROSION"
             dt.Rows(dt.Rows.Count - 1)("Valor") = 0.75
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             Dim rubro = Consultar("select DesTe_Codigo, DesTe_CodigoPadre, DesTe_TipoPredio from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
             Assert.Equal("11", rubro.Rows(0)(1))
             Assert.Equal("R", rubro.Rows(0)(2))
             ' Un predio que tiene el rubro vale 0,75 de su terreno.
-            Ejecutar("insert into DESC_TERRENO_PREDIO values ('PRUEBA', ?)", rubro.Rows(0)(0))
+            Consulta("insert into DESC_TERRENO_PREDIO values ('PRUEBA', ?)", rubro.Rows(0)(0))
             Assert.Equal(CDbl(clase(1)) * CDbl(uso(1)) * 0.75, ValorarRural("PRUEBA", 3, lote, New Object()() {}, New Object()() {}).Val_TerrenoAfectado, 6)
             grilla.CurrentRowIndex = dt.Rows.Count - 1
-            Pulsar(frm, "btn_eliminar")
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_eliminar")
+            Aceptar(frm, "btn_grabar")
             Assert.Equal(1, Consultar("select * from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'").Rows.Count)
-            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Consulta("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
             grilla.CurrentRowIndex = dt.Rows.Count - 1
-            Pulsar(frm, "btn_eliminar")
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_eliminar")
+            Aceptar(frm, "btn_grabar")
             Assert.Equal(0, Consultar("select * from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'").Rows.Count)
         Finally
-            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
-            Ejecutar("delete from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
+            Consulta("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Consulta("delete from DESC_TERRENO where DesTe_Descripcion = 'PRUEBA EROSION'")
         End Try
     End Sub
 
     <Fact>
     Public Sub ObrasInternas_LaValoracionRuralTomaElValorCambiadoYQuedaEnLaPista()
         Dim frm = Abrir(New Cat_ParamOInt)
-        Dim grilla = Control(Of DataGrid)(frm, "Dtg_tipoMaterial")
+        Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_tipoMaterial")
         ' Cada concepto muestra sus materiales.
-        Dim conceptos = Control(Of ListBox)(frm, "lst_concepto")
+        Dim conceptos = Ctl(Of ListBox)(frm, "lst_concepto")
         conceptos.SelectedIndex = 1
         Dim otro = Tabla(grilla).Rows(0)("TipObI_CodPadre")
         conceptos.SelectedIndex = 0
@@ -346,17 +315,17 @@ Public Class ParametrosValoracionTests
         Assert.NotEqual(otro, dt.Rows(0)("TipObI_CodPadre"))
         Dim codigo = dt.Rows(0)(0), antes = CDec(dt.Rows(0)(3))
         Dim previas = Pistas("Actualizar Obras internas", codigo & " ").Rows.Count
-        Ejecutar("insert into CONSERV_OBRAS_INTE values ('PR', 'PRUEBA', 1)")
+        Consulta("insert into CONSERV_OBRAS_INTE values ('PR', 'PRUEBA', 1)")
         Try
             dt.Rows(0)(3) = 7.25
             grilla.CurrentCell = New DataGridCell(1, 1)
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             Dim obra = New Object()() {New Object() {codigo, "PR", 10}}
             Assert.Equal(72.5, ValorarRural("PRUEBA", 3, New Object()() {}, New Object()() {}, obra).Val_ObrasInternas, 6)
             Assert.Equal(previas + 1, Pistas("Actualizar Obras internas", codigo & " ").Rows.Count)
         Finally
-            Ejecutar("delete from CONSERV_OBRAS_INTE where ConObI_Codigo = 'PR'")
-            Ejecutar("update TIPO_OBRAS_INTER set TipObI_Valor = " & antes.ToString(Globalization.CultureInfo.InvariantCulture) & " where TipObI_Codigo = ?", codigo)
+            Consulta("delete from CONSERV_OBRAS_INTE where ConObI_Codigo = 'PR'")
+            Consulta("update TIPO_OBRAS_INTER set TipObI_Valor = " & antes.ToString(Globalization.CultureInfo.InvariantCulture) & " where TipObI_Codigo = ?", codigo)
         End Try
     End Sub
 
@@ -364,15 +333,15 @@ Public Class ParametrosValoracionTests
     Public Sub Depreciacion_LaValoracionDelBloqueTomaElFactorGrabado()
         Modulo.Subir_Depreciacion()
         Dim frm = Abrir(New Cat_ParamDepreciacion)
-        Dim dt = Tabla(Control(Of DataGrid)(frm, "Dtg_Depreciacion"))
+        Dim dt = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Depreciacion"))
         Dim desde = dt.Rows(0)(0), antes = dt.Rows(0)(2)
         Try
             dt.Rows(0)(2) = 0.5
-            Pulsar(frm, "btn_grabar")
+            Aceptar(frm, "btn_grabar")
             Dim bloque = ValorarUrbano("170150010101001000", desde).DtValoresEdBloque.Rows(0)
             Assert.Equal(Math.Round(CDbl(bloque("Valorm2Reposicion")) * 0.5, 2), CDbl(bloque("Valorm2Comercial")))
         Finally
-            Ejecutar("update DEPRECIACION set Dep_Factor = " & CDec(antes).ToString(Globalization.CultureInfo.InvariantCulture) & " where Dep_EdadDesde = ?", desde)
+            Consulta("update DEPRECIACION set Dep_Factor = " & CDec(antes).ToString(Globalization.CultureInfo.InvariantCulture) & " where Dep_EdadDesde = ?", desde)
         End Try
     End Sub
 
@@ -380,7 +349,7 @@ Public Class ParametrosValoracionTests
     Public Sub SubirDepreciacion_LlenaLaTablaVaciaUnaSolaVez()
         Dim antes = Consultar("select Dep_EdadDesde, Dep_EdadHasta, Dep_Factor from DEPRECIACION")
         Try
-            Ejecutar("delete from DEPRECIACION")
+            Consulta("delete from DEPRECIACION")
             Modulo.Subir_Depreciacion()
             Modulo.Subir_Depreciacion()
             Dim dt = Consultar(New Bdd_Parametros().sp_consultar_Depreciacion)
@@ -390,9 +359,9 @@ Public Class ParametrosValoracionTests
             Assert.Equal(50, CInt(dt.Rows(10)(0)))
             Assert.Equal(0.5D, CDec(dt.Rows(10)(2)))
         Finally
-            Ejecutar("delete from DEPRECIACION")
+            Consulta("delete from DEPRECIACION")
             For Each fila As DataRow In antes.Rows
-                Ejecutar("insert into DEPRECIACION values (?, ?, ?)", fila(0), fila(1), fila(2))
+                Consulta("insert into DEPRECIACION values (?, ?, ?)", fila(0), fila(1), fila(2))
             Next
         End Try
     End Sub
@@ -401,34 +370,34 @@ Public Class ParametrosValoracionTests
     ' un predio, tampoco.
     <Fact>
     Public Sub ParametrosEnUso_NoSeQuitan()
-        Ejecutar("insert into TIPO_CULTIVO values ('03FR97', '03FR', 'PRUEBA PREDIO', 1, '1'), ('03FR98', '03FR', 'PRUEBA LIBRE', 1, '1')")
-        Ejecutar("insert into CULTIVOS_INVER_PREDIO (Pre_CodigoCatastral, TipCu_Codigo) values ('PRUEBA', '03FR97')")
-        Ejecutar("insert into DESC_TERRENO_PREDIO values ('PRUEBA', '0601')")
+        Consulta("insert into TIPO_CULTIVO values ('03FR97', '03FR', 'PRUEBA PREDIO', 1, '1'), ('03FR98', '03FR', 'PRUEBA LIBRE', 1, '1')")
+        Consulta("insert into CULTIVOS_INVER_PREDIO (Pre_CodigoCatastral, TipCu_Codigo) values ('PRUEBA', '03FR97')")
+        Consulta("insert into DESC_TERRENO_PREDIO values ('PRUEBA', '0601')")
         Try
             Dim frm = Abrir(New Cat_Plantaciones)
-            Control(Of GroupBox)(frm, "Frm_Nuevo").Visible = True
-            Dim valorada = CStr(Tabla(Control(Of DataGrid)(frm, "Dtg_Plantaciones")).Rows(0)(1))
+            Ctl(Of GroupBox)(frm, "Frm_Nuevo").Visible = True
+            Dim valorada = CStr(Tabla(Ctl(Of DataGrid)(frm, "Dtg_Plantaciones")).Rows(0)(1))
             For Each especie In New String() {valorada, "PRUEBA PREDIO", "PRUEBA LIBRE"}
-                Control(Of TextBox)(frm, "Txt_descripcion").Text = especie
-                Pulsar(frm, "btn_eliminar")
+                Ctl(Of TextBox)(frm, "Txt_descripcion").Text = especie
+                Aceptar(frm, "btn_eliminar")
             Next
             Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada)).Rows.Count)
             Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO")).Rows.Count)
             Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE")).Rows.Count)
 
             Dim rural = Abrir(New Cat_ParamDescTerR)
-            Dim grilla = Control(Of DataGrid)(rural, "Dtg_topografiaR")
+            Dim grilla = Ctl(Of DataGrid)(rural, "Dtg_topografiaR")
             grilla.Focus()
             For i = 0 To Tabla(grilla).Rows.Count - 1
                 If Tabla(grilla).Rows(i)(0) = "0601" Then grilla.CurrentRowIndex = i
             Next
-            Pulsar(rural, "btn_eliminar")
-            Pulsar(rural, "btn_grabar")
+            Aceptar(rural, "btn_eliminar")
+            Aceptar(rural, "btn_grabar")
             Assert.Equal(1, Consultar("select * from DESC_TERRENO where DesTe_Codigo = '0601'").Rows.Count)
         Finally
-            Ejecutar("delete from CULTIVOS_INVER_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
-            Ejecutar("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
-            Ejecutar("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
+            Consulta("delete from CULTIVOS_INVER_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Consulta("delete from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = 'PRUEBA'")
+            Consulta("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
         End Try
     End Sub
 
@@ -437,13 +406,13 @@ Public Class ParametrosValoracionTests
     <Fact>
     Public Sub Forestal_AgregaEspeciesConCodigosEnSecuencia()
         Dim frm = Abrir(New Cat_ParamForestal)
-        Control(Of GroupBox)(frm, "GroupBox1").Visible = True
+        Ctl(Of GroupBox)(frm, "GroupBox1").Visible = True
         Dim maximo = CStr(Consultar(Modulo.Obtenermaximo("TIPO_CULTIVO", "TipCu_Codigo")).Rows(0)(0))
         Dim prefijo = Left(maximo, 4), numero = CInt(Mid(maximo, 5))
         Try
             For Each especie In New String() {"PRUEBA UNO", "PRUEBA DOS", "PRUEBA DOS"}
-                Control(Of TextBox)(frm, "Txt_descripcion").Text = especie
-                Pulsar(frm, "Btn_Agregar")
+                Ctl(Of TextBox)(frm, "Txt_descripcion").Text = especie
+                Aceptar(frm, "Btn_Agregar")
             Next
             Dim nuevas = Consultar("select TipCu_Codigo, TipCu_CodPadre from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%' order by TipCu_Codigo")
             Assert.Equal(2, nuevas.Rows.Count)
@@ -451,7 +420,7 @@ Public Class ParametrosValoracionTests
             Assert.Equal(prefijo & Format(numero + 2, "00"), nuevas.Rows(1)(0))
             Assert.Equal("07BA", nuevas.Rows(1)(1))
         Finally
-            Ejecutar("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
+            Consulta("delete from TIPO_CULTIVO where TipCu_Descripcion like 'PRUEBA%'")
         End Try
     End Sub
 
@@ -467,12 +436,12 @@ Public Class ParametrosValoracionTests
     <Fact>
     Public Sub CeldasNumericas_RechazanLetras()
         Dim forestal = Abrir(New Cat_ParamForestal)
-        Dim valor = Control(Of DataGrid)(forestal, "Dtg_Forestal").TableStyles(0).GridColumnStyles(2)
+        Dim valor = Ctl(Of DataGrid)(forestal, "Dtg_Forestal").TableStyles(0).GridColumnStyles(2)
         Assert.True(Rechaza(valor, "a"c))
         Assert.False(Rechaza(valor, "5"c))
         Assert.False(Rechaza(valor, "."c))
         Dim precios = Abrir(New Cat_ParamPrecioBase)
-        Dim manzana = Control(Of DataGrid)(precios, "Dtg_PrecioBase").TableStyles(0).GridColumnStyles("PreBa_Manzana")
+        Dim manzana = Ctl(Of DataGrid)(precios, "Dtg_PrecioBase").TableStyles(0).GridColumnStyles("PreBa_Manzana")
         Assert.True(Rechaza(manzana, "x"c))
         Assert.True(Rechaza(manzana, "."c))
         Assert.False(Rechaza(manzana, "7"c))

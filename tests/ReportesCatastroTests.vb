@@ -4,9 +4,9 @@ Imports CrystalDecisions.CrystalReports.Engine
 ' Reportes de catastro, sobre los predios sembrados en la zona 09 de la parroquia urbana 170150 y
 ' en la zona 51 de la parroquia rural 170152, y los títulos urbanos de la emisión 2027.
 Public Class ReportesCatastroTests
+    Inherits Prueba
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         ' El año de trabajo sembrado, que padre_Load lee al arrancar.
         Modulo.AñoTrabajo = "2026"

@@ -2,12 +2,12 @@
 ' AcciónPredialFicha "Ing" y New PestañaRural(Nothing); Modificación y Consultas con "Modi" /
 ' "Cons" y la clave en ClaveCatastralModi, como la abre Cat_Consulta.
 Public Class RuralTests
+    Inherits Prueba
 
     ' Clave propia de estas pruebas: parroquia 170151, zona rural 59, sector 97.
     Private Const Clave As String = "170151599701001000"
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         Borrar()
     End Sub

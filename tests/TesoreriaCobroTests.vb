@@ -3,22 +3,14 @@ Imports ManipulaDatos
 ' Tesorería: cobro, desmarca, baja y copias de los títulos, interés por mora y nombres, sobre los
 ' títulos sembrados en db/seed.sql (sección Tesorería: cobro de títulos).
 Public Class TesoreriaCobroTests
-    Implements IDisposable
+    Inherits Prueba
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("tesoreria", "tesoreria"))
         ' Lo que padre_Load lee de PARAMETROS_GENERALES y FICHA_MUNICIPAL.
         Modulo.AñoTrabajo = "2026"
         Modulo.NombreMunicipio = "MUNICIPIO DE QUITO"
         RecargarDatos()
-    End Sub
-
-    ' Cierra las pantallas que abrió la prueba.
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Close()
-        Next
     End Sub
 
     ' Vuelve a cargar los datos de esta área desde db/seed.sql: las pruebas los cambian, y las de

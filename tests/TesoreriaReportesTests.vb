@@ -3,14 +3,11 @@ Imports System.Globalization
 ' Reportes de tesorería y rentas, estado de títulos y cierre contable del día, sobre los cobros
 ' sembrados en db/seed.sql (títulos 2026-9130nn: del 2 al 10 de marzo de 2026 y de hoy).
 Public Class TesoreriaReportesTests
-    Implements IDisposable
+    Inherits Prueba
 
     Private ventana As padre
-    Private ReadOnly culturaAnterior As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-    Private ReadOnly integradoAnterior As String = Modulo.IntegradoArchivo
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         ' Como padre_Load: fechas día/mes/año (su Application.CurrentCulture no llega al hilo bajo
         ' Mono) y año de trabajo.
         Dim cultura As New CultureInfo("en-US")
@@ -23,12 +20,6 @@ Public Class TesoreriaReportesTests
         Ingresar("tesoreria")
         ventana = New padre
         ventana.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ventana.Dispose()
-        Threading.Thread.CurrentThread.CurrentCulture = culturaAnterior
-        Modulo.IntegradoArchivo = integradoAnterior
     End Sub
 
     ' Vuelve a cargar los datos de esta área desde db/seed.sql: otras pruebas los cambian (el

@@ -1,75 +1,19 @@
-Imports ManipulaDatos
-
 ' Ficha catastral urbana: ingreso, modificación, consulta, valoración y cambio de clave, como
 ' los abren los menús de padre (Modulo.AcciónPredialFicha y la pantalla).
 Public Class UrbanoTests
+    Inherits Prueba
 
     Private Const Ejemplo As String = "170150010101001000"
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         Modulo.tipoPredial = "Urbano"
     End Sub
-
-    ' Corre accion respondiendo los mensajes con respuesta y los diálogos con alDialogo; devuelve
-    ' los textos de los mensajes.
-    Private Function Mensajes(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK, _
-                              Optional ByVal alDialogo As Action(Of Form) = Nothing) As List(Of String)
-        Dim textos As New List(Of String)
-        Dim vistos As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each frm As Form In New ArrayList(Application.OpenForms)
-                                   If frm.GetType.Name = "MessageBoxForm" Then
-                                       textos.Add(CStr(frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
-                                       frm.DialogResult = respuesta
-                                   ElseIf frm.Modal And Not alDialogo Is Nothing And Not vistos.Contains(frm) Then
-                                       vistos.Add(frm)
-                                       Dim dialogo As Form = frm
-                                       frm.BeginInvoke(Sub() alDialogo(dialogo))
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            accion()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return textos
-    End Function
 
     ' Deja la caja como si el usuario saliera de ella: corre su manejador Validated.
     Private Sub Salir(ByVal frm As Form, ByVal caja As String)
         frm.GetType.GetMethod(caja & "_Validated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
     End Sub
-
-    Private Sub CerrarTodo()
-        For Each frm As Form In New ArrayList(Application.OpenForms)
-            frm.Close()
-        Next
-    End Sub
-
-    Private Sub Clic(ByVal frm As Form, ByVal boton As String)
-        Ctl(Of Button)(frm, boton).PerformClick()
-    End Sub
-
-    Private Function Ctl(Of T As Control)(ByVal frm As Form, ByVal nombre As String) As T
-        Return CType(frm.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Function Consulta(ByVal sentencia As String, ByVal ParamArray valores() As String) As DataTable
-        Dim ado As New ado
-        ado.TipoBDD = Modulo.Nombrebdd
-        ado.DataSource = Modulo.servidor
-        ado.LimpiarParametro()
-        For Each v In valores
-            ado.agregaParametro("@p", OleDb.OleDbType.VarChar, v)
-        Next
-        Return ado.EjecutaDataTable(sentencia)
-    End Function
 
     Private Function Ficha(ByVal accion As String, Optional ByVal clave As String = "") As PestañaUrbano
         Modulo.AcciónPredialFicha = accion
@@ -113,7 +57,7 @@ Public Class UrbanoTests
             Elegir(f, lista, 0)
         Next
         Ctl(Of TextBox)(f, "txt_EEmedidor").Text = "555"
-        Return Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Return ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
     End Function
 
     <Fact>
@@ -137,7 +81,6 @@ Public Class UrbanoTests
         Assert.Equal("20101", Consulta("select UsoSu_Codigo from USO_SUELO_PREDIO where Pre_CodigoCatastral = ?", clave).Rows(0)(0))
         Assert.Equal(2, Consulta("select * from TRAS_DOMINIO_PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Assert.Equal(antes + 1, Consulta(pistas, clave).Rows.Count)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -147,13 +90,12 @@ Public Class UrbanoTests
         Assert.True(Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_eliminar.Visible)
         Dim numero = CStr(DateTime.Now.Ticks Mod 100000)
         Ctl(Of TextBox)(f, "txt_numeroU").Text = numero
-        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Dim avisos = ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
         Assert.Equal({"Ficha catastral grabada: " & Ejemplo}, avisos.ToArray)
         Assert.Equal(numero, Consulta("select Pre_Numero from PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows(0)(0))
         Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA URBANA' and PisAu_Desc2 = ?", Ejemplo & " Ubicac. número: " & numero).Rows.Count)
         Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows.Count)
         Assert.Equal(6, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? and DesEd_Codigo like '02%'", Ejemplo).Rows.Count)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -166,19 +108,18 @@ Public Class UrbanoTests
         Assert.False(Ctl(Of TabPage)(f, "pag_DatosII").Enabled)
         Assert.False(barra.btn_grabar.Visible)
         Assert.True(barra.btn_imprimir.Visible)
-        CerrarTodo()
     End Sub
 
     <Fact>
     Public Sub Valoracion_MuestraElValorQueDanLasTablas()
         Dim f = Ficha("Cons", Ejemplo)
         Dim valores As New Dictionary(Of String, String)
-        Dim avisos = Mensajes(Sub() Clic(f, "btn_valoracion"), , Sub(d)
+        Dim avisos = Responder(Sub() Clic(f, "btn_valoracion"), New Action(Of Form)(Sub(d)
                                                                      For Each l In {"lbl_valorComTerreno", "lbl_Edificacion", "lbl_valorPredial", "lbl_PrecioBase", "lbl_FFrenteFondo"}
                                                                          valores(l) = Ctl(Of Label)(d, l).Text
                                                                      Next
                                                                      d.Close()
-                                                                 End Sub)
+                                                                 End Sub))
         Assert.Empty(avisos)
         ' Terreno: 50 (manzana 01) x 0,9 (frente/fondo 0,5) x 200 m2; bloque de 80 m2 con índices
         ' 1,8 (rango de 150 el m2) y 10 años (depreciación 0,9), estable.
@@ -187,7 +128,6 @@ Public Class UrbanoTests
         Assert.Equal(Format(9000, "fixed"), valores("lbl_valorComTerreno"))
         Assert.Equal(Format(10800, "fixed"), valores("lbl_Edificacion"))
         Assert.Equal(Format(19800, "n2"), valores("lbl_valorPredial"))
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -196,17 +136,16 @@ Public Class UrbanoTests
         Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "Pag_edificacion")
         Ctl(Of TabControl)(f, "TabControl2").SelectedTab = Ctl(Of TabPage)(f, "TabPage4")
         Dim filas As New Dictionary(Of String, String)
-        Dim avisos = Mensajes(Sub() Clic(f, "btn_verGrillaEdif"), , Sub(d)
+        Dim avisos = Responder(Sub() Clic(f, "btn_verGrillaEdif"), New Action(Of Form)(Sub(d)
                                                             For Each fila As DataRow In CType(d, Cat_resumenEdif).dtresumen.Rows
                                                                 filas(CStr(fila(0))) = Convert.ToString(fila(1))
                                                             Next
                                                             d.Close()
-                                                        End Sub)
+                                                        End Sub))
         Assert.Empty(avisos)
         Assert.Equal("01  Aporticado ", filas("1.1"))
         Assert.Equal("10 Años", filas("1.2"))
         Assert.Equal("01  Hormigón armado ", filas("2.1"))
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -215,25 +154,24 @@ Public Class UrbanoTests
         Call New Clas_IngresoU_R().Eliminar(clave)
         Call New Clas_IngresoU_R().Eliminar(nueva)
         IngresarPredio(clave)
-        CerrarTodo()
+        CerrarVentanas()
         Dim pistas = "select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION CLAVE CATASTRAL' and PisAu_Desc = ? and PisAu_Desc2 = ?"
         Dim antes = Consulta(pistas, clave, nueva).Rows.Count
         Dim f = Ficha("Modi", clave)
-        Mensajes(Sub() Clic(f, "btn_ModificarClave"), , Sub(d)
+        Responder(Sub() Clic(f, "btn_ModificarClave"), New Action(Of Form)(Sub(d)
                                                               For Each par In {"txt_zona|01", "txt_sector|01", "txt_manzana|02", "txt_predio|008", "txt_PHorz|000"}
                                                                   Ctl(Of TextBox)(d, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
                                                                   Salir(d, par.Split("|"c)(0))
                                                               Next
                                                               Clic(d, "btn_aceptar")
-                                                          End Sub)
+                                                          End Sub), DialogResult.OK, DialogResult.OK)
         Assert.Equal(nueva, Ctl(Of Label)(f, "lbl_claveCatastralVisible").Text)
-        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Dim avisos = ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
         Assert.Equal({"Ficha catastral grabada: " & nueva}, avisos.ToArray)
         Assert.Equal(0, Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Assert.Equal("GARCÍA", Consulta("select Ciu_Apellidos from PREDIO P, CIUDADANO C where C.Ciu_Cedula = P.Ciu_Cedula and Pre_CodigoCatastral = ?", nueva).Rows(0)(0))
         Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", nueva).Rows.Count)
         Assert.Equal(antes + 1, Consulta(pistas, clave, nueva).Rows.Count)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -241,14 +179,13 @@ Public Class UrbanoTests
         Dim clave = "170150010102009000"
         Call New Clas_IngresoU_R().Eliminar(clave)
         IngresarPredio(clave)
-        CerrarTodo()
+        CerrarVentanas()
         Dim f = Ficha("Modi", clave)
-        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_eliminar.PerformClick(), DialogResult.Yes)
+        Dim avisos = ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_eliminar.PerformClick(), DialogResult.Yes)
         Assert.Equal("Predio eliminado: " & clave, avisos.Last)
         Assert.Equal(0, Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Assert.Equal(0, Consulta("select * from INFRA_SERV_PREDIO where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Assert.True(Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'ELIMINACION FICHA URBANA' and PisAu_Desc = ?", clave).Rows.Count > 0)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -260,14 +197,13 @@ Public Class UrbanoTests
         Dim otra = Application.OpenForms.OfType(Of PestañaUrbano)().Single()
         Assert.Equal("", Ctl(Of TextBox)(otra, "txt_ProApellidos").Text)
         Assert.False(Ctl(Of Uc_botonesU_R)(otra, "Uc_Cabecera1").btn_eliminar.Visible)
-        CerrarTodo()
     End Sub
 
     <Fact>
     Public Sub ModificacionGeneral_CambiaElCampoEnTodoElRango()
         Dim segundo = "170150010101002000"
         If Consulta("select * from PREDIO where Pre_CodigoCatastral = ?", segundo).Rows.Count = 0 Then IngresarPredio(segundo)
-        CerrarTodo()
+        CerrarVentanas()
         Dim rep As New CatRep_General("U", "M")
         rep.Show()
         Ctl(Of RadioButton)(rep, "rbt_Parroq").Checked = True
@@ -277,7 +213,7 @@ Public Class UrbanoTests
         Next
         Ctl(Of ListBox)(rep, "lst_existentes").SelectedItem = "01. Código Anterior"
         Clic(rep, "btn_pasar")
-        Mensajes(Sub() Clic(rep, "btn_continuar"), DialogResult.Yes)
+        ConMensajes(Sub() Clic(rep, "btn_continuar"), DialogResult.Yes)
         Dim grilla = CType(Application.OpenForms.OfType(Of CatModG_Urbano)().First(), Form)
         Dim dt = CType(Ctl(Of DataGrid)(grilla, "dtg_Predios").DataSource, DataTable)
         Assert.Equal({Ejemplo, segundo}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Clave"))).ToArray)
@@ -285,11 +221,10 @@ Public Class UrbanoTests
         For Each fila As DataRow In dt.Rows
             fila("Cód Ant") = nuevo
         Next
-        Dim avisos = Mensajes(Sub() Clic(grilla, "btn_grabar"))
+        Dim avisos = ConMensajes(Sub() Clic(grilla, "btn_grabar"), DialogResult.OK)
         Assert.Equal({"Datos modificados: 2"}, avisos.ToArray)
         Assert.Equal(2, Consulta("select * from PREDIO where Pre_CodigoAnterior = ?", nuevo).Rows.Count)
         Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION GENERAL' and PisAu_Desc2 = ?", segundo & " Cód Ant: " & nuevo).Rows.Count)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -305,11 +240,10 @@ Public Class UrbanoTests
             Clic(rep, "btn_pasar")
         Next
         Ctl(Of ComboBox)(rep, "cmb_tipoArchivo").SelectedIndex = 2
-        Mensajes(Sub() Clic(rep, "btn_imprimir"), DialogResult.Yes)
+        ConMensajes(Sub() Clic(rep, "btn_imprimir"), DialogResult.Yes)
         Dim lineas = IO.File.ReadAllLines(archivo)
         Assert.Equal("Clave" & vbTab & "Area T" & vbTab & "Fr Princ" & vbTab & "Dominio", lineas(2))
         Assert.Contains(Ejemplo & vbTab & "200.0000" & vbTab & "10.0000" & vbTab & "2", lineas)
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -319,29 +253,27 @@ Public Class UrbanoTests
         For Each par In {"txt_zona|01", "txt_sector|01", "txt_manzana|01", "txt_predio|001", "txt_PHorz|000"}
             Ctl(Of TextBox)(f, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
         Next
-        Assert.Equal({" Error: Clave Duplicada, Ingrese una nueva clave "}, Mensajes(Sub() Salir(f, "txt_PHorz")).ToArray)
+        Assert.Equal({" Error: Clave Duplicada, Ingrese una nueva clave "}, ConMensajes(Sub() Salir(f, "txt_PHorz"), DialogResult.OK).ToArray)
         Assert.Equal("", Ctl(Of TextBox)(f, "txt_predio").Text)
         Ctl(Of TextBox)(f, "txt_zona").Text = "60"
-        Assert.Equal({"Código de Zona equivocado, debe ser MENOR o IGUAL a 50"}, Mensajes(Sub() Salir(f, "txt_zona")).ToArray)
+        Assert.Equal({"Código de Zona equivocado, debe ser MENOR o IGUAL a 50"}, ConMensajes(Sub() Salir(f, "txt_zona"), DialogResult.OK).ToArray)
         Assert.Equal("", Ctl(Of TextBox)(f, "txt_zona").Text)
         Ctl(Of TextBox)(f, "txt_zona").Text = "01"
         Ctl(Of TextBox)(f, "txt_predio").Text = "777"
         Ctl(Of TextBox)(f, "txt_PHorz").Text = "001"
-        Assert.Equal({"Código de Propiedad Horizontal no válido"}, Mensajes(Sub() Salir(f, "txt_PHorz")).ToArray)
+        Assert.Equal({"Código de Propiedad Horizontal no válido"}, ConMensajes(Sub() Salir(f, "txt_PHorz"), DialogResult.OK).ToArray)
         Assert.Equal("000", Ctl(Of TextBox)(f, "txt_PHorz").Text)
-        CerrarTodo()
     End Sub
 
     <Fact>
     Public Sub Grabar_RechazaLaFichaIncompleta()
         Dim antes = Consulta("select count(*) from PREDIO").Rows(0)(0)
         Dim f = Ficha("Ing")
-        Dim avisos = Mensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick())
+        Dim avisos = ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
         Assert.Contains(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", avisos)
         Assert.Contains(" Datos Incompletos en Terrenos/Infra. S., Ingrese la información completa", avisos)
         Assert.DoesNotContain(avisos, Function(a) a.StartsWith("Ficha catastral grabada"))
         Assert.Equal(antes, Consulta("select count(*) from PREDIO").Rows(0)(0))
-        CerrarTodo()
     End Sub
 
     <Fact>
@@ -359,6 +291,5 @@ Public Class UrbanoTests
         bloques = datos.CrearBloque(3, bloques, 2)
         Assert.Equal({1, 2, 3}, bloques.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray)
         Assert.Equal(80.5, datos.AreaConstruccion(bloques))
-        CerrarTodo()
     End Sub
 End Class
