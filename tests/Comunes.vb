@@ -40,7 +40,8 @@ Public Module Comunes
 #Region "Cuadros de mensaje y ventanas modales"
     ' Mono corre cada MsgBox y cada ShowDialog en un ciclo de mensajes propio que no vuelve hasta
     ' que la ventana se cierra. El reloj de estas ayudas hace de usuario desde ese ciclo: contesta
-    ' la ventana modal de encima (ShowDialog deshabilita todas las demás), una sola vez cada una.
+    ' la ventana modal de encima (ShowDialog deshabilita todas las demás), una sola vez cada vez que
+    ' se muestra.
     ' Lo que la respuesta hace corre aparte, con BeginInvoke: mientras un Tick no vuelve, Mono no
     ' corre ese reloj otra vez y su ciclo da vueltas sin esperar. Una ventana que nadie espera se
     ' cierra con Cancelar y la prueba falla con su texto, en lugar de quedar esperando.
@@ -75,19 +76,21 @@ Public Module Comunes
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
                                    If nivel <> miNivel Then Return
+                                   vistas.RemoveWhere(Function(v) Not v.Visible)
                                    Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(v) v.Modal AndAlso v.Visible AndAlso v.Enabled)
                                    If f Is Nothing OrElse Not vistas.Add(f) Then Return
                                    Dim esMensaje = f.GetType.Name = "MessageBoxForm"
                                    Dim siguiente = If(pendientes.Count > 0, pendientes.Peek, porDefecto)
-                                   Dim respuesta As MethodInvoker
+                                   Dim respuesta As MethodInvoker = Sub() f.DialogResult = DialogResult.Cancel
                                    If esMensaje And TypeOf siguiente Is DialogResult Then
                                        textos.Add(Texto(f))
-                                       respuesta = Sub() f.DialogResult = CType(siguiente, DialogResult)
+                                       Dim resultado = CType(siguiente, DialogResult)
+                                       respuesta = Sub() f.DialogResult = resultado
                                    ElseIf Not esMensaje And TypeOf siguiente Is Action(Of Form) Then
-                                       respuesta = Sub() Atender(f, CType(siguiente, Action(Of Form)), inesperadas)
+                                       Dim alDialogo = CType(siguiente, Action(Of Form))
+                                       respuesta = Sub() Atender(f, alDialogo, inesperadas)
                                    Else
                                        inesperadas.Add(f.Text & ": " & Texto(f))
-                                       respuesta = Sub() f.DialogResult = DialogResult.Cancel
                                        siguiente = Nothing
                                    End If
                                    If siguiente IsNot Nothing And pendientes.Count > 0 Then pendientes.Dequeue()

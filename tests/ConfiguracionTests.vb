@@ -137,9 +137,11 @@ Public Class ConfiguracionTests
 
     <Fact>
     Public Sub DivisionPolitica_LaParroquiaNuevaTomaElCodigoSiguiente()
-        ' La rural toma el código que sigue al mayor de las rurales (51 a 99) del cantón.
-        Dim rural = "1701" & Format(CInt(Consulta("select max(cast(right(DivPo_Codigo, 2) as int)) from DIVISION_POLITICA " & _
-            "where DivPo_CodigoPadre = '1701' and right(DivPo_Codigo, 2) >= '51'").Rows(0).Item(0)) + 1, "00")
+        ' Cada una toma el código que sigue al mayor de su tipo en el cantón: las urbanas van del 01
+        ' al 49 y las rurales del 51 al 99.
+        Dim siguiente = Function(rango As String) "1701" & Format(Val(Convert.ToString(Consulta("select max(cast(right(DivPo_Codigo, 2) as int)) " & _
+            "from DIVISION_POLITICA where DivPo_CodigoPadre = '1701' and right(DivPo_Codigo, 2) " & rango).Rows(0).Item(0))) + 1, "00")
+        Dim rural = siguiente(">= '51'"), urbana = siguiente("< '50'")
         Dim frm As New Cat_ParamAdmDivPo(New Label)
         Try
             frm.Show()
@@ -150,9 +152,9 @@ Public Class ConfiguracionTests
             Assert.Equal("1701", fila.Rows(0).Item(1))
             Assert.Equal("R", fila.Rows(0).Item(2))
             NuevaParroquia(frm, 1, "NUEVA URBANA")
-            Assert.Equal("U", Consulta("select DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = '170101'").Rows(0).Item(0))
+            Assert.Equal("U", Consulta("select DivPo_Ubicacion from DIVISION_POLITICA where DivPo_Codigo = ?", urbana).Rows(0).Item(0))
         Finally
-            Consulta("delete from DIVISION_POLITICA where DivPo_Codigo in (?, '170101')", rural)
+            Consulta("delete from DIVISION_POLITICA where DivPo_Codigo in (?, ?)", rural, urbana)
         End Try
     End Sub
 
