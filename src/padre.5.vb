@@ -25,6 +25,8 @@ Partial Public Class padre
         ' dates. From here on, 5 March 2024 formats as 05/03/2024, and date text is parsed day
         ' first. Format(Now.Date, "D") further down therefore also prints dd/MM/yyyy.
         Application.CurrentCulture = Xcultura
+        ' Bajo Mono Application.CurrentCulture no cambia la del hilo; se fija también aquí.
+        Threading.Thread.CurrentThread.CurrentCulture = Xcultura
 
         Dim dtlista As DataTable
         Dim DtDivisionPolitica As DataTable
@@ -146,6 +148,7 @@ Partial Public Class padre
                     mnu_Tesorería.Visible = False
                     mnu_determinacion.Visible = False
                 Case "Recaudador"
+                    mnu_Tesorería.Visible = True
                     mnu_RDesmarcar.Visible = False
                     mnu_UDesmarcar.Visible = False
                     Mnu_FichaCatastral.Visible = False
@@ -156,7 +159,6 @@ Partial Public Class padre
                     Mnu_ParamValor.Visible = False
                     Mnu_Configuracion.Visible = False
                     Mnu_Procesos.Visible = False
-                    mnu_Tesorería.Visible = True
                     mnu_BajaTitulo.Visible = False
                     mnu_RBajaTitulo.Visible = False
                     mnu_determinacion.Visible = False
@@ -187,13 +189,13 @@ Partial Public Class padre
                     mnu_Tesorería.Visible = True
                     mnu_determinacion.Visible = False
                     Mnu_Reportes.Visible = False
+                    mnu_CierreTeso.Visible = True
                     If IntegradoArchivo = "B" Then
                         mnu_CierreContable.Visible = True
                     Else
                         mnu_CierreContable.Visible = False
                     End If
                     mnu_CierreRec.Visible = True
-                    mnu_CierreTeso.Visible = True
                     mnu_ReportesTesoreria.Visible = True
                     mnu_ImpresionFichas.Visible = False
                     ''''''''''''''''''''''''''''''''''''''''''
@@ -208,8 +210,8 @@ Partial Public Class padre
                     Mnu_Procesos.Visible = False
                     mnu_determinacion.Visible = False
                     Mnu_Reportes.Visible = False
-                    mnu_CierreContable.Visible = False
                     mnu_CierreTeso.Visible = True
+                    mnu_CierreContable.Visible = False
                     mnu_ReportesTesoreria.Visible = True
                 Case "Rentas"
                     Mnu_FichaCatastral.Visible = False
@@ -237,6 +239,12 @@ Partial Public Class padre
                     mnu_RepNotificacion.Visible = False
                     mnu_ImpresionFichas.Visible = False
             End Select
+            ' Bajo Mono, mostrar un menú muestra también todos sus submenús (en .NET cada uno guarda
+            ' el suyo): por eso cada perfil muestra su menú antes de ocultar lo que hay dentro, y los
+            ' submenús de Tesorería que el diseñador oculta para todos se vuelven a ocultar aquí.
+            For Each oculto As MenuItem In New MenuItem() {mnu_TesoUrbano, mnu_TesoRural, MenuItem9, MenuItem11, mnu_NombresCartera}
+                oculto.Visible = False
+            Next
 
             ' "U" hides the rural menus and "R" hides the urban ones. Any other value leaves both
             ' sets visible.
@@ -277,6 +285,11 @@ Partial Public Class padre
             Catch ex As Exception
             End Try
 
+            ' En MariaDB information_schema.columns tiene las columnas de todas las bases del
+            ' servidor: las consultas de abajo se limitan a la base del sistema.
+            Dim esquema As String = ""
+            If Modulo.Nombrebdd = "MySQL" Then esquema = " and table_schema = database()"
+
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
@@ -284,7 +297,7 @@ Partial Public Class padre
                 ' Each upgrade checks information_schema.columns before ALTER TABLE, so running it
                 ' on every start adds a column only once. Each upgrade has its own Try, so one
                 ' failure does not stop the others.
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'PREDIO' and Column_name = 'Pre_Urbmarginal'")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'PREDIO' and Column_name = 'Pre_Urbmarginal'" & esquema)
                 If tipodato.Rows.Count = 0 Then
                     actualiza_tipo = myadop.EjecutaNonQuery("ALTER TABLE PREDIO ADD Pre_Urbmarginal Varchar(1)")
                 End If
@@ -304,7 +317,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'VALORES_PREDIO' and Column_name = 'ValPr_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'VALORES_PREDIO' and Column_name = 'ValPr_Valor1' " & esquema)
                 ' Only the first column is checked, so the two columns are expected to exist
                 ' together.
                 If tipodato.Rows.Count = 0 Then
@@ -321,12 +334,12 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_predio' and Column_name = 'TitPr_Valor2'")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_predio' and Column_name = 'TitPr_Valor2'" & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_predio ADD TitPr_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_predio ADD TitPr_Valor2 " + tipo_dato)
                 End If
-                myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor1 = 0 WHERE TitPr_Valor2 IS NULL")
+                myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor1 = 0 WHERE TitPr_Valor1 IS NULL")
                 myadop.EjecutaNonQuery("UPDATE titulos_predio SET TitPr_Valor2 = 0 WHERE TitPr_Valor2 IS NULL")
             Catch ex As Exception
             End Try
@@ -334,7 +347,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_pAGADOS' and Column_name = 'TitPa_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'titulos_pAGADOS' and Column_name = 'TitPa_Valor1' " & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_pAGADOS ADD TitPa_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE titulos_pAGADOS ADD TitPa_Valor2 " + tipo_dato)
@@ -348,7 +361,7 @@ Partial Public Class padre
             Try
                 myadop.LimpiarParametro()
                 Dim tipodato As DataTable
-                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'Cartera_vencida' and Column_name = 'Carve_Valor1' ")
+                tipodato = myadop.EjecutaDataTable("SELECT * FROM information_schema.columns WHERE table_name = 'Cartera_vencida' and Column_name = 'Carve_Valor1' " & esquema)
                 If tipodato.Rows.Count = 0 Then
                     myadop.EjecutaNonQuery("ALTER TABLE Cartera_vencida ADD Carve_Valor1 " + tipo_dato)
                     myadop.EjecutaNonQuery("ALTER TABLE Cartera_vencida ADD Carve_Valor2 " + tipo_dato)
@@ -586,6 +599,30 @@ Partial Public Class padre
         Catch ex As Exception
         End Try
 
+    End Sub
+
+    ' Acerca de: producto, versión y derechos que cApp lee del ejecutable.
+    Private Sub mnu_AcercaD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_AcercaD.Click
+        Dim app As New cApp(Me.GetType)
+        MessageBox.Show(app.ProductName & " - " & app.Comments & vbCrLf & "Versión " & app.FileVersion & vbCrLf & app.LegalCopyright, _
+                        "Acerca de " & app.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ' Cierra la ventana con Retry: Frm_Ingreso.Main vuelve a pedir el usuario y abre otra ventana
+    ' principal con los menús de su perfil.
+    Private Sub mnu_cambiousuario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_cambiousuario.Click
+        Me.DialogResult = DialogResult.Retry
+        Me.Close()
+    End Sub
+
+    ' La ventana no tiene botón de cerrar: se sale del sistema por este menú.
+    Private Sub mnu_salirSistema_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_salirSistema.Click
+        Me.Close()
+    End Sub
+
+    ' El reloj de la barra de estado, cada segundo.
+    Private Sub tmr_Hora_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmr_Hora.Tick
+        Me.stb_Usuario.Panels(3).Text = "Fecha: " + Format(Now.Date, "D") + "  " + Format(DateTime.Now, "Medium " + "Time")
     End Sub
 #End Region
 End Class

@@ -67,8 +67,12 @@ Public Class ParametrosValoracionTests
         Next
         objval.DTvalEdificacion.Rows.Add("020101", "", "0.6", "1", "")
         objval.DTvalEdificacion.Rows.Add("010201", "", "1", "1", CStr(edad))
+        con.agregaParametro("@tipo", OleDb.OleDbType.VarChar, "U")
         objval.Dt_factoresRangos = con.EjecutaDataTable(bdd.sp_VBfactoresDrangos("U"))
+        con.LimpiarParametro()
+        con.agregaParametro("@parroquia", OleDb.OleDbType.VarChar, Left(clave, 6))
         objval.Dt_PrecioBaseTotal = con.EjecutaDataSet(bdd.sp_VBPrecioBase(Left(clave, 6)))
+        con.LimpiarParametro()
         objval.DT_DepreciacionT = con.EjecutaDataTable(bdd.sp_Depreciacion)
         objval.Valoracion("ind", 2)
         Return objval
@@ -226,15 +230,18 @@ Public Class ParametrosValoracionTests
 
     <Fact>
     Public Sub Forestal_LaValoracionRuralTomaElValorDelRangoDeEdad()
-        Dim frm = Abrir(New Cat_ParamForestal)
-        Dim lista = Ctl(Of CheckedListBox)(frm, "Ckl_Forestal")
-        Dim especie = MarcarEspecie(lista)
-        ' Deshacer vuelve a la matriz grabada.
-        Aceptar(frm, "btn_Deshacer")
-        Assert.Equal(0, Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
-        Assert.Equal(especie, MarcarEspecie(lista))
-        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        ' Una especie sin valores propia: el inicio de padre da valores a las sembradas.
+        Consulta("insert into TIPO_CULTIVO values ('07BA98', '07BA', 'PRUEBA FORESTAL', 0, '0')")
+        Dim codigo As Object = Nothing
         Try
+            Dim frm = Abrir(New Cat_ParamForestal)
+            Dim lista = Ctl(Of CheckedListBox)(frm, "Ckl_Forestal")
+            Dim especie = MarcarEspecie(lista)
+            ' Deshacer vuelve a la matriz grabada.
+            Aceptar(frm, "btn_Deshacer")
+            Assert.Equal(0, Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'").Length)
+            Assert.Equal(especie, MarcarEspecie(lista))
+            codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie), especie).Rows(0)(0)
             Dim fila = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = '" & especie & "'")(0)
             For j = 2 To 6
                 fila(j) = j / 10
@@ -245,6 +252,7 @@ Public Class ParametrosValoracionTests
             Assert.Equal(80.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Forestales, 6)
         Finally
             Consulta("delete from FORESTALES where TipCu_Codigo = ?", codigo)
+            Consulta("delete from TIPO_CULTIVO where TipCu_Codigo = '07BA98'")
         End Try
     End Sub
 
@@ -252,7 +260,7 @@ Public Class ParametrosValoracionTests
     Public Sub Plantaciones_LaValoracionRuralTomaElValorDeSuConservacion()
         Dim frm = Abrir(New Cat_Plantaciones)
         Dim especie = MarcarEspecie(Ctl(Of CheckedListBox)(frm, "Ckl_Plantaciones"))
-        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie)).Rows(0)(0)
+        Dim codigo = Consultar(New Bdd_Parametros().sp_comprobar_plantacion(especie), especie).Rows(0)(0)
         Try
             Dim fila = Tabla(Ctl(Of DataGrid)(frm, "Dtg_Plantaciones")).Select("Descripcion = '" & especie & "'")(0)
             fila(2) = 0.11
@@ -381,9 +389,9 @@ Public Class ParametrosValoracionTests
                 Ctl(Of TextBox)(frm, "Txt_descripcion").Text = especie
                 Aceptar(frm, "btn_eliminar")
             Next
-            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada)).Rows.Count)
-            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO")).Rows.Count)
-            Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE")).Rows.Count)
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion(valorada), valorada).Rows.Count)
+            Assert.Equal(1, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA PREDIO"), "PRUEBA PREDIO").Rows.Count)
+            Assert.Equal(0, Consultar(New Bdd_Parametros().sp_comprobar_plantacion("PRUEBA LIBRE"), "PRUEBA LIBRE").Rows.Count)
 
             Dim rural = Abrir(New Cat_ParamDescTerR)
             Dim grilla = Ctl(Of DataGrid)(rural, "Dtg_topografiaR")

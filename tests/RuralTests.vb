@@ -1,6 +1,6 @@
 ' Ficha catastral rural (PestañaRural) abierta como la abren los menús de padre: Ingreso con
 ' AcciónPredialFicha "Ing" y New PestañaRural(Nothing); Modificación y Consultas con "Modi" /
-' "Cons" y la clave en ClaveCatastralModi, como la abre Cat_Consulta.
+' "Cons" y tipoPredial "Rural" desde Cat_Consulta.
 Public Class RuralTests
     Inherits Prueba
 
@@ -24,12 +24,25 @@ Public Class RuralTests
         Consulta("delete from PISTA_AUDITORIA where PisAu_Desc like ? or PisAu_Desc2 like ?", Clave & "%", Clave & "%")
     End Sub
 
+    ' Ingreso abre la ficha vacía; Modificación y Consultas la abren desde Cat_Consulta con su
+    ' "Visualizar ficha" sobre la fila del predio.
     Private Shared Function Abrir(ByVal accion As String) As PestañaRural
         Modulo.AcciónPredialFicha = accion
-        Modulo.ClaveCatastralModi = Clave
-        Dim frm As New PestañaRural(Nothing)
-        frm.Show()
-        Return frm
+        If accion = "Ing" Then
+            Dim frm As New PestañaRural(Nothing)
+            frm.Show()
+            Return frm
+        End If
+        Modulo.tipoPredial = "Rural"
+        Dim busqueda As New Cat_Consulta
+        busqueda.Show()
+        Ctl(busqueda, "txt_Clave").Text = Clave.Substring(4)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(busqueda, "txt_Clave"), New Object() {New KeyEventArgs(Keys.Enter)})
+        Dim grilla = CType(Ctl(busqueda, "dtg_Predios"), DataGrid)
+        Dim filas = CType(grilla.DataSource, DataTable)
+        grilla.CurrentCell = New DataGridCell(filas.Rows.IndexOf(filas.Select(filas.Columns(1).ColumnName & " = '" & Clave & "'")(0)), 1)
+        CType(GetType(Cat_Consulta).GetProperty("MenuItem1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(busqueda), MenuItem).PerformClick()
+        Return Abierto(Of PestañaRural)()
     End Function
 
     Private Shared Sub Elegir(ByVal frm As Form, ByVal nombre As String, Optional ByVal texto As String = Nothing)
@@ -76,9 +89,7 @@ Public Class RuralTests
             Llenar(frm)
             Grabar(frm)
         Finally
-            For Each ficha In Application.OpenForms.OfType(Of PestañaRural)().ToList()
-                ficha.Close()
-            Next
+            CerrarVentanas()
         End Try
     End Sub
 
@@ -111,7 +122,7 @@ Public Class RuralTests
             Ctl(frm, "txt_LNorte").Text = "QUEBRADA"
             Grabar(frm)
         Finally
-            frm.Close()
+            CerrarVentanas()
         End Try
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'QUEBRADA'", Clave).Rows.Count)
         Dim pista = Consulta("select PisAu_Desc from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA RURAL' and PisAu_Desc2 = ?", Clave & " Colin N: QUEBRADA")
@@ -132,7 +143,7 @@ Public Class RuralTests
             Assert.False(Ctl(frm, "btn_nuevo").Visible)
             Assert.True(Ctl(frm, "btn_imprimir").Visible)
         Finally
-            frm.Close()
+            CerrarVentanas()
             Borrar()
         End Try
     End Sub
@@ -164,7 +175,7 @@ Public Class RuralTests
                                                   v.Close()
                                               End Sub))
             Finally
-                frm.Close()
+                CerrarVentanas()
             End Try
             Assert.Equal(Format(terreno, "n2"), leidos("lbl_VTA"))
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
@@ -173,6 +184,22 @@ Public Class RuralTests
             Consulta("delete from VALOR_APLIC_RURAL where ClaTi_Codigo = 'C1'")
             Borrar()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Eliminar_BorraElPredioYSuFichaRural()
+        Ingresar()
+        Dim frm = Abrir("Modi")
+        Try
+            Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
+        Finally
+            CerrarVentanas()
+        End Try
+        For Each tabla In {"PREDIO", "TERRENO_RURAL_PREDIO", "CULTIVOS_INVER_PREDIO", "LOCALIZACION_PREDIO", "INFRA_SERV_PREDIO"}
+            Assert.Equal(0, Consulta("select * from " & tabla & " where Pre_CodigoCatastral = ?", Clave).Rows.Count)
+        Next
+        Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'ELIMINACION FICHA RURAL' and PisAu_Desc = ?", Clave).Rows.Count)
+        Borrar()
     End Sub
 
     ' Los lotes no pueden pasar del área del terreno ni los cultivos tampoco: la página avisa.
