@@ -1,7 +1,7 @@
 ' Todos los menús desde el inicio: el usuario ingresa, padre se abre como en Frm_Ingreso.Main y
 ' cada opción visible de su perfil abre su ventana; el proceso de contribuyentes de los títulos.
 Public Class MenusTests
-    Implements IDisposable
+    Inherits Prueba
 
     ' Lo que abre cada opción: "*" un diálogo, "!" un cuadro de mensaje, "-" cierra padre.
     Private Shared ReadOnly Ventanas As String() = {
@@ -26,16 +26,6 @@ Public Class MenusTests
         "*CatTes_IntMora: mnu_interesmora",
         "CatTes_VerReportes: mnu_ResumenContable mnu_DetalleContable mnu_CajaResumenCobro mnu_CajaDetalleCobro",
         "!: mnu_AcercaD", "-: mnu_cambiousuario mnu_salirSistema"}
-
-    Public Sub New()
-        Modulo.CargarConfiguracion()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            frm.Dispose()
-        Next
-    End Sub
 
     ' Ingresa con el usuario sembrado (la clave es el usuario) y muestra padre sin otra ventana.
     Private Function Abrir(ByVal usuario As String) As padre

@@ -1,10 +1,7 @@
 ' La ventana principal como la abre el inicio: padre_Load (menús por perfil, año de trabajo,
 ' actualizaciones del esquema), Acerca de, cambiar de usuario, salir y el reloj.
 Public Class PadreTests
-
-    Public Sub New()
-        Modulo.CargarConfiguracion()
-    End Sub
+    Inherits Prueba
 
     ' Ingresa con el usuario sembrado (la clave es el usuario) y muestra padre, que corre su Load.
     Private Function Abrir(ByVal usuario As String) As padre

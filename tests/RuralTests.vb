@@ -2,23 +2,14 @@
 ' AcciónPredialFicha "Ing" y New PestañaRural(Nothing); Modificación y Consultas con "Modi" /
 ' "Cons" y tipoPredial "Rural" desde Cat_Consulta.
 Public Class RuralTests
-    Implements IDisposable
+    Inherits Prueba
 
     ' Clave propia de estas pruebas: parroquia 170151, zona rural 59, sector 97.
     Private Const Clave As String = "170151599701001000"
 
     Public Sub New()
-        Modulo.CargarConfiguracion()
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         Borrar()
-    End Sub
-
-    ' Las demás pruebas no heredan la ficha abierta ni el tipo de predio.
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Cerrar()
-        Modulo.tipoPredial = ""
-        Modulo.AcciónPredialFicha = ""
-        Modulo.ClaveCatastralModi = ""
     End Sub
 
     Private Shared Sub Borrar()
@@ -53,12 +44,6 @@ Public Class RuralTests
         CType(GetType(Cat_Consulta).GetProperty("MenuItem1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(busqueda), MenuItem).PerformClick()
         Return Abierto(Of PestañaRural)()
     End Function
-
-    Private Shared Sub Cerrar()
-        For Each frm In Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is PestañaRural Or TypeOf f Is Cat_Consulta).ToList()
-            frm.Close()
-        Next
-    End Sub
 
     Private Shared Sub Elegir(ByVal frm As Form, ByVal nombre As String, Optional ByVal texto As String = Nothing)
         Dim lista As Object = Ctl(frm, nombre)
@@ -104,7 +89,7 @@ Public Class RuralTests
             Llenar(frm)
             Grabar(frm)
         Finally
-            Cerrar()
+            CerrarVentanas()
         End Try
     End Sub
 
@@ -137,7 +122,7 @@ Public Class RuralTests
             Ctl(frm, "txt_LNorte").Text = "QUEBRADA"
             Grabar(frm)
         Finally
-            Cerrar()
+            CerrarVentanas()
         End Try
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'QUEBRADA'", Clave).Rows.Count)
         Dim pista = Consulta("select PisAu_Desc from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA RURAL' and PisAu_Desc2 = ?", Clave & " Colin N: QUEBRADA")
@@ -158,7 +143,7 @@ Public Class RuralTests
             Assert.False(Ctl(frm, "btn_nuevo").Visible)
             Assert.True(Ctl(frm, "btn_imprimir").Visible)
         Finally
-            Cerrar()
+            CerrarVentanas()
             Borrar()
         End Try
     End Sub
@@ -190,7 +175,7 @@ Public Class RuralTests
                                                   v.Close()
                                               End Sub))
             Finally
-                Cerrar()
+                CerrarVentanas()
             End Try
             Assert.Equal(Format(terreno, "n2"), leidos("lbl_VTA"))
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
@@ -208,7 +193,7 @@ Public Class RuralTests
         Try
             Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
         Finally
-            Cerrar()
+            CerrarVentanas()
         End Try
         For Each tabla In {"PREDIO", "TERRENO_RURAL_PREDIO", "CULTIVOS_INVER_PREDIO", "LOCALIZACION_PREDIO", "INFRA_SERV_PREDIO"}
             Assert.Equal(0, Consulta("select * from " & tabla & " where Pre_CodigoCatastral = ?", Clave).Rows.Count)
