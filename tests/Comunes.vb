@@ -168,6 +168,9 @@ Public MustInherit Class Prueba
 
     Shared Sub New()
         AddHandler Application.ThreadException, Sub(o, e) Fallo(e.Exception)
+        ' Bajo Mono la unidad C:\ de las rutas del programa es la carpeta C: del directorio de
+        ' trabajo (la prueba de tarifas escribe ahí su archivo de paso, como en Windows).
+        IO.Directory.CreateDirectory("C:")
     End Sub
 
     Protected Sub New()
