@@ -190,7 +190,7 @@ Public Class Clas_ModificacionRural
     ''' <summary>
     ''' Suma de la columna Superficie de la grilla.
     ''' </summary>
-    Private Function Superficie(ByVal dt As DataTable) As Double
+    Friend Shared Function Superficie(ByVal dt As DataTable) As Double
         Dim total As Double = 0
         For Each fila As DataRow In dt.Rows
             total += CDbl(DatoACero(fila("Superficie")))

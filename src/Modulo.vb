@@ -296,6 +296,33 @@ Public Module Modulo
         Next
     End Sub
 
+    ' Llena la lista con una columna de las filas de la sentencia (un parámetro) y la muestra
+    ' mientras la caja tenga texto y haya filas; las fichas urbana y rural sugieren así sitios,
+    ' calles, propietarios e instituciones.
+    Public Function Sugerencias(ByVal sentencia As String, ByVal parametro As String, ByVal lst As ListBox, ByVal txt As TextBox, ByVal columna As Integer) As DataView
+        Dim con As New ado
+        con.TipoBDD = Nombrebdd
+        con.DataSource = servidor
+        con.LimpiarParametro()
+        con.agregaParametro("@p", OleDb.OleDbType.VarChar, parametro)
+        Dim dv As DataView = con.EjecutaDataViewR(sentencia)
+        lst.Items.Clear()
+        For Each fila As DataRowView In dv
+            lst.Items.Add(fila(columna))
+        Next
+        lst.Visible = txt.Text <> "" And dv.Count > 0
+        lst.BringToFront()
+        Return dv
+    End Function
+
+    ' Flecha abajo en la caja: entra a la lista de sugerencias visible, en su primera fila.
+    Public Sub Bajar(ByVal lst As ListBox)
+        If lst.Visible And lst.Items.Count > 0 Then
+            lst.Focus()
+            lst.SelectedIndex = 0
+        End If
+    End Sub
+
     ' Quita el botón Cerrar (y su separador) del menú de sistema de la ventana. Sin user32 (fuera
     ' de Windows) no hace nada.
     Private Declare Function GetSystemMenu Lib "user32" (ByVal hWnd As IntPtr, ByVal bRevert As Boolean) As IntPtr

@@ -510,32 +510,6 @@ Partial Public Class PestañaRural
         btn_ModiCedula.Enabled = True
         txt_ProTelf.Focus()
     End Sub
-
-    ''' <summary>
-    ''' Llena la lista con una columna de las filas de la sentencia (un parámetro) y la muestra
-    ''' mientras la caja tenga texto y haya filas.
-    ''' </summary>
-    Private Function Sugerencias(ByVal sentencia As String, ByVal parametro As String, ByVal lst As ListBox, ByVal txt As TextBox, ByVal columna As Integer) As DataView
-        con.TipoBDD = Nombrebdd
-        con.DataSource = servidor
-        con.LimpiarParametro()
-        con.agregaParametro("@p", OleDb.OleDbType.VarChar, parametro)
-        Dim dv As DataView = con.EjecutaDataViewR(sentencia)
-        lst.Items.Clear()
-        For Each fila As DataRowView In dv
-            lst.Items.Add(fila(columna))
-        Next
-        lst.Visible = txt.Text <> "" And dv.Count > 0
-        lst.BringToFront()
-        Return dv
-    End Function
-
-    Private Sub Bajar(ByVal lst As ListBox)
-        If lst.Visible And lst.Items.Count > 0 Then
-            lst.Focus()
-            lst.SelectedIndex = 0
-        End If
-    End Sub
 #End Region
 
 #Region "Datos II: superficies, linderos, dominio y escritura"
@@ -821,12 +795,12 @@ Partial Public Class PestañaRural
         End If
         RdtTerreno.Rows.Add(cmb_ZonaHomo.Text, clase, cmb_CSuelo.Text, CDbl(txt_RSuperficie.Text), uso, cmb_RUsoSuelo.Text)
         dtg_RTerreno.DataSource = RdtTerreno
-        txt_RTotalSup.Text = SumaSuperficie(RdtTerreno)
+        txt_RTotalSup.Text = Clas_ModificacionRural.Superficie(RdtTerreno)
         txt_RSuperficie.Text = ""
     End Sub
 
     Private Sub dtg_RTerreno_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_RTerreno.Click
-        If BorrarFila(dtg_RTerreno, RdtTerreno) Then txt_RTotalSup.Text = SumaSuperficie(RdtTerreno)
+        If BorrarFila(dtg_RTerreno, RdtTerreno) Then txt_RTotalSup.Text = Clas_ModificacionRural.Superficie(RdtTerreno)
     End Sub
 
     Private Sub dtg_RTerreno_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_RTerreno.CurrentCellChanged
@@ -848,14 +822,6 @@ Partial Public Class PestañaRural
         Next
         dt.Rows.RemoveAt(dtg.CurrentRowIndex)
         Return True
-    End Function
-
-    Private Function SumaSuperficie(ByVal dt As DataTable) As Double
-        Dim total As Double = 0
-        For Each fila As DataRow In dt.Rows
-            total += CDbl(DatoACero(fila("Superficie")))
-        Next
-        Return total
     End Function
 
     Private Sub lst_RTopografía_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_RTopografía.SelectedIndexChanged
@@ -1007,14 +973,14 @@ Partial Public Class PestañaRural
         RdtCultivos.Rows.Add(codigo, cmb_MCDenominacion.Text, CDbl(txt_MCSuperficie.Text), CDbl(DatoACero(txt_MCPlantasHa.Text)), _
                              CDbl(DatoACero(txt_MCEdad.Text)), txt_MCConservacion.Text)
         dtg_Cultivos.DataSource = RdtCultivos
-        txt_MCTotalSup.Text = SumaSuperficie(RdtCultivos)
+        txt_MCTotalSup.Text = Clas_ModificacionRural.Superficie(RdtCultivos)
         txt_MCSuperficie.Text = ""
         txt_MCPlantasHa.Text = ""
         txt_MCEdad.Text = ""
     End Sub
 
     Private Sub dtg_Cultivos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Cultivos.Click
-        If BorrarFila(dtg_Cultivos, RdtCultivos) Then txt_MCTotalSup.Text = SumaSuperficie(RdtCultivos)
+        If BorrarFila(dtg_Cultivos, RdtCultivos) Then txt_MCTotalSup.Text = Clas_ModificacionRural.Superficie(RdtCultivos)
     End Sub
 
     Private Sub dtg_Cultivos_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_Cultivos.CurrentCellChanged

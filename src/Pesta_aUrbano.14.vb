@@ -404,30 +404,6 @@ Partial Public Class PestañaUrbano
         txt_ProRuc.Enabled = False
         btn_ModiCedula.Enabled = True
     End Sub
-
-    ' Llena la lista con la columna de las filas que trae la sentencia (un parámetro) y la
-    ' muestra mientras la caja tenga texto y haya filas.
-    Private Function Sugerencias(ByVal sentencia As String, ByVal parametro As String, ByVal lst As ListBox, ByVal txt As TextBox, ByVal columna As Integer) As DataView
-        con.TipoBDD = Nombrebdd
-        con.DataSource = servidor
-        con.LimpiarParametro()
-        con.agregaParametro("@p", OleDb.OleDbType.VarChar, parametro)
-        Dim dv As DataView = con.EjecutaDataViewR(sentencia)
-        lst.Items.Clear()
-        For Each fila As DataRowView In dv
-            lst.Items.Add(fila(columna))
-        Next
-        lst.Visible = txt.Text <> "" And dv.Count > 0
-        lst.BringToFront()
-        Return dv
-    End Function
-
-    Private Sub Bajar(ByVal lst As ListBox)
-        If lst.Visible And lst.Items.Count > 0 Then
-            lst.Focus()
-            lst.SelectedIndex = 0
-        End If
-    End Sub
 #End Region
 
 End Class
