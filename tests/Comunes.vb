@@ -14,6 +14,17 @@ Public Module Comunes
         Return ado.EjecutaDataTable(sql)
     End Function
 
+    ' Corre las sentencias de una sección de db/seed.sql (la que empieza en "-- ==== Datos: titulo").
+    Public Sub CargarSeccion(ByVal titulo As String)
+        Dim seed = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "db", "seed.sql"))
+        Dim inicio = seed.IndexOf("-- ==== Datos: " & titulo & " ====")
+        Dim seccion = seed.Substring(inicio, seed.IndexOf("-- ====", inicio + 1) - inicio)
+        Dim lineas = seccion.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--"))
+        For Each sentencia In String.Join(ControlChars.Lf, lineas).Split(";"c)
+            If sentencia.Trim <> "" Then Consulta(sentencia)
+        Next
+    End Sub
+
     ' Un control del formulario por su nombre (los controles son Friend del programa).
     Public Function Ctl(ByVal frm As Form, ByVal nombre As String) As Control
         Return frm.Controls.Find(nombre, True)(0)

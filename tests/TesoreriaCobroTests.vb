@@ -16,18 +16,12 @@ Public Class TesoreriaCobroTests
     ' Vuelve a cargar los datos de esta área desde db/seed.sql: las pruebas los cambian, y las de
     ' otras áreas también (el asistente de cambio de año pasa los títulos del año a la cartera).
     Private Shared Sub RecargarDatos()
-        Dim seed = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "db", "seed.sql"))
-        Dim inicio = seed.IndexOf("-- ==== Datos: Tesorería: cobro de títulos ====")
-        Dim seccion = seed.Substring(inicio, seed.IndexOf("-- ====", inicio + 1) - inicio)
         Consulta("delete from UBICACION where Ubi_Codigo in ('9901', '990101')")
         Consulta("delete from PREDIO where Pre_CodigoCatastral like '17015___99001%'")
         Consulta("delete from TITULOS_PREDIO where TitPr_NumTitulo like '%-9900%'")
         Consulta("delete from CARTERA_VENCIDA where CarVe_NumTitulo like '%-9900%'")
         Consulta("delete from INTERES_MORA where IntMo_Mes = '00'")
-        Dim lineas = seccion.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--"))
-        For Each sentencia In String.Join(ControlChars.Lf, lineas).Split(";"c)
-            If sentencia.Trim <> "" Then Consulta(sentencia)
-        Next
+        CargarSeccion("Tesorería: cobro de títulos")
     End Sub
 
     Private Function Titulo(ByVal numero As String) As DataRow

@@ -25,18 +25,12 @@ Public Class TesoreriaReportesTests
     ' Vuelve a cargar los datos de esta área desde db/seed.sql: otras pruebas los cambian (el
     ' asistente de cambio de año vacía la pista y pasa los títulos del año a la cartera).
     Private Shared Sub RecargarDatos()
-        Dim seed = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "db", "seed.sql"))
-        Dim inicio = seed.IndexOf("-- ==== Datos: Tesorería: reportes y cierres ====")
-        Dim seccion = seed.Substring(inicio, seed.IndexOf("-- ====", inicio + 1) - inicio)
         Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo in ('0601', '0602')")
         Consulta("delete from PREDIO where Pre_CodigoCatastral like '17015_9130%'")
         Consulta("delete from TITULOS_PREDIO where TitPr_NumTitulo like '%-9130%'")
         Consulta("delete from CARTERA_VENCIDA where CarVe_NumTitulo like '%-9130%'")
         Consulta("delete from PISTA_AUDITORIA where PisAu_id between 91300 and 91399")
-        Dim lineas = seccion.Split(ControlChars.Lf).Where(Function(l) Not l.StartsWith("--"))
-        For Each sentencia In String.Join(ControlChars.Lf, lineas).Split(";"c)
-            If sentencia.Trim <> "" Then Consulta(sentencia)
-        Next
+        CargarSeccion("Tesorería: reportes y cierres")
     End Sub
 
     Private Shared Sub Ingresar(ByVal usuario As String)
