@@ -229,15 +229,15 @@ Public Class Clas_Determinacion
     End Function
 
     ''' <summary>
-    ''' Estado de la emisión del año del cantón (su código, DP) o de una parroquia: "0" intacta,
-    ''' "1" liquidada, "2" cerrada.
+    ''' Estado de la emisión del año del cantón (su código, DP) o de una parroquia: "-1" sin
+    ''' liquidar (el año no tiene fila), "1" liquidada, "2" cerrada.
     ''' </summary>
     Public Function BuscaCierre(ByVal codigo As String, ByVal año As String, ByVal tipoP As String) As String
         Dim dt As DataTable
         con.LimpiarParametro()
         con.agregaParametro("@estado", OleDbType.VarChar, UCase(Left(Trim(tipoP), 1)))
         dt = con.EjecutaDataTable(Objsp.sp_consultaParqCierre(DescripcionEmision(codigo, tipoP), año))
-        If dt.Rows.Count = 0 Then Return "0"
+        If dt.Rows.Count = 0 Then Return "-1"
         Return CStr(CLng(dt.Rows(0).Item(0)) Mod 10)
     End Function
 

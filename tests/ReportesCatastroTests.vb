@@ -134,12 +134,26 @@ Public Class ReportesCatastroTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub RegistroGeneral_DeTodasLasParroquiasVaEnOrdenAlfabetico()
+    ' El registro de todas las parroquias de 2027. Con todas, el estado que cuenta es el del
+    ' cantón en el año de trabajo: sin liquidar, avisa; liquidado, da el registro.
+    Private Function RegistroDeTodas() As List(Of String)
         Dim frm = Selector("GEN", "URBANO", "170150")
         CType(Ctl(frm, "cmb_AñoEmision"), ComboBox).SelectedIndex = 1
         Marcar(frm, "chk_TodasParrq")
-        ConMensajes(Sub() Clic(frm, "btn_excel"))
+        Return ConMensajes(Sub() Clic(frm, "btn_excel"))
+    End Function
+
+    <Fact>
+    Public Sub RegistroGeneral_DeTodasLasParroquiasLiquidadasVaEnOrdenAlfabetico()
+        Dim aviso = "Para visualizar este reporte, primero debe ejecutar el proceso de Liquidación"
+        Assert.Equal({aviso}, RegistroDeTodas())
+        Assert.False(Abierto(Of Cat_SelecParroquia)().IsDisposed)
+        Consulta("insert into PARAMETROS_GENERALES values ('0499', '04', 'Emitir Urbano', 'U', 20261)")
+        Try
+            Assert.DoesNotContain(aviso, RegistroDeTodas())
+        Finally
+            Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo = '0499'")
+        End Try
         Dim visor = Abierto(Of CatTes_VerReportes)()
         Dim filas = Informe(Mostrado(visor, "crv_Diario"))
         visor.Close()
