@@ -219,7 +219,7 @@ Partial Public Class CatRep_ResumenResultados
         nuevaFila(3) = lbl_servAdministrativos.Text
         nuevaFila(4) = lbl_OtrosImpuestos.Text
         nuevaFila(5) = lbl_ProyeccionTotal.Text
-        nuevaFila(6) = lbl_exentosRBU.Text
+        nuevaFila(6) = lbl_ExentosIP.Text
         nuevaFila(7) = lbl_exentosAnacianos.Text
         nuevaFila(8) = lbl_otrasExenciones.Text
         nuevaFila(9) = lbl_totalExcenciones.Text

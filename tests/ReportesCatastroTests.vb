@@ -274,6 +274,7 @@ Public Class ReportesCatastroTests
             ConMensajes(Sub() Clic(frm, "btn_imprimir"))
             Dim filas = Informe(Mostrado(frm, "crv_ResumenResultados"))
             Assert.Equal(CStr(titulos(0)), Tabla(filas, "Resumen")(0)(0))
+            Assert.Equal(Ctl(frm, "lbl_ExentosIP").Text, Tabla(filas, "Resumen")(0)(6))
             Assert.Contains({"Param_anio = 2027"}, filas)
         Finally
             Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo = '0498'")
