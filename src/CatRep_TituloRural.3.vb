@@ -96,12 +96,15 @@ Partial Class CatRep_TituloRural
             Label18.Text = lbl_ValorPropiedad.Text
             lbl_BaseImponible.Text = Format(CDbl(DatoACero(.Item(9))), "n2")
             lbl_IPU.Text = Format(CDbl(DatoACero(.Item(10))), "n2")
+            lbl_SNEdificado.Text = Format(CDbl(DatoACero(.Item(11))), "n2")
             lbl_ServAdministrativos.Text = Format(CDbl(DatoACero(.Item(12))), "n2")
             lbl_Bomberos.Text = Format(CDbl(DatoACero(.Item(13))), "n2")
             lbl_ValorEmitido.Text = Format(CDbl(DatoACero(.Item(14))), "n2")
             lbl_fechaEmision.Text = DatoNulo(.Item(15))
             EstadoTitulo = DatoNulo(.Item(16))
             lbl_RebajaHip.Text = Format(CDbl(DatoACero(.Item(17))), "n2")
+            lbl_ValConstObsoleta.Text = Format(CDbl(DatoACero(.Item(18))), "n2")
+            lbl_ValRecargoSNE.Text = Format(CDbl(DatoACero(.Item(19))), "n2")
         End With
         lbl_Municipio.Text = NombreMunicipio
         lbl_FechaRecaudacion.Text = Date.Today.ToShortDateString

@@ -327,4 +327,22 @@ Public Class ReportesCatastroTests
         titulo.Close()
     End Sub
 
+    <Fact>
+    Public Sub TituloRural_ImprimeElSolarNoEdificadoLaConstruccionObsoletaYElRecargo()
+        Dim clave = "170152510101002000"
+        Consulta("update VALORES_PREDIO set ValPr_SolNoEdif = 3, ValPr_ConstObsoleta = 2, ValPr_SNERecargo = 1 where Pre_CodigoCatastral = ?", clave)
+        Try
+            Dim titulo As New CatRep_TituloRural(clave)
+            titulo.Show()
+            Clic(titulo, "btn_imprimir")
+            Dim visor = Abierto(Of CatTes_VerReportes)()
+            Dim fila = Tabla(Informe(Mostrado(visor, "crv_Diario")), "Titulos").Single
+            visor.Close()
+            titulo.Close()
+            Assert.Equal({3.0, 2.0, 1.0}, {CDbl(fila(19)), CDbl(fila(26)), CDbl(fila(27))})
+        Finally
+            Consulta("update VALORES_PREDIO set ValPr_SolNoEdif = 0, ValPr_ConstObsoleta = 0, ValPr_SNERecargo = 0 where Pre_CodigoCatastral = ?", clave)
+        End Try
+    End Sub
+
 End Class
