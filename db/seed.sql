@@ -421,6 +421,12 @@ INSERT INTO PREDIO (Pre_CodigoCatastral, Pre_FechaIngreso, DivPo_Codigo, Ubi_Cod
     ('170152510101001000', '2026-02-01', '170152', NULL, '', '0000000000000', '1700000092', '0000000000', 50000, 0, 0, '2', 'Rural', '0', 'A', '0'),
     ('170152510101002000', '2026-02-02', '170152', NULL, '', '0000000000000', '1700000093', '0000000000', 20000, 60, 0, '2', 'Rural', '0', 'A', '0');
 INSERT INTO BLOQUES_PREDIO VALUES ('170150090101001000', 1, 120, 0, 0, 0, 0, 5, 0, 2, '', 0);
+-- Lo que imprimen sus fichas: la infraestructura del urbano y el lote, el cultivo y la obra
+-- interna del rural.
+INSERT INTO INFRA_SERV_PREDIO VALUES ('170150090101001000', '010101', NULL), ('170150090101001000', '0201', '5678');
+INSERT INTO TERRENO_RURAL_PREDIO VALUES ('170152510101001000', '0201', '01', 5, 1500, 7500);
+INSERT INTO CULTIVOS_INVER_PREDIO VALUES ('170152510101001000', '03FR01', 'Produccion', 2, 100, 5, 0);
+INSERT INTO OBRAS_INT_INVER_PREDIO VALUES ('170152510101001000', '01', '0101', 200);
 INSERT INTO VALORES_PREDIO (PerCa_Codigo, Pre_CodigoCatastral, ValPr_ValTotalTerrPredio, ValPr_ValTotalEdifPredio, ValPr_ValCultivos,
     ValPr_ValForestales, ValPr_ValObrasInter, ValPr_ValOtrasInver, ValPr_ValComerPredio, ValPr_BaseImponible, ValPr_RebajaHipotec,
     ValPr_IPU, ValPr_SolNoEdif, ValPr_SNERecargo, ValPr_ConstObsoleta, ValPr_Bomberos, ValPr_ValorEmitido, ValPr_Valor1, ValPr_Valor2) VALUES

@@ -59,6 +59,19 @@ Public Class Clas_FichaCatastral
         Copiar(ds, ds.OTRAS_INVERSIONES, Consultar(bdd.sp_Consultar_OtrasInversiones, desde, hasta))
         Copiar(ds, ds.DESC_EDIFICACION, Consultar(bdd.sp_RubrosEdificacion, 6, "1", "4"))
         Copiar(ds, ds.DESC_OTRASINVERSIONES, Consultar(bdd.sp_Consultar_RubrosOtrasInver))
+        ' Las filas propias de cada predio, con las consultas de la ficha rural (Bdd_Rural).
+        Dim sp As New Bdd_Rural
+        Dim letra As String = UCase(Left(tipoPredio, 1))
+        For Each p As DsFichaCatastral.PREDIORow In ds.PREDIO.Rows
+            Dim terrenos As DataTable = Consultar(sp.sp_Consultar_Terrenos, p.CodCatastral)
+            CopiarDelPredio(ds.SECTORES_HOMOGENEOS, p.CodCatastral, terrenos)
+            CopiarDelPredio(ds.USO_SUELO_RURAL, p.CodCatastral, terrenos)
+            CopiarDelPredio(ds.CULTIVOS, p.CodCatastral, Consultar(sp.sp_Consultar_Cultivos, p.CodCatastral))
+            CopiarDelPredio(ds.OBRAS_INTERNAS, p.CodCatastral, Consultar(sp.sp_Consultar_ObrasInternas, p.CodCatastral))
+            CopiarDelPredio(ds.INFRA_SERV, p.CodCatastral, Consultar(sp.sp_Consultar_InfraServ, p.CodCatastral, letra))
+            CopiarDelPredio(ds.DESCRIPCION_TERRENO, p.CodCatastral, Consultar(sp.sp_Consultar_DescTerrenos, p.CodCatastral, letra))
+            CopiarDelPredio(ds.TRAS_DOMINIO, p.CodCatastral, Consultar(sp.sp_Consultar_TrasDominio, p.CodCatastral, "T"))
+        Next
         stb.Text = "Listo"
         Dim rep As New Crp_FichaCatastral
         rep.SetDataSource(ds)
@@ -155,6 +168,20 @@ Public Class Clas_FichaCatastral
             Dim nueva As DataRow = tabla.NewRow
             For i As Integer = 0 To tabla.Columns.Count - 1
                 nueva(i) = f.Item(i)
+            Next
+            tabla.Rows.Add(nueva)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Copia las filas de un predio a la tabla de la ficha: su clave y las columnas de igual nombre.
+    ''' </summary>
+    Private Sub CopiarDelPredio(ByVal tabla As DataTable, ByVal clave As String, ByVal dt As DataTable)
+        For Each f As DataRow In dt.Rows
+            Dim nueva As DataRow = tabla.NewRow
+            nueva("CodCatastral") = clave
+            For Each c As DataColumn In tabla.Columns
+                If dt.Columns.Contains(c.ColumnName) Then nueva(c) = f(c.ColumnName)
             Next
             tabla.Rows.Add(nueva)
         Next

@@ -540,7 +540,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("TRAS_DOMINIO")
+            MyBase.New("TRAS_DOMINIO", "CodCatastral", "A")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -564,7 +564,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("DESCRIPCION_TERRENO")
+            MyBase.New("DESCRIPCION_TERRENO", "CodCatastral", "DesTe_Codigo", "Nombre")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -576,7 +576,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("INFRA_SERV")
+            MyBase.New("INFRA_SERV", "CodCatastral", "InfSe_Codigo", "Nombre")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -612,7 +612,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("SECTORES_HOMOGENEOS", "CodCatastral")
+            MyBase.New("SECTORES_HOMOGENEOS", "CodCatastral", "SH", "CS_cod", "CS_desc", "Superficie", "VU", "VT")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -624,7 +624,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("USO_SUELO_RURAL")
+            MyBase.New("USO_SUELO_RURAL", "CodCatastral", "US_cod", "US_desc", "Superficie")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -636,7 +636,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("CULTIVOS", "CodCatastral")
+            MyBase.New("CULTIVOS", "CodCatastral", "Codigo", "Cultivo", "Superficie", "NumPlantas", "Edad", "Conservacion_desc")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
@@ -648,7 +648,7 @@ Partial Public Class DsFichaCatastral
         Inherits TablaFicha
 
         Public Sub New()
-            MyBase.New("OBRAS_INTERNAS", "CodCatastral")
+            MyBase.New("OBRAS_INTERNAS", "CodCatastral", "Codigo", "Concepto", "Materiales", "Cantidad", "Unidad", "Conservacion_desc")
         End Sub
 
         Friend Sub New(ByVal table As Global.System.Data.DataTable)

@@ -205,17 +205,30 @@ Public Class ReportesCatastroTests
         frm.Close()
     End Sub
 
-    <Fact>
-    Public Sub Fichas_LlenaLosPrediosDelRangoConSusBloques()
-        Dim frm = Selector("FICHA", "URBANO", "170150", "09")
-        ConMensajes(Sub() Clic(frm, "btn_excel"))
+    ' Filas del informe de las fichas del tipo, la parroquia y la zona.
+    Private Function Fichas(ByVal tipo As String, ByVal parroquia As String, ByVal zona As String) As List(Of String())
+        ConMensajes(Sub() Clic(Selector("FICHA", tipo, parroquia, zona), "btn_excel"))
         Dim visor = Abierto(Of CatRep_FichaCatastral)()
         Dim filas = Informe(Mostrado(visor, "crpv_Ficha"))
         visor.Close()
+        Return filas
+    End Function
+
+    <Fact>
+    Public Sub Fichas_LlenanLosPrediosDelRangoConSusBloquesInfraestructuraLotesCultivosYObras()
+        Dim filas = Fichas("URBANO", "170150", "09")
         Dim predios = Tabla(filas, "PREDIO")
         Assert.Equal(4, predios.Count)
         Assert.Equal({"170150090101001000", "", "CALLE SUCRE", "10", "CENTRO", "ZAMBRANO RUIZ", "ANA", "1700000091"}, predios(0).Take(8).ToArray)
         Assert.Equal({"170150090101001000", "1", "120.0000"}, Tabla(filas, "BLOQUES_PREDIO").Single)
+        Assert.Equal({"170150090101001000 010101 01  Vehicular", "170150090101001000 0201 01  Red pública"}, _
+                     Tabla(filas, "INFRA_SERV").Select(Function(f) String.Join(" ", f)).OrderBy(Function(f) f).ToArray)
+        Dim rural = Fichas("RURAL", "170152", "51")
+        Dim clave = "170152510101001000"
+        Assert.Equal({clave, "ZONA 2 LADERA", "0201", "CLASE I", "5.0000", "1500.0000", "7500.0000"}, Tabla(rural, "SECTORES_HOMOGENEOS").Single)
+        Assert.Equal({clave, "01", "AGRÍCOLA", "5.0000"}, Tabla(rural, "USO_SUELO_RURAL").Single)
+        Assert.Equal({clave, "03FR01", "AGUACATE", "2.0000", "100.0000", "5.0000", "Produccion"}, Tabla(rural, "CULTIVOS").Single)
+        Assert.Equal({clave, "0101", "CERCAS", "ALAMBRE DE PÚAS", "200.0000", "", "BUENO"}, Tabla(rural, "OBRAS_INTERNAS").Single)
     End Sub
 
     <Fact>
