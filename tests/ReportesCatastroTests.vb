@@ -358,4 +358,14 @@ Public Class ReportesCatastroTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Logo_PadreHallaJuntoAlProgramaElDeOmisionQueLeenLosReportes()
+        Using ventana As New padre
+            ventana.Show()
+        End Using
+        Using logo = IO.File.OpenRead(Modulo.ModuloPath)
+            Assert.NotNull(Drawing.Image.FromStream(logo))
+        End Using
+    End Sub
+
 End Class
