@@ -90,6 +90,7 @@ Partial Public Class CatTes_TituloRural
             Else
                 ' Yearly path: the discount stays at its reset value of 0, and the surcharge comes
                 ' from objtit._recargo.
+                objtit.CalcularDescRec(CDbl(Me.lbl_IPU.Text), CDbl(Me.lbl_ValorEmitido.Text), "RURAL", CDate(Me.lbl_FechaRecaudacion.Text), "")
                 Me.lbl_descuentos.Text = Format(CDbl(Me.lbl_descuentos.Text), "n2")
                 Me.lbl_Recargos.Text = Format(objtit._recargo, "n2")
                 Me.lbl_Interes.Text = Format(0, "n2")

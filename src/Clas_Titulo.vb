@@ -8,8 +8,8 @@ Imports CrystalDecisions.CrystalReports.Engine
 Public Class Clas_Titulo
 
     ''' <summary>
-    ''' Lo que dio el último CalcularDescRec: descuento y recargo de los dos dividendos juntos e
-    ''' interés por mora.
+    ''' Lo que dio el último CalcularDescRec: descuento y recargo del pago de esa fecha (el rural,
+    ''' los dos dividendos juntos hasta abril y el pago anual desde mayo) e interés por mora.
     ''' </summary>
     Public _descuento, _recargo, _interes As Double
     ''' <summary>
@@ -66,7 +66,8 @@ Public Class Clas_Titulo
     ''' columna 0 es el valor y la 1 "D" (descuento), "R" (recargo) o "". El urbano descuenta por
     ''' quincena de enero a junio y recarga desde julio 10% anual por mes. El rural parte el impuesto
     ''' en dos dividendos (1 de marzo y 1 de septiembre): 10% de descuento si se paga hasta 15 días
-    ''' antes, y recargo del 10% anual por mes o fracción de atraso. Un título de un año anterior
+    ''' antes, y recargo del 10% anual por mes o fracción de atraso; desde mayo se cobra anual, sin
+    ''' descuento ni recargo (_descuento y _recargo en cero). Un título de un año anterior
     ''' (año, vacío es el año de trabajo) no tiene descuento ni recargo sino interés por mora.
     ''' </summary>
     Public Function CalcularDescRec(ByVal impuesto As Object, ByVal emitido As Object, ByVal tipo As String, ByVal fecha As Object, ByVal año As String) As Object(,)
@@ -97,6 +98,10 @@ Public Class Clas_Titulo
                     PonerValor(res, i, mitades(i) * RecargoAnual / 12 * meses / 100, "R")
                 End If
             Next
+            If dia.Month >= 5 Then
+                _descuento = 0
+                _recargo = 0
+            End If
         ElseIf dia.Month <= 6 Then
             PonerValor(res, 0, ipu * DescuentoQuincena((dia.Month - 1) * 2 + If(dia.Day > 15, 1, 0)) / 100, "D")
         Else
@@ -295,10 +300,6 @@ Public Class Clas_Titulo
         Dim dt As DataTable = con.EjecutaDataTable(Objbdd.sp_ConsultaOtrosTitulos)
         For Each f As DataRow In dt.Rows
             CalcularDescRec(f(6), f(7), tipo, fecha, "")
-            If tipo.ToUpper = "RURAL" And fecha.Month >= 5 Then
-                _descuento = 0
-                _recargo = 0
-            End If
             f(22) = _descuento
             f(23) = _recargo
             f(24) = _interes

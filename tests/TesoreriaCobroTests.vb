@@ -57,12 +57,14 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
-    ' Abre la consulta como el menú (padre.6), busca la clave y acepta el título encontrado.
-    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U") As CatTes_Consulta
+    ' Abre la consulta como el menú (padre.6), busca la clave (o lo que elija buscarPor) y acepta
+    ' el título encontrado.
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U", Optional ByVal buscarPor As String = "rbt_Clave") As CatTes_Consulta
         If frm Is Nothing Then frm = New CatTes_ConsultaUnica
         frm.tipoReporte = tipoReporte
         frm.PredioUR = predioUR
         frm.Show()
+        CType(Ctl(frm, buscarPor), RadioButton).Checked = True
         Ctl(frm, "txt_Buscar").Text = clave
         Pulsar(frm, "btn_Buscar")
         Pulsar(frm, "btn_Aceptar")
@@ -133,12 +135,7 @@ Public Class TesoreriaCobroTests
                       Ctl(tasas, "txt_Valor").Text = "2"
                       Pulsar(tasas, "btn_grabar")
                       tasas.Close()
-                      Dim consulta As New CatTes_Consulta
-                      consulta.Show()
-                      CType(Ctl(consulta, "rbt_Cedula"), RadioButton).Checked = True
-                      Ctl(consulta, "txt_Buscar").Text = "1799999991"
-                      Pulsar(consulta, "btn_Buscar")
-                      Pulsar(consulta, "btn_Aceptar")
+                      Consultar("TITU", "1799999991", New CatTes_Consulta, "", "rbt_Cedula")
                       Dim cobro = Abierto(Of CatTes_CobroTitulos)()
                       CType(Ctl(cobro, "cmb_TipoPredio"), ComboBox).SelectedItem = "Urbano"
                       Elegir(cobro, "dtg_OtrasProp", 0)
@@ -205,7 +202,27 @@ Public Class TesoreriaCobroTests
         Assert.Equal({0.83, -5.0}, {DescRec(res, 0), DescRec(res, 1)})
         res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-09-15"), "2026")
         Assert.Equal({2.92, 0.42}, {DescRec(res, 0), DescRec(res, 1)})
-        Assert.Equal(3.34, titulo._recargo, 2)
+    End Sub
+
+    ' El título rural cuesta lo mismo el mismo día por su clave (CatTes_TituloRural) y por el
+    ' contribuyente (CatTes_CobroTitulos): hasta abril los dos dividendos con su descuento o recargo,
+    ' desde mayo el pago anual sin ninguno.
+    <Fact>
+    Public Sub Rural_ElMismoTotalPorClaveYPorContribuyente()
+        Dim titulo As New Clas_Titulo
+        titulo.CalcularDescRec(40, 47, "RURAL", CDate("2026-04-10"), "2026")
+        Assert.Equal({2.0, 0.33}, {titulo._descuento, titulo._recargo})
+        titulo.CalcularDescRec(40, 47, "RURAL", CDate("2026-12-15"), "2026")
+        Assert.Equal({0.0, 0.0}, {titulo._descuento, titulo._recargo})
+        Dim porClave, porContribuyente As Double
+        Responder(Sub()
+                      Consultar("TITU", "170151519900100100", New CatTes_Consulta, "R")
+                      porClave = CDbl(Ctl(Abierto(Of CatTes_TituloRural)(), "lbl_TotalPagar").Text)
+                      Consultar("TITU", "1799999991", New CatTes_Consulta, "", "rbt_Cedula")
+                      Dim titulos As DataTable = CType(Ctl(Abierto(Of CatTes_CobroTitulos)(), "dtg_OtrasProp"), DataGrid).DataSource
+                      porContribuyente = titulos.Rows.Cast(Of DataRow).First(Function(f) f(9) = "2026-990006-PR")(27)
+                  End Sub)
+        Assert.Equal(porClave, porContribuyente, 2)
     End Sub
 
     <Fact>
