@@ -6,7 +6,7 @@ Imports ManipulaDatos
 ''' contribuyente si se lo buscó por nombre o RUC/CI), "BAJA" la baja, "DESMARCA" desmarca un
 ''' título cobrado, "COPIA" y "COPIABAJA" la copia de un título cobrado o dado de baja, "NOMBRES"
 ''' corrige el contribuyente de sus títulos. PredioUR "U" o "R" limita la búsqueda a los títulos
-''' urbanos o rurales.
+''' urbanos o rurales; con "I" (los dos) el título de la clave se cobra en CatTes_SeleccionTitulo.
 ''' </summary>
 Public Class CatTes_Consulta
     Public tipoReporte As String = "TITU"
@@ -95,6 +95,8 @@ Public Class CatTes_Consulta
                 Case "TITU"
                     If Not rbt_Clave.Checked Then
                         frm = New CatTes_CobroTitulos(DatoNulo(fila("Nombre")), DatoNulo(fila("RUC_CI")), If(rbt_Nombre.Checked, 1, 2), TipoPropietario(DatoNulo(fila("RUC_CI"))), clave)
+                    ElseIf PredioUR = "I" Then
+                        frm = New CatTes_SeleccionTitulo(clave)
                     ElseIf titulo.EndsWith("R") Then
                         frm = New CatTes_TituloRural(clave)
                     Else

@@ -615,7 +615,7 @@ Partial Public Class padre
         AbrirConsultaTitulos(New CatTes_ConsultaUnica, "BAJA", "R")
     End Sub
     Private Sub mnu_RepTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RepTitulo.Click
-        AbrirConsultaTitulos(New CatTes_Consulta, "TITU", "U")
+        AbrirConsultaTitulos(New CatTes_Consulta, "TITU", tipoPredialArchivo)
     End Sub
     Private Sub mnu_RTitulo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_RTitulo.Click
         AbrirConsultaTitulos(New CatTes_Consulta, "TITU", "R")

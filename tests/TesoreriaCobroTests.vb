@@ -257,18 +257,28 @@ Public Class TesoreriaCobroTests
         Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
     End Sub
 
+    ' Tesorería › Cobro de Títulos de Crédito en el sistema integrado (tipoPredialArchivo "I"): la
+    ' clave urbana o rural abre CatTes_SeleccionTitulo, que cobra con el descuento o recargo del día.
     <Fact>
-    Public Sub SeleccionTitulo_CobraElTituloDelPredioConSuRecargo()
+    Public Sub SeleccionTitulo_CobraElTituloUrbanoORuralDeLaClave()
         Dim esperado As New Clas_Titulo
-        esperado.CalcularDescRec(60, 71, "URBANO", Now.Date, "")
-        Responder(Sub()
-                      Dim frm As New CatTes_SeleccionTitulo("170150019900100200")
-                      frm.Show()
-                      Pulsar(frm, "btn_imprimir")
-                  End Sub, DialogResult.Yes, DialogResult.OK)
-        Dim fila = Titulo("2026-990002-PU")
-        Assert.Equal("C", fila("TitPr_Estado"))
-        Assert.Equal(Math.Round(71 - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+        Dim ventana As New padre
+        ventana.Show()
+        Dim cobro = CType(GetType(padre).GetProperty("mnu_RepTitulo", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
+        For Each caso In {({"170150019900100200", "2026-990002-PU", "URBANO", 60.0, 71.0}), ({"170151519900100100", "2026-990006-PR", "RURAL", 40.0, 47.0})}
+            esperado.CalcularDescRec(caso(3), caso(4), caso(2), Now.Date, "")
+            Responder(Sub()
+                          cobro.PerformClick()
+                          Dim consulta = Abierto(Of CatTes_Consulta)()
+                          Ctl(consulta, "txt_Buscar").Text = caso(0)
+                          Pulsar(consulta, "btn_Buscar")
+                          Pulsar(consulta, "btn_Aceptar")
+                          Pulsar(Abierto(Of CatTes_SeleccionTitulo)(), "btn_imprimir")
+                      End Sub, DialogResult.Yes, DialogResult.OK)
+            Dim fila = Titulo(caso(1))
+            Assert.Equal("C", fila("TitPr_Estado"))
+            Assert.Equal(Math.Round(caso(4) - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+        Next
     End Sub
 
     <Fact>
