@@ -153,7 +153,22 @@ Public Class CatDet_TituloAvaluo
         lbl_Hora.Text = Format(CDate(Date.Now.TimeOfDay.ToString), "H:mm:ss")
     End Sub
 
+    ''' <summary>
+    ''' Imprime el certificado en el informe del título del predio (Clas_Titulo.EjecutaRepTitulo)
+    ''' con los valores de la pantalla.
+    ''' </summary>
     Private Sub btn_imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_imprimir.Click
+        Dim titulo As New Clas_Titulo
+        Try
+            titulo.tipoUR = tipoUR
+            titulo.EjecutaRepTitulo(lbl_NumeroTitulo.Text, lbl_ClaveCatastral.Text, lbl_fechaEmision.Text, lbl_FechaRecaudacion.Text, lbl_Hora.Text, _
+                lbl_Procontribuyente.Text, lbl_Proruc_ci.Text, lbl_ProDir.Text, lbl_Presitio.Text, lbl_Precalle_Nombre.Text, lbl_preNumero.Text, _
+                lbl_ValorTerreno.Text, lbl_ValorConstrucción.Text, lbl_ValorOInversiones.Text, lbl_ValorPropiedad.Text, "", "", lbl_IPU.Text, _
+                lbl_ServAdministrativos.Text, lbl_SNEdificado.Text, lbl_Bomberos.Text, lbl_ValorEmitido.Text, lbl_descuentos.Text, lbl_Recargos.Text, _
+                lbl_Interes.Text, lbl_TotalCobrado.Text, "", "", "", "", "", "").PrintToPrinter(1, True, 1, 1)
+        Catch ex As Exception
+            MsgBox("No se ha podido imprimir el certificado, consulte con su Administrador")
+        End Try
     End Sub
     Private Function CobraTitulo()
 

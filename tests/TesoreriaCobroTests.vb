@@ -250,11 +250,15 @@ Public Class TesoreriaCobroTests
     End Sub
 
     <Fact>
-    Public Sub CertificadoAvaluo_MuestraElAvaluoYElImpuestoDelTitulo()
+    Public Sub CertificadoAvaluo_MuestraEImprimeElAvaluoYElImpuestoDelTitulo()
+        Dim desde = Now
         Dim frm As New CatDet_TituloAvaluo("170150019900100100")
         frm.Show()
         Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
-        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
+        Dim valores = {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text}
+        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, valores)
+        Pulsar(frm, "btn_imprimir")
+        Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU" & vbTab & "170150019900100100") And valores.All(Function(v) t.Contains(vbTab & v & vbTab)))
     End Sub
 
     ' Tesorería › Cobro de Títulos de Crédito en el sistema integrado (tipoPredialArchivo "I"): la
