@@ -57,12 +57,14 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
-    ' Abre la consulta como el menú (padre.6), busca la clave y acepta el título encontrado.
-    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U") As CatTes_Consulta
+    ' Abre la consulta como el menú (padre.6), busca la clave (o lo que elija buscarPor) y acepta
+    ' el título encontrado.
+    Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U", Optional ByVal buscarPor As String = "rbt_Clave") As CatTes_Consulta
         If frm Is Nothing Then frm = New CatTes_ConsultaUnica
         frm.tipoReporte = tipoReporte
         frm.PredioUR = predioUR
         frm.Show()
+        CType(Ctl(frm, buscarPor), RadioButton).Checked = True
         Ctl(frm, "txt_Buscar").Text = clave
         Pulsar(frm, "btn_Buscar")
         Pulsar(frm, "btn_Aceptar")
@@ -133,12 +135,7 @@ Public Class TesoreriaCobroTests
                       Ctl(tasas, "txt_Valor").Text = "2"
                       Pulsar(tasas, "btn_grabar")
                       tasas.Close()
-                      Dim consulta As New CatTes_Consulta
-                      consulta.Show()
-                      CType(Ctl(consulta, "rbt_Cedula"), RadioButton).Checked = True
-                      Ctl(consulta, "txt_Buscar").Text = "1799999991"
-                      Pulsar(consulta, "btn_Buscar")
-                      Pulsar(consulta, "btn_Aceptar")
+                      Consultar("TITU", "1799999991", New CatTes_Consulta, "", "rbt_Cedula")
                       Dim cobro = Abierto(Of CatTes_CobroTitulos)()
                       CType(Ctl(cobro, "cmb_TipoPredio"), ComboBox).SelectedItem = "Urbano"
                       Elegir(cobro, "dtg_OtrasProp", 0)
@@ -205,7 +202,27 @@ Public Class TesoreriaCobroTests
         Assert.Equal({0.83, -5.0}, {DescRec(res, 0), DescRec(res, 1)})
         res = titulo.CalcularDescRec(100, 115, "RURAL", CDate("2026-09-15"), "2026")
         Assert.Equal({2.92, 0.42}, {DescRec(res, 0), DescRec(res, 1)})
-        Assert.Equal(3.34, titulo._recargo, 2)
+    End Sub
+
+    ' El título rural cuesta lo mismo el mismo día por su clave (CatTes_TituloRural) y por el
+    ' contribuyente (CatTes_CobroTitulos): hasta abril los dos dividendos con su descuento o recargo,
+    ' desde mayo el pago anual sin ninguno.
+    <Fact>
+    Public Sub Rural_ElMismoTotalPorClaveYPorContribuyente()
+        Dim titulo As New Clas_Titulo
+        titulo.CalcularDescRec(40, 47, "RURAL", CDate("2026-04-10"), "2026")
+        Assert.Equal({2.0, 0.33}, {titulo._descuento, titulo._recargo})
+        titulo.CalcularDescRec(40, 47, "RURAL", CDate("2026-12-15"), "2026")
+        Assert.Equal({0.0, 0.0}, {titulo._descuento, titulo._recargo})
+        Dim porClave, porContribuyente As Double
+        Responder(Sub()
+                      Consultar("TITU", "170151519900100100", New CatTes_Consulta, "R")
+                      porClave = CDbl(Ctl(Abierto(Of CatTes_TituloRural)(), "lbl_TotalPagar").Text)
+                      Consultar("TITU", "1799999991", New CatTes_Consulta, "", "rbt_Cedula")
+                      Dim titulos As DataTable = CType(Ctl(Abierto(Of CatTes_CobroTitulos)(), "dtg_OtrasProp"), DataGrid).DataSource
+                      porContribuyente = titulos.Rows.Cast(Of DataRow).First(Function(f) f(9) = "2026-990006-PR")(27)
+                  End Sub)
+        Assert.Equal(porClave, porContribuyente, 2)
     End Sub
 
     <Fact>
@@ -233,25 +250,39 @@ Public Class TesoreriaCobroTests
     End Sub
 
     <Fact>
-    Public Sub CertificadoAvaluo_MuestraElAvaluoYElImpuestoDelTitulo()
+    Public Sub CertificadoAvaluo_MuestraEImprimeElAvaluoYElImpuestoDelTitulo()
+        Dim desde = Now
         Dim frm As New CatDet_TituloAvaluo("170150019900100100")
         frm.Show()
         Assert.Equal("2026-990001-PU", Ctl(frm, "lbl_NumeroTitulo").Text)
-        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text})
+        Dim valores = {Ctl(frm, "lbl_ValorPropiedad").Text, Ctl(frm, "lbl_IPU").Text, Ctl(frm, "lbl_ValorEmitido").Text, Ctl(frm, "lbl_TotalCobrado").Text}
+        Assert.Equal({"50000.00", "100.00", "115.00", "115.00"}, valores)
+        Pulsar(frm, "btn_imprimir")
+        Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU" & vbTab & "170150019900100100") And valores.All(Function(v) t.Contains(vbTab & v & vbTab)))
     End Sub
 
+    ' Tesorería › Cobro de Títulos de Crédito en el sistema integrado (tipoPredialArchivo "I"): la
+    ' clave urbana o rural abre CatTes_SeleccionTitulo, que cobra con el descuento o recargo del día.
     <Fact>
-    Public Sub SeleccionTitulo_CobraElTituloDelPredioConSuRecargo()
+    Public Sub SeleccionTitulo_CobraElTituloUrbanoORuralDeLaClave()
         Dim esperado As New Clas_Titulo
-        esperado.CalcularDescRec(60, 71, "URBANO", Now.Date, "")
-        Responder(Sub()
-                      Dim frm As New CatTes_SeleccionTitulo("170150019900100200")
-                      frm.Show()
-                      Pulsar(frm, "btn_imprimir")
-                  End Sub, DialogResult.Yes, DialogResult.OK)
-        Dim fila = Titulo("2026-990002-PU")
-        Assert.Equal("C", fila("TitPr_Estado"))
-        Assert.Equal(Math.Round(71 - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+        Dim ventana As New padre
+        ventana.Show()
+        Dim cobro = CType(GetType(padre).GetProperty("mnu_RepTitulo", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
+        For Each caso In {({"170150019900100200", "2026-990002-PU", "URBANO", 60.0, 71.0}), ({"170151519900100100", "2026-990006-PR", "RURAL", 40.0, 47.0})}
+            esperado.CalcularDescRec(caso(3), caso(4), caso(2), Now.Date, "")
+            Responder(Sub()
+                          cobro.PerformClick()
+                          Dim consulta = Abierto(Of CatTes_Consulta)()
+                          Ctl(consulta, "txt_Buscar").Text = caso(0)
+                          Pulsar(consulta, "btn_Buscar")
+                          Pulsar(consulta, "btn_Aceptar")
+                          Pulsar(Abierto(Of CatTes_SeleccionTitulo)(), "btn_imprimir")
+                      End Sub, DialogResult.Yes, DialogResult.OK)
+            Dim fila = Titulo(caso(1))
+            Assert.Equal("C", fila("TitPr_Estado"))
+            Assert.Equal(Math.Round(caso(4) - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+        Next
     End Sub
 
     <Fact>
