@@ -130,6 +130,7 @@ Partial Class CatRep_TituloRural
                 lbl_descuentos.Text = Format(CDbl(lbl_descuentos.Text), "n2")
                 ' In annual mode discounts stay at the 0 set above, and the surcharge comes from
                 ' titulo._recargo.
+                titulo.CalcularDescRec(lbl_IPU.Text, lbl_ValorEmitido.Text, "RURAL", lbl_FechaRecaudacion.Text, "")
                 lbl_Recargos.Text = Format(titulo._recargo, "n2")
                 lbl_Interes.Text = Format(0.0, "n2")
 
