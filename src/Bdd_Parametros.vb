@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 Imports System.Text
 
@@ -208,9 +208,11 @@ Public Class Bdd_Parametros
         Return "select max(TipCu_Codigo) from TIPO_CULTIVO where TipCu_CodPadre = ?"
     End Function
 
-    ' Guardar_forestal y Guardar_Plantaciones reescriben toda la tabla de valores.
+    ' Guardar_forestal y Guardar_Plantaciones reescriben los valores de las especies de la lista de
+    ' la pantalla (sp_listas_plantacion); los de los demás códigos quedan como están.
     Public Function sp_borrar_valoresplantacion(ByVal forestal As Boolean) As String
-        Return If(forestal, "delete from FORESTALES", "delete from CONSERV_CULTIVOS")
+        Return If(forestal, "delete from FORESTALES", "delete from CONSERV_CULTIVOS") & _
+            " where TipCu_Codigo in (select L.TipCu_Codigo from (" & sp_listas_plantacion(forestal) & ") L)"
     End Function
 
     ' Código, edad desde, edad hasta y valor.

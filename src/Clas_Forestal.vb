@@ -76,8 +76,8 @@ Public Class Clas_Forestal
     End Function
 
     ''' <summary>
-    ''' Reescribe FORESTALES con la matriz DTForestalIng en una transacción: una fila por especie y
-    ''' rango de edad.
+    ''' Reescribe en FORESTALES los valores de las especies de la lista con la matriz DTForestalIng,
+    ''' en una transacción: una fila por especie y rango de edad.
     ''' </summary>
     Public Sub Guardar_forestal()
         Dim bdd As New Bdd_Parametros

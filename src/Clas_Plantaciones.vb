@@ -61,8 +61,8 @@ Public Class Clas_Plantaciones
     End Function
 
     ''' <summary>
-    ''' Reescribe CONSERV_CULTIVOS con la matriz DTplantacionesIng en una transacción: una fila por
-    ''' especie y tipo de valor.
+    ''' Reescribe en CONSERV_CULTIVOS los valores de las especies de la lista con la matriz
+    ''' DTplantacionesIng, en una transacción: una fila por especie y tipo de valor.
     ''' </summary>
     Public Sub Guardar_Plantaciones()
         Dim bdd As New Bdd_Parametros

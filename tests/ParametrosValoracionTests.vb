@@ -274,6 +274,33 @@ Public Class ParametrosValoracionTests
         End Try
     End Sub
 
+    ' Lo grabado en las plantaciones queda tras un nuevo ingreso: el inicio de padre solo vuelve a
+    ' escribir sus valores fijos si faltan filas.
+    <Fact>
+    Public Sub Plantaciones_LoGrabadoQuedaTrasUnNuevoIngreso()
+        Const Eucalipto As String = " where TipCu_Codigo = '07BA01' and For_EdadDesde = 0"
+        Const Aguacate As String = " where TipCu_Codigo = '03FR01' and ConCu_Tipo = 'Produccion'"
+        Dim forestal = CDec(Consultar("select For_Valor from FORESTALES" & Eucalipto).Rows(0)(0))
+        Dim perenne = CDec(Consultar("select ConCu_Valor from CONSERV_CULTIVOS" & Aguacate).Rows(0)(0))
+        Try
+            Dim frm = Abrir(New Cat_ParamForestal)
+            Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = 'EUCALIPTO'")(0)(2) = 0.47
+            Aceptar(frm, "btn_grabar")
+            Dim plantaciones = Abrir(New Cat_Plantaciones)
+            Tabla(Ctl(Of DataGrid)(plantaciones, "Dtg_Plantaciones")).Select("Descripcion = 'AGUACATE'")(0)(3) = 0.31
+            Aceptar(plantaciones, "btn_grabar")
+            Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+            Using otro As New padre
+                otro.Show()
+            End Using
+            Assert.Equal(0.47D, CDec(Consultar("select For_Valor from FORESTALES" & Eucalipto).Rows(0)(0)))
+            Assert.Equal(0.31D, CDec(Consultar("select ConCu_Valor from CONSERV_CULTIVOS" & Aguacate).Rows(0)(0)))
+        Finally
+            Consulta("update FORESTALES set For_Valor = ?" & Eucalipto, forestal.ToString(Globalization.CultureInfo.InvariantCulture))
+            Consulta("update CONSERV_CULTIVOS set ConCu_Valor = ?" & Aguacate, perenne.ToString(Globalization.CultureInfo.InvariantCulture))
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DescTerrenoRural_LaValoracionRuralAplicaElCoeficienteDelRubroNuevo()
         Dim frm = Abrir(New Cat_ParamDescTerR)
