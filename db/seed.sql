@@ -182,8 +182,7 @@ INSERT IGNORE INTO DESC_TERRENO VALUES
 INSERT IGNORE INTO INFRA_SERV VALUES
     ('0601', '06', '01', 'PERMANENTE', 1.10, 'A', 'R'), ('0602', '06', '02', 'SIN RIEGO', 1.00, 'A', 'R'),
     ('0701', '07', '01', 'CARRETERA', 1.10, 'A', 'R'), ('0702', '07', '02', 'CAMINO DE VERANO', 1.00, 'A', 'R'),
-    ('1101', '11', '01', 'HASTA 5 KM', 1.10, 'A', 'R'), ('1102', '11', '02', 'MÁS DE 5 KM', 1.00, 'A', 'R'),
-    ('1201', '12', '01', 'AGUA ENTUBADA', 1.05, 'A', 'R'), ('1202', '12', '02', 'ELECTRICIDAD', 1.05, 'A', 'R');
+    ('1101', '11', '01', 'HASTA 5 KM', 1.10, 'A', 'R'), ('1102', '11', '02', 'MÁS DE 5 KM', 1.00, 'A', 'R');
 
 -- Rural: zonas por parroquia, clases de tierra, usos, rangos de superficie y valor de la hectárea.
 INSERT IGNORE INTO ZONA_HOMOGENEA VALUES

@@ -98,7 +98,7 @@ Partial Public Class Cat_ParamDescTerR
         Me.Dtg_topografiaR.DataSource = DttopografiaR
 
         dtintermedio = New DataTable
-        ' The same code strings are not unique to one loader: "12", "11", "07" and "06" are passed
+        ' The same code strings are not unique to one loader: "11", "08", "07" and "06" are passed
         ' to both llenargridterren and llenargridinfra.
         dtintermedio = Objlista.llenargridterren(Me.Dtg_Erosion, "11")
         DterosionR = Objlista.pasargrid(DterosionR, dtintermedio)
@@ -149,7 +149,7 @@ Partial Public Class Cat_ParamDescTerR
         MiformatoUsoSuelo.GridColumnStyles.Add(micolumna.Columnaformat("Valor", "Valor", 45, Brushes.White, Brushes.Navy, "n4", 2))
 
         dtintermedio = New DataTable
-        dtintermedio = Objlista.llenargridinfra(Me.Dtg_ServBasR, "12")
+        dtintermedio = Objlista.llenargridinfra(Me.Dtg_ServBasR, "08")
         DtservbasR = Objlista.pasargrid(DtservbasR, dtintermedio)
         Dim miformatoservbasR As New DataGridTableStyle
         miformatoservbasR.MappingName = DtservbasR.TableName
@@ -246,7 +246,7 @@ Partial Public Class Cat_ParamDescTerR
             Case "Dtg_Tiporiesgo" : Return New String() {"T", "07"}
             Case "Dtg_FormaR" : Return New String() {"T", "08"}
             Case "Dtg_Drenaje" : Return New String() {"T", "12"}
-            Case "Dtg_ServBasR" : Return New String() {"I", "12"}
+            Case "Dtg_ServBasR" : Return New String() {"I", "08"}
             Case "Dtg_Poblaciones" : Return New String() {"I", "11"}
             Case "Dtg_ViasR" : Return New String() {"I", "07"}
             Case Else : Return New String() {"I", "06"}

@@ -301,6 +301,28 @@ Public Class ParametrosValoracionTests
         End Try
     End Sub
 
+    ' Los servicios básicos de los parámetros rurales son los de la ficha rural.
+    <Fact>
+    Public Sub DescTerrenoRural_ElServicioBasicoNuevoApareceEnLaFichaRural()
+        Dim frm = Abrir(New Cat_ParamDescTerR)
+        Try
+            Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_ServBasR")
+            Dim dt = Tabla(grilla)
+            Assert.Single(dt.Select("Descripcion = 'AGUA'"))
+            grilla.Focus()
+            Aceptar(frm, "btn_nuevo")
+            dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA SERVICIO"
+            dt.Rows(dt.Rows.Count - 1)("Valor") = 1.02
+            Aceptar(frm, "btn_grabar")
+            Modulo.AcciónPredialFicha = "Ing"
+            Dim ficha As New PestañaRural(Nothing)
+            ficha.Show()
+            Assert.Contains(Ctl(Of CheckedListBox)(ficha, "ckl_ServBasicos").Items.Cast(Of Object), Function(i) CStr(i).EndsWith("PRUEBA SERVICIO"))
+        Finally
+            Consulta("delete from INFRA_SERV where InfSe_Descripcion = 'PRUEBA SERVICIO'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DescTerrenoRural_LaValoracionRuralAplicaElCoeficienteDelRubroNuevo()
         Dim frm = Abrir(New Cat_ParamDescTerR)
