@@ -260,6 +260,7 @@ Partial Public Class Cat_ValoracionBloque
                     Valorar.Objval.tipoVal = "Bl"
                 End If
             End If
+            Valorar.Objval.añoValoracionCombo = cmb_anioValoracion.Text
 
             pgb_Valorando.Minimum = 0
             pgb_Valorando.Maximum = dt.Rows.Count + 1

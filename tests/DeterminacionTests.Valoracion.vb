@@ -1,4 +1,5 @@
-' Valoración general (Cat_ValoracionBloque) sobre el predio sembrado 170153 11 10 02 001.
+' Valoración general (Cat_ValoracionBloque) sobre el predio urbano sembrado 170153 11 10 02 001 y los
+' predios rurales de la parroquia 170154.
 Partial Public Class DeterminacionTests
 
     <Fact>
@@ -19,6 +20,28 @@ Partial Public Class DeterminacionTests
         Assert.Equal(9000D, CDec(v.Rows(0)(1)))
         Assert.Equal(10800D, CDec(v.Rows(0)(2)))
         Assert.Equal(19800D, CDec(v.Rows(0)(3)))
+    End Sub
+
+    ' Valorar una parroquia rural para el año siguiente crea las filas de ese año y deja las del
+    ' año de trabajo como estaban.
+    <Fact>
+    Public Sub ValoracionGeneral_RuralDelAñoSiguienteDejaElAñoDeTrabajo()
+        Dim valores = "select concat(Pre_CodigoCatastral, ' ', ValPr_ValComerPredio) from VALORES_PREDIO where PerCa_Codigo = ? and Pre_CodigoCatastral like ? order by 1"
+        Dim año = CStr(CInt(Modulo.AñoTrabajo) + 1)
+        Dim antes = Consulta(valores, Modulo.AñoTrabajo, Rural & "%")
+        Modulo.tipoPredial = "Rural"
+        Try
+            Using frm As New Cat_ValoracionBloque
+                frm.Show()
+                Parroquia(frm, Rural)
+                CType(Ctl(frm, "cmb_anioValoracion"), ComboBox).Text = año
+                Assert.Single(ConMensajes(Sub() Clic(frm, "btn_valorarBloque")))
+            End Using
+            Assert.Equal(Columna(antes), Columna(Consulta(valores, Modulo.AñoTrabajo, Rural & "%")))
+            Assert.Equal(antes.Rows.Count, Consulta(valores, año, Rural & "%").Rows.Count)
+        Finally
+            Consulta("delete from VALORES_PREDIO where PerCa_Codigo = ? and Pre_CodigoCatastral like ?", año, Rural & "%")
+        End Try
     End Sub
 
     <Fact>
