@@ -175,9 +175,10 @@ Partial Public Class Cat_ValoracionBloque
                     If respuesta = 7 Then
                         Exit Function
                     End If
-                    ' "Bl" marks this valuation run as one that depreciates construction years.
-                    Valorar.Objval.tipoVal = "Bl"
                 End If
+                ' "Bl" marks this valuation run as one that depreciates construction years: every
+                ' run for the biennium year, not only the one that records it.
+                Valorar.Objval.tipoVal = "Bl"
             End If
             Valorar.Objval.añoValoracionCombo = cmb_anioValoracion.Text
 
@@ -257,8 +258,8 @@ Partial Public Class Cat_ValoracionBloque
                     If respuesta = 7 Then
                         Exit Function
                     End If
-                    Valorar.Objval.tipoVal = "Bl"
                 End If
+                Valorar.Objval.tipoVal = "Bl"
             End If
             Valorar.Objval.añoValoracionCombo = cmb_anioValoracion.Text
 

@@ -63,9 +63,10 @@ Partial Public Class DeterminacionTests
                     If vez = 1 Then Assert.Contains("DEPRECIARÁ", mensajes(1))
                 End Using
                 Assert.Equal(1, Consulta(depreciacion, Urbana).Rows.Count)
-                ' En el bienio el bloque de 19 años pasa a 21: depreciación 0,7 en lugar de 0,9.
+                ' En el bienio el bloque de 19 años pasa a 21, en cada corrida: depreciación 0,7 en
+                ' lugar de 0,9.
                 Dim edificacion = Consulta("select ValPr_ValTotalEdifPredio from VALORES_PREDIO where PerCa_Codigo = 2028 and Pre_CodigoCatastral = '170153111002001000'")
-                Assert.Equal(If(vez = 1, 8400D, 10800D), CDec(edificacion.Rows(0)(0)))
+                Assert.Equal(8400D, CDec(edificacion.Rows(0)(0)))
             Next
         Finally
             Consulta("delete from VALORES_PREDIO where PerCa_Codigo = 2028")
