@@ -423,11 +423,11 @@ INSERT INTO BLOQUES_PREDIO VALUES ('170150090101001000', 1, 120, 0, 0, 0, 0, 5, 
 INSERT INTO VALORES_PREDIO (PerCa_Codigo, Pre_CodigoCatastral, ValPr_ValTotalTerrPredio, ValPr_ValTotalEdifPredio, ValPr_ValCultivos,
     ValPr_ValForestales, ValPr_ValObrasInter, ValPr_ValOtrasInver, ValPr_ValComerPredio, ValPr_BaseImponible, ValPr_RebajaHipotec,
     ValPr_IPU, ValPr_SolNoEdif, ValPr_SNERecargo, ValPr_ConstObsoleta, ValPr_Bomberos, ValPr_ValorEmitido, ValPr_Valor1, ValPr_Valor2) VALUES
-    (1, '170150090101001000', 15000, 30000, 0, 0, 0, 0, 45000, 45000, 0, 22.50, 0, 0, 0, 4.50, 29.00, 0, 0),
-    (1, '170150090101002000', 12500, 0, 0, 0, 0, 0, 12500, 12500, 0, 6.25, 12.50, 0, 0, 1.25, 22.00, 0, 0),
-    (1, '170150090301001000', 9000, 0, 0, 0, 0, 0, 9000, 9000, 0, 4.50, 9.00, 0, 0, 0.90, 16.40, 0, 0),
-    (1, '170152510101001000', 20000, 0, 5000, 1000, 0, 0, 26000, 26000, 0, 13.00, 0, 0, 0, 2.60, 17.60, 0, 0),
-    (1, '170152510101002000', 8000, 6000, 0, 0, 0, 0, 14000, 14000, 0, 7.00, 0, 0, 0, 1.40, 10.40, 0, 0);
+    (2026, '170150090101001000', 15000, 30000, 0, 0, 0, 0, 45000, 45000, 0, 22.50, 0, 0, 0, 4.50, 29.00, 0, 0),
+    (2026, '170150090101002000', 12500, 0, 0, 0, 0, 0, 12500, 12500, 0, 6.25, 12.50, 0, 0, 1.25, 22.00, 0, 0),
+    (2026, '170150090301001000', 9000, 0, 0, 0, 0, 0, 9000, 9000, 0, 4.50, 9.00, 0, 0, 0.90, 16.40, 0, 0),
+    (2026, '170152510101001000', 20000, 0, 5000, 1000, 0, 0, 26000, 26000, 0, 13.00, 0, 0, 0, 2.60, 17.60, 0, 0),
+    (2026, '170152510101002000', 8000, 6000, 0, 0, 0, 0, 14000, 14000, 0, 7.00, 0, 0, 0, 1.40, 10.40, 0, 0);
 INSERT INTO PARAMETROS_DETERM_PREDIO (Pre_CodigoCatastral, ParDe_Codigo) VALUES
     ('170150090101001000', '01'), ('170150090101002000', '01'), ('170152510101001000', '01');
 -- Títulos urbanos de la emisión 2027 (la del año siguiente al de trabajo): cerrada (E, C) y un

@@ -44,6 +44,13 @@ Public Class Bdd_Determinacion
         Return sentencia.ToString
     End Function
 
+    ''' <summary>
+    ''' Los avalúos de sp_ConsultaAvaluos de un solo año. Parámetros: el tipo de predio y el año.
+    ''' </summary>
+    Public Function sp_ConsultaAvaluosAño() As String
+        Return sp_ConsultaAvaluos().Replace(" order by V.Pre_CodigoCatastral", " and V.PerCa_Codigo = ? order by V.Pre_CodigoCatastral")
+    End Function
+
     Function sp_BuscaTodos() As String
         Dim SQL As New System.Text.StringBuilder(String.Empty)
         Dim objVista As New Bdd_Vistas
@@ -601,6 +608,11 @@ Public Class Bdd_Determinacion
         Return sentencia.ToString
     End Function
 
+    ' sp_GrabarValoresDeterminacion en la fila de un solo año: el año va tras la clave.
+    Function sp_GrabarValoresDeterminacionAño() As String
+        Return sp_GrabarValoresDeterminacion() & " and PerCa_Codigo = ? "
+    End Function
+
     Function sp_ConsultaPrediosGeneral(ByVal CODIGO As String) As String
 
         sentencia = New System.Text.StringBuilder(String.Empty)
@@ -638,6 +650,11 @@ Public Class Bdd_Determinacion
 
         Return sentencia.ToString
 
+    End Function
+
+    ' sp_ConsultaValoresAcumulados con los valores de un solo año: el año va tras el valor mínimo.
+    Function sp_ConsultaValoresAcumuladosAño() As String
+        Return sp_ConsultaValoresAcumulados().Replace(" group by RUC_CI", " and vp.PerCa_Codigo = ? group by RUC_CI")
     End Function
 
     Function sp_GrabarValoresEmision() As String

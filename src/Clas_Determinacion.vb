@@ -46,6 +46,8 @@ Public Class Clas_Determinacion
     Private Urbano As Boolean
     Private Tarifa, TasaAdmin, RBU, BasePrestamos As Double
     Private Bomberos, ExcBomberos, Regulacion, ExcRurales As Boolean
+    ' Año de los valores (PerCa_Codigo) que carga CargarDTs1.
+    Private AñoValores As String
 
     ' Exenciones por código de PARAMETROS_DETERM_PREDIO y su columna en las vistas de Bdd_Vistas.
     Private Shared ReadOnly Exenciones1() As String = {"02 Culto", "03 Turismo", "04 Artesanos", "05 minusvalido", _
@@ -80,21 +82,26 @@ Public Class Clas_Determinacion
     End Function
 
     ''' <summary>
-    ''' Carga los avalúos de los predios del tipo cuya clave empieza con codigo ("" todos), sus
-    ''' exenciones y recargos, y los parámetros del tipo. Devuelve False si algo falla.
+    ''' Carga los avalúos del año de los predios del tipo cuya clave empieza con codigo ("" todos),
+    ''' sus exenciones y recargos, y los parámetros del tipo. Devuelve False si algo falla.
     ''' </summary>
     Public Function CargarDTs1(ByVal codigo As String, ByVal año As String) As Boolean
         Try
             Urbano = Tipo().StartsWith("U")
+            AñoValores = año
             con.LimpiarParametro()
             con.agregaParametro("@tipo", OleDbType.VarChar, Tipo())
-            DtAvaluos = SelectDataTable(con.EjecutaDataTable(Objsp.sp_ConsultaAvaluos), _
+            con.agregaParametro("@año", OleDbType.Integer, año)
+            DtAvaluos = SelectDataTable(con.EjecutaDataTable(Objsp.sp_ConsultaAvaluosAño), _
                 "Pre_CodigoCatastral like '" & DatoComillaText(codigo) & "%'", "Pre_CodigoCatastral")
+            con.LimpiarParametro()
+            con.agregaParametro("@tipo", OleDbType.VarChar, Tipo())
             DtAfectaciones = con.EjecutaDataTable(Objsp.sp_ConsultaVistaDeterm)
             DtAfectaciones2 = con.EjecutaDataTable(Objsp.sp_ConsultaVistaDeterm2)
             con.agregaParametro("@valor", OleDbType.Double, 0)
+            con.agregaParametro("@año", OleDbType.Integer, año)
             Acumulados.Clear()
-            For Each fila As DataRow In con.EjecutaDataTable(Objsp.sp_ConsultaValoresAcumulados).Rows
+            For Each fila As DataRow In con.EjecutaDataTable(Objsp.sp_ConsultaValoresAcumuladosAño).Rows
                 Acumulados(DatoNulo(fila("RUC_CI"))) = CDbl(DatoAValor(fila("Valor")))
             Next
 
@@ -129,7 +136,7 @@ Public Class Clas_Determinacion
 
     ''' <summary>
     ''' Liquida un predio cargado por CargarDTs1 y agrega su fila a DtValoresDeterminacion. Con un
-    ''' modo distinto de "Emision" graba además los valores en VALORES_PREDIO.
+    ''' modo distinto de "Emision" graba además los valores en su fila del año de VALORES_PREDIO.
     ''' </summary>
     Public Sub ProcesoLiquidar2(ByVal clave As Object, ByVal modo As String)
         Dim filas() As DataRow = DtAvaluos.Select("Pre_CodigoCatastral = '" & DatoComillaText(clave) & "'")
@@ -177,7 +184,8 @@ Public Class Clas_Determinacion
                 con.agregaParametro("@valor", OleDbType.Double, valor)
             Next
             con.agregaParametro("@clave", OleDbType.VarChar, clave)
-            con.EjecutaNonQuery(Objsp.sp_GrabarValoresDeterminacion)
+            con.agregaParametro("@año", OleDbType.Integer, AñoValores)
+            con.EjecutaNonQuery(Objsp.sp_GrabarValoresDeterminacionAño)
         End If
     End Sub
 
@@ -349,6 +357,7 @@ Public Class Clas_Determinacion
                 AgregarValoresTitulo(v, prop)
                 If emitidos.Length = 0 Then
                     con.EjecutaNonQuery(Objsp.sp_GrabarValoresEmision)
+                    dtEmitidos.Rows.Add(clave, "E")
                 Else
                     con.agregaParametro("@clave", OleDbType.VarChar, clave)
                     con.agregaParametro("@estadoActual", OleDbType.VarChar, "E")
