@@ -5,7 +5,8 @@ Imports System.Data.OleDb
 ''' Alícuotas (ALICUOTA_PREDIO) de las unidades de una propiedad horizontal urbana o de una división
 ''' rural (tipoPredial): las unidades de una matriz son las claves con sus mismos 15 primeros
 ''' dígitos. Las alícuotas se escriben o se calculan en proporción a los valores de cada unidad, y
-''' cada columna que se graba suma 100.
+''' cada columna que se graba suma 100, o 0 si no hay nada que repartir (la edificación de un
+''' terreno sin construir).
 ''' </summary>
 Public Class Cat_PropiedadHorizontal
 
@@ -101,7 +102,8 @@ Public Class Cat_PropiedadHorizontal
     End Sub
 
     ''' <summary>
-    ''' Graba las alícuotas del tipo elegido en cmb_Alicuotas si cada una de sus columnas suma 100.
+    ''' Graba las alícuotas del tipo elegido en cmb_Alicuotas si cada una de sus columnas suma 100
+    ''' (o 0, sin nada que repartir).
     ''' </summary>
     Private Sub btn_grabar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_grabar.Click
         If DtUnidades Is Nothing OrElse DtUnidades.Rows.Count = 0 Then Exit Sub
@@ -112,7 +114,7 @@ Public Class Cat_PropiedadHorizontal
             For Each fila As DataRow In DtUnidades.Rows
                 suma += CDbl(DatoAValor(fila(columna)))
             Next
-            If Math.Abs(suma - 100) > 0.00005 Then
+            If Math.Abs(suma - 100) > 0.00005 And suma <> 0 Then
                 MsgBox("Las alícuotas de " & columna & " suman " & Format(suma, "n4") & ": deben sumar 100", MsgBoxStyle.Information)
                 Exit Sub
             End If
