@@ -43,6 +43,8 @@ INSERT IGNORE INTO UBICACION VALUES
 
 -- Terreno (grupos 01 ocupación, 02 suelo, 03 topografía, 04 localización, 05 forma).
 INSERT IGNORE INTO DESC_TERRENO VALUES
+    ('01', '', '1', 'OCUPACIÓN', 0, 'A', 'U'), ('02', '', '2', 'CARACTERÍSTICAS DEL SUELO', 0, 'A', 'U'),
+    ('03', '', '3', 'TOPOGRAFÍA', 0, 'A', 'U'), ('04', '', '4', 'LOCALIZACIÓN', 0, 'A', 'U'), ('05', '', '5', 'FORMA', 0, 'A', 'U'),
     ('0101', '01', '01', 'Sin edificación', 1.0000, 'A', 'U'), ('0102', '01', '02', 'En construcción', 1.0000, 'A', 'U'),
     ('0103', '01', '03', 'Edificado', 1.0000, 'A', 'U'),
     ('0201', '02', '01', 'Seco', 1.0000, 'A', 'U'), ('0202', '02', '02', 'Húmedo', 0.9500, 'A', 'U'),
@@ -50,9 +52,13 @@ INSERT IGNORE INTO DESC_TERRENO VALUES
     ('0401', '04', '01', 'Esquinero', 1.1000, 'A', 'U'), ('0402', '04', '02', 'Intermedio', 1.0000, 'A', 'U'),
     ('0501', '05', '01', 'Regular', 1.0000, 'A', 'U'), ('0502', '05', '02', 'Irregular', 0.9500, 'A', 'U');
 
--- Infraestructura y servicios (0101 uso de la vía, 0102 material, 02 energía, 03 agua,
+-- Infraestructura y servicios (01 vías: 0101 uso, 0102 material; 02 energía, 03 agua,
 -- 04 alcantarillado, 05 otros).
 INSERT IGNORE INTO INFRA_SERV VALUES
+    ('01', '', '1', 'VÍAS', 0, 'A', 'U'), ('0101', '01', '01', 'USO DE LA VÍA', 0, 'A', 'U'),
+    ('0102', '01', '02', 'MATERIAL DE LA VÍA', 0, 'A', 'U'), ('02', '', '2', 'ENERGÍA ELÉCTRICA', 0, 'A', 'U'),
+    ('03', '', '3', 'ABASTECIMIENTO DE AGUA', 0, 'A', 'U'), ('04', '', '4', 'ALCANTARILLADO', 0, 'A', 'U'),
+    ('05', '', '5', 'OTROS', 0, 'A', 'U'),
     ('010101', '0101', '01', 'Vehicular', 1.0000, 'A', 'U'), ('010102', '0101', '02', 'Peatonal', 0.9500, 'A', 'U'),
     ('010201', '0102', '01', 'Asfalto', 1.0000, 'A', 'U'), ('010202', '0102', '02', 'Tierra', 0.9000, 'A', 'U'),
     ('0201', '02', '01', 'Red pública', 1.0000, 'A', 'U'), ('0202', '02', '02', 'No tiene', 0.9000, 'A', 'U'),
@@ -69,6 +75,22 @@ INSERT INTO USO_SUELO VALUES
 -- Edificación: características generales (0101 a 0105), estructura (0201 a 0206), acabados
 -- (0301 a 0310), instalaciones (0401 a 0403); otras inversiones (05).
 INSERT IGNORE INTO DESC_EDIFICACION VALUES
+    ('01', '', '1', 'CARACTERÍSTICAS GENERALES', 0, 0, '', 'A'), ('0101', '01', '01', 'Estructura', 0, 0, '', 'A'),
+    ('0102', '01', '02', 'Edad de construcción', 0, 0, '', 'A'), ('0103', '01', '03', 'Estado de conservación', 0, 0, '', 'A'),
+    ('0104', '01', '04', 'Reparación', 0, 0, '', 'A'), ('0105', '01', '05', 'Número de pisos', 0, 0, '', 'A'),
+    ('02', '', '2', 'ESTRUCTURA', 0, 0, '', 'A'), ('0201', '02', '01', 'Columnas', 0, 0, '', 'A'),
+    ('0202', '02', '02', 'Vigas/Cadenas', 0, 0, '', 'A'), ('0203', '02', '03', 'Entrepisos', 0, 0, '', 'A'),
+    ('0204', '02', '04', 'Paredes', 0, 0, '', 'A'), ('0205', '02', '05', 'Escaleras', 0, 0, '', 'A'),
+    ('0206', '02', '06', 'Cubierta', 0, 0, '', 'A'),
+    ('03', '', '3', 'ACABADOS', 0, 0, '', 'A'), ('0301', '03', '01', 'Rev. de pisos', 0, 0, '', 'A'),
+    ('0302', '03', '02', 'Rev. interior', 0, 0, '', 'A'), ('0303', '03', '03', 'Rev. exterior', 0, 0, '', 'A'),
+    ('0304', '03', '04', 'Rev. de escaleras', 0, 0, '', 'A'), ('0305', '03', '05', 'Tumbados', 0, 0, '', 'A'),
+    ('0306', '03', '06', 'Cubierta', 0, 0, '', 'A'), ('0307', '03', '07', 'Puertas', 0, 0, '', 'A'),
+    ('0308', '03', '08', 'Ventanas', 0, 0, '', 'A'), ('0309', '03', '09', 'Cubreventanas', 0, 0, '', 'A'),
+    ('0310', '03', '10', 'Closets', 0, 0, '', 'A'),
+    ('04', '', '4', 'INSTALACIONES', 0, 0, '', 'A'), ('0401', '04', '01', 'Sanitarias', 0, 0, '', 'A'),
+    ('0402', '04', '02', 'Baños', 0, 0, '', 'A'), ('0403', '04', '03', 'Eléctricas', 0, 0, '', 'A'),
+    ('05', '', '5', 'OTRAS INVERSIONES', 0, 0, '', 'A'),
     ('010101', '0101', '01', 'Aporticado', 1, 1, '', 'A'), ('010102', '0101', '02', 'Soportante', 1, 1, '', 'A'),
     ('010103', '0101', '03', 'Mixto', 1, 1, '', 'A'),
     ('010201', '0102', '01', '0 a 4 años', 1, 1, '', 'A'), ('010202', '0102', '02', '5 a 19 años', 1, 1, '', 'A'),
@@ -173,6 +195,8 @@ INSERT INTO FORESTALES SELECT * FROM (
 
 -- Descripción del terreno e infraestructura de los predios rurales (grupos 06 a 12).
 INSERT IGNORE INTO DESC_TERRENO VALUES
+    ('06', '', '1', 'TOPOGRAFÍA', 0, 'A', 'R'), ('07', '', '2', 'TIPO DE RIESGO', 0, 'A', 'R'), ('08', '', '4', 'FORMA', 0, 'A', 'R'),
+    ('11', '', '3', 'EROSIÓN', 0, 'A', 'R'), ('12', '', '5', 'DRENAJE', 0, 'A', 'R'),
     ('0601', '06', '01', 'PLANA', 1.00, 'A', 'R'), ('0602', '06', '02', 'MONTAÑOSA', 0.90, 'A', 'R'),
     ('0701', '07', '01', 'NINGUNO', 1.00, 'A', 'R'), ('0702', '07', '02', 'INUNDACIÓN', 0.90, 'A', 'R'),
     ('0801', '08', '01', 'REGULAR', 1.00, 'A', 'R'), ('0802', '08', '02', 'IRREGULAR', 0.95, 'A', 'R'),
@@ -180,6 +204,8 @@ INSERT IGNORE INTO DESC_TERRENO VALUES
     ('1201', '12', '01', 'BUENO', 1.00, 'A', 'R'), ('1202', '12', '02', 'MALO', 0.90, 'A', 'R');
 
 INSERT IGNORE INTO INFRA_SERV VALUES
+    ('06', '', '3', 'RIEGO', 0, 'A', 'R'), ('07', '', '2', 'VÍAS', 0, 'A', 'R'),
+    ('08', '', '4', 'SERVICIOS BÁSICOS', 0, 'A', 'R'), ('11', '', '1', 'POBLACIONES CERCANAS', 0, 'A', 'R'),
     ('0601', '06', '01', 'PERMANENTE', 1.10, 'A', 'R'), ('0602', '06', '02', 'SIN RIEGO', 1.00, 'A', 'R'),
     ('0701', '07', '01', 'CARRETERA', 1.10, 'A', 'R'), ('0702', '07', '02', 'CAMINO DE VERANO', 1.00, 'A', 'R'),
     ('1101', '11', '01', 'HASTA 5 KM', 1.10, 'A', 'R'), ('1102', '11', '02', 'MÁS DE 5 KM', 1.00, 'A', 'R');

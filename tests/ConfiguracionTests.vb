@@ -189,29 +189,26 @@ Public Class ConfiguracionTests
         Consulta("delete from PISTA_AUDITORIA where PisAu_Acciones = ?", accion)
     End Sub
 
+    ' Un factor del terreno y uno de la infraestructura sembrados salen con el nombre de su grupo.
     <Fact>
-    Public Sub ConsultasTecnicas_IngresaYConsultaUnFactor()
-        Consulta("delete from DESC_TERRENO where DesTe_Codigo in ('T9', 'T901')")
-        Consulta("insert into DESC_TERRENO (DesTe_Codigo, DesTe_CodigoPadre, DesTe_CodigoFicha, DesTe_Descripcion, DesTe_Coeficiente) values " & _
-                 "('T9', '', '9', 'TOPOGRAFIA', 0), ('T901', 'T9', '1', 'PLANA', 1.05)")
-        Try
-            Dim ing As New ConsT_ingreso
-            ing.Show()
-            Ctl(ing, "Txt_usuario").Text = "consultas"
-            Ctl(ing, "Txt_password").Text = "consultas"
-            Clic(ing, "Btn_ingreso")
-            Dim cons = ConsT_Consulta.DefInstance
-            Assert.True(cons.Visible)
-            CType(Ctl(cons, "cmb_consulta"), ComboBox).SelectedIndex = 2
-            Ctl(cons, "txt_codigo").Text = "T901"
+    Public Sub ConsultasTecnicas_IngresaYConsultaLosFactores()
+        Dim ing As New ConsT_ingreso
+        ing.Show()
+        Ctl(ing, "Txt_usuario").Text = "consultas"
+        Ctl(ing, "Txt_password").Text = "consultas"
+        Clic(ing, "Btn_ingreso")
+        Dim cons = ConsT_Consulta.DefInstance
+        Assert.True(cons.Visible)
+        Dim consultas(,) As String = {{"2", "0502", "FORMA", "02. Irregular"}, {"3", "010202", "MATERIAL DE LA VÍA", "02. Tierra"}}
+        For i = 0 To 1
+            CType(Ctl(cons, "cmb_consulta"), ComboBox).SelectedIndex = CInt(consultas(i, 0))
+            Ctl(cons, "txt_codigo").Text = consultas(i, 1)
             Clic(cons, "btn_consultar")
-            Dim dt = CType(CType(Ctl(cons, "Dtg_Resultado"), DataGrid).DataSource, DataTable)
-            Assert.Equal("TOPOGRAFIA", dt.Rows(0).Item(0))
-            Assert.Equal("1. PLANA", dt.Rows(0).Item(1))
-            cons.Close()
-        Finally
-            Consulta("delete from DESC_TERRENO where DesTe_Codigo in ('T9', 'T901')")
-        End Try
+            Dim fila = CType(CType(Ctl(cons, "Dtg_Resultado"), DataGrid).DataSource, DataTable).Rows(0)
+            Assert.Equal(consultas(i, 2), fila(0))
+            Assert.Equal(consultas(i, 3), fila(1))
+        Next
+        cons.Close()
     End Sub
 
 End Class

@@ -167,6 +167,8 @@ Public Class ParametrosValoracionTests
         Dim frm = Abrir(New Cat_ParamEdificacion("U"))
         Try
             Ctl(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
+            ' El grupo se lista con el nombre de su fila.
+            Assert.Equal("0204  Paredes", Ctl(Of ListBox)(frm, "lst_grupo").Text)
             Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_Edificacion")
             Assert.False(grilla.TableStyles(0).GridColumnStyles.Contains("DesEd_CoefRur"))
             Aceptar(frm, "btn_nuevo")
