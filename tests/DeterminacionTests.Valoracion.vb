@@ -1,4 +1,5 @@
-' Valoración general (Cat_ValoracionBloque) sobre el predio sembrado 170153 11 10 02 001.
+' Valoración general (Cat_ValoracionBloque) sobre el predio urbano sembrado 170153 11 10 02 001 y los
+' predios rurales de la parroquia 170154.
 Partial Public Class DeterminacionTests
 
     <Fact>
@@ -21,6 +22,28 @@ Partial Public Class DeterminacionTests
         Assert.Equal(19800D, CDec(v.Rows(0)(3)))
     End Sub
 
+    ' Valorar una parroquia rural para el año siguiente crea las filas de ese año y deja las del
+    ' año de trabajo como estaban.
+    <Fact>
+    Public Sub ValoracionGeneral_RuralDelAñoSiguienteDejaElAñoDeTrabajo()
+        Dim valores = "select concat(Pre_CodigoCatastral, ' ', ValPr_ValComerPredio) from VALORES_PREDIO where PerCa_Codigo = ? and Pre_CodigoCatastral like ? order by 1"
+        Dim año = CStr(CInt(Modulo.AñoTrabajo) + 1)
+        Dim antes = Consulta(valores, Modulo.AñoTrabajo, Rural & "%")
+        Modulo.tipoPredial = "Rural"
+        Try
+            Using frm As New Cat_ValoracionBloque
+                frm.Show()
+                Parroquia(frm, Rural)
+                CType(Ctl(frm, "cmb_anioValoracion"), ComboBox).Text = año
+                Assert.Single(ConMensajes(Sub() Clic(frm, "btn_valorarBloque")))
+            End Using
+            Assert.Equal(Columna(antes), Columna(Consulta(valores, Modulo.AñoTrabajo, Rural & "%")))
+            Assert.Equal(antes.Rows.Count, Consulta(valores, año, Rural & "%").Rows.Count)
+        Finally
+            Consulta("delete from VALORES_PREDIO where PerCa_Codigo = ? and Pre_CodigoCatastral like ?", año, Rural & "%")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ValoracionGeneral_UnAñoParDeBienioPreguntaYRegistraLaDepreciacion()
         Dim depreciacion = "select * from PARAMETROS_GENERALES where CoeDeE_CodigoPadre = '08' and CoeDeE_Descripcion = ? and CoeDeE_Valor = 2028"
@@ -40,9 +63,10 @@ Partial Public Class DeterminacionTests
                     If vez = 1 Then Assert.Contains("DEPRECIARÁ", mensajes(1))
                 End Using
                 Assert.Equal(1, Consulta(depreciacion, Urbana).Rows.Count)
-                ' En el bienio el bloque de 19 años pasa a 21: depreciación 0,7 en lugar de 0,9.
+                ' En el bienio el bloque de 19 años pasa a 21, en cada corrida: depreciación 0,7 en
+                ' lugar de 0,9.
                 Dim edificacion = Consulta("select ValPr_ValTotalEdifPredio from VALORES_PREDIO where PerCa_Codigo = 2028 and Pre_CodigoCatastral = '170153111002001000'")
-                Assert.Equal(If(vez = 1, 8400D, 10800D), CDec(edificacion.Rows(0)(0)))
+                Assert.Equal(8400D, CDec(edificacion.Rows(0)(0)))
             Next
         Finally
             Consulta("delete from VALORES_PREDIO where PerCa_Codigo = 2028")

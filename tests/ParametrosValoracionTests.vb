@@ -167,6 +167,8 @@ Public Class ParametrosValoracionTests
         Dim frm = Abrir(New Cat_ParamEdificacion("U"))
         Try
             Ctl(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
+            ' El grupo se lista con el nombre de su fila.
+            Assert.Equal("0204  Paredes", Ctl(Of ListBox)(frm, "lst_grupo").Text)
             Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_Edificacion")
             Assert.False(grilla.TableStyles(0).GridColumnStyles.Contains("DesEd_CoefRur"))
             Aceptar(frm, "btn_nuevo")
@@ -271,6 +273,55 @@ Public Class ParametrosValoracionTests
             Assert.Equal(66.0, ValorarRural("PRUEBA", 3, New Object()() {}, cultivo, New Object()() {}).Val_Cultivos, 6)
         Finally
             Consulta("delete from CONSERV_CULTIVOS where TipCu_Codigo = ?", codigo)
+        End Try
+    End Sub
+
+    ' Lo grabado en las plantaciones queda tras un nuevo ingreso: el inicio de padre solo vuelve a
+    ' escribir sus valores fijos si faltan filas.
+    <Fact>
+    Public Sub Plantaciones_LoGrabadoQuedaTrasUnNuevoIngreso()
+        Const Eucalipto As String = " where TipCu_Codigo = '07BA01' and For_EdadDesde = 0"
+        Const Aguacate As String = " where TipCu_Codigo = '03FR01' and ConCu_Tipo = 'Produccion'"
+        Dim forestal = CDec(Consultar("select For_Valor from FORESTALES" & Eucalipto).Rows(0)(0))
+        Dim perenne = CDec(Consultar("select ConCu_Valor from CONSERV_CULTIVOS" & Aguacate).Rows(0)(0))
+        Try
+            Dim frm = Abrir(New Cat_ParamForestal)
+            Tabla(Ctl(Of DataGrid)(frm, "Dtg_Forestal")).Select("Descripcion = 'EUCALIPTO'")(0)(2) = 0.47
+            Aceptar(frm, "btn_grabar")
+            Dim plantaciones = Abrir(New Cat_Plantaciones)
+            Tabla(Ctl(Of DataGrid)(plantaciones, "Dtg_Plantaciones")).Select("Descripcion = 'AGUACATE'")(0)(3) = 0.31
+            Aceptar(plantaciones, "btn_grabar")
+            Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+            Using otro As New padre
+                otro.Show()
+            End Using
+            Assert.Equal(0.47D, CDec(Consultar("select For_Valor from FORESTALES" & Eucalipto).Rows(0)(0)))
+            Assert.Equal(0.31D, CDec(Consultar("select ConCu_Valor from CONSERV_CULTIVOS" & Aguacate).Rows(0)(0)))
+        Finally
+            Consulta("update FORESTALES set For_Valor = ?" & Eucalipto, forestal.ToString(Globalization.CultureInfo.InvariantCulture))
+            Consulta("update CONSERV_CULTIVOS set ConCu_Valor = ?" & Aguacate, perenne.ToString(Globalization.CultureInfo.InvariantCulture))
+        End Try
+    End Sub
+
+    ' Los servicios básicos de los parámetros rurales son los de la ficha rural.
+    <Fact>
+    Public Sub DescTerrenoRural_ElServicioBasicoNuevoApareceEnLaFichaRural()
+        Dim frm = Abrir(New Cat_ParamDescTerR)
+        Try
+            Dim grilla = Ctl(Of DataGrid)(frm, "Dtg_ServBasR")
+            Dim dt = Tabla(grilla)
+            Assert.Single(dt.Select("Descripcion = 'AGUA'"))
+            grilla.Focus()
+            Aceptar(frm, "btn_nuevo")
+            dt.Rows(dt.Rows.Count - 1)("Descripcion") = "PRUEBA SERVICIO"
+            dt.Rows(dt.Rows.Count - 1)("Valor") = 1.02
+            Aceptar(frm, "btn_grabar")
+            Modulo.AcciónPredialFicha = "Ing"
+            Dim ficha As New PestañaRural(Nothing)
+            ficha.Show()
+            Assert.Contains(Ctl(Of CheckedListBox)(ficha, "ckl_ServBasicos").Items.Cast(Of Object), Function(i) CStr(i).EndsWith("PRUEBA SERVICIO"))
+        Finally
+            Consulta("delete from INFRA_SERV where InfSe_Descripcion = 'PRUEBA SERVICIO'")
         End Try
     End Sub
 
