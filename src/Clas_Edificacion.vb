@@ -36,11 +36,12 @@ Public Class Clas_Edificacion
     End Function
 
     ''' <summary>
-    ''' Quita del bloque las filas del grupo (p. ej. "0101") antes de grabar la nueva elección.
+    ''' Quita del bloque las filas del grupo (p. ej. "0101") antes de grabar la nueva elección;
+    ''' sin elemento seleccionado (la lista se limpió) no hay elección nueva y nada se quita.
     ''' </summary>
     Public Function BorrarDTedificacion(ByVal ckl As CheckedListBox, ByVal dtEdif As DataTable, _
                                         ByVal bloque As String, ByVal grupo As String) As DataTable
-        borrarEdificacionColumPared(grupo, dtEdif, bloque)
+        If ckl.SelectedIndex >= 0 Then borrarEdificacionColumPared(grupo, dtEdif, bloque)
         Return dtEdif
     End Function
 
@@ -65,10 +66,12 @@ Public Class Clas_Edificacion
 
     ''' <summary>
     ''' En estructura soportante la pared es la misma columna: el elemento de paredes debe estar
-    ''' marcado también en la sección de columnas; si no, se avisa y se desmarca.
+    ''' marcado también en la sección de columnas; si no, se avisa y se desmarca. Sin elemento
+    ''' seleccionado (la lista se limpió) no hay pared que comparar.
     ''' </summary>
     Public Function CompararColumnaPared(ByVal paredes As CheckedListBox, ByVal columnas As CheckedListBox, _
                                          ByVal seccion As String, ByVal dtEdif As DataTable) As Boolean
+        If paredes.SelectedIndex < 0 Then Return False
         Dim texto As String = Descripcion(CStr(paredes.SelectedItem))
         For Each elemento As Object In columnas.CheckedItems
             If Descripcion(CStr(elemento)) = texto Then Return True

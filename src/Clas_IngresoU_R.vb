@@ -63,6 +63,7 @@ Public Class Clas_IngresoU_R
                       ByVal valoresBloques As DataTable, ByVal edificacion As DataTable, ByVal suelo As DataTable, _
                       ByVal otrasInver As DataTable, ByVal alicuotas() As String)
         EnTransaccion(Sub(con As ado)
+            Dim grabados As DataTable = BloquesGrabados(con, claveAnterior)
             If claveAnterior <> "" Then BorrarDetalle(con, claveAnterior)
             GrabarDatosPrincipales(con, claveAnterior)
             Ejecutar(con, Rural.sp_Grabar_LocPredio(), CodigoPredial, localizacion(0), localizacion(1), localizacion(2), _
@@ -83,7 +84,7 @@ Public Class Clas_IngresoU_R
                     Ejecutar(con, Objsp.sp_IngresarUsoSueloU(), CodigoPredial, fila("codigo"))
                 Next
             End If
-            GrabarBloques(con, bloques, valoresBloques, edificacion)
+            GrabarBloques(con, bloques, valoresBloques, edificacion, grabados)
             If Not otrasInver Is Nothing Then
                 For Each fila As DataRow In otrasInver.Rows
                     Ejecutar(con, Rural.sp_Grabar_OtrasInver(), CodigoPredial, fila("Codigos_cod"), CDbl(DatoACero(fila("Unidad"))))
@@ -248,9 +249,20 @@ Public Class Clas_IngresoU_R
         Next
     End Sub
 
-    ' Bloques con sus valores (de la valoración, si la hubo), edad, reparación, pisos y
-    ' porcentaje a reparar, y los rubros de edificación de cada uno.
-    Private Sub GrabarBloques(ByVal con As ado, ByVal bloques As DataTable, ByVal valores As DataTable, ByVal edificacion As DataTable)
+    ''' <summary>
+    ''' Edad, reparación, pisos y porcentaje a reparar grabados de cada bloque del predio
+    ''' (sp_EdadEdificacion), leídos antes de borrarlos para grabar la ficha otra vez.
+    ''' </summary>
+    Public Function BloquesGrabados(ByVal con As ado, ByVal clave As String) As DataTable
+        Return Consultar(con, New Bdd_ModificacionUrbano().sp_EdadEdificacion(), clave)
+    End Function
+
+    ''' <summary>
+    ''' Bloques con sus valores (de la valoración, si la hubo), edad, reparación, pisos y
+    ''' porcentaje a reparar, y los rubros de edificación de cada uno; grabados son los de
+    ''' BloquesGrabados. Un bloque sin reparación queda con 0, como lo lee la ficha.
+    ''' </summary>
+    Public Sub GrabarBloques(ByVal con As ado, ByVal bloques As DataTable, ByVal valores As DataTable, ByVal edificacion As DataTable, ByVal grabados As DataTable)
         If bloques Is Nothing Then Exit Sub
         For Each bloque As DataRow In bloques.Rows
             Dim numero As Integer = CInt(bloque(0))
@@ -261,6 +273,9 @@ Public Class Clas_IngresoU_R
                 Next
             End If
             Ejecutar(con, Rural.sp_Grabar_Bloques(), CodigoPredial, numero, CDbl(DatoACero(bloque(1))), v(0), v(1), v(2), v(3))
+            For Each campo As String In New String() {"BloPr_EdadReparacion", "BloPr_PorcentajeReparacion"}
+                Ejecutar(con, Objsp.sp_ActualizarEdificacionU(campo), 0, CodigoPredial, numero)
+            Next
         Next
         If edificacion Is Nothing Then Exit Sub
         Dim campos As New Hashtable
@@ -269,11 +284,21 @@ Public Class Clas_IngresoU_R
         For Each fila As DataRow In edificacion.Rows
             Dim codigo As String = CStr(fila(0))
             If campos.ContainsKey(Left(codigo, 4)) Then
-                Ejecutar(con, Objsp.sp_ActualizarEdificacionU(CStr(campos(Left(codigo, 4)))), CInt(Val(fila(4))), CodigoPredial, CInt(Val(fila(3))))
+                Ejecutar(con, Objsp.sp_ActualizarEdificacionU(CStr(campos(Left(codigo, 4)))), Numero(fila, CStr(campos(Left(codigo, 4))), grabados), CodigoPredial, CInt(Val(fila(3))))
             End If
             If codigo <> "7777" Then Ejecutar(con, Objsp.sp_IngresarEdificacionU(), CodigoPredial, CInt(Val(fila(3))), codigo)
         Next
     End Sub
+
+    ' El número del rubro: el escrito en la ficha (columna 4) o, en un rubro leído de la ficha
+    ' grabada (su columna 4 es el texto de la lista), el que su bloque tiene grabado en campo.
+    Private Function Numero(ByVal fila As DataRow, ByVal campo As String, ByVal grabados As DataTable) As Integer
+        If IsNumeric(fila(4)) Then Return CInt(Val(fila(4)))
+        For Each bloque As DataRow In grabados.Select("BloPr_Numero = " & CInt(Val(fila(3))))
+            Return CInt(DatoACero(bloque(campo)))
+        Next
+        Return 0
+    End Function
 
     ' Quita las tablas de la ficha del predio.
     Private Sub BorrarDetalle(ByVal con As ado, ByVal clave As String)

@@ -132,11 +132,13 @@ Public Module Modulo
         If IsNumeric(txt.Text) Then txt.Text = Format(CDbl(txt.Text), "0.0000")
     End Sub
 
-    ' Desmarca todos los elementos de la lista.
+    ' Desmarca todos los elementos de la lista y quita la selección, para que elegir otra vez
+    ' el mismo elemento dispare su manejador.
     Public Sub LimpiaListas(ByVal ckl As CheckedListBox)
         For i As Integer = 0 To ckl.Items.Count - 1
             ckl.SetItemChecked(i, False)
         Next
+        ckl.ClearSelected()
     End Sub
 
     ' Lista de una sola opción: desmarca todo lo que no sea el elemento seleccionado.

@@ -43,6 +43,40 @@ Public Module Comunes
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(frm, nombre), New Object() {EventArgs.Empty})
     End Sub
 
+    ' Corre en el control el evento protegido que produce el usuario (OnKeyUp, OnGotFocus...).
+    Public Sub Evento(ByVal control As Control, ByVal metodo As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, New Object() {e})
+    End Sub
+
+    ' Escribe el texto en la caja y suelta la tecla, como el usuario.
+    Public Sub Teclear(ByVal frm As Form, ByVal caja As String, ByVal texto As String)
+        Ctl(frm, caja).Text = texto
+        Evento(Ctl(frm, caja), "OnKeyUp", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ' Llena la página de edificación de una ficha (urbana o rural): un bloque de 50 m2 por edad,
+    ' cada uno de un piso, con su edad y el primer elemento de cada lista (sin reparación); al
+    ' final vuelve al primer bloque, como quien lo revisa.
+    Public Sub LlenarBloques(ByVal frm As Form, ByVal ParamArray edades() As String)
+        Evento(Ctl(frm, "txt_NBloques"), "OnGotFocus", EventArgs.Empty)
+        Teclear(frm, "txt_NBloques", CStr(edades.Length))
+        For Each fila As DataRow In CType(Ctl(Of DataGrid)(frm, "dtg_Bloques").DataSource, DataTable).Rows
+            fila(1) = 50
+        Next
+        Evento(Ctl(frm, "txt_NBloques"), "OnLostFocus", EventArgs.Empty)
+        For b = 0 To edades.Length - 1
+            Ctl(Of ComboBox)(frm, "cmb_Edbloques").SelectedIndex = b
+            For Each lista In {"ckl_EEstructura", "ckl_EEstConserv", "ckl_estruc1", "ckl_estruc2", "ckl_estruc4", "ckl_estruc6", "ckl_acab1", "ckl_acab2", "ckl_acab3",
+                               "ckl_acab5", "ckl_acab6", "ckl_acab7", "ckl_acab8", "ckl_acab9", "ckl_acab10", "ckl_inst1", "ckl_inst2", "ckl_inst3"}
+                Ctl(Of CheckedListBox)(frm, lista).SetItemChecked(0, True)
+                Ctl(Of CheckedListBox)(frm, lista).SetSelected(0, True)
+            Next
+            Teclear(frm, "txt_EAños", edades(b))
+            Teclear(frm, "txt_Npisos", "1")
+        Next
+        Ctl(Of ComboBox)(frm, "cmb_Edbloques").SelectedIndex = 0
+    End Sub
+
     ' El formulario abierto del tipo pedido (el último que se abrió).
     Public Function Abierto(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()

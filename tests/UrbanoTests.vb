@@ -29,8 +29,9 @@ Public Class UrbanoTests
         lst.SetSelected(indice, True)
     End Sub
 
-    ' Llena una ficha nueva de un predio sin bloques y la graba con el botón Grabar.
-    Private Function IngresarPredio(ByVal clave As String) As List(Of String)
+    ' Llena una ficha nueva de un predio (con un bloque por edad, si las hay) y la graba con el
+    ' botón Grabar.
+    Private Function IngresarPredio(ByVal clave As String, ByVal ParamArray edades() As String) As List(Of String)
         Dim f = Ficha("Ing")
         Ctl(Of TextBox)(f, "txt_parrq").Text = Left(clave, 6)
         For Each par In {"txt_zona", "txt_sector", "txt_manzana", "txt_predio", "txt_PHorz"}.Zip({7, 9, 11, 13, 16}, Function(n, i) Tuple.Create(n, i))
@@ -57,6 +58,7 @@ Public Class UrbanoTests
             Elegir(f, lista, 0)
         Next
         Ctl(Of TextBox)(f, "txt_EEmedidor").Text = "555"
+        If edades.Length > 0 Then LlenarBloques(f, edades)
         Return ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
     End Function
 
@@ -96,6 +98,50 @@ Public Class UrbanoTests
         Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA URBANA' and PisAu_Desc2 = ?", Ejemplo & " Ubicac. número: " & numero).Rows.Count)
         Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows.Count)
         Assert.Equal(6, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? and DesEd_Codigo like '02%'", Ejemplo).Rows.Count)
+    End Sub
+
+    ' Ingresa por la ficha un predio nuevo con dos bloques, de 15 y 30 años, y cierra la ventana.
+    Private Function IngresarConBloques(ByVal clave As String) As List(Of String)
+        Call New Clas_IngresoU_R().Eliminar(clave)
+        Dim avisos = IngresarPredio(clave, "15", "30")
+        CerrarVentanas()
+        Return avisos
+    End Function
+
+    ' En el segundo bloque se eligen los elementos en las mismas posiciones que en el primero:
+    ' los dos graban la misma descripción.
+    <Fact>
+    Public Sub Bloques_ElSegundoGrabaLoElegidoEnLasMismasPosiciones()
+        Dim clave = "170150010102011000"
+        Assert.Equal({"Ficha catastral grabada: " & clave}, IngresarConBloques(clave).ToArray)
+        Dim rubros = Consulta("select count(*) from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? group by BloPr_Numero order by BloPr_Numero", clave)
+        Assert.Equal({23L, 23L}, rubros.Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))).ToArray)
+        Call New Clas_IngresoU_R().Eliminar(clave)
+    End Sub
+
+    ' Los bloques ingresados sin reparación se abren otra vez (Modificación individual) sin aviso.
+    <Fact>
+    Public Sub Bloques_SinReparacionSeAbrenSinAviso()
+        Dim clave = "170150010102012000"
+        IngresarConBloques(clave)
+        Dim f As PestañaUrbano = Nothing
+        Assert.Empty(ConMensajes(Sub() f = Ficha("Modi", clave), DialogResult.OK))
+        Assert.Equal("15", Ctl(Of TextBox)(f, "txt_EAños").Text)
+        Call New Clas_IngresoU_R().Eliminar(clave)
+    End Sub
+
+    ' Una ficha cuyos bloques no se pudieron mostrar (la reparación quedó nula, como la grababa el
+    ' programa antes) se graba sin cambios: la edad y los pisos de sus bloques quedan.
+    <Fact>
+    Public Sub Bloques_GrabarSinCambiosDejaEdadYPisos()
+        Dim clave = "170150010102013000"
+        IngresarConBloques(clave)
+        Consulta("update BLOQUES_PREDIO set BloPr_EdadReparacion = null where Pre_CodigoCatastral = ?", clave)
+        Dim avisos = ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(Ficha("Modi", clave), "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK)
+        Assert.Equal("Ficha catastral grabada: " & clave, avisos.Last)
+        Dim bloques = Consulta("select concat(BloPr_Numero, '|', BloPr_EdadConstr, '|', BloPr_NumPisos) from BLOQUES_PREDIO where Pre_CodigoCatastral = ? order by BloPr_Numero", clave)
+        Assert.Equal({"1|15|1", "2|30|1"}, bloques.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+        Call New Clas_IngresoU_R().Eliminar(clave)
     End Sub
 
     <Fact>
