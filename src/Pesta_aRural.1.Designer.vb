@@ -751,6 +751,7 @@ Partial Public Class PestañaRural
         Me.grp_ph.TabIndex = 2
         Me.grp_ph.Text = "Propiedad Horizontal"
         Me.grp_ph.TabStop = False
+        Me.grp_ph.Visible = False
         '
         'rbt_PH
         '

@@ -81,7 +81,9 @@ Partial Public Class PestañaRural
 
     Private Sub Valida_todo(ByVal txt As TextBox, ByVal tañ As Short)
         If ValidarTxtVacioClave(txt, ErrorVacio) And ValidarTxttañ(txt, tañ) Then
-            Valida_Clave()
+            ' Como la ficha urbana: una clave nueva completa de una unidad (distinta de "000") pide
+            ' el tipo de propiedad horizontal.
+            If Valida_Clave() And CodigoPredial.Length = 18 And Local_AcciónPredialFicha = "Ing" Then grp_ph.Visible = txt_PHorz.Text <> "000"
         End If
     End Sub
 #End Region
@@ -1080,13 +1082,15 @@ Partial Public Class PestañaRural
     ''' Borra lo que el predio (por su clave anterior, si cambió) tiene en las tablas de la ficha
     ''' rural (Bdd_Rural) y graba lo que
     ''' muestra la ficha: localización, traslados y motivo sin escritura, descripción del terreno,
-    ''' infraestructura, lotes, cultivos, obras internas, otras inversiones, bloques y alícuotas.
+    ''' infraestructura, lotes, cultivos, obras internas, otras inversiones, bloques (con su
+    ''' edificación, como la ficha urbana, y su tipo de construcción) y alícuotas.
     ''' </summary>
     Private Sub GrabarRural(ByVal claveAnterior As String, ByVal clave As String)
         Dim sp As New Bdd_Rural
+        Dim grabados As DataTable = SAVE_RURAL.BloquesGrabados(con, If(claveAnterior = "", clave, claveAnterior))
         For Each borrar As String In New String() {sp.sp_BorrarLocalizacion, sp.sp_BorrarTrasDominio, sp.sp_BorrarDescTerreno, _
             sp.sp_BorrarInfraServ, sp.sp_BorrarTerrenos, sp.sp_BorrarCultivos, sp.sp_BorrarObrasInter, sp.sp_BorrarOtrasInver, _
-            sp.sp_BorrarBloque, sp.sp_BorrarAlicuotas}
+            sp.sp_BorrarBloque, New Bdd_IngresoUrbano().sp_DeleteEdificacionU, sp.sp_BorrarAlicuotas}
             EjecutarRural(borrar, If(claveAnterior = "", clave, claveAnterior))
         Next
         EjecutarRural(sp.sp_Grabar_LocPredio, clave, txt_CTopografica.Text, txt_FotoAerea.Text, txt_Otros.Text, _
@@ -1118,8 +1122,9 @@ Partial Public Class PestañaRural
             If DatoNulo(fila(3)) <> "" Then EjecutarRural(sp.sp_Grabar_OtrasInver, clave, fila(3), CDbl(DatoACero(fila(2))))
         Next
         If CDbl(DatoACero(txt_NBloques.Text)) > 0 Then
+            SAVE_RURAL.GrabarBloques(con, dtBloques, Nothing, DtEdificacion, grabados)
             For Each fila As DataRow In dtBloques.Rows
-                EjecutarRural(sp.sp_Grabar_Bloques, clave, CDbl(fila(0)), CDbl(DatoACero(fila(1))), 0.0, 0.0, 0.0, 0.0)
+                EjecutarRural(New Bdd_IngresoUrbano().sp_ActualizarEdificacionU("BloPr_RTipoConstr"), If(ArrTipoconstr(CInt(fila(0))), ""), clave, CInt(fila(0)))
             Next
         End If
         If PropHorizontal Then
@@ -1248,7 +1253,7 @@ Partial Public Class PestañaRural
         Try
             For Each borrar As String In New String() {sp.sp_BorrarLocalizacion, sp.sp_BorrarTrasDominio, sp.sp_BorrarDescTerreno, _
                 sp.sp_BorrarInfraServ, sp.sp_BorrarTerrenos, sp.sp_BorrarCultivos, sp.sp_BorrarObrasInter, sp.sp_BorrarOtrasInver, _
-                sp.sp_BorrarBloque, sp.sp_BorrarAlicuotas, sp.sp_BorrarPredio}
+                sp.sp_BorrarBloque, New Bdd_IngresoUrbano().sp_DeleteEdificacionU, sp.sp_BorrarAlicuotas, sp.sp_BorrarPredio}
                 EjecutarRural(borrar, ClaveCatastralModi)
             Next
             trans.Commit()

@@ -15,7 +15,7 @@ Public Class RuralTests
     Private Shared Sub Borrar()
         For Each tabla In {"PREDIO", "LOCALIZACION_PREDIO", "TRAS_DOMINIO_PREDIO", "DESC_TERRENO_PREDIO", "INFRA_SERV_PREDIO",
                            "TERRENO_RURAL_PREDIO", "CULTIVOS_INVER_PREDIO", "OBRAS_INT_INVER_PREDIO", "DESC_INVERSIONES_PREDIO",
-                           "BLOQUES_PREDIO", "ALICUOTA_PREDIO"}
+                           "BLOQUES_PREDIO", "DESC_EDIF_BLOQUE", "ALICUOTA_PREDIO"}
             Consulta("delete from " & tabla & " where Pre_CodigoCatastral = ?", Clave)
         Next
         Consulta("delete from PROPIETARIO where Ciu_Cedula = '1799999997'")
@@ -82,11 +82,16 @@ Public Class RuralTests
         Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK)
     End Sub
 
-    ' Graba la ficha llenada; la ficha vacía que abre "nuevo" después se cierra.
-    Private Shared Sub Ingresar()
+    ' Graba la ficha llenada, con un bloque por edad si las hay; la ficha vacía que abre "nuevo"
+    ' después se cierra.
+    Private Shared Sub Ingresar(ByVal ParamArray edades() As String)
         Dim frm = Abrir("Ing")
         Try
             Llenar(frm)
+            If edades.Length > 0 Then
+                LlenarBloques(frm, edades)
+                Ctl(frm, "txt_OcupacionPB").Text = "50"
+            End If
             Grabar(frm)
         Finally
             CerrarVentanas()
@@ -108,6 +113,48 @@ Public Class RuralTests
         Assert.Equal("Crecimiento", cultivo.Rows(0)(1))
         Assert.Equal(100D, CDec(cultivo.Rows(0)(3)))
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'RIO'", Clave).Rows.Count)
+        Borrar()
+    End Sub
+
+    ' La ficha nueva de un predio entero (unidad "000") se graba sin elegir propiedad horizontal:
+    ' el selector no aparece y la barra y las páginas quedan habilitadas; una unidad lo pide.
+    <Fact>
+    Public Sub Ingreso_PredioEnteroNoPidePropiedadHorizontal()
+        Dim frm = Abrir("Ing")
+        Try
+            Llenar(frm)
+            Evento(Ctl(frm, "txt_PHorz"), "OnValidated", EventArgs.Empty)
+            Assert.False(Ctl(frm, "grp_ph").Visible)
+            Assert.True(Ctl(frm, "btn_grabar").Enabled)
+            Assert.True(Ctl(frm, "pag_TerrenoInfra").Enabled And Ctl(frm, "pag_Inversiones").Enabled)
+            Ctl(frm, "txt_PHorz").Text = "001"
+            Evento(Ctl(frm, "txt_PHorz"), "OnValidated", EventArgs.Empty)
+            Assert.True(Ctl(frm, "grp_ph").Visible)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    ' Un predio con un bloque graba la descripción de su edificación: se abre otra vez sin aviso y
+    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques, y al eliminarlo
+    ' se borra su descripción.
+    <Fact>
+    Public Sub Edificacion_GrabaElBloqueYLoVuelveAMostrar()
+        Ingresar("12")
+        Assert.Equal(23, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows.Count)
+        Dim frm As PestañaRural = Nothing
+        Try
+            Assert.Empty(ConMensajes(Sub() frm = Abrir("Modi")))
+            Assert.Equal("12", Ctl(frm, "txt_EAños").Text)
+            Assert.Equal("1", Ctl(frm, "txt_Npisos").Text)
+            Grabar(frm)
+            Assert.Empty(Consulta("select * from PISTA_AUDITORIA where PisAu_Desc like ?", Clave & " Bloques%").Rows)
+            Assert.Empty(Consulta("select DesEd_Codigo from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? group by DesEd_Codigo having count(*) > 1", Clave).Rows)
+            Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
+        Finally
+            CerrarVentanas()
+        End Try
+        Assert.Empty(Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows)
         Borrar()
     End Sub
 
