@@ -100,6 +100,8 @@ INSERT IGNORE INTO DESC_EDIFICACION VALUES
 INSERT INTO PRECIO_BASE VALUES ('170150', '01', '01', '01', 50.0000), ('170150', '01', '01', '02', 40.0000);
 INSERT INTO FRENTE_FONDO VALUES (0, 0.5, 0.9000), (0.5, 1, 1.0000), (1, 1000, 1.0500);
 INSERT INTO FACTORES_RANGOS VALUES ('U', 0, 2, 150.0000), ('U', 2, 4, 250.0000), ('U', 4, 100, 350.0000);
+-- Los de la edificación rural, que lee la valoración de la ficha rural.
+INSERT INTO FACTORES_RANGOS VALUES ('R', 0, 2, 100.0000), ('R', 2, 4, 200.0000), ('R', 4, 100, 300.0000);
 INSERT INTO DEPRECIACION VALUES (0, 4, 1.0000), (5, 19, 0.9000), (20, 200, 0.7000);
 
 -- Un predio urbano de ejemplo: 170150 01 01 01 001 000, de un ciudadano, con un bloque.
@@ -203,6 +205,11 @@ INSERT INTO VALOR_APLIC_RURAL SELECT * FROM (
     UNION ALL SELECT '0102', 3, 1600 UNION ALL SELECT '0102', 4, 1400 UNION ALL SELECT '0201', 1, 1500
     UNION ALL SELECT '0201', 2, 1300 UNION ALL SELECT '0201', 3, 1100 UNION ALL SELECT '0201', 4, 900
 ) n WHERE NOT EXISTS (SELECT * FROM VALOR_APLIC_RURAL);
+
+-- Valor de la hectárea de las clases de la zona cantonal (C1, C2) que ofrece la ficha rural.
+INSERT INTO VALOR_APLIC_RURAL VALUES
+    ('C1', 1, 2500), ('C1', 2, 2200), ('C1', 3, 2000), ('C1', 4, 1800),
+    ('C2', 1, 2000), ('C2', 2, 1800), ('C2', 3, 1600), ('C2', 4, 1400);
 
 INSERT IGNORE INTO TIPO_OBRAS_INTER VALUES
     ('01', '', 'CERCAS', '', 0), ('0101', '01', 'ALAMBRE DE PÚAS', 'ml', 1.50), ('0102', '01', 'MALLA', 'ml', 4.00),

@@ -96,6 +96,8 @@ Public Class Clas_ValoracionU
         For Each columna As String In New String() {"Numbloque", "SumaIndices", "Valorm2Reposicion", "Valorm2Comercial", "Superficie", "ValorComercialbloque"}
             DtValoresEdBloque.Columns.Add(columna, GetType(Double))
         Next
+        ' El bloque como texto: la columna 6 que muestra CatR_valoracion.
+        DtValoresEdBloque.Columns.Add("Bloque")
         ValorComercialEdificacion = 0
         If Not DtEdBloque Is Nothing And Not DTvalEdificacion Is Nothing Then
             For Each bloque As DataRow In DtEdBloque.Rows
@@ -113,7 +115,7 @@ Public Class Clas_ValoracionU
                 Dim m2 As Double = Math.Round(reposicion * Depreciacion(edad) * conservacion, decimales)
                 Dim area As Double = CDbl(DatoACero(bloque(1)))
                 Dim valor As Double = Math.Round(m2 * area, decimales)
-                DtValoresEdBloque.Rows.Add(CDbl(numero), suma, reposicion, m2, area, valor)
+                DtValoresEdBloque.Rows.Add(CDbl(numero), suma, reposicion, m2, area, valor, numero)
                 ValorComercialEdificacion += valor
             Next
         End If

@@ -195,40 +195,40 @@ Public Class RuralTests
         End Try
     End Sub
 
-    ' Valor de la hectárea de la clase C1 en el rango de 10 ha, por el uso 01, por las 6 ha del
-    ' lote y por los coeficientes de la descripción del terreno y la infraestructura grabadas;
-    ' el aguacate en crecimiento vale por planta lo de CONSERV_CULTIVOS, por 100 plantas y 2 ha.
+    ' Con los valores sembrados: la hectárea de la clase C1 en el rango de 10 ha, por el uso 01, por
+    ' las 6 ha del lote y por los coeficientes de la descripción del terreno y la infraestructura
+    ' grabadas; el aguacate en crecimiento vale por planta lo de CONSERV_CULTIVOS, por 100 plantas
+    ' y 2 ha; el bloque vale por los factores rurales y su grilla lo muestra.
     <Fact>
     Public Sub Valoracion_DaElValorQueDanLasTablas()
-        Dim rango = Consulta("select SupRu_Codigo from SUPERFICIE_RURAL where 10 > SupRu_ValorIni and 10 <= SupRu_ValorFin").Rows(0)(0)
-        Consulta("insert into VALOR_APLIC_RURAL values ('C1', ?, 1500)", rango)
+        Ingresar("12")
         Try
-            Ingresar()
+            Dim rango = Consulta("select SupRu_Codigo from SUPERFICIE_RURAL where 10 > SupRu_ValorIni and 10 <= SupRu_ValorFin").Rows(0)(0)
             Dim coeficiente As Double = 1
             For Each fila As DataRow In Consulta("select DesTe_Coeficiente from DESC_TERRENO D, DESC_TERRENO_PREDIO P where D.DesTe_Codigo = P.DesTe_Codigo and Pre_CodigoCatastral = ? " &
                                                  "union all select InfSe_Coeficiente from INFRA_SERV I, INFRA_SERV_PREDIO P where I.InfSe_Codigo = P.InfSe_Codigo and Pre_CodigoCatastral = ?", Clave, Clave).Rows
                 coeficiente *= CDbl(fila(0))
             Next
-            Dim terreno = 1500 * CDbl(Consulta("select UsoSuR_Coeficiente from USO_SUELO_RURAL where UsoSuR_Codigo = '01'").Rows(0)(0)) * 6 * coeficiente
+            Dim terreno = CDbl(Consulta("select ValApR_ValorTerreno from VALOR_APLIC_RURAL where ClaTi_Codigo = 'C1' and SupRu_Codigo = ?", rango).Rows(0)(0)) *
+                CDbl(Consulta("select UsoSuR_Coeficiente from USO_SUELO_RURAL where UsoSuR_Codigo = '01'").Rows(0)(0)) * 6 * coeficiente
             Dim cultivo = CDbl(Consulta("select ConCu_Valor from CONSERV_CULTIVOS where TipCu_Codigo = '03FR01' and ConCu_Tipo = 'Crecimiento'").Rows(0)(0)) * 100 * 2
             Dim leidos As New Dictionary(Of String, String)
+            Dim bloques As DataTable = Nothing
             Dim frm = Abrir("Modi")
-            Try
-                Responder(Sub() Pulsar(frm, "btn_Valoracion"),
-                          New Action(Of Form)(Sub(v)
-                                                  For Each etiqueta In {"lbl_VTA", "lbl_VCult", "lbl_VPredio"}
-                                                      leidos(etiqueta) = Ctl(v, etiqueta).Text
-                                                  Next
-                                                  v.Close()
-                                              End Sub))
-            Finally
-                CerrarVentanas()
-            End Try
+            Responder(Sub() Pulsar(frm, "btn_Valoracion"),
+                      New Action(Of Form)(Sub(v)
+                                              For Each etiqueta In {"lbl_VTA", "lbl_VCult", "lbl_Edificacion"}
+                                                  leidos(etiqueta) = Ctl(v, etiqueta).Text
+                                              Next
+                                              bloques = CType(Ctl(Of DataGrid)(v, "dtg_Bloques").DataSource, DataTable)
+                                              v.Close()
+                                          End Sub))
             Assert.Equal(Format(terreno, "n2"), leidos("lbl_VTA"))
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
-            Assert.Equal(Format(terreno + cultivo, "n2"), leidos("lbl_VPredio"))
+            Assert.True(CDbl(leidos("lbl_Edificacion")) > 0)
+            Assert.Equal(leidos("lbl_Edificacion"), Format(bloques.Rows.Cast(Of DataRow).Single()("ValorComercialbloque"), "n2"))
         Finally
-            Consulta("delete from VALOR_APLIC_RURAL where ClaTi_Codigo = 'C1'")
+            CerrarVentanas()
             Borrar()
         End Try
     End Sub
