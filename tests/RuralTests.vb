@@ -15,7 +15,7 @@ Public Class RuralTests
     Private Shared Sub Borrar()
         For Each tabla In {"PREDIO", "LOCALIZACION_PREDIO", "TRAS_DOMINIO_PREDIO", "DESC_TERRENO_PREDIO", "INFRA_SERV_PREDIO",
                            "TERRENO_RURAL_PREDIO", "CULTIVOS_INVER_PREDIO", "OBRAS_INT_INVER_PREDIO", "DESC_INVERSIONES_PREDIO",
-                           "BLOQUES_PREDIO", "ALICUOTA_PREDIO"}
+                           "BLOQUES_PREDIO", "DESC_EDIF_BLOQUE", "ALICUOTA_PREDIO"}
             Consulta("delete from " & tabla & " where Pre_CodigoCatastral = ?", Clave)
         Next
         Consulta("delete from PROPIETARIO where Ciu_Cedula = '1799999997'")
@@ -82,11 +82,16 @@ Public Class RuralTests
         Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK)
     End Sub
 
-    ' Graba la ficha llenada; la ficha vacía que abre "nuevo" después se cierra.
-    Private Shared Sub Ingresar()
+    ' Graba la ficha llenada, con un bloque por edad si las hay; la ficha vacía que abre "nuevo"
+    ' después se cierra.
+    Private Shared Sub Ingresar(ByVal ParamArray edades() As String)
         Dim frm = Abrir("Ing")
         Try
             Llenar(frm)
+            If edades.Length > 0 Then
+                LlenarBloques(frm, edades)
+                Ctl(frm, "txt_OcupacionPB").Text = "50"
+            End If
             Grabar(frm)
         Finally
             CerrarVentanas()
@@ -108,6 +113,48 @@ Public Class RuralTests
         Assert.Equal("Crecimiento", cultivo.Rows(0)(1))
         Assert.Equal(100D, CDec(cultivo.Rows(0)(3)))
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'RIO'", Clave).Rows.Count)
+        Borrar()
+    End Sub
+
+    ' La ficha nueva de un predio entero (unidad "000") se graba sin elegir propiedad horizontal:
+    ' el selector no aparece y la barra y las páginas quedan habilitadas; una unidad lo pide.
+    <Fact>
+    Public Sub Ingreso_PredioEnteroNoPidePropiedadHorizontal()
+        Dim frm = Abrir("Ing")
+        Try
+            Llenar(frm)
+            Evento(Ctl(frm, "txt_PHorz"), "OnValidated", EventArgs.Empty)
+            Assert.False(Ctl(frm, "grp_ph").Visible)
+            Assert.True(Ctl(frm, "btn_grabar").Enabled)
+            Assert.True(Ctl(frm, "pag_TerrenoInfra").Enabled And Ctl(frm, "pag_Inversiones").Enabled)
+            Ctl(frm, "txt_PHorz").Text = "001"
+            Evento(Ctl(frm, "txt_PHorz"), "OnValidated", EventArgs.Empty)
+            Assert.True(Ctl(frm, "grp_ph").Visible)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    ' Un predio con un bloque graba la descripción de su edificación: se abre otra vez sin aviso y
+    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques, y al eliminarlo
+    ' se borra su descripción.
+    <Fact>
+    Public Sub Edificacion_GrabaElBloqueYLoVuelveAMostrar()
+        Ingresar("12")
+        Assert.Equal(23, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows.Count)
+        Dim frm As PestañaRural = Nothing
+        Try
+            Assert.Empty(ConMensajes(Sub() frm = Abrir("Modi")))
+            Assert.Equal("12", Ctl(frm, "txt_EAños").Text)
+            Assert.Equal("1", Ctl(frm, "txt_Npisos").Text)
+            Grabar(frm)
+            Assert.Empty(Consulta("select * from PISTA_AUDITORIA where PisAu_Desc like ?", Clave & " Bloques%").Rows)
+            Assert.Empty(Consulta("select DesEd_Codigo from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? group by DesEd_Codigo having count(*) > 1", Clave).Rows)
+            Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
+        Finally
+            CerrarVentanas()
+        End Try
+        Assert.Empty(Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows)
         Borrar()
     End Sub
 
@@ -148,40 +195,40 @@ Public Class RuralTests
         End Try
     End Sub
 
-    ' Valor de la hectárea de la clase C1 en el rango de 10 ha, por el uso 01, por las 6 ha del
-    ' lote y por los coeficientes de la descripción del terreno y la infraestructura grabadas;
-    ' el aguacate en crecimiento vale por planta lo de CONSERV_CULTIVOS, por 100 plantas y 2 ha.
+    ' Con los valores sembrados: la hectárea de la clase C1 en el rango de 10 ha, por el uso 01, por
+    ' las 6 ha del lote y por los coeficientes de la descripción del terreno y la infraestructura
+    ' grabadas; el aguacate en crecimiento vale por planta lo de CONSERV_CULTIVOS, por 100 plantas
+    ' y 2 ha; el bloque vale por los factores rurales y su grilla lo muestra.
     <Fact>
     Public Sub Valoracion_DaElValorQueDanLasTablas()
-        Dim rango = Consulta("select SupRu_Codigo from SUPERFICIE_RURAL where 10 > SupRu_ValorIni and 10 <= SupRu_ValorFin").Rows(0)(0)
-        Consulta("insert into VALOR_APLIC_RURAL values ('C1', ?, 1500)", rango)
+        Ingresar("12")
         Try
-            Ingresar()
+            Dim rango = Consulta("select SupRu_Codigo from SUPERFICIE_RURAL where 10 > SupRu_ValorIni and 10 <= SupRu_ValorFin").Rows(0)(0)
             Dim coeficiente As Double = 1
             For Each fila As DataRow In Consulta("select DesTe_Coeficiente from DESC_TERRENO D, DESC_TERRENO_PREDIO P where D.DesTe_Codigo = P.DesTe_Codigo and Pre_CodigoCatastral = ? " &
                                                  "union all select InfSe_Coeficiente from INFRA_SERV I, INFRA_SERV_PREDIO P where I.InfSe_Codigo = P.InfSe_Codigo and Pre_CodigoCatastral = ?", Clave, Clave).Rows
                 coeficiente *= CDbl(fila(0))
             Next
-            Dim terreno = 1500 * CDbl(Consulta("select UsoSuR_Coeficiente from USO_SUELO_RURAL where UsoSuR_Codigo = '01'").Rows(0)(0)) * 6 * coeficiente
+            Dim terreno = CDbl(Consulta("select ValApR_ValorTerreno from VALOR_APLIC_RURAL where ClaTi_Codigo = 'C1' and SupRu_Codigo = ?", rango).Rows(0)(0)) *
+                CDbl(Consulta("select UsoSuR_Coeficiente from USO_SUELO_RURAL where UsoSuR_Codigo = '01'").Rows(0)(0)) * 6 * coeficiente
             Dim cultivo = CDbl(Consulta("select ConCu_Valor from CONSERV_CULTIVOS where TipCu_Codigo = '03FR01' and ConCu_Tipo = 'Crecimiento'").Rows(0)(0)) * 100 * 2
             Dim leidos As New Dictionary(Of String, String)
+            Dim bloques As DataTable = Nothing
             Dim frm = Abrir("Modi")
-            Try
-                Responder(Sub() Pulsar(frm, "btn_Valoracion"),
-                          New Action(Of Form)(Sub(v)
-                                                  For Each etiqueta In {"lbl_VTA", "lbl_VCult", "lbl_VPredio"}
-                                                      leidos(etiqueta) = Ctl(v, etiqueta).Text
-                                                  Next
-                                                  v.Close()
-                                              End Sub))
-            Finally
-                CerrarVentanas()
-            End Try
+            Responder(Sub() Pulsar(frm, "btn_Valoracion"),
+                      New Action(Of Form)(Sub(v)
+                                              For Each etiqueta In {"lbl_VTA", "lbl_VCult", "lbl_Edificacion"}
+                                                  leidos(etiqueta) = Ctl(v, etiqueta).Text
+                                              Next
+                                              bloques = CType(Ctl(Of DataGrid)(v, "dtg_Bloques").DataSource, DataTable)
+                                              v.Close()
+                                          End Sub))
             Assert.Equal(Format(terreno, "n2"), leidos("lbl_VTA"))
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
-            Assert.Equal(Format(terreno + cultivo, "n2"), leidos("lbl_VPredio"))
+            Assert.True(CDbl(leidos("lbl_Edificacion")) > 0)
+            Assert.Equal(leidos("lbl_Edificacion"), Format(bloques.Rows.Cast(Of DataRow).Single()("ValorComercialbloque"), "n2"))
         Finally
-            Consulta("delete from VALOR_APLIC_RURAL where ClaTi_Codigo = 'C1'")
+            CerrarVentanas()
             Borrar()
         End Try
     End Sub
