@@ -40,7 +40,7 @@ Public Module Comunes
 
     ' Pulsa un botón (o cualquier control) como lo hace el usuario.
     Public Sub Pulsar(ByVal frm As Form, ByVal nombre As String)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(frm, nombre), New Object() {EventArgs.Empty})
+        Evento(Ctl(frm, nombre), "OnClick", EventArgs.Empty)
     End Sub
 
     ' Corre en el control el evento protegido que produce el usuario (OnKeyUp, OnGotFocus...).

@@ -486,8 +486,7 @@ Public Class ParametrosValoracionTests
     ' La tecla llega a la caja de la celda en edición; True si la rechaza.
     Private Function Rechaza(ByVal columna As DataGridColumnStyle, ByVal tecla As Char) As Boolean
         Dim e As New KeyPressEventArgs(tecla)
-        GetType(Windows.Forms.Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
-            .Invoke(CType(columna, DataGridTextBoxColumn).TextBox, New Object() {e})
+        Evento(CType(columna, DataGridTextBoxColumn).TextBox, "OnKeyPress", e)
         Return e.Handled
     End Function
 

@@ -36,8 +36,7 @@ Public Class RuralTests
         Modulo.tipoPredial = "Rural"
         Dim busqueda As New Cat_Consulta
         busqueda.Show()
-        Ctl(busqueda, "txt_Clave").Text = Clave.Substring(4)
-        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(busqueda, "txt_Clave"), New Object() {New KeyEventArgs(Keys.Enter)})
+        Teclear(busqueda, "txt_Clave", Clave.Substring(4))
         Dim grilla = CType(Ctl(busqueda, "dtg_Predios"), DataGrid)
         Dim filas = CType(grilla.DataSource, DataTable)
         grilla.CurrentCell = New DataGridCell(filas.Rows.IndexOf(filas.Select(filas.Columns(1).ColumnName & " = '" & Clave & "'")(0)), 1)
@@ -296,11 +295,10 @@ Public Class RuralTests
     Public Sub Numericos_RechazanLetras()
         Dim frm = Abrir("Ing")
         Try
-            Dim teclear = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
             For Each caja In {"txt_AreaTotal", "txt_RSuperficie", "txt_MCSuperficie", "txt_MCPlantasHa", "txt_MCEdad", "txt_OICantidad", "txt_CoordEste", "txt_zona"}
                 For Each tecla In {"a"c, "5"c}
                     Dim e As New KeyPressEventArgs(tecla)
-                    teclear.Invoke(Ctl(frm, caja), New Object() {e})
+                    Evento(Ctl(frm, caja), "OnKeyPress", e)
                     Assert.Equal(tecla = "a"c, e.Handled)
                 Next
             Next
