@@ -417,6 +417,8 @@ INSERT INTO TITULOS_PREDIO (Pre_CodigoCatastral, TitPr_NumTitulo, TitPr_Nombres,
      12, 2, 1, 0, 0, 0, 0, 0, 0, 15, 0, 0, 0, NULL),
     ('170150913000080000', '2026-913008-PU', 'HIDALGO - LUZ', '1700000008', 'C', '2026-01-02 08:00:00', CURDATE() + INTERVAL 720 MINUTE,
      6, 2, 1, 0, 0, 0, 0, 0, 0, 9, 9, 0, 0, NULL);
+-- El cobro graba en el título rural su título general (Clas_Titulo.MarcarDesmarcaTitulo).
+UPDATE TITULOS_PREDIO SET TitPr_TituloGral = TitPr_NumTitulo WHERE TitPr_NumTitulo = '2026-913005-PR';
 
 INSERT INTO CARTERA_VENCIDA (Pre_CodigoCatastral, CarVe_NumTitulo, CarVe_Nombres, CarVe_CI, CarVe_Estado,
     CarVe_FechaRecaudacion, CarVe_IPU, CarVe_TasaAdministrativa, CarVe_Bomberos, CarVe_SolNoEdif, CarVe_SNERecargo,

@@ -146,6 +146,7 @@ Partial Public Class CatTes_SeleccionTitulo
         ' the grid position.
         Dim p As New Drawing.Printing.PrinterSettings
         Dim titulo As New Clas_Titulo
+        Dim ClassAuditoria As New Clas_Auditoria
         Dim if1 As Int16
         Try
 
@@ -166,22 +167,24 @@ Partial Public Class CatTes_SeleccionTitulo
                     'si es al dividendo y es en la rurales y no marca el dividendo uno
                     If rbt_Dividendos.Checked And tipoUR = "RURAL" And chk_Dividendo1.Checked = False Then
                         titulo.MarcarDesmarcaTitulo(lbl_ClaveCatastral.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, lbl_FechaRecaudacion.Text, "C", lbl_NumeroTitulo.Text, 0, "", "", "", "", "", "", "", "", "", "")
+                        ClassAuditoria.PistaAuditoria("COBRO TITULO", lbl_ClaveCatastral.Text, lbl_NumeroTitulo.Text)
                     Else
                         titulo.EjecutaRepTitulo(lbl_NumeroTitulo.Text, lbl_ClaveCatastral.Text, lbl_fechaEmision.Text, lbl_FechaRecaudacion.Text, lbl_Hora.Text, _
                                             lbl_Procontribuyente.Text, lbl_Proruc_ci.Text, lbl_ProDir.Text, lbl_Presitio.Text, lbl_Precalle_Nombre.Text, _
                                             lbl_preNumero.Text, lbl_ValorTerreno.Text, lbl_ValorConstrucción.Text, lbl_ValorOInversiones.Text, lbl_ValorPropiedad.Text, _
                                             lbl_BaseImponible.Text, lbl_RebajaHip.Text, lbl_IPU.Text, lbl_ServAdministrativos.Text, lbl_SNEdificado.Text, _
                                             lbl_Bomberos.Text, lbl_ValorEmitido.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, _
-                                           nombre_imp, lbl_ValConstObsoleta.Text, lbl_ValRecargoSNE.Text, "", "", "")
+                                           nombre_imp, lbl_ValConstObsoleta.Text, lbl_ValRecargoSNE.Text, "", "", "").PrintToPrinter(1, True, 1, 9999)
                         ' The title is recorded only after the print call returns. If printing
                         ' throws, control goes to the Catch and the title is not marked.
                         titulo.MarcarDesmarcaTitulo(lbl_ClaveCatastral.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, lbl_FechaRecaudacion.Text, "C", lbl_NumeroTitulo.Text, 0, "", "", "", "", "", "", "", "", "", "")
+                        ClassAuditoria.PistaAuditoria("COBRO TITULO", lbl_ClaveCatastral.Text, lbl_NumeroTitulo.Text)
                     End If
                 ElseIf rbt_Todos.Checked Then
                     If rbt_TitIndiv.Checked Then
                         titulo.EjecutaRepTituloVarios(DT_OTROS, lbl_FechaRecaudacion.Text, lbl_Hora.Text, _
                        lbl_Procontribuyente.Text, lbl_Proruc_ci.Text, lbl_ProDir.Text, lbl_Presitio.Text, _
-                       lbl_Precalle_Nombre.Text, lbl_preNumero.Text, "", "", "")
+                       lbl_Precalle_Nombre.Text, lbl_preNumero.Text, "", "", "").PrintToPrinter(1, True, 1, 9999)
                     ElseIf rbt_TitUnico.Checked Then
                         Dim nt As Double
                         Dim if2 As Integer
@@ -192,7 +195,7 @@ Partial Public Class CatTes_SeleccionTitulo
                         lbl_Procontribuyente.Text, lbl_Proruc_ci.Text, lbl_ProDir.Text, lbl_Presitio.Text, lbl_Precalle_Nombre.Text, _
                         lbl_preNumero.Text, lbl_ValorTerreno.Text, lbl_ValorConstrucción.Text, lbl_ValorOInversiones.Text, lbl_ValorPropiedad.Text, _
                         lbl_BaseImponible.Text, lbl_RebajaHip.Text, lbl_IPU.Text, lbl_ServAdministrativos.Text, lbl_SNEdificado.Text, _
-                        lbl_Bomberos.Text, lbl_ValorEmitido.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, nombre_imp, lbl_ValConstObsoleta.Text, lbl_ValRecargoSNE.Text, "", "", "")
+                        lbl_Bomberos.Text, lbl_ValorEmitido.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, nombre_imp, lbl_ValConstObsoleta.Text, lbl_ValRecargoSNE.Text, "", "", "").PrintToPrinter(1, True, 1, 9999)
 
                         For if2 = 0 To DT_OTROS.Rows.Count - 1
                             ' nt starts from this screen's emitted value and adds row columns 22,
@@ -203,6 +206,7 @@ Partial Public Class CatTes_SeleccionTitulo
                             ' discount, surcharge and interest labels, and column 4 goes where it
                             ' passes the title number.
                             titulo.MarcarDesmarcaTitulo(DT_OTROS.Rows(if2).Item(0), DT_OTROS.Rows(if2).Item(22), DT_OTROS.Rows(if2).Item(23), DT_OTROS.Rows(if2).Item(24), nt.ToString, lbl_FechaRecaudacion.Text, "C", DT_OTROS.Rows(if2).Item(4), 0, "", "", "", "", "", "", "", "", "", lbl_NumeroTitulo.Text)
+                            ClassAuditoria.PistaAuditoria("COBRO TITULO", DT_OTROS.Rows(if2).Item(0), DT_OTROS.Rows(if2).Item(4))
                         Next
                     End If
                 End If

@@ -522,7 +522,8 @@ Public Class Clas_Titulo
 
     ''' <summary>
     ''' Agrega a ds el resumen por año de lo cobrado hoy de un tipo de predio: títulos 'C' (DIA) y
-    ''' 'Q' (NDIA) en una tabla, cartera vencida 'C' en otra. Con usuario, solo sus cobros.
+    ''' 'Q' (NDIA) en una tabla, cartera vencida 'C' en otra. Con usuario, solo sus cobros (los
+    ''' rurales, por el título general que el cobro graba).
     ''' </summary>
     Private Sub TablasResumenDiario(ByVal ds As DataSet, ByVal tipo As String, ByVal usuario As String)
         Dim objRep As New Clas_RepTesoreria
@@ -530,8 +531,8 @@ Public Class Clas_Titulo
         Dim letra As String = tipo.Substring(0, 1)
         Dim dt As DataTable
 
-        dt = objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "DIA", DP, usuario), "Resumen " & tipo, letra, "C", hoy.Day, hoy.Month, hoy.Year)
-        dt.Merge(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "NDIA", DP, usuario), "Resumen " & tipo, letra, "Q", hoy.Day, hoy.Month, hoy.Year))
+        dt = objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "DIA", DP, usuario, , tipo = "Rural"), "Resumen " & tipo, letra, "C", hoy.Day, hoy.Month, hoy.Year)
+        dt.Merge(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioTitulos(tipo, "NDIA", DP, usuario, , tipo = "Rural"), "Resumen " & tipo, letra, "Q", hoy.Day, hoy.Month, hoy.Year))
         ds.Tables.Add(dt)
         ds.Tables.Add(objRep.ConsultaReporte(Objbdd.sp_ResumenDiarioCartera(tipo, "DIA", DP, usuario), "Cartera " & tipo, "C", hoy.Day, hoy.Month, hoy.Year, letra))
     End Sub

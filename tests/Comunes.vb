@@ -38,6 +38,11 @@ Public Module Comunes
         CType(Ctl(frm, boton), Button).PerformClick()
     End Sub
 
+    ' Una opción del menú de padre por su nombre.
+    Public Function Opcion(ByVal ventana As padre, ByVal nombre As String) As MenuItem
+        Return CType(GetType(padre).GetProperty(nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
+    End Function
+
     ' Pulsa un botón (o cualquier control) como lo hace el usuario.
     Public Sub Pulsar(ByVal frm As Form, ByVal nombre As String)
         Evento(Ctl(frm, nombre), "OnClick", EventArgs.Empty)

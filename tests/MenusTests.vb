@@ -35,10 +35,6 @@ Public Class MenusTests
         Return ventana
     End Function
 
-    Private Function Opcion(ByVal ventana As padre, ByVal nombre As String) As MenuItem
-        Return CType(GetType(padre).GetProperty(nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
-    End Function
-
     ' Las opciones visibles sin submenú.
     Private Shared Sub Hojas(ByVal menus As Menu.MenuItemCollection, ByVal lista As List(Of MenuItem))
         For Each item As MenuItem In menus

@@ -15,10 +15,6 @@ Public Class PadreTests
         Return menus.Cast(Of MenuItem).Where(Function(m) m.Visible).Select(Function(m) m.Text).ToArray
     End Function
 
-    Private Function Opcion(ByVal ventana As padre, ByVal nombre As String) As MenuItem
-        Return CType(GetType(padre).GetProperty(nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
-    End Function
-
     ' Columnas de las tablas y vistas de la base del sistema, y los parámetros generales.
     Private Function Esquema() As String
         Return CStr(Consulta("select group_concat(concat(table_name, '.', column_name, ' ', column_type) order by table_name, ordinal_position) " & _

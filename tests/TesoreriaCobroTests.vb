@@ -262,17 +262,19 @@ Public Class TesoreriaCobroTests
     End Sub
 
     ' Tesorería › Cobro de Títulos de Crédito en el sistema integrado (tipoPredialArchivo "I"): la
-    ' clave urbana o rural abre CatTes_SeleccionTitulo, que cobra con el descuento o recargo del día.
+    ' clave urbana o rural abre CatTes_SeleccionTitulo, que cobra con el descuento o recargo del día,
+    ' imprime el título y lo deja en el cierre de caja del recaudador.
     <Fact>
     Public Sub SeleccionTitulo_CobraElTituloUrbanoORuralDeLaClave()
+        Dim desde = Now
         Dim esperado As New Clas_Titulo
+        Assert.True(New Frm_Ingreso().Ingresar("recaudador", "recaudador"))
         Dim ventana As New padre
         ventana.Show()
-        Dim cobro = CType(GetType(padre).GetProperty("mnu_RepTitulo", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana), MenuItem)
-        For Each caso In {({"170150019900100200", "2026-990002-PU", "URBANO", 60.0, 71.0}), ({"170151519900100100", "2026-990006-PR", "RURAL", 40.0, 47.0})}
+        For Each caso In {({"170150019900100200", "2026-990002-PU", "URBANO", 60.0, 71.0, "Urbano"}), ({"170151519900100100", "2026-990006-PR", "RURAL", 40.0, 47.0, "Rural"})}
             esperado.CalcularDescRec(caso(3), caso(4), caso(2), Now.Date, "")
             Responder(Sub()
-                          cobro.PerformClick()
+                          Opcion(ventana, "mnu_RepTitulo").PerformClick()
                           Dim consulta = Abierto(Of CatTes_Consulta)()
                           Ctl(consulta, "txt_Buscar").Text = caso(0)
                           Pulsar(consulta, "btn_Buscar")
@@ -280,8 +282,16 @@ Public Class TesoreriaCobroTests
                           Pulsar(Abierto(Of CatTes_SeleccionTitulo)(), "btn_imprimir")
                       End Sub, DialogResult.Yes, DialogResult.OK)
             Dim fila = Titulo(caso(1))
+            Dim total = Math.Round(caso(4) - esperado._descuento + esperado._recargo, 2)
             Assert.Equal("C", fila("TitPr_Estado"))
-            Assert.Equal(Math.Round(caso(4) - esperado._descuento + esperado._recargo, 2), CDbl(fila("TitPr_ValorTCobrado")), 2)
+            Assert.Equal(total, CDbl(fila("TitPr_ValorTCobrado")), 2)
+            Assert.Contains(Impresos(desde), Function(t) t.Contains(caso(1) & vbTab & caso(0)) And t.Contains(vbTab & Format(total, "n2") & vbTab))
+            Opcion(ventana, "mnu_CajaDetalleCobro").PerformClick()
+            Dim detalle As DataRow() = TesoreriaReportesTests.Datos(ventana.MdiChildren.Last()).Tables("Titulos " & caso(5)).Select("TITULO = '" & caso(1) & "'")
+            Assert.Equal(total, CDbl(Assert.Single(detalle)("TitPr_ValorTCobrado")), 2)
+            Opcion(ventana, "mnu_CajaResumenCobro").PerformClick()
+            Dim resumen = TesoreriaReportesTests.Datos(ventana.MdiChildren.Last()).Tables("Resumen " & caso(5))
+            Assert.True(CDbl(resumen.Select("AÑO = '2026' AND RUBRO = 'DIA'")(0)("VCOB")) >= total)
         Next
     End Sub
 

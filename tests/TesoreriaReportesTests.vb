@@ -38,7 +38,7 @@ Public Class TesoreriaReportesTests
     End Sub
 
     ' Lo que el visor muestra: las tablas del informe y la de sus parámetros.
-    Private Shared Function Datos(ByVal visor As Form) As DataSet
+    Friend Shared Function Datos(ByVal visor As Form) As DataSet
         Dim crv As Control = visor.Controls("crv_Diario")
         Return CType(CType(crv.Controls(0), DataGrid).DataSource, DataSet)
     End Function
