@@ -103,18 +103,21 @@ Public Class Cat_PropiedadHorizontal
 
     ''' <summary>
     ''' Graba las alícuotas del tipo elegido en cmb_Alicuotas si cada una de sus columnas suma 100
-    ''' (o 0, sin nada que repartir).
+    ''' (o 0, si las unidades no tienen valor que repartir en ella).
     ''' </summary>
     Private Sub btn_grabar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_grabar.Click
         If DtUnidades Is Nothing OrElse DtUnidades.Rows.Count = 0 Then Exit Sub
         Dim Transac As Object = Nothing
         Me.Validate()
         For Each columna As String In Columnas(cmb_Alicuotas.SelectedIndex)
-            Dim suma As Double = 0
+            Dim suma As Double = 0, valor As Double = 0
             For Each fila As DataRow In DtUnidades.Rows
                 suma += CDbl(DatoAValor(fila(columna)))
+                ' Lo que reparte la columna: el terreno, la edificación o los dos (la general).
+                If Not columna.Contains("Edif") Then valor += CDbl(DatoAValor(fila("ValPr_ValTotalTerrPredio")))
+                If Not columna.Contains("Terr") Then valor += CDbl(DatoAValor(fila("ValPr_ValTotalEdifPredio")))
             Next
-            If Math.Abs(suma - 100) > 0.00005 And suma <> 0 Then
+            If Math.Abs(suma - 100) > 0.00005 And (suma <> 0 Or valor <> 0) Then
                 MsgBox("Las alícuotas de " & columna & " suman " & Format(suma, "n4") & ": deben sumar 100", MsgBoxStyle.Information)
                 Exit Sub
             End If
