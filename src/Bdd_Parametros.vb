@@ -264,11 +264,12 @@ Public Class Bdd_Parametros
             "select Pre_CodigoCatastral from " & t & "_PREDIO where " & p & "_Codigo = ?"}
     End Function
 
-    ' Grupos de edificación: código padre y su descripción (el código si no tiene fila propia).
+    ' Grupos de edificación: los padres de los rubros (los de seis dígitos de la ficha y los de
+    ' otras inversiones, bajo 05), con su descripción (el código si no tiene fila propia).
     Public Function sp_grupos_Edificacion() As String
         Return "select distinct H.DesEd_CodigoPadre, concat(H.DesEd_CodigoPadre, '  ', coalesce(P.DesEd_Descripcion, '')) " & _
                "from DESC_EDIFICACION H left join DESC_EDIFICACION P on P.DesEd_Codigo = H.DesEd_CodigoPadre " & _
-               "where coalesce(H.DesEd_CodigoPadre, '') <> '' order by H.DesEd_CodigoPadre"
+               "where len(H.DesEd_Codigo) = 6 or H.DesEd_CodigoPadre like '05%' order by H.DesEd_CodigoPadre"
     End Function
 
     ' Rubros de un grupo (?): código, descripción, coeficiente urbano y rural.

@@ -166,6 +166,8 @@ Public Class ParametrosValoracionTests
     Public Sub EdificacionUrbana_GrabaElRubroNuevoConSoloElCoeficienteUrbano()
         Dim frm = Abrir(New Cat_ParamEdificacion("U"))
         Try
+            ' Los 27 grupos sembrados: los padres de los rubros, sin los códigos 01 a 04.
+            Assert.Equal(27, Ctl(Of ListBox)(frm, "lst_grupo").Items.Count)
             Ctl(Of ListBox)(frm, "lst_grupo").SelectedValue = "0204"
             ' El grupo se lista con el nombre de su fila.
             Assert.Equal("0204  Paredes", Ctl(Of ListBox)(frm, "lst_grupo").Text)
