@@ -221,6 +221,9 @@ Public MustInherit Class Prueba
         ' Bajo Mono la unidad C:\ de las rutas del programa es la carpeta C: del directorio de
         ' trabajo (la prueba de tarifas escribe ahí su archivo de paso, como en Windows).
         IO.Directory.CreateDirectory("C:")
+        ' El diálogo de archivo de Mono abre la última carpeta que usó o, si ya no existe, el
+        ' Escritorio, y avisa si este tampoco existe.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
     End Sub
 
     Protected Sub New()
