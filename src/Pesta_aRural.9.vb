@@ -1057,6 +1057,8 @@ Partial Public Class PestañaRural
             If CodigoPredial.Length < 18 Then MsgBox(" Datos Incompletos en la Clave Catastral, Ingrese la información completa", MsgBoxStyle.Information)
             Return False
         End If
+        ' Sin bloques la planta baja es 0 (validarDatosII la pone así) antes de marcar lo vacío.
+        If Val(txt_NBloques.Text) = 0 Then txt_OcupacionPB.Text = 0
         validarTodos(Me, EventArgs.Empty)
         If PropHorizontal And TipoPH = "1" Then
             Return ValidarOtrasInver() And valida_DatosI_Pestaña()

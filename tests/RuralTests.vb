@@ -49,13 +49,14 @@ Public Class RuralTests
         lista.SelectedIndex = If(texto Is Nothing, 0, lista.FindString(texto))
     End Sub
 
-    ' Llena la ficha como el digitador: clave, ubicación, propietario, superficies, linderos,
-    ' dominio sin escritura, descripción del terreno e infraestructura, un lote y un cultivo.
+    ' Llena la ficha como el digitador: clave, ubicación, propietario, superficie (sin bloques, la
+    ' ocupación en planta baja queda vacía), linderos, dominio sin escritura, descripción del
+    ' terreno e infraestructura, un lote y un cultivo.
     Private Shared Sub Llenar(ByVal frm As PestañaRural)
         Ctl(frm, "txt_parrq").Text = "170151"
         For Each campo In {"txt_zona=59", "txt_sector=97", "txt_manzana=01", "txt_predio=001", "txt_PHorz=000", "txt_sitio=RECINTO EL VALLE",
                            "txt_Nombre_Calle=LA ESPERANZA", "txt_ProApellidos=PEREZ", "txt_proNombres=JUAN", "txt_ProRuc=1799999997", "txt_AreaTotal=10",
-                           "txt_OcupacionPB=0", "txt_LNorte=RIO", "txt_LSur=CAMINO", "txt_LEste=LOTE 2", "txt_LOeste=LOTE 4"}
+                           "txt_LNorte=RIO", "txt_LSur=CAMINO", "txt_LEste=LOTE 2", "txt_LOeste=LOTE 4"}
             Ctl(frm, campo.Split("="c)(0)).Text = campo.Split("="c)(1)
         Next
         CType(Ctl(frm, "rbt_EscrNo"), RadioButton).Checked = True
@@ -78,7 +79,7 @@ Public Class RuralTests
     End Sub
 
     Private Shared Sub Grabar(ByVal frm As PestañaRural)
-        Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK)
+        Assert.Equal({"Ficha catastral grabada: " & Clave}, Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK).ToArray)
     End Sub
 
     ' Graba la ficha llenada, con un bloque por edad si las hay; la ficha vacía que abre "nuevo"
@@ -97,6 +98,7 @@ Public Class RuralTests
         End Try
     End Sub
 
+    ' La ficha nueva sin edificación se graba con el primer Grabar.
     <Fact>
     Public Sub Ingreso_GrabaElPredioConSuLoteYSuCultivo()
         Ingresar()
