@@ -114,12 +114,13 @@ Public Class Clas_Edificacion
     ''' <summary>
     ''' Edad, años de reparación o pisos escritos en txt: elige el rango del catálogo (el último
     ''' cuya descripción empieza por un número no mayor que el escrito), reemplaza la fila del
-    ''' bloque y devuelve su código ("" si la caja está vacía).
+    ''' bloque y devuelve su código ("" si la caja está vacía o si es una reparación de 0 años: el
+    ''' bloque no tiene reparación).
     ''' </summary>
     Public Function años_pisos(ByVal catalogo As DataTable, ByVal dtEdif As DataTable, ByVal txt As TextBox, ByVal bloque As String) As String
         If catalogo.Rows.Count = 0 Then Return ""
         borrarEdificacionColumPared(CStr(catalogo.Rows(0)(4)), dtEdif, bloque)
-        If txt.Text.Trim = "" Then Return ""
+        If txt.Text.Trim = "" Or (Val(txt.Text) = 0 And CStr(catalogo.Rows(0)(4)) = "0104") Then Return ""
         Dim elegida As DataRow = catalogo.Rows(0)
         For Each fila As DataRow In catalogo.Rows
             If Val(fila(2)) <= Val(txt.Text) Then elegida = fila

@@ -137,8 +137,8 @@ Public Class RuralTests
     End Sub
 
     ' Un predio con un bloque graba la descripción de su edificación: se abre otra vez sin aviso y
-    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques, y al eliminarlo
-    ' se borra su descripción.
+    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques ni cambiar su
+    ' descripción (sin reparación no hay rubro de reparación), y al eliminarlo se borra.
     <Fact>
     Public Sub Edificacion_GrabaElBloqueYLoVuelveAMostrar()
         Ingresar("12")
@@ -150,7 +150,7 @@ Public Class RuralTests
             Assert.Equal("1", Ctl(frm, "txt_Npisos").Text)
             Grabar(frm)
             Assert.Empty(Consulta("select * from PISTA_AUDITORIA where PisAu_Desc like ?", Clave & " Bloques%").Rows)
-            Assert.Empty(Consulta("select DesEd_Codigo from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? group by DesEd_Codigo having count(*) > 1", Clave).Rows)
+            Assert.Equal(23, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows.Count)
             Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
         Finally
             CerrarVentanas()

@@ -119,7 +119,8 @@ Public Class UrbanoTests
         Call New Clas_IngresoU_R().Eliminar(clave)
     End Sub
 
-    ' Los bloques ingresados sin reparación se abren otra vez (Modificación individual) sin aviso.
+    ' Los bloques ingresados sin reparación se abren otra vez (Modificación individual) sin aviso
+    ' y se graban sin cambios sin rubro de reparación.
     <Fact>
     Public Sub Bloques_SinReparacionSeAbrenSinAviso()
         Dim clave = "170150010102012000"
@@ -127,6 +128,8 @@ Public Class UrbanoTests
         Dim f As PestañaUrbano = Nothing
         Assert.Empty(ConMensajes(Sub() f = Ficha("Modi", clave), DialogResult.OK))
         Assert.Equal("15", Ctl(Of TextBox)(f, "txt_EAños").Text)
+        Assert.Equal("Ficha catastral grabada: " & clave, ConMensajes(Sub() Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1").btn_grabar.PerformClick(), DialogResult.OK).Last)
+        Assert.Equal(46, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", clave).Rows.Count)
         Call New Clas_IngresoU_R().Eliminar(clave)
     End Sub
 
