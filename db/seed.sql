@@ -237,8 +237,8 @@ INSERT INTO VALOR_APLIC_RURAL VALUES
     ('C2', 1, 2000), ('C2', 2, 1800), ('C2', 3, 1600), ('C2', 4, 1400);
 
 INSERT IGNORE INTO TIPO_OBRAS_INTER VALUES
-    ('01', '', 'CERCAS', '', 0), ('0101', '01', 'ALAMBRE DE PÚAS', 'ml', 1.50), ('0102', '01', 'MALLA', 'ml', 4.00),
-    ('02', '', 'RESERVORIOS', '', 0), ('0201', '02', 'HORMIGÓN', 'm3', 60.00), ('0202', '02', 'TIERRA', 'm3', 8.00);
+    ('01', '', 'CERCAS', 'ml', 0), ('0101', '01', 'ALAMBRE DE PÚAS', 'ml', 1.50), ('0102', '01', 'MALLA', 'ml', 4.00),
+    ('02', '', 'RESERVORIOS', 'm3', 0), ('0201', '02', 'HORMIGÓN', 'm3', 60.00), ('0202', '02', 'TIERRA', 'm3', 8.00);
 
 -- ==== Datos: Procesos y determinación ====
 

@@ -228,7 +228,7 @@ Public Class ReportesCatastroTests
         Assert.Equal({clave, "ZONA 2 LADERA", "0201", "CLASE I", "5.0000", "1500.0000", "7500.0000"}, Tabla(rural, "SECTORES_HOMOGENEOS").Single)
         Assert.Equal({clave, "01", "AGRÍCOLA", "5.0000"}, Tabla(rural, "USO_SUELO_RURAL").Single)
         Assert.Equal({clave, "03FR01", "AGUACATE", "2.0000", "100.0000", "5.0000", "Produccion"}, Tabla(rural, "CULTIVOS").Single)
-        Assert.Equal({clave, "0101", "CERCAS", "ALAMBRE DE PÚAS", "200.0000", "", "BUENO"}, Tabla(rural, "OBRAS_INTERNAS").Single)
+        Assert.Equal({clave, "0101", "CERCAS", "ALAMBRE DE PÚAS", "200.0000", "ml", "BUENO"}, Tabla(rural, "OBRAS_INTERNAS").Single)
     End Sub
 
     <Fact>

@@ -234,6 +234,30 @@ Public Class RuralTests
         End Try
     End Sub
 
+    ' Una cerca y un reservorio muestran la unidad de su concepto al elegirlo y al abrir la ficha.
+    <Fact>
+    Public Sub ObrasInternas_MuestranLaUnidadDeSuConcepto()
+        Dim frm = Abrir("Ing")
+        Try
+            Llenar(frm)
+            For Each obra In {"CERCAS=ml", "RESERVORIOS=m3"}
+                Elegir(frm, "cmb_OIConcepto", obra.Split("="c)(0))
+                Assert.Equal(obra.Split("="c)(1), Ctl(frm, "lbl_OIUnidad").Text)
+                Elegir(frm, "cmb_OIMateriales")
+                Elegir(frm, "lst_OIConservacion")
+                Ctl(frm, "txt_OICantidad").Text = "10"
+                Pulsar(frm, "btn_OIAgregar")
+            Next
+            Grabar(frm)
+            CerrarVentanas()
+            Dim obras = CType(Ctl(Of DataGrid)(Abrir("Cons"), "dtg_ObrasInternas").DataSource, DataTable)
+            Assert.Equal({"ml", "m3"}, obras.Rows.Cast(Of DataRow).Select(Function(f) CStr(f("Unidad"))).ToArray)
+        Finally
+            CerrarVentanas()
+            Borrar()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Eliminar_BorraElPredioYSuFichaRural()
         Ingresar()
