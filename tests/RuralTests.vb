@@ -49,13 +49,14 @@ Public Class RuralTests
         lista.SelectedIndex = If(texto Is Nothing, 0, lista.FindString(texto))
     End Sub
 
-    ' Llena la ficha como el digitador: clave, ubicación, propietario, superficies, linderos,
-    ' dominio sin escritura, descripción del terreno e infraestructura, un lote y un cultivo.
+    ' Llena la ficha como el digitador: clave, ubicación, propietario, superficie (sin bloques, la
+    ' ocupación en planta baja queda vacía), linderos, dominio sin escritura, descripción del
+    ' terreno e infraestructura, un lote y un cultivo.
     Private Shared Sub Llenar(ByVal frm As PestañaRural)
         Ctl(frm, "txt_parrq").Text = "170151"
         For Each campo In {"txt_zona=59", "txt_sector=97", "txt_manzana=01", "txt_predio=001", "txt_PHorz=000", "txt_sitio=RECINTO EL VALLE",
                            "txt_Nombre_Calle=LA ESPERANZA", "txt_ProApellidos=PEREZ", "txt_proNombres=JUAN", "txt_ProRuc=1799999997", "txt_AreaTotal=10",
-                           "txt_OcupacionPB=0", "txt_LNorte=RIO", "txt_LSur=CAMINO", "txt_LEste=LOTE 2", "txt_LOeste=LOTE 4"}
+                           "txt_LNorte=RIO", "txt_LSur=CAMINO", "txt_LEste=LOTE 2", "txt_LOeste=LOTE 4"}
             Ctl(frm, campo.Split("="c)(0)).Text = campo.Split("="c)(1)
         Next
         CType(Ctl(frm, "rbt_EscrNo"), RadioButton).Checked = True
@@ -78,7 +79,7 @@ Public Class RuralTests
     End Sub
 
     Private Shared Sub Grabar(ByVal frm As PestañaRural)
-        Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK)
+        Assert.Equal({"Ficha catastral grabada: " & Clave}, Responder(Sub() Pulsar(frm, "btn_grabar"), DialogResult.OK).ToArray)
     End Sub
 
     ' Graba la ficha llenada, con un bloque por edad si las hay; la ficha vacía que abre "nuevo"
@@ -97,6 +98,7 @@ Public Class RuralTests
         End Try
     End Sub
 
+    ' La ficha nueva sin edificación se graba con el primer Grabar.
     <Fact>
     Public Sub Ingreso_GrabaElPredioConSuLoteYSuCultivo()
         Ingresar()
@@ -135,8 +137,8 @@ Public Class RuralTests
     End Sub
 
     ' Un predio con un bloque graba la descripción de su edificación: se abre otra vez sin aviso y
-    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques, y al eliminarlo
-    ' se borra su descripción.
+    ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques ni cambiar su
+    ' descripción (sin reparación no hay rubro de reparación), y al eliminarlo se borra.
     <Fact>
     Public Sub Edificacion_GrabaElBloqueYLoVuelveAMostrar()
         Ingresar("12")
@@ -148,7 +150,7 @@ Public Class RuralTests
             Assert.Equal("1", Ctl(frm, "txt_Npisos").Text)
             Grabar(frm)
             Assert.Empty(Consulta("select * from PISTA_AUDITORIA where PisAu_Desc like ?", Clave & " Bloques%").Rows)
-            Assert.Empty(Consulta("select DesEd_Codigo from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? group by DesEd_Codigo having count(*) > 1", Clave).Rows)
+            Assert.Equal(23, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows.Count)
             Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
         Finally
             CerrarVentanas()
@@ -226,6 +228,30 @@ Public Class RuralTests
             Assert.Equal(Format(cultivo, "n2"), leidos("lbl_VCult"))
             Assert.True(CDbl(leidos("lbl_Edificacion")) > 0)
             Assert.Equal(leidos("lbl_Edificacion"), Format(bloques.Rows.Cast(Of DataRow).Single()("ValorComercialbloque"), "n2"))
+        Finally
+            CerrarVentanas()
+            Borrar()
+        End Try
+    End Sub
+
+    ' Una cerca y un reservorio muestran la unidad de su concepto al elegirlo y al abrir la ficha.
+    <Fact>
+    Public Sub ObrasInternas_MuestranLaUnidadDeSuConcepto()
+        Dim frm = Abrir("Ing")
+        Try
+            Llenar(frm)
+            For Each obra In {"CERCAS=ml", "RESERVORIOS=m3"}
+                Elegir(frm, "cmb_OIConcepto", obra.Split("="c)(0))
+                Assert.Equal(obra.Split("="c)(1), Ctl(frm, "lbl_OIUnidad").Text)
+                Elegir(frm, "cmb_OIMateriales")
+                Elegir(frm, "lst_OIConservacion")
+                Ctl(frm, "txt_OICantidad").Text = "10"
+                Pulsar(frm, "btn_OIAgregar")
+            Next
+            Grabar(frm)
+            CerrarVentanas()
+            Dim obras = CType(Ctl(Of DataGrid)(Abrir("Cons"), "dtg_ObrasInternas").DataSource, DataTable)
+            Assert.Equal({"ml", "m3"}, obras.Rows.Cast(Of DataRow).Select(Function(f) CStr(f("Unidad"))).ToArray)
         Finally
             CerrarVentanas()
             Borrar()
