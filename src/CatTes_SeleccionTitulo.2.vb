@@ -167,7 +167,6 @@ Partial Public Class CatTes_SeleccionTitulo
                     'si es al dividendo y es en la rurales y no marca el dividendo uno
                     If rbt_Dividendos.Checked And tipoUR = "RURAL" And chk_Dividendo1.Checked = False Then
                         titulo.MarcarDesmarcaTitulo(lbl_ClaveCatastral.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, lbl_FechaRecaudacion.Text, "C", lbl_NumeroTitulo.Text, 0, "", "", "", "", "", "", "", "", "", "")
-                        ClassAuditoria.PistaAuditoria("COBRO TITULO", lbl_ClaveCatastral.Text, lbl_NumeroTitulo.Text)
                     Else
                         titulo.EjecutaRepTitulo(lbl_NumeroTitulo.Text, lbl_ClaveCatastral.Text, lbl_fechaEmision.Text, lbl_FechaRecaudacion.Text, lbl_Hora.Text, _
                                             lbl_Procontribuyente.Text, lbl_Proruc_ci.Text, lbl_ProDir.Text, lbl_Presitio.Text, lbl_Precalle_Nombre.Text, _
@@ -178,8 +177,8 @@ Partial Public Class CatTes_SeleccionTitulo
                         ' The title is recorded only after the print call returns. If printing
                         ' throws, control goes to the Catch and the title is not marked.
                         titulo.MarcarDesmarcaTitulo(lbl_ClaveCatastral.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, lbl_FechaRecaudacion.Text, "C", lbl_NumeroTitulo.Text, 0, "", "", "", "", "", "", "", "", "", "")
-                        ClassAuditoria.PistaAuditoria("COBRO TITULO", lbl_ClaveCatastral.Text, lbl_NumeroTitulo.Text)
                     End If
+                    ClassAuditoria.PistaAuditoria("COBRO TITULO", lbl_ClaveCatastral.Text, lbl_NumeroTitulo.Text)
                 ElseIf rbt_Todos.Checked Then
                     If rbt_TitIndiv.Checked Then
                         titulo.EjecutaRepTituloVarios(DT_OTROS, lbl_FechaRecaudacion.Text, lbl_Hora.Text, _
