@@ -64,9 +64,9 @@ Public Class Cat_ParamMunicipio
             Try
                 If Txt_icono.Text.Trim <> "" Then
                     Dim imagen As Bitmap
-                    imagen = Image.FromFile(Txt_icono.Text)
+                    imagen = Image.FromFile(Txt_icono.Text.Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Pct_Icono.SizeMode = PictureBoxSizeMode.StretchImage
-                    imagen = New System.Drawing.Bitmap(Txt_icono.Text)
+                    imagen = New System.Drawing.Bitmap(Txt_icono.Text.Replace("\"c, IO.Path.DirectorySeparatorChar))
                     Pct_Icono.Size = New Size(228, 208)
                     Pct_Icono.Image = imagen
                 End If

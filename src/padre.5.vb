@@ -465,6 +465,8 @@ Partial Public Class padre
                     Me.Pbx_logoMunic.Size = New System.Drawing.Size(90, 61)
                 End If
                 Modulo.ModuloPath = path_img
+                ' System.Drawing no traduce el separador "\" de la ruta: lleva el del sistema.
+                path_img = path_img.Replace("\"c, IO.Path.DirectorySeparatorChar)
                 Dim BMPnew As Bitmap = CType(Image.FromFile(path_img), Bitmap)
 
                 Me.Pbx_logoMunic.SizeMode = PictureBoxSizeMode.StretchImage

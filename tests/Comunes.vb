@@ -82,6 +82,23 @@ Public Module Comunes
         Ctl(Of ComboBox)(frm, "cmb_Edbloques").SelectedIndex = 0
     End Sub
 
+    ' En el diálogo de archivo de Mono: escribe el nombre y pulsa Abrir.
+    Public Sub AbrirArchivo(ByVal dialogo As Form, ByVal archivo As String)
+        Dim todos As New List(Of Control)(New Control() {dialogo})
+        For i As Integer = 0 To Integer.MaxValue
+            If i >= todos.Count Then Exit For
+            For Each c As Control In todos(i).Controls
+                todos.Add(c)
+            Next
+        Next
+        For Each c In todos
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = archivo
+        Next
+        For Each c In todos
+            If TypeOf c Is Button AndAlso (c.Text.Contains("Open") Or c.Text.Contains("Abrir")) Then CType(c, Button).PerformClick()
+        Next
+    End Sub
+
     ' El formulario abierto del tipo pedido (el último que se abrió).
     Public Function Abierto(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()

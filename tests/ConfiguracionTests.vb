@@ -128,6 +128,33 @@ Public Class ConfiguracionTests
         End Try
     End Sub
 
+    ' Los logos (el de omisión y el grabado) llevan "\" en su ruta, que System.Drawing no traduce.
+    <Fact>
+    Public Sub Municipio_PadreYLaFichaMuestranElLogo()
+        Dim foto = IO.Path.Combine(IO.Path.GetTempPath, "escudo.jpg")
+        Using bmp As New Drawing.Bitmap(8, 6)
+            bmp.Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+        Dim ventana As New padre
+        ventana.Show()
+        Assert.Equal(1, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
+        Try
+            Opcion(ventana, "mnu_FichaReg").PerformClick()
+            Dim frm = Abierto(Of Cat_ParamMunicipio)()
+            Responder(Sub() Clic(frm, "Btn_Seleccionar"), CType(Sub(d As Form) AbrirArchivo(d, foto), Action(Of Form)))
+            Assert.Equal({"Datos guardados exitosamente"}, ConMensajes(Sub() Clic(frm, "btn_grabar")))
+            CerrarVentanas()
+            ventana = New padre
+            ventana.Show()
+            Assert.Equal(8, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
+            Assert.Empty(ConMensajes(Sub() Opcion(ventana, "mnu_FichaReg").PerformClick()))
+            Assert.Equal(8, Ctl(Of PictureBox)(Abierto(Of Cat_ParamMunicipio)(), "Pct_Icono").Image.Width)
+        Finally
+            Consulta("update FICHA_MUNICIPAL set FicMu_Path = '', DivPo_Codigo = '1701'")
+        End Try
+    End Sub
+
     Private Function NuevaParroquia(ByVal frm As Form, ByVal tipo As Integer, ByVal nombre As String) As List(Of String)
         Clic(frm, "btn_nuevoParr")
         CType(Ctl(frm, "cmb_tipoParroquia"), ComboBox).SelectedIndex = tipo
