@@ -157,12 +157,12 @@ Public Class Cat_ParamMunicipio
                 Dim extension As String = Microsoft.VisualBasic.Right(ArchivoFuente, 4)
                 Dim nombrefoto As String
                 If Txt_icono.Text.Trim <> "" Then
-                    ' The stored logo name is assumed to start with a 20-character folder prefix,
-                    ' which is stripped here. The rest is split into a 4-letter stem, a counter
-                    ' and a 4-character extension. For "Logo3.jpg" the stem is "Logo", the counter
-                    ' 3 becomes 4 and the new name is "Logo4". For "Logo.jpg" the counter is empty
-                    ' and the new name is "Logo0". Each save of a new image gets a new file name.
-                    nombrefoto = Microsoft.VisualBasic.Right(Txt_icono.Text.Trim, Txt_icono.Text.Trim.Length - 20)
+                    ' The stored logo name is what follows the last "\" of the stored path. It is
+                    ' split into a 4-letter stem, a counter and a 4-character extension. For
+                    ' "Logo3.jpg" the stem is "Logo", the counter 3 becomes 4 and the new name is
+                    ' "Logo4". For "Logo.jpg" the counter is empty and the new name is "Logo0".
+                    ' Each save of a new image gets a new file name.
+                    nombrefoto = Mid(Txt_icono.Text.Trim, InStrRev(Txt_icono.Text.Trim, "\") + 1)
                     Dim extension2 As String = Microsoft.VisualBasic.Left(nombrefoto, 4)
                     Dim num As String = Microsoft.VisualBasic.Right(nombrefoto, nombrefoto.Length - 4)
                     num = Microsoft.VisualBasic.Left(num, num.Length - 4)

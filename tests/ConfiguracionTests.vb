@@ -132,24 +132,28 @@ Public Class ConfiguracionTests
     <Fact>
     Public Sub Municipio_PadreYLaFichaMuestranElLogo()
         Dim foto = IO.Path.Combine(IO.Path.GetTempPath, "escudo.jpg")
-        Using bmp As New Drawing.Bitmap(8, 6)
-            bmp.Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
         Dim ventana As New padre
         ventana.Show()
         Assert.Equal(1, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
         Try
             Opcion(ventana, "mnu_FichaReg").PerformClick()
-            Dim frm = Abierto(Of Cat_ParamMunicipio)()
-            Responder(Sub() Clic(frm, "Btn_Seleccionar"), CType(Sub(d As Form) AbrirArchivo(d, foto), Action(Of Form)))
-            Assert.Equal({"Datos guardados exitosamente"}, ConMensajes(Sub() Clic(frm, "btn_grabar")))
-            CerrarVentanas()
-            ventana = New padre
-            ventana.Show()
-            Assert.Equal(8, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
-            Assert.Empty(ConMensajes(Sub() Opcion(ventana, "mnu_FichaReg").PerformClick()))
-            Assert.Equal(8, Ctl(Of PictureBox)(Abierto(Of Cat_ParamMunicipio)(), "Pct_Icono").Image.Width)
+            ' La segunda foto se copia como Logo0, sea cual sea la carpeta del programa.
+            For Each ancho In {8, 5}
+                Using bmp As New Drawing.Bitmap(ancho, 6)
+                    bmp.Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
+                Dim frm = Abierto(Of Cat_ParamMunicipio)()
+                Responder(Sub() Clic(frm, "Btn_Seleccionar"), CType(Sub(d As Form) AbrirArchivo(d, foto), Action(Of Form)))
+                Assert.Equal({"Datos guardados exitosamente"}, ConMensajes(Sub() Clic(frm, "btn_grabar")))
+                CerrarVentanas()
+                ventana = New padre
+                ventana.Show()
+                Assert.Equal(ancho, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
+                Assert.Empty(ConMensajes(Sub() Opcion(ventana, "mnu_FichaReg").PerformClick()))
+                Assert.Equal(ancho, Ctl(Of PictureBox)(Abierto(Of Cat_ParamMunicipio)(), "Pct_Icono").Image.Width)
+            Next
+            Assert.EndsWith("\Foto\Logo0.jpg", Consulta("select FicMu_Path from FICHA_MUNICIPAL").Rows(0).Item(0).ToString)
         Finally
             Consulta("update FICHA_MUNICIPAL set FicMu_Path = '', DivPo_Codigo = '1701'")
         End Try
