@@ -328,6 +328,10 @@ Partial Public Class PestañaUrbano
     Private Function ValidaBloques(ByVal INDICE As Short, ByVal flag As Boolean) As Boolean
         Try
             Dim CrubBoo As New Clas_Edificacion
+            If Not IsNumeric(txt_NBloques.Text) Then
+                MsgBox("Ingrese un número de bloques válido", 64)
+                Return False
+            End If
             If CDbl(txt_NBloques.Text) > 0 Then
                 Dim i As Short
                 For i = 0 To CDbl(txt_NBloques.Text) - 1
