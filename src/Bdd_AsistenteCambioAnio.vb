@@ -230,7 +230,7 @@ Public Class Bdd_AsistenteCambioAnio
         sentencia.Append(" [TitPr_ValorEmitido] [numeric](18, 4) NULL , ")
         sentencia.Append(" [TitPr_ValorTCobrado] [numeric](18, 4) NULL , ")
         ' NOT NULL here, whereas the referencing TitPa_NumTitulo accepts null.
-        sentencia.Append(" [TitPr_NumTitulo] [varchar] (15) COLLATE Modern_Spanish_CI_AS NOT NULL , ")
+        sentencia.Append(" [TitPr_NumTitulo] [varchar] (15) COLLATE Modern_Spanish_CI_AS NOT NULL CONSTRAINT [PK_TITULOS_PREDIO] PRIMARY KEY , ")
         sentencia.Append(" [TitPr_Interes] [numeric](18, 4) NULL , ")
         sentencia.Append(" [TitPr_FechaRecaudacion] [datetime] NULL , ")
         sentencia.Append(" [TitPr_Estado] [varchar] (1) COLLATE Modern_Spanish_CI_AS NULL , ")
