@@ -190,6 +190,7 @@ Partial Public Class Bdd_Tesoreria
     ''' character. Keep the binding in the order the parts appear.
     ''' </summary>
     Public Function sp_DiarioDividendos()
+        sentencia = New StringBuilder(String.Empty)
         sentencia.Append("(select 'HOY',sum(TitPr_IPU)AS IPU, ")
         sentencia.Append("sum(TitPr_TasaAdministrativa) as ADMI, ")
         sentencia.Append("sum(TitPr_Bomberos) as BOMB, ")
