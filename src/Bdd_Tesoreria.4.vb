@@ -317,9 +317,9 @@ Partial Public Class Bdd_Tesoreria
         ' fecha goes through CDate, so it must parse under the current culture or an
         ' InvalidCastException is thrown. Only its formatted day, month and year parts reach the
         ' SQL text.
-        sentencia.Append(" (day(TitPr_FechaRecaudacion) >=" & Format(CDate(fecha), "dd"))
-        sentencia.Append(" and month(TitPr_FechaRecaudacion) >=" & Format(CDate(fecha), "MM"))
-        sentencia.Append(" and year(TitPr_FechaRecaudacion) >=" & Format(CDate(fecha), "yyyy") & ")")
+        sentencia.Append(" (year(TitPr_FechaRecaudacion) >" & Format(CDate(fecha), "yyyy") & " or (year(TitPr_FechaRecaudacion) =" & Format(CDate(fecha), "yyyy"))
+        sentencia.Append(" and (month(TitPr_FechaRecaudacion) >" & Format(CDate(fecha), "MM") & " or (month(TitPr_FechaRecaudacion) =" & Format(CDate(fecha), "MM"))
+        sentencia.Append(" and day(TitPr_FechaRecaudacion) >=" & Format(CDate(fecha), "dd") & "))))")
         sentencia.Append(" AND right(TP.TitPr_NumTitulo,1)=?  ")
         sentencia.Append(" AND left(TP.TitPr_NumTitulo,4)=?  ")
         sentencia.Append(" union ")
@@ -347,9 +347,9 @@ Partial Public Class Bdd_Tesoreria
         sentencia.Append(" Carve_Bomberos ,Carve_SolNoEdif ,Carve_SNERecargo,CArve_ConstObsoleta,  Carve_ValorEmitido,Carve_Estado, Carve_valor1 as valor1, Carve_valor2 as valor2  ")
         sentencia.Append(" from Cartera_vencida ")
         sentencia.Append(" WHERE ")
-        sentencia.Append(" (day(CarVe_FechaRecaudacion) >=" & Format(CDate(fecha), "dd"))
-        sentencia.Append(" and month(CarVe_FechaRecaudacion) >=" & Format(CDate(fecha), "MM"))
-        sentencia.Append(" and year(CarVe_FechaRecaudacion) >=" & Format(CDate(fecha), "yyyy") & ")")
+        sentencia.Append(" (year(CarVe_FechaRecaudacion) >" & Format(CDate(fecha), "yyyy") & " or (year(CarVe_FechaRecaudacion) =" & Format(CDate(fecha), "yyyy"))
+        sentencia.Append(" and (month(CarVe_FechaRecaudacion) >" & Format(CDate(fecha), "MM") & " or (month(CarVe_FechaRecaudacion) =" & Format(CDate(fecha), "MM"))
+        sentencia.Append(" and day(CarVe_FechaRecaudacion) >=" & Format(CDate(fecha), "dd") & "))))")
         sentencia.Append(" AND (right(Carve_NumTitulo,1)=? ")
         sentencia.Append(" AND left(Carve_NumTitulo,4)=?) ")
         sentencia.Append(" UNION ")
@@ -423,7 +423,7 @@ Partial Public Class Bdd_Tesoreria
         ' Zeros fill discount and surcharge so both halves return nineteen columns. Result names
         ' come from the first SELECT, so the summed Ajenos values appear under TitPr_Bomberos.
         sentencia.Append(" 0, 0,CarVe_Interes, CarVe_ValorTCobrado,CarVe_FechaRecaudacion,CarVe_EStado, ")
-        sentencia.Append(" CarVe_IPU,CarVe_TasaAdministrativa,(CarVe_SolNoEdif+CarVe_SNERecargo+CarVe_ConstObsoleta+")
+        sentencia.Append(" CarVe_IPU,CarVe_TasaAdministrativa,(CarVe_SolNoEdif+CarVe_SNERecargo+")
         sentencia.Append(" CarVe_ConstObsoleta+CarVe_Magisterio+CarVe_MedicinaRural+CarVe_EducacionElemental")
         sentencia.Append(" +CarVe_RecoleccionBasura+CarVe_OtrosAdicionales) AS Otros, ")
         sentencia.Append(" (CarVe_Bomberos+CarVe_ViviendaRural+CarVe_EstablecEducativos) as Ajenos,left(CarVe_NumTitulo,4) as Año,CarVe_Observaciones ")
