@@ -270,7 +270,7 @@ Partial Public Class Bdd_Tesoreria
                 sentencia.Append(" AND (RUC_CI=? OR Nombre=?) ")
                 sentencia.Append(" and left(TitPr_NumTitulo,4)=? ")
             Case "CLAVE"
-                sentencia.Append(" AND Pre_CodigoCatastral=? ")
+                sentencia.Append(" AND T.Pre_CodigoCatastral=? ")
                 sentencia.Append(" and TitPr_NumTitulo=? ")
         End Select
         sentencia.Append(" and (TitPr_Estado=? or TitPr_Estado=?)  ")
