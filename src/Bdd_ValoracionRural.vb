@@ -331,7 +331,7 @@ Public Class Bdd_ValoracionRural
         If tipoPredio = "U" Then
             sentencia.Append(" DesEd_coefUrb, ")
         Else
-            sentencia.Append(" DesEd_coefUrb, ")
+            sentencia.Append(" DesEd_coefRur, ")
         End If
         sentencia.Append("0 as Total ")
         sentencia.Append("from DESC_EDIFICACION E,DESC_INVERSIONES_PREDIO DP ")
