@@ -61,6 +61,7 @@ Public Class CatDet_Parametros
             Datatablemodis(arrNuevos)
         Catch ex As Exception
             MsgBox("Error abriendo esta pantalla, por favor comuníquese con el administrador", MsgBoxStyle.Critical)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
     End Sub
     Private Sub AsignarEventos(ByVal miforma As Control)
@@ -375,7 +376,7 @@ Public Class CatDet_Parametros
             objfactoint.Show()
             Me.Close()
         Catch ex As Exception
-            Transac.Rollback()
+            If Transac IsNot Nothing Then Transac.Rollback()
             MsgBox("Parámetros no se han guardado, verifique los datos", MsgBoxStyle.Information)
         Finally
             ' Cleared so the next save starts from a new transaction obtained through IniciaTrans.
@@ -415,8 +416,9 @@ Public Class CatDet_Parametros
         txt_RBU_Validated(sender, e)
         txt_TasaMunicipalRPorc_Validated(sender, e)
         txt_TasaMunicipalUPorc_Validated(sender, e)
+        Modulo.ValidarTxtVacio(txt_BasePrestPorc, Me.ErrorP)
 
-        If ErrorP.GetError(txt_tasaAdministrativa) <> "" Or ErrorP.GetError(txt_RBU) <> "" Or ErrorP.GetError(txt_TasaMunicipalRPorc) <> "" Or ErrorP.GetError(txt_TasaMunicipalUPorc) <> "" Then
+        If ErrorP.GetError(txt_tasaAdministrativa) <> "" Or ErrorP.GetError(txt_RBU) <> "" Or ErrorP.GetError(txt_TasaMunicipalRPorc) <> "" Or ErrorP.GetError(txt_TasaMunicipalUPorc) <> "" Or ErrorP.GetError(txt_tasaAdmiRural) <> "" Or ErrorP.GetError(txt_BasePrestPorc) <> "" Then
             MsgBox(" Datos Incompletos, Ingrese la información completa", MsgBoxStyle.Information)
             Return False
         ElseIf CDbl(txt_TasaMunicipalRPorc.Text) < 0.25 Or CDbl(txt_TasaMunicipalRPorc.Text) > 3 Then
