@@ -88,7 +88,7 @@ Public Class CatDet_TituloAvaluo
 
     End Sub
     ''' <summary>
-    ''' Every error is swallowed here. A failure partway leaves the earlier labels filled and the
+    ''' Every error is passed on to the caller. A failure partway leaves the earlier labels filled and the
     ''' rest showing designer placeholders.
     ''' </summary>
     Private Sub CargaDatos()
@@ -141,7 +141,7 @@ Public Class CatDet_TituloAvaluo
                 lbl_fechaEmision.Text = Format(CDate(consulta.Rows(0).Item(13)), "dd/MM/yyyy")
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
