@@ -30,11 +30,11 @@ Public Class CatDet_ValoresAdicionales
             cmb_TipoPredio.Items.Add("RURAL")
         End If
 
-        ' A failed query is ignored and leaves dtParametro empty.
+        ' A failed query is reported and leaves dtParametro empty.
         Try
             dtParametro = con.EjecutaDataTable(bdd.sp_ConsultaParametrosExtend)
         Catch ex As Exception
-
+            MsgBox("Error: no se pudieron cargar los parámetros, consulte con el Administrador", MsgBoxStyle.Critical)
         End Try
         ' Setting Checked raises CheckedChanged, which fills ZonaaCrear and CodigoaCrear before
         ' either button can use them.
@@ -48,15 +48,16 @@ Public Class CatDet_ValoresAdicionales
         dtValores = New DataTable
         Try
             If cmb_TipoPredio.Text <> "" And cmb_tipoValor.Text <> "" Then
-                ' CodigoaCrear is only set when a radio button changes. It reflects the canton or
-                ' parish shown at that moment, not a later change in the control.
+                ' ZonaaCrear and CodigoaCrear are refreshed here from the canton or parish
+                ' currently shown in the control.
+                rbt_Todas_CheckedChanged(rbt_Todas, EventArgs.Empty)
                 dtValores = oclas.SelectValoresAdicionales(cmb_TipoPredio.Text, CodigoaCrear)
                 CrearExcel()
             Else
                 MsgBox("Seleccione el tipo de Predio y el tipo de valor", MsgBoxStyle.Critical)
             End If
         Catch ex As Exception
-
+            MsgBox("Error: no se pudieron cargar los valores adicionales, consulte con el Administrador", MsgBoxStyle.Critical)
         Finally
             ' Only the form's references are cleared. The Excel instance shown to the user keeps
             ' running.
@@ -199,22 +200,22 @@ Public Class CatDet_ValoresAdicionales
         If cmb_TipoPredio.Text = "URBANO" Then
             cmb_tipoValor.Items.Clear()
             ' Uses the first column of the first row matching the code. With no matching row,
-            ' GetValue(0) throws, and this handler has no Try.
-            Dim impU As String = dtParametro.Select("CoeDeE_Codigo = 0213").GetValue(0).ItemArray(0)
+            ' the value is empty and nothing is added.
+            Dim impU As String = ValorParametro("CoeDeE_Codigo = 0213")
             If impU <> "" Then
                 cmb_tipoValor.Items.Add(impU)
             End If
-            Dim CapU As String = dtParametro.Select("CoeDeE_Codigo = 0214").GetValue(0).ItemArray(0)
+            Dim CapU As String = ValorParametro("CoeDeE_Codigo = 0214")
             If CapU <> "" Then
                 cmb_tipoValor.Items.Add(CapU)
             End If
         Else
             cmb_tipoValor.Items.Clear()
-            Dim natR As String = dtParametro.Select("CoeDeE_Codigo = 0215").GetValue(0).ItemArray(0)
+            Dim natR As String = ValorParametro("CoeDeE_Codigo = 0215")
             If natR <> "" Then
                 cmb_tipoValor.Items.Add(natR)
             End If
-            Dim culR As String = dtParametro.Select("CoeDeE_Codigo = 0216").GetValue(0).ItemArray(0)
+            Dim culR As String = ValorParametro("CoeDeE_Codigo = 0216")
             If culR <> "" Then
                 cmb_tipoValor.Items.Add(culR)
             End If
@@ -222,6 +223,13 @@ Public Class CatDet_ValoresAdicionales
         End If
 
     End Sub
+
+    Private Function ValorParametro(ByVal filtro As String) As String
+        If Not dtParametro.Columns.Contains("CoeDeE_Codigo") Then Return ""
+        Dim filas() As DataRow = dtParametro.Select(filtro)
+        If filas.Length = 0 Then Return ""
+        Return filas(0).ItemArray(0)
+    End Function
 
     Private Sub btn_cerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cerrar.Click
         Me.Close()
