@@ -40,10 +40,14 @@ Public Class CatRep_General
             btn_imprimir.Visible = False
             If tipoPredio = "U" Then
                 cmb_TipoPredio.Text = "URBANO"
-                cmb_otros.Items.Add("PROPIEDAD HORIZONTAL")
+                If Not cmb_otros.Items.Contains("PROPIEDAD HORIZONTAL") Then
+                    cmb_otros.Items.Add("PROPIEDAD HORIZONTAL")
+                End If
             ElseIf tipoPredio = "R" Then
                 cmb_TipoPredio.Text = "RURAL"
-                cmb_otros.Items.Add("DIVISION")
+                If Not cmb_otros.Items.Contains("DIVISION") Then
+                    cmb_otros.Items.Add("DIVISION")
+                End If
             End If
             cmb_TipoPredio.Enabled = False
             cmb_tipoArchivo.Visible = False
@@ -196,6 +200,7 @@ Public Class CatRep_General
                 ' Each pass uses the first selected item. Removing it lets the next selected item
                 ' become first.
                 For i = 0 To .SelectedItems.Count - 1
+                    If .SelectedItems.Count = 0 Then Exit For
                     If TipoReporte = "M" Then
                         ' In bulk-edit mode, "11. Escritura" and "12. Detalle Escritura" always
                         ' move together, so either both or neither are in the report list.
@@ -222,6 +227,7 @@ Public Class CatRep_General
         With lst_camposreporte
             If .SelectedItems.Count > 0 Then
                 For i = 0 To .SelectedItems.Count - 1
+                    If .SelectedItems.Count = 0 Then Exit For
                     If TipoReporte = "M" Then
                         ' Keeps the same pairing as pasarfila when fields are sent back in
                         ' bulk-edit mode.
@@ -371,13 +377,14 @@ Public Class CatRep_General
     ''' out-of-range value is cleared and focus returns to the box.
     ''' </summary>
     Private Sub validarzonas(ByVal txt As TextBox)
+        Dim zona As Integer
         With txt
             If cmb_TipoPredio.Text.ToLower = "urbano" Then
                 If .Text = "" Then
                     .Text = "01"
                     Exit Sub
                 End If
-                If CInt(.Text) > 50 Then
+                If Not Integer.TryParse(.Text, zona) OrElse zona > 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MENOR o IGUAL a 50", vbExclamation, "Código de Zona")
                     .Text = ""
                     .Focus()
@@ -387,7 +394,7 @@ Public Class CatRep_General
                     .Text = "51"
                     Exit Sub
                 End If
-                If CInt(.Text) <= 50 Then
+                If Not Integer.TryParse(.Text, zona) OrElse zona <= 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MAYOR a 50", vbExclamation, "Código de Zona")
                     .Text = ""
                     .Focus()
