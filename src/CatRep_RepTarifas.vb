@@ -80,6 +80,7 @@ Public Class CatRep_RepTarifas
         Catch ex As Exception
             ' Any failure returns False, and the print button then stops without building a
             ' report.
+            MsgBox(ex.Message, 48)
             Return False
         End Try
     End Function
@@ -90,8 +91,8 @@ Public Class CatRep_RepTarifas
         Dim con1 As New ado
         Try
             clas.TipoPredio_ProcesoLiq = cmb_TipoPredio.Text
-            ' If the tables fail to load, the catch shows the error message and dt_ValoresPredio
-            ' keeps its earlier value.
+            ' If the tables fail to load, the catch passes the error on to the caller, which shows
+            ' the error message.
             If clas.CargarDTs1("", AñoTrabajo) = False Then
                 Throw New Exception
             End If
@@ -113,7 +114,7 @@ Public Class CatRep_RepTarifas
             dt_ValoresPredio = clas.DtValoresDeterminacion
             Exit Sub
         Catch EX As Exception
-            MsgBox("Ha ocurrido un error en el Proceso, vuelva a procesar previa verificación de las datos Catastrales")
+            Throw New Exception("Ha ocurrido un error en el Proceso, vuelva a procesar previa verificación de las datos Catastrales", EX)
         Finally
             clas = Nothing
             con1 = Nothing
@@ -202,8 +203,10 @@ Public Class CatRep_RepTarifas
         generaExcelTXT()
     End Sub
     Private Sub generaExcelTXT()
+        Dim sw As IO.StreamWriter = Nothing
+        Dim WOrdNeW As Word.Application = Nothing
         Try
-            Dim sw As New IO.StreamWriter("C:\TempTestTarf.doc")
+            sw = New IO.StreamWriter("C:\TempTestTarf.doc")
             sw.Write(NombreMunicipio + vbNewLine)
             Dim Libro As Excel.Application
             Dim Sheet As Excel.Worksheet
@@ -242,11 +245,11 @@ Public Class CatRep_RepTarifas
             End If
 
             sw.Write(vbNewLine)
-            Dim i, j As Int16
+            Dim i, j As Integer
             ' The sheet layout puts the municipality on row 1, the title on 2, user and date on 3,
             ' tariff names on 4, rates on 5, totals on 6, headers on 7 and data from row 8. After
             ' n rows cont is 8 + n, one past the last data row.
-            Dim cont As Int16 = 8
+            Dim cont As Integer = 8
             With DT_UNIDA
                 For i = 0 To DT_UNIDA.Rows.Count - 1
                     For j = 0 To DT_UNIDA.Columns.Count - 1
@@ -272,7 +275,6 @@ Public Class CatRep_RepTarifas
             End With
 
             sw.Close()
-            Dim WOrdNeW As Word.Application
             ' Word opens the tab-separated text file and copies it to the clipboard. The
             ' clipboard's previous content is replaced.
             WOrdNeW = CreateObject("Word.Application", "")
@@ -352,13 +354,13 @@ Public Class CatRep_RepTarifas
                 Sheet.Range("B2:I2").HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
 
                 ' Row 6 holds the column totals, summed from row 8 to cont.
-                Sheet.Cells(6, 5).Formula = "=SUMA(e8:e" & cont & ")"
-                Sheet.Cells(6, 6).Formula = "=SUMA(f8:f" & cont & ")"
-                Sheet.Cells(6, 7).Formula = "=SUMA(g8:g" & cont & ")"
-                Sheet.Cells(6, 8).Formula = "=SUMA(h8:h" & cont & ")"
-                Sheet.Cells(6, 9).Formula = "=SUMA(i8:i" & cont & ")"
-                Sheet.Cells(6, 10).Formula = "=SUMA(j8:j" & cont & ")"
-                Sheet.Cells(6, 11).Formula = "=SUMA(k8:k" & cont & ")"
+                Sheet.Cells(6, 5).Formula = "=SUM(e8:e" & cont & ")"
+                Sheet.Cells(6, 6).Formula = "=SUM(f8:f" & cont & ")"
+                Sheet.Cells(6, 7).Formula = "=SUM(g8:g" & cont & ")"
+                Sheet.Cells(6, 8).Formula = "=SUM(h8:h" & cont & ")"
+                Sheet.Cells(6, 9).Formula = "=SUM(i8:i" & cont & ")"
+                Sheet.Cells(6, 10).Formula = "=SUM(j8:j" & cont & ")"
+                Sheet.Cells(6, 11).Formula = "=SUM(k8:k" & cont & ")"
 
                 ' The relative k8 fills down, so each row multiplies its own BI by the rate in row
                 ' 5. For example, a BI of 10000 × 0.00025 gives 2.5. The range ends at cont - 1 so
@@ -370,13 +372,13 @@ Public Class CatRep_RepTarifas
                 Sheet.Range("N8", "N" & (cont - 1)).Formula = "=(k8)*$N$5"
                 Sheet.Range("N8", "N" & (cont - 1)).Font.Bold = True
 
-                Sheet.Cells(6, 12).Formula = "=SUMA(L8:L" & cont & ")"
-                Sheet.Cells(6, 13).Formula = "=SUMA(M8:M" & cont & ")"
-                Sheet.Cells(6, 14).Formula = "=SUMA(N8:N" & cont & ")"
-                Sheet.Range("E:W").NumberFormat = "0,00"
-                Sheet.Cells(5, 12).NumberFormat = "0,00000"
-                Sheet.Cells(5, 13).NumberFormat = "0,00000"
-                Sheet.Cells(5, 14).NumberFormat = "0,00000"
+                Sheet.Cells(6, 12).Formula = "=SUM(L8:L" & cont & ")"
+                Sheet.Cells(6, 13).Formula = "=SUM(M8:M" & cont & ")"
+                Sheet.Cells(6, 14).Formula = "=SUM(N8:N" & cont & ")"
+                Sheet.Range("E:W").NumberFormat = "0.00"
+                Sheet.Cells(5, 12).NumberFormat = "0.00000"
+                Sheet.Cells(5, 13).NumberFormat = "0.00000"
+                Sheet.Cells(5, 14).NumberFormat = "0.00000"
                 Sheet.Range("L5:N5").Font.Size = 7
                 Sheet.Range("L4:N4").Font.Bold = True
 
@@ -398,6 +400,12 @@ Public Class CatRep_RepTarifas
                 Sheet = Nothing
             End Try
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
+            If WOrdNeW IsNot Nothing Then
+                WOrdNeW.Quit()
+                WOrdNeW = Nothing
+            End If
+            MsgBox("Error: No se ha podido generar el reporte, consulte con el Administrador", 48)
         End Try
 
     End Sub
