@@ -96,6 +96,7 @@ Partial Public Class CatRep_ResumenResultados
         ' Parameters are read by row position. Row 4 holds RBU, row 2 the urban fee and row 8 the
         ' other fee. A result with fewer than nine rows throws on the non-urban path.
         RBU = CDbl(dt.Rows(4).Item(1))
+        If cmb_TipoPredio.Text.ToUpper = "RURAL" Then auxRBU = 15 * RBU Else auxRBU = 25 * RBU
 
         ' This comparison is case-sensitive, unlike the one above. Any text other than exactly
         ' "URBANO" takes the rural fee and the rural closure check.
