@@ -114,6 +114,7 @@ Partial Public Class CatRep_ResumenResultados
 
                 ' Each percentage is a range count over the total parcel count, shown with two
                 ' decimals. For example, 25 of 200 parcels gives 12.50.
+                If CDbl(lbl_NumPredios.Text) > 0 Then
                 lbl_Porc0_5.Text = Format((CDbl(lbl_Num0_5.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
                 lbl_Porc5_10.Text = Format((CDbl(lbl_Num5_10.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
                 lbl_Porc10_20.Text = Format((CDbl(lbl_Num10_20.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
@@ -129,17 +130,24 @@ Partial Public Class CatRep_ResumenResultados
                 lbl_Porc200_300.Text = Format((CDbl(lbl_Num200_300.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
                 lbl_Porc300_400.Text = Format((CDbl(lbl_Num300_400.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
                 lbl_Porc400.Text = Format((CDbl(lbl_Num400.Text) * 100) / CDbl(lbl_NumPredios.Text), "fixed")
+                End If
             End If
             dtRango = Nothing
 
             If CDbl(lbl_NumPredios.Text) > 0 Then
                 lbl_ValorPromedioPred.Text = Format(CDbl(lbl_ValoresPredios.Text) / CDbl(lbl_NumPredios.Text), "fixed")
-                lbl_promedioNOexentos.Text = Format(CDbl(lbl_ValoresPredios.Text) / CDbl(lbl_NOexentos.Text), "fixed")
+                If CDbl(lbl_NOexentos.Text) > 0 Then
+                    lbl_promedioNOexentos.Text = Format(CDbl(lbl_ValoresPredios.Text) / CDbl(lbl_NOexentos.Text), "fixed")
+                Else
+                    lbl_promedioNOexentos.Text = 0
+                End If
             Else
                 lbl_ValorPromedioPred.Text = 0
+                lbl_promedioNOexentos.Text = 0
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
