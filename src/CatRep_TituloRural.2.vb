@@ -293,7 +293,6 @@ Partial Class CatRep_TituloRural
 
             End If
         End If
-        btn_imprimir.Enabled = True
     End Sub
     Private Sub dtg_OtrasProp_CurrentCellChanged(sender As Object, e As EventArgs) Handles dtg_OtrasProp.CurrentCellChanged
         ' An index at or past the row count is outside the data rows, so focus moves to the print
