@@ -58,7 +58,7 @@ Partial Public Class CatTes_BajaTitulo
             idssql.TipoBDD = Nombrebdd
             idssql.DataSource = servidor
             ' The status change and the reprint offer happen only if the connection opens.
-            ' Closing the connection and writing the audit entry happen either way.
+            ' Closing the connection and writing the audit entry happen only when it opens.
             If idssql.FncConexion() Then
                 ' Only states E and N are mapped (E to B, N to J). For any other state,
                 ' nuevoEstado keeps whatever value it already held.
@@ -82,9 +82,12 @@ Partial Public Class CatTes_BajaTitulo
                     Catch ex As Exception
                         MsjWin.ENotification("Ha ocurrido un error " & vbCrLf & _
                                            "  El título del predio " & lbl_ClaveCatastral.Text & " NO ha podido imprimirse, por favor consulte con su administrador  ")
-                        Exit Sub
                     End Try
                 End If
+            Else
+                MsjWin.ENotification("Ha ocurrido un error " & vbCrLf & _
+                                  "  El título del predio " & lbl_ClaveCatastral.Text & " NO ha podido darse de baja, por favor consulte con su administrador  ")
+                Exit Sub
             End If
             idssql.FncCierreConexion()
             Dim objAuditoria As New Clas_Auditoria
