@@ -158,6 +158,7 @@ Partial Public Class CatTes_CobroTitulos
         rep.Size = New Size(800, 600)
         rep.StartPosition = FormStartPosition.CenterScreen
         rep.ShowDialog()
+        rep.Dispose()
 
     End Sub
 #End Region
@@ -282,7 +283,7 @@ Partial Public Class CatTes_CobroTitulos
 
                     ' Selecting titles filters the debt grid to the same properties, so this must
                     ' follow the title selection.
-                    MarcarCartera(DT_CARTURB)
+                    MarcarCartera(DT_TITURB)
 
                     ' Unified versus individual titles only applies with more than one title
                     ' marked. Otherwise individual is forced.
