@@ -148,6 +148,7 @@ Partial Public Class CatTes_CobroTitulos
         ModContribuyente = New CatModCed_Contribuyentes(Datos, Me)
         ModContribuyente.StartPosition = FormStartPosition.CenterScreen
         ModContribuyente.ShowDialog()
+        ModContribuyente.Dispose()
     End Sub
 
     ''' <summary>
