@@ -48,10 +48,11 @@ Partial Public Class CatTes_SeleccionTitulo
             estilo.GridColumnStyles.Add(shp.ColumnaBool(dtTemporal.Columns(26).ColumnName, " ", 20, Brushes.WhiteSmoke, Brushes.Black, True))
 
         Catch ex As Exception
-
+            MsgBox("Error al cargar los predios")
+            Return estilo
         End Try
-        ' This runs even after an exception above, so the grid is still bound with whatever column
-        ' styles were added before the failure.
+        ' This runs only when the table was filled and styled without error, so the grid is never
+        ' bound with partial data or styles.
         dtg.TableStyles.Clear()
         estilo.AllowSorting = False
         estilo.ReadOnly = True
@@ -197,10 +198,9 @@ Partial Public Class CatTes_SeleccionTitulo
                         lbl_Bomberos.Text, lbl_ValorEmitido.Text, lbl_descuentos.Text, lbl_Recargos.Text, lbl_Interes.Text, lbl_TotalCobrado.Text, nombre_imp, lbl_ValConstObsoleta.Text, lbl_ValRecargoSNE.Text, "", "", "").PrintToPrinter(1, True, 1, 9999)
 
                         For if2 = 0 To DT_OTROS.Rows.Count - 1
-                            ' nt starts from this screen's emitted value and adds row columns 22,
-                            ' 23 and 24. For example, 100.00 + 2.00 + 5.00 + 1.50 = 108.50. CDbl
-                            ' throws if the label text is not numeric, and that ends in the Catch.
-                            nt = CDbl(lbl_ValorEmitido.Text) + DatoACero(DT_OTROS.Rows(if2).Item(22)) + DatoACero(DT_OTROS.Rows(if2).Item(23)) + DatoACero(DT_OTROS.Rows(if2).Item(24))
+                            ' nt is the row's total in column 3, which CargaOtros sets to the
+                            ' issued value less the discount plus surcharge and interest.
+                            nt = DatoACero(DT_OTROS.Rows(if2).Item(3))
                             ' Columns 22, 23 and 24 go where the single-title call passes the
                             ' discount, surcharge and interest labels, and column 4 goes where it
                             ' passes the title number.
