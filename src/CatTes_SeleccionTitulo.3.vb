@@ -37,6 +37,7 @@ Partial Public Class CatTes_SeleccionTitulo
             lbl_Recargos.Text = Format(CDbl(lbl_Recargos.Text), "n2")
             lbl_Interes.Text = Format(CDbl(lbl_Interes.Text), "n2")
             lbl_TotalCobrado.Text = Format(CDbl(lbl_ValorEmitido.Text) - CDbl(lbl_descuentos.Text) + CDbl(lbl_Recargos.Text) + CDbl(lbl_Interes.Text), "n2")
+            lbl_TotalPagar.Text = lbl_TotalCobrado.Text
         Else
             lbl_ServAdministrativos.Text = Format(CDbl(DatoACero(dtTemp.Rows(0).Item(12))), "n2")
             lbl_IPU.Text = Format(CDbl(DatoACero(dtTemp.Rows(0).Item(10))), "n2")
@@ -61,7 +62,7 @@ Partial Public Class CatTes_SeleccionTitulo
                 End If
                 lbl_descuentos.Text = Format(CDbl(lbl_descuentos.Text), "n2")
                 lbl_Recargos.Text = Format(CDbl(lbl_Recargos.Text), "n2")
-                lbl_Interes.Text = Format(CDbl(lbl_Recargos.Text), "n2")
+                lbl_Interes.Text = Format(ObjTitulo._interes, "n2")
 
                 ' Interest comes from ObjTitulo._interes rather than the label, and the payable
                 ' total copies the collected total.
@@ -72,7 +73,7 @@ Partial Public Class CatTes_SeleccionTitulo
                 ' Without dividends no discount applies and the surcharge comes from
                 ' ObjTitulo._recargo.
                 lbl_Recargos.Text = Format(ObjTitulo._recargo, "n2")
-                lbl_Interes.Text = Format(CDbl(lbl_Recargos.Text), "n2")
+                lbl_Interes.Text = Format(ObjTitulo._interes, "n2")
 
                 lbl_TotalCobrado.Text = Format(CDbl(lbl_ValorEmitido.Text) - CDbl(lbl_descuentos.Text) + CDbl(lbl_Recargos.Text) + ObjTitulo._interes, "n2")
                 lbl_TotalPagar.Text = lbl_TotalCobrado.Text
