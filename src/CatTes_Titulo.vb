@@ -299,7 +299,7 @@ Public Class CatTes_Titulo
         Catch ex As Exception
 
             btn_imprimir.Enabled = True
-
+            MsgBox("Error consulte con su administrador")
             Exit Sub
         End Try
 
