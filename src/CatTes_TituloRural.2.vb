@@ -264,7 +264,6 @@ Partial Public Class CatTes_TituloRural
             End If
 
         End If
-        Me.btn_imprimir.Enabled = True
     End Sub
 
     Private Sub dtg_OtrasProp_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtg_OtrasProp.CurrentCellChanged
