@@ -27,7 +27,7 @@ Partial Public Class CatTes_TituloUrbano
                 Dim k As Short
                 MsgP = "Los títulos de los predios:" & vbNewLine
                 ' k is a Short, so more than 32767 rows overflows and lands in the Catch. DT_OTROS
-                ' must be set for this option, or the Catch shows the generic error.
+                ' must be set for this option, or the Catch shows the error.
                 For k = 0 To DT_OTROS.Rows.Count - 1
                     ' Column 0 of each row is listed as that property's key.
                     MsgP += DT_OTROS.Rows(k).Item(0) & vbNewLine
@@ -69,10 +69,11 @@ Partial Public Class CatTes_TituloUrbano
             ' Hidden, not closed, so the instance passed to the preview stays alive.
             Me.Hide()
             Me.Refresh()
-            ' Reached only when the preview opened; after an exception the button stays disabled.
+            ' Reached only when the preview opened; after an exception the Catch re-enables the button.
             Me.btn_imprimir.Enabled = True
         Catch ex As Exception
-            MsgBox("Error al visualizar el titulo")
+            Me.btn_imprimir.Enabled = True
+            MsgBox("Error al visualizar el titulo" & vbNewLine & ex.Message)
         End Try
     End Sub
 
