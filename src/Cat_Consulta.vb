@@ -48,6 +48,14 @@ Public Class Cat_Consulta
         Return Replace(valor, "'", "''")
     End Function
 
+    Private Function DominioSeleccionado() As String
+        If cmb_dominioVal.SelectedIndex = 0 Then
+            Return cmb_dominioVal.Text
+        Else
+            Return CStr(cmb_dominioVal.SelectedIndex)
+        End If
+    End Function
+
     Public Function sp_Consultar(Optional ByVal TipoPredio As String = "TODOS", Optional ByVal dominio As String = "TODOS", Optional ByVal Propietario As String = "0", _
                                  Optional ByVal CLAVE As String = "", Optional ByVal txt_prop As String = "", _
                                  Optional ByVal txt_CI As String = "", Optional ByVal COD_PARROQ As String = "", Optional ByVal ClaveAnterior As String = "") As String
@@ -130,9 +138,6 @@ Public Class Cat_Consulta
             Me.grp_predios.Text = "Predios Urbanos"
 
         End If
-        ' Checking this fires rbt_Todas_CheckedChanged, which sets lbl_Parroq and runs a query
-        ' right away.
-        Me.rbt_Todas.Checked = True
         Local_AcciónPredialFicha = Modulo.AcciónPredialFicha
 
         Me.cmb_TipoPredio.Text = Modulo.tipoPredial.ToUpper()
@@ -143,6 +148,10 @@ Public Class Cat_Consulta
         con.DataSource = Modulo.servidor
         dtT = New DataTable
         Me.cmb_dominioVal.SelectedIndex = 0
+        DOMINIO = DominioSeleccionado()
+        ' Checking this fires rbt_Todas_CheckedChanged, which sets lbl_Parroq and runs a query
+        ' right away.
+        Me.rbt_Todas.Checked = True
     End Sub
 
 
@@ -168,8 +177,7 @@ Public Class Cat_Consulta
     End Sub
 
     ''' <summary>
-    ''' Errors are swallowed. On failure the grid stays unbound and lbl_totalPredios keeps the
-    ''' previous count.
+    ''' On failure the grid stays unbound, lbl_totalPredios shows 0 and a message is shown.
     ''' </summary>
     Private Sub Consultar(ByVal sp As String)
         Dim dt As New DataTable
@@ -187,6 +195,8 @@ Public Class Cat_Consulta
             Me.Estilo_Grilla(dtT, Me.dtg_Predios)
             Me.lbl_totalPredios.Text = dtT.Rows.Count
         Catch ex As Exception
+            Me.lbl_totalPredios.Text = "0"
+            MsgBox("No se pudo consultar los predios: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -198,7 +208,6 @@ Public Class Cat_Consulta
     Function Clicked(ByVal dtg As DataGrid) As Boolean
         Try
             PantallaModificar = Me
-            Me.Hide()
             Dim row As Int16 = dtg.CurrentRowIndex
             ' Column 1 is Pre_CodigoCatastral in the sp_Consultar column order.
             ClaveCatastralModi = dtg.Item(dtg.CurrentCell.RowNumber, CStr(1))
@@ -206,12 +215,14 @@ Public Class Cat_Consulta
             If ClaveCatastralModi <> "" Then
                 ' The combo text is compared upper-cased, so "Urbano" and "URBANO" both match.
                 If Me.cmb_TipoPredio.Text.ToUpper = "URBANO" Then
+                    Me.Hide()
                     Dim UrbanoForm As New PestañaUrbano(Nothing)
                     UrbanoForm.MdiParent = Me.ParentForm
                     UrbanoForm.Show()
                     UrbanoForm.WindowState = FormWindowState.Maximized
 
                 ElseIf Me.cmb_TipoPredio.Text.ToUpper = "RURAL" Then
+                    Me.Hide()
                     Dim RuralForm As New PestañaRural(Nothing)
                     RuralForm.MdiParent = Me.ParentForm
                     RuralForm.Show()
@@ -373,14 +384,14 @@ Public Class Cat_Consulta
     Private Sub txt_TodosProp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_TodosProp.KeyUp
         If Me.txt_TodosProp.Text <> "" Then
             If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
-                DOMINIO = cmb_dominioVal.Text
+                DOMINIO = DominioSeleccionado()
                 Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", Me.lbl_Parroq.Text & Me.txt_Clave.Text, Me.txt_TodosProp.Text))
                 Me.txt_TodosProp.Focus()
 
             End If
         Else
             If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
-                Me.DOMINIO = cmb_dominioVal.Text
+                Me.DOMINIO = DominioSeleccionado()
                 Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", Me.lbl_Parroq.Text & Me.txt_Clave.Text, Me.txt_TodosProp.Text, , Me.lbl_Parroq.Text))
             End If
         End If
@@ -389,7 +400,7 @@ Public Class Cat_Consulta
     End Sub
     Private Sub txt_Clave_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Clave.KeyUp
         Try
-            DOMINIO = cmb_dominioVal.Text
+            DOMINIO = DominioSeleccionado()
             If Me.txt_Clave.Text <> "" Then
                 If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
                     Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", Me.lbl_Parroq.Text & Me.txt_Clave.Text))
@@ -409,7 +420,7 @@ Public Class Cat_Consulta
     End Sub
     Private Sub Juridico_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Juridicas.KeyUp
         Try
-            DOMINIO = cmb_dominioVal.Text
+            DOMINIO = DominioSeleccionado()
             If Me.txt_Juridicas.Text <> "" Then
                 If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
                     ' RUC text filters RUC_CI by prefix. Institución text filters Nombre by prefix
@@ -439,7 +450,7 @@ Public Class Cat_Consulta
 
     Private Sub txt_Natural_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Natural.KeyUp
         Try
-            DOMINIO = cmb_dominioVal.Text
+            DOMINIO = DominioSeleccionado()
             If Me.txt_Natural.Text <> "" Then
                 If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
                     If rbt_PNCedula.Checked = True Then
@@ -472,7 +483,7 @@ Public Class Cat_Consulta
     ''' </summary>
     Private Sub txt_ClaveAnterior_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_ClaveAnterior.KeyUp
         Try
-            DOMINIO = cmb_dominioVal.Text
+            DOMINIO = DominioSeleccionado()
             If Me.txt_ClaveAnterior.Text <> "" Then
                 If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
                     If e.KeyValue = Windows.Forms.Keys.Enter Or e.KeyValue = Windows.Forms.Keys.Tab Then
@@ -524,12 +535,13 @@ Public Class Cat_Consulta
     End Sub
 
     ''' <summary>
-    ''' Index 0 only refreshes the count through Predios_Contar. The grid keeps its previous rows.
+    ''' Index 0 refreshes the count through Predios_Contar and then requeries the grid for all domains.
     ''' </summary>
     Private Sub cmb_dominioVal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_dominioVal.SelectedIndexChanged
         If cmb_dominioVal.SelectedIndex = 0 Then
             DOMINIO = cmb_dominioVal.Text
             Me.lbl_totalPredios.Text = Predios_Contar(tipoPredial)
+            Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", , , , Me.lbl_Parroq.Text))
         Else
             DOMINIO = cmb_dominioVal.SelectedIndex
             Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", , , , Me.lbl_Parroq.Text))
