@@ -51,6 +51,7 @@ Public Class Cat_ModiClaveCatastral
             ' Urban zones must be 50 or less, and rural zones above 50.
             If txt_zona.Text = "" Then
                 txt_zona.Text = "01"
+                Valida_todo(txt_zona, 2)
             Else
                 If CInt(txt_zona.Text) > 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MENOR o IGUAL a 50", MsgBoxStyle.Exclamation, "Código de Zona")
@@ -61,6 +62,7 @@ Public Class Cat_ModiClaveCatastral
         ElseIf tipoPredial = "Rural" Then
             If txt_zona.Text = "" Then
                 txt_zona.Text = "51"
+                Valida_todo(txt_zona, 2)
             Else
                 If CInt(txt_zona.Text) <= 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MAYOR a 50", MsgBoxStyle.Exclamation, "Código de Zona")
@@ -143,9 +145,12 @@ Public Class Cat_ModiClaveCatastral
 
                 End If
             End If
-            ' Any exception is swallowed by the empty Catch, so the function then returns False.
+            ' Any exception is reported and flags the zone box, so the function then returns False.
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message & "; Error al validar la clave catastral", MsgBoxStyle.Critical)
+            ErrorVacio.SetError(txt_zona, ex.Message)
+            Return False
         End Try
     End Function
     Private Function RevisaVacios()
