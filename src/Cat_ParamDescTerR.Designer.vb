@@ -123,7 +123,7 @@ Partial Class Cat_ParamDescTerR
         'GroupBox28
         '
         Me.GroupBox28.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox28.Controls.Add(Me.Dtg_ViasR)
+        Me.GroupBox28.Controls.Add(Me.Dtg_Riego)
         Me.GroupBox28.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox28.ForeColor = System.Drawing.Color.Black
         Me.GroupBox28.Location = New System.Drawing.Point(568, 288)
@@ -205,7 +205,7 @@ Partial Class Cat_ParamDescTerR
         'GroupBox22
         '
         Me.GroupBox22.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox22.Controls.Add(Me.Dtg_Riego)
+        Me.GroupBox22.Controls.Add(Me.Dtg_ViasR)
         Me.GroupBox22.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox22.ForeColor = System.Drawing.Color.Black
         Me.GroupBox22.Location = New System.Drawing.Point(344, 288)
