@@ -136,8 +136,9 @@ Public Class Cat_ParamForestal
 
         Dtg_Forestal.DataSource = DTgrid2
         AsignarEventos(Me)
-        If Dtg_Forestal.Item(Dtg_Forestal.CurrentCell.RowNumber, CInt("1")) = "" Or _
-           Dtg_Forestal.Item(Dtg_Forestal.CurrentCell.RowNumber, CInt("1")) Is Nothing Then
+        If DTgrid2.Rows.Count > 0 AndAlso (Dtg_Forestal.Item(Dtg_Forestal.CurrentCell.RowNumber, CInt("1")) Is Nothing OrElse _
+           IsDBNull(Dtg_Forestal.Item(Dtg_Forestal.CurrentCell.RowNumber, CInt("1"))) OrElse _
+           Dtg_Forestal.Item(Dtg_Forestal.CurrentCell.RowNumber, CInt("1")) = "") Then
         End If
     End Sub
     ''' <summary>
@@ -148,6 +149,7 @@ Public Class Cat_ParamForestal
     ''' <remarks></remarks>
     Private Sub Ckl_Forestal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_Forestal.SelectedIndexChanged
         With Ckl_Forestal
+            If .SelectedIndex < 0 Then Exit Sub
             If .GetItemChecked(.SelectedIndex) = True Then
                 DTgrid2.Rows.Add(ObjLista.llenarDTForestal(Ckl_Forestal, DTlista, DTgrid2))
             Else
@@ -257,6 +259,7 @@ Public Class Cat_ParamForestal
             Dtg_Forestal.TableStyles.Add(ts)
             Dtg_Forestal.DataSource = DTgrid2
         Catch ex As Exception
+            MsgBox("No se pudo eliminar el arbol.", 64)
         End Try
     End Sub
     ''' <summary>
@@ -347,7 +350,11 @@ Public Class Cat_ParamForestal
             dr = DTgrid2.NewRow
             DTgrid2.Rows.InsertAt(dr, i)
             For j = 0 To 6
-                DTgrid2.Rows(i).Item(j) = DTgrid.Rows(i).Item(j)
+                If DTgrid.Rows(i).Item(j) = "" Then
+                    DTgrid2.Rows(i).Item(j) = 0
+                Else
+                    DTgrid2.Rows(i).Item(j) = DTgrid.Rows(i).Item(j)
+                End If
             Next
         Next
         ts = New DataGridTableStyle
@@ -423,7 +430,7 @@ Public Class Cat_ParamForestal
                 DTlista = ObjLista.llenarlistas(Ckl_Forestal)
                 Txt_descripcion.Text = ""
             Catch ex As Exception
-
+                MsgBox("No se pudo agregar el arbol.", 64)
             End Try
         End If
     End Sub
