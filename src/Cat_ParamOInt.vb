@@ -18,15 +18,16 @@ Public Class Cat_ParamOInt
             For contador = 0 To dtConcepto.Rows.Count - 1
                 lst_concepto.Items.Add(dtConcepto.Rows(contador).Item(0))
             Next
-            ' Selecting the first item raises SelectedIndexChanged, which fills the grid.
-            lst_concepto.SelectedIndex = 0
-
             ' This snapshot is taken before any edit, and the audit compares it with dtMaterial
             ' after saving.
             dtOriginal = CopiarUnDatadatable(dtMaterial)
 
-        Catch ex As Exception
+            ' Selecting the first item raises SelectedIndexChanged, which fills the grid.
+            lst_concepto.SelectedIndex = 0
 
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
     End Sub
 
@@ -88,12 +89,13 @@ Public Class Cat_ParamOInt
             ' dtCambios refers to the same table as dtMaterial, not a copy.
             seg = "Actualizar Obras internas"
             audi.PistasComparacionModificacionesDT(dtOriginal, dtCambios, seg, 0, 2, 3)
+            dtOriginal = CopiarUnDatadatable(dtMaterial)
 
 
             MsjWin.INotification("Datos guardados exitosamente")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
