@@ -101,7 +101,7 @@ Public Class Cat_Plantaciones
             Dtg_Plantaciones.TableStyles.Add(ts)
             Dtg_Plantaciones.DataSource = DTgrid2
         Catch ex As Exception
-
+            MsgBox("No se pudieron cargar los datos de las plantaciones: " & ex.Message, 64)
         End Try
         AsignarEventos(Me)
     End Sub
@@ -109,6 +109,7 @@ Public Class Cat_Plantaciones
     Private Sub Ckl_Plantaciones_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_Plantaciones.SelectedIndexChanged
         Dim SelectIndex As Integer
         With Ckl_Plantaciones
+            If .SelectedIndex < 0 Then Exit Sub
             If .GetItemChecked(.SelectedIndex) Then 'se suma sólo si se esta agregando un item
                 SelectIndex = .GetItemChecked(.SelectedIndex)
                 DTgrid2.Rows.Add(ObjLista.llenarDTPlantaciones(Ckl_Plantaciones, DTlista, DTgrid2))
@@ -195,7 +196,8 @@ Public Class Cat_Plantaciones
 
             Dtg_Plantaciones.DataSource = DTgrid2
 
-        Catch
+        Catch ex As Exception
+            MsgBox("No se pudo eliminar la plantación: " & ex.Message, 64)
         End Try
     End Sub
 
@@ -363,7 +365,8 @@ Public Class Cat_Plantaciones
                 Cmb_Codpadre.Text = ""
                 Cmb_Descripcion.Text = ""
                 Txt_descripcion.Text = ""
-            Catch
+            Catch ex As Exception
+                MsgBox("No se pudo agregar la plantación: " & ex.Message, 64)
             End Try
         End If
     End Sub
