@@ -64,9 +64,9 @@ Public Class Cat_SacarRespaldos
                             Archivo = "..\SIC\catastro.mdb"
                         End If
 
-                        ' File.Copy does not overwrite, so a second Access backup on the same day
-                        ' throws.
-                        System.IO.File.Copy(Archivo, nombreZip)
+                        ' File.Copy overwrites, so a second Access backup on the same day
+                        ' replaces the first.
+                        System.IO.File.Copy(Archivo, nombreZip, True)
                         zUtil.Comprimir(Archivo, nombreZip)
 
                     ElseIf Nombrebdd = "MySQL" Then
