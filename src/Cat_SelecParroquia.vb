@@ -40,7 +40,7 @@ Public Class Cat_SelecParroquia
     ''' </summary>
     Private Sub Parroquia(ByVal sender As Object, ByVal e As System.EventArgs)
         If reporte.ToUpper = "GEN" Then
-            fnc_Cerrado()
+            fnc_Cerrado(cmb_AñoEmision.Text.Trim)
         End If
     End Sub
 
@@ -509,8 +509,6 @@ Public Class Cat_SelecParroquia
                 ' leaves in _notifica.
                 _notifica.CargaDatos(cmb_TipoPredio.Text, dp, dh, pgb_Valorando, stb_cantidad)
                 _notifica.CreaReporte(pgb_Valorando, stb_cantidad, Me)
-            Else
-                MsgBox("No existen predios ingresados en esta parroquia")
             End If
         Catch ex As Exception
             Throw
@@ -727,7 +725,7 @@ Public Class Cat_SelecParroquia
         End If
         ' The closure status is kept per property type, so switching type must re-read it.
         If reporte.ToUpper = "GEN" Then
-            fnc_Cerrado()
+            fnc_Cerrado(cmb_AñoEmision.Text.Trim)
         End If
     End Sub
     Private Sub chk_TodasParrq_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_TodasParrq.CheckedChanged
