@@ -127,7 +127,7 @@ Partial Public Class Cat_ValoracionBloque
                         If ValorarPorParroquiaRural((lbl_DP.Text & txt_clave.Text.Trim)) = True Then
                             Dim Auditoria As New Clas_Auditoria
                             Dim accion = "Proceso Valoracion Rural"
-                            Dim descripcion = "Valoración Rural de la Parroquia " + Uc_DivPo.cmb_parroquia.Text
+                            Dim descripcion = "Valoración Rural del codigo: " + txt_clave.Text.Trim
                             Auditoria.PistaAuditoria(accion, descripcion, "")
                         End If
                     End If
@@ -135,9 +135,9 @@ Partial Public Class Cat_ValoracionBloque
             End If
 
         Catch ex As Exception
-            ' The empty exception thrown inside the loops also reaches here and is passed on to
-            ' the caller of the click handler.
-            Throw
+            ' The empty exception thrown inside the loops also reaches here and is reported to
+            ' the user.
+            MsgBox("No se pudo completar la valoración. " & ex.Message)
         End Try
     End Sub
 
@@ -213,13 +213,14 @@ Partial Public Class Cat_ValoracionBloque
                     ado.EjecutaNonQuery(sql2)
                     Dim Auditoria As New Clas_Auditoria
                     Dim accion = "Proceso Depreciación URBANO"
-                    Dim descripcion = "Depreciación de la Parroquia " & Valorar.ClaveCatastral & "; para el año: " & cmb_anioValoracion.Text
+                    Dim descripcion = "Depreciación de la Parroquia " & codigo & "; para el año: " & cmb_anioValoracion.Text
                     Auditoria.PistaAuditoria(accion, descripcion, "")
                 End If
             End If
 
             Return True
         Catch ex As Exception
+            MsgBox("Error en la valoración: " & ex.Message)
             Return False
         End Try
     End Function
@@ -302,6 +303,7 @@ Partial Public Class Cat_ValoracionBloque
             stb_Cantidad.Text = "Proceso Finalizado exitosamente"
             Return True
         Catch ex As Exception
+            MsgBox("Error en la valoración: " & ex.Message)
             Return False
         End Try
     End Function
