@@ -124,7 +124,7 @@ Public Class Clas_CierreContable
                 Next
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         Return dto
     End Function
@@ -247,6 +247,16 @@ Public Class Clas_CierreContable
 
     End Function
 
+    Private Function IndiceModifica(ByVal dtParte As DataTable, ByVal numero As String, ByVal codigo As String) As Integer
+        Dim i As Integer
+        For i = 0 To dtParte.Rows.Count - 1
+            If dtParte.Rows(i)(0) = numero And dtParte.Rows(i)(1) = codigo Then
+                Return i
+            End If
+        Next
+        Return -1
+    End Function
+
     ''' <summary>
     ''' Saves all ledger rows and the closing mark in one transaction. Any rethrown failure reaches
     ''' the outer Catch, which rolls everything back, so a close is saved whole or not at all.
@@ -255,7 +265,7 @@ Public Class Clas_CierreContable
         Dim objAccesoDatos As New ado
         Dim dtResultado As New DataTable
         Dim dtOriginal As New DataTable
-        Dim i, j As Integer
+        Dim i, j, k As Integer
         Dim qty As Short
         Dim StrTipo As String
         Dim cadena, fechaActual As String
@@ -319,13 +329,14 @@ Public Class Clas_CierreContable
                             End If
                         Next
 
-                        objAccesoDatos.agregaParametro("@Titulo", OleDbType.VarChar, dtOriginal.Rows(i)(0))
-                        objAccesoDatos.agregaParametro("@Titulo", OleDbType.VarChar, dtOriginal.Rows(i)(1))
+                        k = IndiceModifica(dtOriginal, DT.Rows(i)(0), DatoNulo(DT.Rows(i)(5)))
+                        objAccesoDatos.agregaParametro("@Titulo", OleDbType.VarChar, dtOriginal.Rows(k)(0))
+                        objAccesoDatos.agregaParametro("@Titulo", OleDbType.VarChar, dtOriginal.Rows(k)(1))
                         ' Column 3 of the saved row is read as dd/MM/yyyy text by character
                         ' position: characters 0-1 are the day, 3-4 the month and 6-9 the year.
-                        objAccesoDatos.agregaParametro("@dia", OleDbType.Integer, CInt(dtOriginal.Rows(i)(3).ToString.Substring(0, 2)))
-                        objAccesoDatos.agregaParametro("@mes", OleDbType.Integer, CInt(dtOriginal.Rows(i)(3).ToString.Substring(3, 2)))
-                        objAccesoDatos.agregaParametro("@anio", OleDbType.Integer, CInt(dtOriginal.Rows(i)(3).ToString.Substring(6, 4)))
+                        objAccesoDatos.agregaParametro("@dia", OleDbType.Integer, CInt(dtOriginal.Rows(k)(3).ToString.Substring(0, 2)))
+                        objAccesoDatos.agregaParametro("@mes", OleDbType.Integer, CInt(dtOriginal.Rows(k)(3).ToString.Substring(3, 2)))
+                        objAccesoDatos.agregaParametro("@anio", OleDbType.Integer, CInt(dtOriginal.Rows(k)(3).ToString.Substring(6, 4)))
 
                         Try
                             qty = objAccesoDatos.EjecutaNonQueryTrans(objSp.sp_ActualizaParteDiario(DT))
@@ -378,6 +389,8 @@ Public Class Clas_CierreContable
                     Throw
                 End Try
 
+            Else
+                Throw New ApplicationException("No hay conexión con la base de datos")
             End If
 
             If Not pgb Is Nothing Then
@@ -446,6 +459,8 @@ Public Class Clas_CierreContable
                     End Try
                 Next
 
+            Else
+                Throw New ApplicationException("No hay conexión con la base de datos")
             End If
 
             r_No.Commit()
