@@ -40,12 +40,12 @@ Public Class Clas_RepTesoreria
             End If
             ds = ado.EjecutaDataTable(ObjBdd.sp_ConsultaRegistro(ORDEN, "TP", 1, False, "", "", ""))
 
-            ' The result is assigned only on success, so on any exception the function returns
-            ' Nothing.
+            ' The result is assigned only on success; on any exception the error is passed on to
+            ' the caller.
             ConsultaGeneral = ds
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
@@ -140,9 +140,8 @@ Public Class Clas_RepTesoreria
         Dim Rango As ClasExcel.Range
         Dim RangoTit1 As ClasExcel.Range
         Dim RangoTit2 As ClasExcel.Range
-        ' y is Int16 and data starts at row 8, so the row counter overflows once there are more
-        ' than 32759 records.
-        Dim i, y, k, suma As Int16
+        ' Data starts at row 8, so the row counter y runs from 8 to the record count plus 8.
+        Dim i, y, k, suma As Integer
         Dim DocAux As String
 
 
@@ -276,7 +275,7 @@ Public Class Clas_RepTesoreria
                     stb.Text = "Listo, " & CStr(dt.Rows.Count) & " predio Procesados.- Proceso Terminado "
                 End If
 
-                .Range("E:W").NumberFormat = "0,00"
+                .Range("E:W").NumberFormat = "0.00"
 
             End With
 
