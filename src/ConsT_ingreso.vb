@@ -44,8 +44,8 @@ Public Class ConsT_ingreso
                 Txt_usuario.Focus()
                 Txt_usuario.SelectAll()
             End If
-        Catch
-
+        Catch ex As Exception
+            MsgBox("No se pudo ingresar: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
