@@ -123,10 +123,10 @@ Public Class Frm_proceso_ciudadano
                         pgb_estado.Value += 1
                     Next
                 End If
+                ' Commit runs only after every update succeeds. Any exception skips it and goes to
+                ' Rollback.
+                transObj.Commit()
             End If
-            ' Commit runs only after every update succeeds. Any exception skips it and goes to
-            ' Rollback.
-            transObj.Commit()
         Catch ex As Exception
             MsgBox("Error: " + ex.ToString)
             transObj.Rollback()
