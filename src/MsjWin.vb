@@ -51,7 +51,7 @@ Module MsjWin
     Public Const NIIF_INFO As Integer = &H1
     Public Const NIIF_NONE As Integer = &H0
     Public Const NIIF_WARNING As Integer = &H2
-    Public Const NIM_SETFOCUS As Integer = &H4
+    Public Const NIM_SETFOCUS As Integer = &H3
     Public Const NIIF_GUID As Integer = &H5
 
 
