@@ -129,9 +129,9 @@ Partial Public Class PestañaRural
 
     Private Sub txt_porcAReparar_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_porcAReparar.LostFocus
         If txt_porcAReparar.Text <> "" Then
-            ' Values up to and including 100 pass. Above 100, focus is returned to the box with
-            ' its text selected. An empty box is not checked.
-            If CDbl(txt_porcAReparar.Text) > 100 Then
+            ' Values up to and including 100 pass. Above 100 or not numeric, focus is returned to
+            ' the box with its text selected. An empty box is not checked.
+            If Not IsNumeric(txt_porcAReparar.Text) OrElse CDbl(txt_porcAReparar.Text) > 100 Then
                 MessageBox.Show("NO puede sobrepasar el 100%, ingrese una cifra válida", _
                     "Validación - SIC", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 txt_porcAReparar.Focus()
@@ -186,16 +186,15 @@ Partial Public Class PestañaRural
                 If modi = True Then
                     Dim Fila As Short
 
-                    ' Exit For stops after the first matching row, so one call removes at most one
-                    ' of the 020301, 020501 or 030401 rows for this block. It also avoids stepping
-                    ' on the indexes that shift after RemoveAt. The block is matched in column 3
-                    ' against cmb_Edbloques.Text, not the bloques parameter.
-                    For Fila = 0 To DtEdificacion.Rows.Count - 1
+                    ' The loop runs backwards and removes every 020301, 020501 or 030401 row for
+                    ' this block, so the indexes that shift after RemoveAt are not stepped on.
+                    ' The block is matched in column 3 against cmb_Edbloques.Text, not the
+                    ' bloques parameter.
+                    For Fila = DtEdificacion.Rows.Count - 1 To 0 Step -1
                         ' These codes share their prefixes with the codes used for ckl_estruc3
                         ' (0203), ckl_estruc5 (0205) and ckl_acab4 (0304).
                         If (DtEdificacion.Rows.Item(Fila).Item(0) = "020301" Or DtEdificacion.Rows.Item(Fila).Item(0) = "020501" Or DtEdificacion.Rows.Item(Fila).Item(0) = "030401") And DtEdificacion.Rows.Item(Fila).Item(3) = cmb_Edbloques.Text Then
                             DtEdificacion.Rows.RemoveAt(Fila)
-                            Exit For
                         End If
 
                     Next
