@@ -65,7 +65,11 @@ Partial Public Class PestañaRural
             arr.Add("Área de Terreno: " & DatoACero(txt_AreaTotal.Text.Trim))
             ' "n4" gives four decimals with group separators, so 1234.5 is shown as 1,234.5000
             ' under a culture that uses a comma as the group separator.
-            arr.Add("Área de Construcción: " & Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            If IsNumeric(DatoACero(txt_AreaConst.Text.Trim)) Then
+                arr.Add("Área de Construcción: " & Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            Else
+                arr.Add("Área de Construcción: " & txt_AreaConst.Text.Trim)
+            End If
             arr.Add("Planta Baja: " & DatoACero(txt_OcupacionPB.Text.Trim))
             arr.Add("Colin N: " & DatoNothing(txt_LNorte.Text))
             arr.Add("Colin S: " & DatoNothing(txt_LSur.Text))
