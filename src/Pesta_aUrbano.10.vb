@@ -35,7 +35,7 @@ Partial Public Class PestañaUrbano
         ' Tab, a click or leaving the list then confirms.
         If e.KeyCode = 40 Then
             lst_Rlapellidos.Focus()
-            lst_Rlapellidos.SelectedIndex = 0
+            If lst_Rlapellidos.Items.Count > 0 Then lst_Rlapellidos.SelectedIndex = 0
             e.Handled = True
         End If
     End Sub
@@ -390,12 +390,12 @@ Partial Public Class PestañaUrbano
         If txt_FrentePrincipal.Text <> "" And txt_AreaTotal.Text <> "" Then
             If txt_FrentePrincipal.Text = "," Then txt_FrentePrincipal.Text = "0,0000"
             If txt_AreaTotal.Text = "," Then txt_AreaTotal.Text = "0,0000"
-            If txt_FrentePrincipal.Text = "0" Or txt_AreaTotal.Text = "0" Then
+            If CDbl(txt_FrentePrincipal.Text) = 0 Or CDbl(txt_AreaTotal.Text) = 0 Then
                 txt_FondoRelativo.Text = ""
                 txt_FactorFf.Text = ""
             Else
                 ' Relative depth is area divided by front, to 2 decimals; area 200 and front 10
-                ' give 20,00. A lone "," becomes "0,0000", and an exact "0" in either box blanks
+                ' give 20,00. A lone "," becomes "0,0000", and a zero value in either box blanks
                 ' both results instead of dividing.
                 txt_FondoRelativo.Text = VB.Format(CDbl(txt_AreaTotal.Text) / CDbl(txt_FrentePrincipal.Text), "n2")
             End If
@@ -410,7 +410,7 @@ Partial Public Class PestañaUrbano
         If txt_FrentePrincipal.Text <> "" And txt_AreaTotal.Text <> "" Then
             If txt_FrentePrincipal.Text = "," Then txt_FrentePrincipal.Text = "0,0000"
             If txt_AreaTotal.Text = "," Then txt_AreaTotal.Text = "0,0000"
-            If txt_FrentePrincipal.Text = "0" Or txt_AreaTotal.Text = "0" Then
+            If CDbl(txt_FrentePrincipal.Text) = 0 Or CDbl(txt_AreaTotal.Text) = 0 Then
                 txt_FondoRelativo.Text = ""
                 txt_FactorFf.Text = ""
             Else
@@ -430,7 +430,7 @@ Partial Public Class PestañaUrbano
 
     Private Sub txt_FondoRelativo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_FondoRelativo.TextChanged
         If txt_FondoRelativo.Text <> "" And txt_FrentePrincipal.Text <> "" Then
-            If CDbl(txt_FrentePrincipal.Text) <> 0 Then
+            If CDbl(txt_FrentePrincipal.Text) <> 0 And CDbl(txt_FondoRelativo.Text) <> 0 Then
                 ' The factor is front divided by depth and follows every change of the depth;
                 ' front 10 and depth 20,00 give 0,50.
                 txt_FactorFf.Text = VB.Format(CDbl(txt_FrentePrincipal.Text) / CDbl(txt_FondoRelativo.Text), "n2")
