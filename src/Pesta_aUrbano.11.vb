@@ -206,8 +206,9 @@ Partial Public Class PestañaUrbano
 
     Private Sub Ckl_USproduccion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_USproduccion.SelectedIndexChanged
         With Ckl_USproduccion
-            ' SelectedIndex must be an item. GetItemChecked(-1) throws, so this relies on the
-            ' event firing only after a click on an item.
+            ' SelectedIndex must be an item. GetItemChecked(-1) throws, so nothing is done when
+            ' the event fires with no selection, as when the items are cleared.
+            If .SelectedIndex < 0 Then Exit Sub
             If (.GetItemChecked(.SelectedIndex)) Then
                 DtSuelo.Rows.Add(objDtSuelo.llenarDTSuelo(Ckl_USproduccion, USdt1, "1", DtSuelo))
             Else
@@ -220,6 +221,7 @@ Partial Public Class PestañaUrbano
 
     Private Sub Ckl_USintercambio_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_USintercambio.SelectedIndexChanged
         With Ckl_USintercambio
+            If .SelectedIndex < 0 Then Exit Sub
             If (Ckl_USintercambio.GetItemChecked(.SelectedIndex)) Then
                 ' The variable numbers follow the category codes, not the order of the handlers:
                 ' intercambio uses USdt3 with "3", and consumo uses USdt2 with "2".
@@ -233,6 +235,7 @@ Partial Public Class PestañaUrbano
 
     Private Sub Ckl_USconsumo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_USconsumo.SelectedIndexChanged
         With Ckl_USconsumo
+            If .SelectedIndex < 0 Then Exit Sub
             If (.GetItemChecked(.SelectedIndex)) Then
                 DtSuelo.Rows.Add(objDtSuelo.llenarDTSuelo(Ckl_USconsumo, USdt2, "2", DtSuelo))
             Else
@@ -243,6 +246,7 @@ Partial Public Class PestañaUrbano
 
     Private Sub Ckl_USgestion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckl_USgestion.SelectedIndexChanged
         With Ckl_USgestion
+            If .SelectedIndex < 0 Then Exit Sub
             If (.GetItemChecked(.SelectedIndex)) Then
                 DtSuelo.Rows.Add(objDtSuelo.llenarDTSuelo(Ckl_USgestion, USdt4, "4", DtSuelo))
             Else
