@@ -424,8 +424,11 @@ Partial Public Class PestañaUrbano
         End If
     End Function
 
+    Private valoracionFallida As Boolean
+
     Private Sub Valoracion(Optional ByVal PH As Boolean = False)
         Dim ObjBDD As Bdd_ValoracionUrb
+        valoracionFallida = False
         Try
             ' For horizontal property with TipoPH "1", no valuation is computed and Objval is not
             ' touched.
@@ -479,6 +482,7 @@ Partial Public Class PestañaUrbano
         Catch ex As Exception
             ' Any failure above lands here, and fields already assigned to Objval stay set.
             MsgBox("Valores no calculados correctamente, verifique los datos ingresados", MsgBoxStyle.Information)
+            valoracionFallida = True
         End Try
     End Sub
 
@@ -517,6 +521,7 @@ Partial Public Class PestañaUrbano
         ' The valuation runs whether or not HayCambios is True. The flag is only handed to the
         ' dialog.
         Valoracion()
+        If valoracionFallida Then Return
 
         Dim ObjV As New CatU_valoracion(HayCambios)
         ObjV.VGlobValoracion = Objval
