@@ -82,8 +82,6 @@ Partial Public Class PestañaUrbano
             arr.Add("Abstec. Agua: " + clas.verSeleccionados(Ckl_Aguas))
             arr.Add("Alcantarillado: " + txt_alcantarillado.Text)
             arr.Add("Otros Serv: " + clas.verSeleccionados(Ckl_Otros))
-
-            arr.Add("Otros Serv: " + clas.verSeleccionados(Ckl_Otros))
         Catch ex As Exception
         End Try
     End Sub
@@ -177,10 +175,9 @@ Partial Public Class PestañaUrbano
 
     Private Sub txt_porcAReparar_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_porcAReparar.LostFocus
         If txt_porcAReparar.Text <> "" Then
-            ' Text is converted implicitly for the comparison, and only values above 100 are
-            ' rejected, so 100 itself passes. Focus returns to the box with its text selected for
-            ' retyping.
-            If txt_porcAReparar.Text > 100 Then
+            ' Non-numeric text and values above 100 are rejected, so 100 itself passes. Focus
+            ' returns to the box with its text selected for retyping.
+            If Not IsNumeric(txt_porcAReparar.Text) OrElse CDbl(txt_porcAReparar.Text) > 100 Then
                 MessageBox.Show("NO puede sobrepasar el 100%, ingrese una cifra válida", _
                 "Validación - SIC", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 txt_porcAReparar.Focus()
