@@ -44,8 +44,8 @@ Partial Public Class PestañaRural
             End If
 
 
-            ' When TipoPH is "3", the deed and land checks are skipped and valido keeps its
-            ' initial False.
+            ' When TipoPH is "3", the deed and land checks are skipped and the record is
+            ' accepted.
             If TipoPH <> "3" Then
                 ' ErrorVacio holds a non-empty message for each required field left blank. All of
                 ' these must be clear before any value is read.
@@ -126,6 +126,8 @@ Partial Public Class PestañaRural
                     MsgBox("Ingrese un valor diferente de cero en Ocupación en Planta Baja", MsgBoxStyle.Information)
 
                 End If
+            Else
+                valido = True
             End If
 
             Return valido
@@ -416,6 +418,7 @@ Partial Public Class PestañaRural
 
 
         FrmValoracion.ShowDialog()
+        FrmValoracion.Dispose()
 
     End Sub
 
