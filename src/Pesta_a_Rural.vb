@@ -103,9 +103,9 @@ Partial Public Class PestañaRural
 
     Private Sub chk_NuevoBloque_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_NuevoBloque.CheckedChanged
         If chk_NuevoBloque.Checked = True Then
-            ' With txt_NBloques = 3 the new block becomes 4. Non-numeric text throws here, because
-            ' this handler has no Try.
-            txt_NuevoBloque.Text = CInt(txt_NBloques.Text) + 1
+            ' With txt_NBloques = 3 the new block becomes 4. Empty or non-numeric text counts as 0,
+            ' so the new block is 1.
+            txt_NuevoBloque.Text = CInt(Val(txt_NBloques.Text)) + 1
         Else
             txt_NuevoBloque.Text = ""
         End If
@@ -150,14 +150,16 @@ Partial Public Class PestañaRural
     End Sub
 
     Private Sub lst_OInvRubros_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lst_OInvRubros.SelectedIndexChanged
+        If lst_OInvRubros.SelectedIndex < 0 Then Exit Sub
         With txt_OInvCodPadre
             ' Under codes 0501 to 0504 the whole item text is the key. Other items carry the key
             ' after the last double space, so "Pozo  12" gives "12".
             If .Text = "0501" Or .Text = "0502" Or .Text = "0503" Or .Text = "0504" Then   'rios  - ventas - lagunas - otros
                 txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(CStr(lst_OInvRubros.SelectedItem), rdtOInvCodigos)
             Else
-                txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(CStr(lst_OInvRubros.SelectedItem).Substring(
-                                    CStr(lst_OInvRubros.SelectedItem).LastIndexOf("  ") + 2), rdtOInvCodigos)
+                Dim Item As String = CStr(lst_OInvRubros.SelectedItem)
+                txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(Item.Substring(
+                                    If(Item.LastIndexOf("  ") < 0, 0, Item.LastIndexOf("  ") + 2)), rdtOInvCodigos)
             End If
         End With
     End Sub
@@ -170,7 +172,7 @@ Partial Public Class PestañaRural
         ' nonzero area.
         If cmb_OtrasInv.SelectedIndex > 0 And
             Not txt_OInvRubros.Text = "" And
-            Not txt_Area_Num.Text = "" And
+            Not txt_Area_Num.Text = "" AndAlso
             Not CDbl(txt_Area_Num.Text) = 0 Then
 
             ' The first add after loading clears every row already in RdtOtrasInver. gridInOInv
