@@ -135,7 +135,7 @@ Public Class Uc_DivPolitica
                         txt_parrq.Focus()
                     End If
                 Catch ex As Exception
-
+                    MsgBox("No se pudo consultar la parroquia: " & ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End If
         End If
