@@ -24,6 +24,7 @@ Partial Public Class padre
             frmCr.Show()
             frmCr.WindowState = FormWindowState.Maximized
         Catch ex2 As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub mnu_conR_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_conR.Click
@@ -35,6 +36,7 @@ Partial Public Class padre
             frmCr.Show()
             frmCr.WindowState = FormWindowState.Maximized
         Catch ex2 As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
 
 
@@ -125,6 +127,7 @@ Partial Public Class padre
             frmAud.MdiParent = Me
             frmAud.Show()
         Catch ex2 As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
     ' Consultas Técnicas tiene su propio ingreso de usuario, que abre la consulta.
@@ -220,6 +223,7 @@ Partial Public Class padre
             frm.MdiParent = Me
             frm.Show()
         Catch ex As Exception
+            MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub mnu_PlantaPerennes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_PlantaPerennes.Click
