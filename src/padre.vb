@@ -6,13 +6,13 @@ Partial Public Class padre
     Inherits System.Windows.Forms.Form
     'Variables Api para leer directorio de windows
 
-    Private Declare Function GetWindowsDirectory Lib "kernel32" Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
+    Private Declare Function GetWindowsDirectory Lib "kernel32" Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Integer) As Integer
     ''' <summary>
     ''' The A alias marshals the buffer as ANSI text. The function writes into the string passed, so
     ''' it must already hold at least nSize characters; the result is the length written without the
     ''' terminating null, or the size needed when the buffer is too small.
     ''' </summary>
-    Private Declare Function GetSystemDirectory Lib "kernel32" Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Long) As Long
+    Private Declare Function GetSystemDirectory Lib "kernel32" Alias "GetSystemDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Integer) As Integer
 
     'variables para inibilitar botón de cerrar
     Private Declare Function GetSystemMenu Lib "User32" (ByVal hWnd As Integer, ByVal bRevert As Boolean) As IntPtr
@@ -21,7 +21,7 @@ Partial Public Class padre
     ''' With MF_BYPOSITION in wFlags, nPosition is a zero-based index into the menu, not a command
     ''' identifier; with a count from GetMenuItemCount the last item sits at count minus one.
     ''' </summary>
-    Private Declare Function RemoveMenu Lib "User32" (ByVal hMenu As Int32, ByVal nPosition As Int32, ByVal wFlags As Int64) As IntPtr
+    Private Declare Function RemoveMenu Lib "User32" (ByVal hMenu As Int32, ByVal nPosition As Int32, ByVal wFlags As Int32) As IntPtr
     ''' <summary>
     ''' Windows does not repaint the title bar by itself after the window menu changes; this call
     ''' redraws it so a removed item disappears at once.
