@@ -337,8 +337,8 @@ Partial Public Class PestañaUrbano
             TipoPH = TipoPH.Trim
             '**************Analasis de Alicuotas*****************************************
             '*******Interpretacion de case tipoph******************************************     
-            If TipoPH <> "0" Or TipoPH Is Nothing Or _
-            TipoPH = "" Or TipoPH <> "M" Then
+            If TipoPH <> "0" And TipoPH IsNot Nothing And _
+            TipoPH <> "" And TipoPH <> "M" Then
 
                 ' "1" keeps the value Alicuotas returns, and "2" sets PropHorizontal without
                 ' loading the alícuota boxes. Any other code loads the alícuotas but still forces
@@ -413,10 +413,9 @@ Partial Public Class PestañaUrbano
             Call ObjModi.Fnc_DatosPrinc(txt_CodAnterior, txt_numeroU, txt_ProANombres)
 
             ' An empty ID shows "Propietario desconocido", and an ID starting with "00" shows
-            ' "Cédula incorrecta". A one-character ID makes Substring throw, which ends the rest
-            ' of this load through the outer empty Catch.
+            ' "Cédula incorrecta".
             If txt_ProRuc.Text <> "" Then
-                If txt_ProRuc.Text.Substring(0, 2) = "00" Then
+                If txt_ProRuc.Text.StartsWith("00") Then
                     lbl_alertaCiudadano.Text = "Cédula incorrecta"
                     lbl_alertaCiudadano.Visible = True
                 Else
@@ -533,7 +532,7 @@ Partial Public Class PestañaUrbano
 
 
         Catch ex As Exception
-
+            MsgBox("Error en la Aplicación al mostrar los datos, Consulte con el Administrador", MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
