@@ -90,13 +90,12 @@ Partial Public Class PestañaUrbano
                 ckl_estruc5.SetItemChecked(0, False)
                 If modi Then
                     Dim ii As Short = 0
-                    For ii = 0 To DtEdificacion.Rows.Count - 1
-                        ' Exit For ends the scan after the first removal, so the loop never goes
-                        ' on over indices shifted by RemoveAt, and only one of these forced rows
-                        ' is removed per call. Column 3 holds the block a row belongs to.
+                    For ii = DtEdificacion.Rows.Count - 1 To 0 Step -1
+                        ' The loop runs backwards and removes every one of these forced rows, so
+                        ' the indices shifted by RemoveAt are not stepped on. Column 3 holds the
+                        ' block a row belongs to.
                         If (DtEdificacion.Rows(ii).Item(0) = "020301" Or DtEdificacion.Rows(ii).Item(0) = "020501" Or DtEdificacion.Rows(ii).Item(0) = "030401") And DtEdificacion.Rows(ii).Item(3) = cmb_Edbloques.Text Then
                             DtEdificacion.Rows.RemoveAt(ii)
-                            Exit For
                         End If
                     Next
                 End If
@@ -452,8 +451,8 @@ Partial Public Class PestañaUrbano
     Private Sub chk_NuevoBloque_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_NuevoBloque.CheckedChanged
         If chk_NuevoBloque.Checked Then
             ' The new block number is the current count plus one; with 3 blocks it is 4.
-            ' txt_NBloques must hold an integer, because this handler has no Try.
-            txt_NuevoBloque.Text = CInt(txt_NBloques.Text) + 1
+            ' Empty or non-numeric text counts as 0, so the new block is 1.
+            txt_NuevoBloque.Text = CInt(Val(txt_NBloques.Text)) + 1
         Else
             txt_NuevoBloque.Text = ""
         End If
@@ -496,15 +495,16 @@ Partial Public Class PestañaUrbano
         txt_OInvCodPadre.Text = cod
     End Sub
     Private Sub lst_OInvRubros_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst_OInvRubros.SelectedIndexChanged
+        If lst_OInvRubros.SelectedIndex < 0 Then Exit Sub
         With txt_OInvCodPadre
             ' For parent codes 0501 to 0504, the whole item text is looked up. For other codes,
             ' only the text after the last double space is used: for "AB  Cd", that is "Cd".
             If .Text = "0501" Or .Text = "0502" Or .Text = "0503" Or .Text = "0504" Then
                 txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(lst_OInvRubros.SelectedItem, rdtOInvCodigos)
             Else
-                ' If an item has no double space, LastIndexOf gives -1, so the lookup starts at
-                ' the item's second character.
-                txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(CStr(lst_OInvRubros.SelectedItem).Substring(CStr(lst_OInvRubros.SelectedItem).LastIndexOf("  ") + 2), rdtOInvCodigos)
+                ' If an item has no double space, the whole item text is looked up.
+                Dim Item As String = CStr(lst_OInvRubros.SelectedItem)
+                txt_OInvRubros.Text = OTRASINVER.codigoOtrasInv(Item.Substring(If(Item.LastIndexOf("  ") < 0, 0, Item.LastIndexOf("  ") + 2)), rdtOInvCodigos)
             End If
         End With
     End Sub
