@@ -446,6 +446,10 @@ Partial Public Class PestañaRural
         Try
             Dim Curindice As Short
             Dim ObjEdifica As New Clas_Edificacion
+            If Not IsNumeric(txt_NBloques.Text) Then
+                MsgBox("Ingrese un número de bloques válido", 64)
+                Return False
+            End If
 
             If CDbl(txt_NBloques.Text) > 0 Then
 
