@@ -329,7 +329,7 @@ Partial Public Class PestañaRural
             ' An all-zero ID was already cleared above, so it reports "Propietario desconocido"
             ' here and not "Cédula incorrecta".
             If txt_ProRuc.Text <> "" Then
-                If txt_ProRuc.Text.Substring(0, 2) = "00" Then
+                If txt_ProRuc.Text.StartsWith("00") Then
                     lbl_alertaCiudadano.Text = "Cédula incorrecta"
                     lbl_alertaCiudadano.Visible = True
                 Else
@@ -549,6 +549,7 @@ Partial Public Class PestañaRural
             ' never sees an empty string.
             If txt_zona.Text = "" Then
                 txt_zona.Text = "01"
+                Valida_todo(txt_zona, 2)
                 Exit Sub
             End If
 
@@ -562,6 +563,7 @@ Partial Public Class PestañaRural
         ElseIf tipoPredio = "Rural" Then
             If txt_zona.Text = "" Then
                 txt_zona.Text = "51"
+                Valida_todo(txt_zona, 2)
                 Exit Sub
             End If
             ' Rural zones are above 50. For example, "50" is cleared and "51" passes.
