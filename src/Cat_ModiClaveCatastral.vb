@@ -41,6 +41,7 @@ Public Class Cat_ModiClaveCatastral
         RevisaVacios()
     End Sub
     Private Sub txt_zona_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_zona.Validated
+        Dim zona As Integer
         Valida_todo(txt_zona, 2)
         ValidarTxtValor(txt_zona, 0)
 
@@ -53,7 +54,7 @@ Public Class Cat_ModiClaveCatastral
                 txt_zona.Text = "01"
                 Valida_todo(txt_zona, 2)
             Else
-                If CInt(txt_zona.Text) > 50 Then
+                If Not Integer.TryParse(txt_zona.Text, zona) OrElse zona > 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MENOR o IGUAL a 50", MsgBoxStyle.Exclamation, "Código de Zona")
                     txt_zona.Text = ""
                     txt_zona.Focus()
@@ -64,7 +65,7 @@ Public Class Cat_ModiClaveCatastral
                 txt_zona.Text = "51"
                 Valida_todo(txt_zona, 2)
             Else
-                If CInt(txt_zona.Text) <= 50 Then
+                If Not Integer.TryParse(txt_zona.Text, zona) OrElse zona <= 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MAYOR a 50", MsgBoxStyle.Exclamation, "Código de Zona")
                     txt_zona.Text = ""
                     txt_zona.Focus()
