@@ -300,7 +300,7 @@ Partial Public Class CatTes_CobroTitulos
                         SeleccionarTodos(DT_TITRUR)
                         SumaSeleccionados(cmb_TipoPredio.Text.ToUpper, "T")
 
-                        MarcarCartera(DT_CARTRUR)
+                        MarcarCartera(DT_TITRUR)
                     End If
                 Case "Todos"
                     MessageBox.Show("Primero Seleccione el tipo de Impuesto", "Mensaje", MessageBoxButtons.OK, MessageBoxIcon.Information)
