@@ -112,6 +112,7 @@ Public Class CatTes_Consulta
                     Dim frmNombres As New CatModCed_Contribuyentes(Contribuyente(DatoNulo(fila("RUC_CI"))), Me)
                     frmNombres.StartPosition = FormStartPosition.CenterScreen
                     frmNombres.ShowDialog()
+                    frmNombres.Dispose()
                     btn_Buscar.PerformClick()
                     Exit Sub
                 Case Else
