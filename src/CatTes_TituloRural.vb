@@ -109,7 +109,8 @@ Partial Public Class CatTes_TituloRural
             Me.Hide()
             btn_imprimir.Enabled = True
         Catch ex As Exception
-            MsgBox("Error al visualizar el titulo")
+            btn_imprimir.Enabled = True
+            MsgBox("Error al visualizar el titulo" & vbNewLine & ex.Message)
         End Try
     End Sub
 
