@@ -527,6 +527,7 @@ Partial Public Class PestañaUrbano
         ObjV.VGlobValoracion = Objval
 
         ObjV.ShowDialog()
+        ObjV.Dispose()
 
     End Sub
 
