@@ -43,9 +43,12 @@ Partial Public Class PestañaUrbano
 
             arr.Add("Área de Terreno: " + DatoACero(txt_AreaTotal.Text.Trim))       ''''DOMINIO - ESCRITURA
             ' Four decimals with the current culture's separators, e.g. 1234.5 becomes
-            ' "1,234.5000" under en-US. If the value reaching CDbl is not numeric it throws and no
-            ' further lines are added.
-            arr.Add("Área de Construcción: " + Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            ' "1,234.5000" under en-US. A value that is not numeric is listed as typed.
+            If IsNumeric(DatoACero(txt_AreaConst.Text.Trim)) Then
+                arr.Add("Área de Construcción: " + Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            Else
+                arr.Add("Área de Construcción: " + txt_AreaConst.Text.Trim)
+            End If
             arr.Add("Frente Principal: " + DatoACero(txt_FrentePrincipal.Text.Trim))
 
             arr.Add("Colin N: " + DatoNothing(txt_LNorte.Text))
