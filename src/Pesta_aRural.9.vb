@@ -344,13 +344,13 @@ Partial Public Class PestañaRural
         dv_RLApellido = New Clas_SeleccionDatos1().llenarlistaProCiudadano(txt_RlApellidos.Text, lst_Rlapellidos, txt_RlApellidos)
         If e.KeyCode = Keys.Down Then
             lst_Rlapellidos.Focus()
-            lst_Rlapellidos.SelectedIndex = 0
+            If lst_Rlapellidos.Items.Count > 0 Then lst_Rlapellidos.SelectedIndex = 0
             e.Handled = True
         End If
     End Sub
 
     ''' <summary>
-    ''' El elemento es "cédula - apellidos nombres": la fila de esa cédula llena el representante.
+    ''' El elemento es "apellidos - nombres": la fila de esos apellidos llena el representante.
     ''' </summary>
     Private Sub lst_RlapellidosSeleccion()
         Dim cedula As String
@@ -358,7 +358,7 @@ Partial Public Class PestañaRural
             cedula = lst_Rlapellidos.GetItemText(lst_Rlapellidos.SelectedItem)
             cedula = cedula.Substring(0, cedula.IndexOf("-") - 1)
             For Each fila As DataRow In dv_RLApellido.Table.Rows
-                If fila.Item(0) = cedula Then
+                If fila.Item(1) = cedula Then
                     txt_RlRuc.Text = fila.Item(0)
                     txt_RlApellidos.Text = fila.Item(1)
                     txt_Rlnombres.Text = fila.Item(2)
