@@ -29,9 +29,9 @@ Public Class Cat_ParamAdmDivPo
             Call fnc_Inicio()
 
         Catch ex As Exception
-            ' Any failure while wiring or loading shows only this message, and the window still
-            ' opens.
+            ' Any failure while wiring or loading shows this message, and the window closes.
             MsgBox("Error abriendo esta pantalla, por favos comuníquese con el administrador", MsgBoxStyle.Critical)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
     End Sub
     Private Sub AsignarEventos(ByVal miforma As Windows.Forms.Control)
