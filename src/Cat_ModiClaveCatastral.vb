@@ -41,6 +41,7 @@ Public Class Cat_ModiClaveCatastral
         RevisaVacios()
     End Sub
     Private Sub txt_zona_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_zona.Validated
+        Dim zona As Integer
         Valida_todo(txt_zona, 2)
         ValidarTxtValor(txt_zona, 0)
 
@@ -51,8 +52,9 @@ Public Class Cat_ModiClaveCatastral
             ' Urban zones must be 50 or less, and rural zones above 50.
             If txt_zona.Text = "" Then
                 txt_zona.Text = "01"
+                Valida_todo(txt_zona, 2)
             Else
-                If CInt(txt_zona.Text) > 50 Then
+                If Not Integer.TryParse(txt_zona.Text, zona) OrElse zona > 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MENOR o IGUAL a 50", MsgBoxStyle.Exclamation, "Código de Zona")
                     txt_zona.Text = ""
                     txt_zona.Focus()
@@ -61,8 +63,9 @@ Public Class Cat_ModiClaveCatastral
         ElseIf tipoPredial = "Rural" Then
             If txt_zona.Text = "" Then
                 txt_zona.Text = "51"
+                Valida_todo(txt_zona, 2)
             Else
-                If CInt(txt_zona.Text) <= 50 Then
+                If Not Integer.TryParse(txt_zona.Text, zona) OrElse zona <= 50 Then
                     MsgBox("Código de Zona equivocado, debe ser MAYOR a 50", MsgBoxStyle.Exclamation, "Código de Zona")
                     txt_zona.Text = ""
                     txt_zona.Focus()
@@ -143,9 +146,12 @@ Public Class Cat_ModiClaveCatastral
 
                 End If
             End If
-            ' Any exception is swallowed by the empty Catch, so the function then returns False.
+            ' Any exception is reported and flags the zone box, so the function then returns False.
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message & "; Error al validar la clave catastral", MsgBoxStyle.Critical)
+            ErrorVacio.SetError(txt_zona, ex.Message)
+            Return False
         End Try
     End Function
     Private Function RevisaVacios()

@@ -43,9 +43,12 @@ Partial Public Class PestañaUrbano
 
             arr.Add("Área de Terreno: " + DatoACero(txt_AreaTotal.Text.Trim))       ''''DOMINIO - ESCRITURA
             ' Four decimals with the current culture's separators, e.g. 1234.5 becomes
-            ' "1,234.5000" under en-US. If the value reaching CDbl is not numeric it throws and no
-            ' further lines are added.
-            arr.Add("Área de Construcción: " + Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            ' "1,234.5000" under en-US. A value that is not numeric is listed as typed.
+            If IsNumeric(DatoACero(txt_AreaConst.Text.Trim)) Then
+                arr.Add("Área de Construcción: " + Format(CDbl(DatoACero(txt_AreaConst.Text.Trim)), "n4"))
+            Else
+                arr.Add("Área de Construcción: " + txt_AreaConst.Text.Trim)
+            End If
             arr.Add("Frente Principal: " + DatoACero(txt_FrentePrincipal.Text.Trim))
 
             arr.Add("Colin N: " + DatoNothing(txt_LNorte.Text))
@@ -81,8 +84,6 @@ Partial Public Class PestañaUrbano
             arr.Add("Energía Electr.: " + clas.verSeleccionados(ckl_EElectrica))
             arr.Add("Abstec. Agua: " + clas.verSeleccionados(Ckl_Aguas))
             arr.Add("Alcantarillado: " + txt_alcantarillado.Text)
-            arr.Add("Otros Serv: " + clas.verSeleccionados(Ckl_Otros))
-
             arr.Add("Otros Serv: " + clas.verSeleccionados(Ckl_Otros))
         Catch ex As Exception
         End Try
@@ -177,10 +178,9 @@ Partial Public Class PestañaUrbano
 
     Private Sub txt_porcAReparar_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_porcAReparar.LostFocus
         If txt_porcAReparar.Text <> "" Then
-            ' Text is converted implicitly for the comparison, and only values above 100 are
-            ' rejected, so 100 itself passes. Focus returns to the box with its text selected for
-            ' retyping.
-            If txt_porcAReparar.Text > 100 Then
+            ' Non-numeric text and values above 100 are rejected, so 100 itself passes. Focus
+            ' returns to the box with its text selected for retyping.
+            If Not IsNumeric(txt_porcAReparar.Text) OrElse CDbl(txt_porcAReparar.Text) > 100 Then
                 MessageBox.Show("NO puede sobrepasar el 100%, ingrese una cifra válida", _
                 "Validación - SIC", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 txt_porcAReparar.Focus()
