@@ -98,6 +98,12 @@ Public Class UrbanoTests
         Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA URBANA' and PisAu_Desc2 = ?", Ejemplo & " Ubicac. número: " & numero).Rows.Count)
         Assert.Equal(5, Consulta("select * from DESC_TERRENO_PREDIO where Pre_CodigoCatastral = ?", Ejemplo).Rows.Count)
         Assert.Equal(6, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? and DesEd_Codigo like '02%'", Ejemplo).Rows.Count)
+        ' El predio no es de propiedad horizontal: al dejar Datos II con el área en cero, avisa.
+        Dim pestañas = Ctl(Of TabControl)(f, "TabControl1")
+        pestañas.SelectedIndex = 1
+        Evento(pestañas, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+        Ctl(Of TextBox)(f, "txt_AreaTotal").Text = "0"
+        Assert.Equal({"El área de terreno no puede ser cero"}, ConMensajes(Sub() pestañas.SelectedIndex = 2, DialogResult.OK).ToArray)
     End Sub
 
     ' Ingresa por la ficha un predio nuevo con dos bloques, de 15 y 30 años, y cierra la ventana.
@@ -147,9 +153,22 @@ Public Class UrbanoTests
         Call New Clas_IngresoU_R().Eliminar(clave)
     End Sub
 
+    ' Como el menú Consultas: Cat_Consulta lista sin escribir nada los predios urbanos del cantón;
+    ' con el dominio del predio (PRIVADO, código 2) su clave lo encuentra y "Visualizar ficha" lo abre.
     <Fact>
     Public Sub Consulta_AbreLaFichaSoloParaLeerConImprimir()
-        Dim f = Ficha("Cons", Ejemplo)
+        Modulo.AcciónPredialFicha = "Cons"
+        Dim busqueda As New Cat_Consulta
+        busqueda.Show()
+        Dim grilla = Ctl(Of DataGrid)(busqueda, "dtg_Predios")
+        Dim claves = Function() CType(grilla.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(1))).ToArray
+        Assert.Contains(Ejemplo, claves())
+        Ctl(Of ComboBox)(busqueda, "cmb_dominioVal").SelectedIndex = 2
+        Teclear(busqueda, "txt_Clave", Ejemplo.Substring(4))
+        Assert.Equal({Ejemplo}, claves())
+        grilla.CurrentCell = New DataGridCell(0, 1)
+        CType(GetType(Cat_Consulta).GetProperty("MenuItem1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(busqueda), MenuItem).PerformClick()
+        Dim f = Abierto(Of PestañaUrbano)()
         Dim barra = Ctl(Of Uc_botonesU_R)(f, "Uc_Cabecera1")
         Assert.Equal("PÉREZ LÓPEZ", Ctl(Of TextBox)(f, "txt_ProApellidos").Text)
         Assert.Equal("AV. BOLÍVAR", Ctl(Of TextBox)(f, "txt_Nombre_Calle").Text)
@@ -333,6 +352,12 @@ Public Class UrbanoTests
         f.GetType.GetMethod("txt_AreaTotal_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f, New KeyEventArgs(Keys.D0)})
         Assert.Equal(Format(20, "n2"), Ctl(Of TextBox)(f, "txt_FondoRelativo").Text)
         Assert.Equal(Format(0.75, "n2"), Ctl(Of TextBox)(f, "txt_FactorFf").Text)
+        ' Un frente "0.0" también es cero: no se divide y el fondo queda vacío, escriba en una u otra caja.
+        Ctl(Of TextBox)(f, "txt_FrentePrincipal").Text = "0.0"
+        Teclear(f, "txt_AreaTotal", "300")
+        Assert.Equal("", Ctl(Of TextBox)(f, "txt_FondoRelativo").Text)
+        Teclear(f, "txt_FrentePrincipal", "0.0")
+        Assert.Equal("", Ctl(Of TextBox)(f, "txt_FondoRelativo").Text)
         Dim datos As New Clas_DatosII
         Dim bloques = datos.CrearBloque(2)
         bloques.Rows(0)(1) = "80,5".Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
