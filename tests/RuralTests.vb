@@ -118,7 +118,8 @@ Public Class RuralTests
     End Sub
 
     ' La ficha nueva de un predio entero (unidad "000") se graba sin elegir propiedad horizontal:
-    ' el selector no aparece y la barra y las páginas quedan habilitadas; una unidad lo pide.
+    ' el selector no aparece y la barra y las páginas quedan habilitadas; una unidad lo pide, y con
+    ' porcentaje de edificación los datos de la segunda página valen sin escritura ni terreno.
     <Fact>
     Public Sub Ingreso_PredioEnteroNoPidePropiedadHorizontal()
         Dim frm = Abrir("Ing")
@@ -131,6 +132,8 @@ Public Class RuralTests
             Ctl(frm, "txt_PHorz").Text = "001"
             Evento(Ctl(frm, "txt_PHorz"), "OnValidated", EventArgs.Empty)
             Assert.True(Ctl(frm, "grp_ph").Visible)
+            Ctl(Of RadioButton)(frm, "rbt_porcEdif").Checked = True
+            Assert.True(frm.validarDatosII())
         Finally
             frm.Close()
         End Try
@@ -138,7 +141,8 @@ Public Class RuralTests
 
     ' Un predio con un bloque graba la descripción de su edificación: se abre otra vez sin aviso y
     ' con la edificación llena, se graba sin cambios sin anotar cambios de bloques ni cambiar su
-    ' descripción (sin reparación no hay rubro de reparación), y al eliminarlo se borra.
+    ' descripción (sin reparación no hay rubro de reparación); al pasarlo a dos pisos pierde las
+    ' tres filas que fuerza un piso, y al eliminarlo se borra.
     <Fact>
     Public Sub Edificacion_GrabaElBloqueYLoVuelveAMostrar()
         Ingresar("12")
@@ -151,6 +155,9 @@ Public Class RuralTests
             Grabar(frm)
             Assert.Empty(Consulta("select * from PISTA_AUDITORIA where PisAu_Desc like ?", Clave & " Bloques%").Rows)
             Assert.Equal(23, Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ?", Clave).Rows.Count)
+            Teclear(frm, "txt_Npisos", "2")
+            Grabar(frm)
+            Assert.Empty(Consulta("select * from DESC_EDIF_BLOQUE where Pre_CodigoCatastral = ? and DesEd_Codigo in ('020301', '020501', '030401')", Clave).Rows)
             Responder(Sub() Pulsar(frm, "btn_eliminar"), DialogResult.Yes, DialogResult.OK)
         Finally
             CerrarVentanas()
@@ -297,7 +304,8 @@ Public Class RuralTests
         End Try
     End Sub
 
-    ' Sin linderos ni servicios básicos la ficha no se graba.
+    ' Sin linderos ni servicios básicos la ficha no se graba; una otra inversión sin área no se
+    ' agrega.
     <Fact>
     Public Sub Obligatorios_SinLinderosNiServiciosNoSeGraba()
         Dim frm = Abrir("Ing")
@@ -310,6 +318,9 @@ Public Class RuralTests
             Dim errores = CType(GetType(PestañaRural).GetProperty("ErrorVacio", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frm), ErrorProvider)
             Assert.NotEqual("", errores.GetError(Ctl(frm, "txt_LSur")))
             Assert.NotEqual("", errores.GetError(Ctl(frm, "ckl_ServBasicos")))
+            Ctl(Of ComboBox)(frm, "cmb_OtrasInv").SelectedIndex = 1
+            Elegir(frm, "lst_OInvRubros")
+            Assert.Equal({"Datos Incompletos"}, ConMensajes(Sub() Pulsar(frm, "btn_OInvAgregar"), DialogResult.OK).ToArray)
         Finally
             frm.Close()
         End Try
