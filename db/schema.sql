@@ -274,7 +274,7 @@ CREATE TABLE CARTERA_VENCIDA (
     CarVe_Valor2 numeric(18, 4) NULL
 );
 
--- Insertadas por posición en padre.7.vb: código, padre, descripción, 1/0, '1'/'0'.
+-- Insertadas por posición en padre.MantenimientoCultivos.vb: código, padre, descripción, 1/0, '1'/'0'.
 CREATE TABLE TIPO_CULTIVO (
     TipCu_Codigo varchar(10) NOT NULL PRIMARY KEY,
     TipCu_CodPadre varchar(10) NULL,

@@ -1,6 +1,6 @@
 Imports ManipulaDatos
 
-' Parámetros de valoración: cada pantalla se abre como la abre su menú en padre.6.vb y se usa
+' Parámetros de valoración: cada pantalla se abre como la abre su menú en padre.Menus.vb y se usa
 ' con sus botones. Las filas de prueba se borran al final.
 Public Class ParametrosValoracionTests
     Inherits Prueba

@@ -57,7 +57,7 @@ Public Class TesoreriaCobroTests
         Assert.Contains(Impresos(desde), Function(t) t.Contains("2026-990001-PU"))
     End Sub
 
-    ' Abre la consulta como el menú (padre.6), busca la clave (o lo que elija buscarPor) y acepta
+    ' Abre la consulta como el menú (padre.Menus), busca la clave (o lo que elija buscarPor) y acepta
     ' el título encontrado.
     Private Function Consultar(ByVal tipoReporte As String, ByVal clave As String, Optional ByVal frm As CatTes_Consulta = Nothing, Optional ByVal predioUR As String = "U", Optional ByVal buscarPor As String = "rbt_Clave") As CatTes_Consulta
         If frm Is Nothing Then frm = New CatTes_ConsultaUnica
