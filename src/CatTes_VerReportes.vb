@@ -18,7 +18,7 @@ Public Class CatTes_VerReportes
         formaLlama = frm
     End Sub
 
-    Private Sub CrystalReportViewer1_HandleException(ByVal source As Object, ByVal e As CrystalDecisions.Windows.Forms.ExceptionEventArgs) Handles crv_Diario.HandleException
+    Private Sub crv_Diario_HandleException(ByVal source As Object, ByVal e As CrystalDecisions.Windows.Forms.ExceptionEventArgs) Handles crv_Diario.HandleException
         If TypeOf e.Exception Is CrystalDecisions.CrystalReports.Engine.EngineException Then
             Dim _engineException As CrystalDecisions.CrystalReports.Engine.EngineException = DirectCast(e.Exception, CrystalDecisions.CrystalReports.Engine.EngineException)
             ' Only engine errors 5888 and 6144 are marked handled; all others keep Handled false.

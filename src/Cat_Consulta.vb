@@ -418,7 +418,7 @@ Public Class Cat_Consulta
         End Try
 
     End Sub
-    Private Sub Juridico_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Juridicas.KeyUp
+    Private Sub txt_Juridicas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Juridicas.KeyUp
         Try
             DOMINIO = DominioSeleccionado()
             If Me.txt_Juridicas.Text <> "" Then
@@ -585,7 +585,7 @@ Public Class Cat_Consulta
     Private Sub GroupBox9_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox9.Enter
     End Sub
 
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_ClaveAnt.Click
+    Private Sub lbl_ClaveAnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_ClaveAnt.Click
     End Sub
 
     ''' <summary>

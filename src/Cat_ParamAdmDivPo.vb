@@ -155,7 +155,7 @@ Public Class Cat_ParamAdmDivPo
     Private Sub salir(ByVal sender As Object, ByVal e As EventArgs)
         Me.Close()
     End Sub
-    Private Sub Dtg_Usuarios_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Dtg_Parroq.CurrentCellChanged
+    Private Sub Dtg_Parroq_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Dtg_Parroq.CurrentCellChanged
         Dim ds As New DataView
         Dim ado As New ManipulaDatos.ado
         Dim sql As String

@@ -661,37 +661,37 @@ Public Class Cat_SelecParroquia
     ''' Each KeyUp moves focus on once a field reaches its MaxLength; the last "from" field jumps to
     ''' the first "to" field.
     ''' </summary>
-    Private Sub txt_zona_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_zonaDsd.KeyUp
+    Private Sub txt_zonaDsd_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_zonaDsd.KeyUp
         If txt_zonaDsd.Text.Length = 2 Then
             txt_sectorDsd.Focus()
         End If
     End Sub
-    Private Sub txt_sector_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sectorDsd.KeyUp
+    Private Sub txt_sectorDsd_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sectorDsd.KeyUp
         If txt_sectorDsd.Text.Length = 2 Then
             txt_manzDsd.Focus()
         End If
     End Sub
-    Private Sub txt_manzana_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_manzDsd.KeyUp
+    Private Sub txt_manzDsd_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_manzDsd.KeyUp
         If txt_manzDsd.Text.Length = 2 Then
             txt_predioDsd.Focus()
         End If
     End Sub
-    Private Sub txt_predio_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_predioDsd.KeyUp
+    Private Sub txt_predioDsd_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_predioDsd.KeyUp
         If txt_predioDsd.Text.Length = 3 Then
             txt_zonaHst.Focus()
         End If
     End Sub
-    Private Sub txt_zona1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_zonaHst.KeyUp
+    Private Sub txt_zonaHst_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_zonaHst.KeyUp
         If txt_zonaHst.Text.Length = 2 Then
             txt_sectorHst.Focus()
         End If
     End Sub
-    Private Sub txt_sector1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sectorHst.KeyUp
+    Private Sub txt_sectorHst_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_sectorHst.KeyUp
         If txt_sectorHst.Text.Length = 2 Then
             txt_manzHst.Focus()
         End If
     End Sub
-    Private Sub txt_manzana1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_manzHst.KeyUp
+    Private Sub txt_manzHst_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_manzHst.KeyUp
         If txt_manzHst.Text.Length = 2 Then
             txt_predioHst.Focus()
         End If

@@ -41,7 +41,7 @@ Partial Public Class padre
 
 
     End Sub
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_modificaionGeneralUrbano.Click
+    Private Sub mnu_modificaionGeneralUrbano_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_modificaionGeneralUrbano.Click
         Try
             ' Both arguments are passed as plain codes. The urban and rural modification entries
             ' differ only in the first one.
@@ -141,7 +141,7 @@ Partial Public Class padre
         End Try
     End Sub
     ' Seguridad: los usuarios del sistema, sus claves y perfiles.
-    Private Sub MenuItem8_Click_1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem8.Click
+    Private Sub MenuItem8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem8.Click
         Try
             Dim frmPU As New Cat_ParamUsu
             frmPU.MdiParent = Me
@@ -180,7 +180,7 @@ Partial Public Class padre
             MsgBox("Error al tratar de abrir esta ventana", MsgBoxStyle.Exclamation)
         End Try
     End Sub
-    Private Sub mnu_edif_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_edifU.Click
+    Private Sub mnu_edifU_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_edifU.Click
         Try
             Dim frmPED As New Cat_ParamEdificacion("U")
             frmPED.MdiParent = Me
@@ -217,7 +217,7 @@ Partial Public Class padre
         End Try
     End Sub
 
-    Private Sub mnu_InvPermRu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_PlantForestal.Click
+    Private Sub mnu_PlantForestal_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_PlantForestal.Click
         Try
             Dim frm As New Cat_ParamForestal
             frm.MdiParent = Me
@@ -320,7 +320,7 @@ Partial Public Class padre
         Catch ex2 As Exception
         End Try
     End Sub
-    Private Sub mnu_URLiquidIPUR_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ULiquidIPU.Click
+    Private Sub mnu_ULiquidIPU_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ULiquidIPU.Click
         Try
             Dim frmPProces As New CatDet_ProcesoLiquidar
             ' The liquidation form gets the property type as its own property. Emission and
