@@ -78,9 +78,8 @@ Public Class CatDet_ValoresAdicionales
         objHojaExcel = objLibroExcel.Worksheets(1)
         objHojaExcel.Visible = Excel.XlSheetVisibility.xlSheetVisible
         objHojaExcel.Name = "V. Adicionales"
-        ' -4108 is Excel's xlCenter constant. It centres the key and name columns before any rows
-        ' are written.
-        objHojaExcel.Range("A:B").HorizontalAlignment = -4108
+        ' The key and name columns are centred before any rows are written.
+        objHojaExcel.Range("A:B").HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
         Try
             ' Called late-bound so it compiles against Interop versions that lack this property.
             ' Failure is ignored. With it on, decimal marks follow the Windows regional settings.
@@ -100,7 +99,7 @@ Public Class CatDet_ValoresAdicionales
             rs.Value = NombreMunicipio
             rs.Font.Bold = True
             rs.Font.Size = 10
-            rs.HorizontalAlignment = -4108
+            rs.HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
             rs = Nothing
 
             objHojaExcel.Cells.Font.Name = "Verdana"
@@ -111,7 +110,7 @@ Public Class CatDet_ValoresAdicionales
             rs.Value = "Liga Regional Cantonal"
             rs.Font.Bold = True
             rs.Font.Size = 10
-            rs.HorizontalAlignment = -4108
+            rs.HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
             rs = Nothing
 
 
@@ -121,7 +120,7 @@ Public Class CatDet_ValoresAdicionales
 
             rs.Font.Bold = True
             rs.Font.Size = 10
-            rs.HorizontalAlignment = -4108
+            rs.HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
             rs = Nothing
 
             rs = objHojaExcel.Range("A4:B4", System.Reflection.Missing.Value)
@@ -134,8 +133,7 @@ Public Class CatDet_ValoresAdicionales
             ' "d" is the short date pattern of the current culture.
             rs.Value = "Fecha:" & Format(Date.Now, "d")
             rs.Font.Size = 8
-            ' -4152 is Excel's xlRight constant.
-            rs.HorizontalAlignment = -4152
+            rs.HorizontalAlignment = Excel.XlHAlign.xlHAlignRight
             rs = Nothing
 
 
