@@ -105,14 +105,13 @@ Module MsjWin
         Result = Shell_NotifyIcon(NIM_MODIFY, uNIF)
     End Sub
 
-    'UPGRADE_NOTE: Result se actualizó a Result_Renamed.
     Public Sub RemoveIcon(ByRef Form As Windows.Forms.Form)
         uNIF.cbSize = Runtime.InteropServices.Marshal.SizeOf(uNIF)
         uNIF.hwnd = Form.Handle
         ' hwnd plus uID 1 identify the icon; they must match the values AddIcon used or the delete
         ' finds nothing.
         uNIF.uID = 1
-        Dim Result_Renamed As Boolean = Shell_NotifyIcon(NIM_DELETE, uNIF)
+        Shell_NotifyIcon(NIM_DELETE, uNIF)
     End Sub
 
     Function mensaje(ByVal men As String) As Integer
