@@ -23,10 +23,10 @@ Partial Public Class CatRep_ResumenResultados
             CMB_AñoEmision.Items.Add(CDbl(AñoTrabajo) + 1)
             CMB_AñoEmision.Text = AñoTrabajo
 
-            CType(Uc_DivPo.txt_canton, TextBox).Enabled = False
-            CType(Uc_DivPo.txt_prov, TextBox).Enabled = False
-            CType(Uc_DivPo.cmb_canton, ComboBox).Enabled = False
-            CType(Uc_DivPo.cmb_prov, ComboBox).Enabled = False
+            Uc_DivPo.txt_canton.Enabled = False
+            Uc_DivPo.txt_prov.Enabled = False
+            Uc_DivPo.cmb_canton.Enabled = False
+            Uc_DivPo.cmb_prov.Enabled = False
 
             ' If tipoPredialArchivo is not U, R or I, the list is empty and this throws.
             cmb_TipoPredio.SelectedIndex = 0
@@ -114,9 +114,9 @@ Partial Public Class CatRep_ResumenResultados
 
         ' When all parishes are selected, the canton code is used in place of a parish code.
         If rbt_Parroq.Checked = True Then
-            CodigoParroquia = CType(Uc_DivPo.txt_parrq, TextBox).Text
+            CodigoParroquia = Uc_DivPo.txt_parrq.Text
         Else
-            CodigoParroquia = CType(Uc_DivPo.txt_canton, TextBox).Text
+            CodigoParroquia = Uc_DivPo.txt_canton.Text
         End If
 
 
@@ -135,12 +135,12 @@ Partial Public Class CatRep_ResumenResultados
             parroq = "El Cantón"
         Else
             If cmb_TipoPredio.Text = "URBANO" Then
-                tempU = OBJCierre.BuscaCierre(CType(Uc_DivPo.txt_parrq, TextBox).Text, CMB_AñoEmision.Text, cmb_TipoPredio.Text)
+                tempU = OBJCierre.BuscaCierre(Uc_DivPo.txt_parrq.Text, CMB_AñoEmision.Text, cmb_TipoPredio.Text)
             Else
 
-                TempR = OBJCierre.BuscaCierre(CType(Uc_DivPo.txt_parrq, TextBox).Text, CMB_AñoEmision.Text, cmb_TipoPredio.Text)
+                TempR = OBJCierre.BuscaCierre(Uc_DivPo.txt_parrq.Text, CMB_AñoEmision.Text, cmb_TipoPredio.Text)
             End If
-            parroq = CType(Uc_DivPo.txt_parrq, TextBox).Text
+            parroq = Uc_DivPo.txt_parrq.Text
         End If
 
 
