@@ -88,7 +88,7 @@ Partial Public Class CatTes_CobroTitulos
                 ' properties grid is cleared.
                 DeseleccionarTodos(CType(dtg_OtrasProp.DataSource, DataTable), -1)
                 MsjWin.AddIcon(Me)
-                MsjWin.ENotification("Si existía algún título seleccionado, este ha sido deseleccionado en la tabla" & Chr(13) & Chr(10) &
+                MsjWin.ENotification("Si existía algún título seleccionado, este ha sido deseleccionado en la tabla" & vbCrLf &
                 "Los cobros por dividendos se los hace individualmente...")
             End If
         End With
