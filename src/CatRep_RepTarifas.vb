@@ -80,7 +80,7 @@ Public Class CatRep_RepTarifas
         Catch ex As Exception
             ' Any failure returns False, and the print button then stops without building a
             ' report.
-            MsgBox(ex.Message, 48)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Return False
         End Try
     End Function
@@ -387,7 +387,7 @@ Public Class CatRep_RepTarifas
                 stb_cantidad.Text = "Listo"
 
             Catch ex As Exception
-                MsgBox("Error: No se ha podido mostrar el reporte, consulte con el Adminsitrador", 48)
+                MsgBox("Error: No se ha podido mostrar el reporte, consulte con el Adminsitrador", MsgBoxStyle.Exclamation)
                 ' Excel is only closed when formatting fails. On success it stays open and visible
                 ' for the user.
                 If Not Libro Is Nothing Then
@@ -405,7 +405,7 @@ Public Class CatRep_RepTarifas
                 WOrdNeW.Quit()
                 WOrdNeW = Nothing
             End If
-            MsgBox("Error: No se ha podido generar el reporte, consulte con el Administrador", 48)
+            MsgBox("Error: No se ha podido generar el reporte, consulte con el Administrador", MsgBoxStyle.Exclamation)
         End Try
 
     End Sub

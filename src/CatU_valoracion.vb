@@ -52,8 +52,7 @@ Public Class CatU_valoracion
             rocaf = False
         Catch ex As Exception
             ' Any failing read stops the remaining labels, which keep their designer text "0,0".
-            ' 64 shows the message with the information icon.
-            MsgBox("Valores no calculados correctamente, verifique los datos ingresados", 64)
+            MsgBox("Valores no calculados correctamente, verifique los datos ingresados", MsgBoxStyle.Information)
 
         End Try
 

@@ -513,7 +513,7 @@ Public Class Cat_Consulta
             End If
         Catch ex As Exception
             ' Reached when the grid has no current row to read.
-            MsgBox("No existen predios para mostrar", 64)
+            MsgBox("No existen predios para mostrar", MsgBoxStyle.Information)
         End Try
 
     End Sub

@@ -51,9 +51,9 @@ Public Class Cat_ParamDepreciacion
     Private Sub grabar(ByVal sender As Object, ByVal e As EventArgs)
         Try
             objParam.GrabarCambios(CType(Dtg_Depreciacion.DataSource, DataTable), 1, 3, bdd.sp_Depreciacion, "", Nothing, "Parámetros Depreciación")
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -76,9 +76,9 @@ Public Class Cat_ParamDesTerU
         Try
             Objlista.GrabarCambios(CType(Dtg_Valores.DataSource, DataTable), 1, 3, bdd.sp_DescTerreno(Grupos(i, 0)), Grupos(i, 1), _
                                    New Object() {Grupos(i, 1), "U"}, "Parámetros Terreno Urbano")
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -300,9 +300,9 @@ Partial Public Class Cat_ParamDescTerR
                 Objlista.GrabarCambios(CType(grilla.DataSource, DataTable), 1, 3, bdd.sp_DescTerreno(g(0)), g(1), _
                                        New Object() {g(1), "R"}, "Parámetros Terreno Rural")
             Next
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -74,9 +74,9 @@ Public Class Cat_ParamEdificacion
         Dim grupo As String = CStr(lst_grupo.SelectedValue)
         Try
             objParam.GrabarCambios(CType(Dtg_Edificacion.DataSource, DataTable), 1, 4, bdd.sp_Edificacion, grupo, New Object() {grupo}, "Parámetros Edificación")
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -200,7 +200,7 @@ Public Class Cat_ParamForestal
                 Pistaauditoria = "Elimino un arbol de las lista"
                 audi.PistaAuditoria(fuente, Pistaauditoria, "")
             Else
-                MsgBox("Este arbol no puede ser borrado", 64)
+                MsgBox("Este arbol no puede ser borrado", MsgBoxStyle.Information)
             End If
             With Ckl_Forestal.Items
                 .Clear()
@@ -259,7 +259,7 @@ Public Class Cat_ParamForestal
             Dtg_Forestal.TableStyles.Add(ts)
             Dtg_Forestal.DataSource = DTgrid2
         Catch ex As Exception
-            MsgBox("No se pudo eliminar el arbol.", 64)
+            MsgBox("No se pudo eliminar el arbol.", MsgBoxStyle.Information)
         End Try
     End Sub
     ''' <summary>
@@ -282,7 +282,7 @@ Public Class Cat_ParamForestal
         Try
             ObjLista.DTForestalIng = DTgrid2
             ObjLista.Guardar_forestal()
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
             Dim fuente, Pistaauditoria As Object
             fuente = "Guardar Forestal"
             Pistaauditoria = "Guardo valores de las plantaciones Forestales "
@@ -294,7 +294,7 @@ Public Class Cat_ParamForestal
             formulario.Show()
             Me.Close()
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
     ''' <summary>
@@ -399,7 +399,7 @@ Public Class Cat_ParamForestal
         conec.LimpiarParametro()
         existe = consulta.Table.Rows.Count <> 0
         If Txt_descripcion.Text = "" Or existe = True Then
-            MsgBox("Ingrese el nombre de un Arbol no existente", 64)
+            MsgBox("Ingrese el nombre de un Arbol no existente", MsgBoxStyle.Information)
         Else
             Try
                 objvali = modulo.Obtenermaximo("Tipo_cultivo", "TipCu_Codigo")
@@ -430,7 +430,7 @@ Public Class Cat_ParamForestal
                 DTlista = ObjLista.llenarlistas(Ckl_Forestal)
                 Txt_descripcion.Text = ""
             Catch ex As Exception
-                MsgBox("No se pudo agregar el arbol.", 64)
+                MsgBox("No se pudo agregar el arbol.", MsgBoxStyle.Information)
             End Try
         End If
     End Sub

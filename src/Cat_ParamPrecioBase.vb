@@ -67,9 +67,9 @@ Public Class Cat_ParamPrecioBase
     Private Sub grabar(ByVal sender As Object, ByVal e As EventArgs)
         Try
             objParam.GrabarCambios(dtPrecios, 4, 5, bdd.sp_PrecioBase, "", Nothing, "Parámetros Precio Base")
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

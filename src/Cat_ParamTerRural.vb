@@ -143,9 +143,9 @@ Public Class Cat_ParamTerRural
             objParam.GrabarCambios(dtClases, 1, 3, bdd.sp_ClaseTierras, zona, Nothing, accion)
             GrabarValores(quitadas)
             objParam.GrabarCambios(dtUsos, 1, 3, bdd.sp_UsoSueloRural, "", Nothing, accion)
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 

@@ -101,7 +101,7 @@ Public Class Cat_Plantaciones
             Dtg_Plantaciones.TableStyles.Add(ts)
             Dtg_Plantaciones.DataSource = DTgrid2
         Catch ex As Exception
-            MsgBox("No se pudieron cargar los datos de las plantaciones: " & ex.Message, 64)
+            MsgBox("No se pudieron cargar los datos de las plantaciones: " & ex.Message, MsgBoxStyle.Information)
         End Try
         AsignarEventos(Me)
     End Sub
@@ -144,7 +144,7 @@ Public Class Cat_Plantaciones
                 descripcion = "Elimino una especie de las lista"
                 audi.PistaAuditoria(accion, descripcion, "")
             Else
-                MsgBox("Esta plantación no puede ser borrada, ya ha sido valorizada", 64)
+                MsgBox("Esta plantación no puede ser borrada, ya ha sido valorizada", MsgBoxStyle.Information)
             End If
 
             Ckl_Plantaciones.Items.Clear() 'la lista de cherckboxlist se debe borrar otra vez para buscar los nuevos elementos
@@ -197,7 +197,7 @@ Public Class Cat_Plantaciones
             Dtg_Plantaciones.DataSource = DTgrid2
 
         Catch ex As Exception
-            MsgBox("No se pudo eliminar la plantación: " & ex.Message, 64)
+            MsgBox("No se pudo eliminar la plantación: " & ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -223,7 +223,7 @@ Public Class Cat_Plantaciones
             ObjLista.indi = ctd
             ObjLista.DTplantacionesIng = DTgrid2
             ObjLista.Guardar_Plantaciones()
-            MsgBox("Datos guardados exitosamente", 64)
+            MsgBox("Datos guardados exitosamente", MsgBoxStyle.Information)
 
 
             Dim accion, descripcion As Object
@@ -237,7 +237,7 @@ Public Class Cat_Plantaciones
             frm.Show()
             Me.Close()
         Catch ex As Exception
-            MsgBox("Los datos no se han guardado.", 64)
+            MsgBox("Los datos no se han guardado.", MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -329,7 +329,7 @@ Public Class Cat_Plantaciones
         dv = Ado.EjecutaDataViewR(buscaplantacion)
         bandera = dv.Table.Rows.Count
         If Cmb_Codpadre.Text = "" Or Cmb_Descripcion.Text = "" Or Txt_descripcion.Text = "" Or bandera Then
-            MsgBox("Asegurese de ingresar el tipo de plantación y que el nombre no exista", 64)
+            MsgBox("Asegurese de ingresar el tipo de plantación y que el nombre no exista", MsgBoxStyle.Information)
         Else
             Try
                 For l = 0 To DTcmbpadre.Rows.Count - 1
@@ -366,7 +366,7 @@ Public Class Cat_Plantaciones
                 Cmb_Descripcion.Text = ""
                 Txt_descripcion.Text = ""
             Catch ex As Exception
-                MsgBox("No se pudo agregar la plantación: " & ex.Message, 64)
+                MsgBox("No se pudo agregar la plantación: " & ex.Message, MsgBoxStyle.Information)
             End Try
         End If
     End Sub

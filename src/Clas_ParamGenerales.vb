@@ -79,7 +79,7 @@ Public Class Clas_ParamGenerales
         If grilla.CurrentRowIndex < 0 Or grilla.CurrentRowIndex >= dt.DefaultView.Count Then Return
         Dim fila As DataRow = dt.DefaultView(grilla.CurrentRowIndex).Row
         If EnUso(uso, fila(0)) Then
-            MsgBox("Este valor no puede ser borrado, lo tienen los predios", 64)
+            MsgBox("Este valor no puede ser borrado, lo tienen los predios", MsgBoxStyle.Information)
         Else
             fila.Delete()
         End If

@@ -281,7 +281,7 @@ Public Class Clas_RepTesoreria
 
         Catch ex As Exception
 
-            MsgBox("Error: No se ha podido mostrar el reporte, consulte con el Adminsitrador", 48)
+            MsgBox("Error: No se ha podido mostrar el reporte, consulte con el Adminsitrador", MsgBoxStyle.Exclamation)
             ' On failure Excel is closed and Nothing is returned to the caller.
             If newEx IsNot Nothing Then
                 newEx.Quit()
