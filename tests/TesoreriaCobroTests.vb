@@ -279,7 +279,19 @@ Public Class TesoreriaCobroTests
                           Ctl(consulta, "txt_Buscar").Text = caso(0)
                           Pulsar(consulta, "btn_Buscar")
                           Pulsar(consulta, "btn_Aceptar")
-                          Pulsar(Abierto(Of CatTes_SeleccionTitulo)(), "btn_imprimir")
+                          Dim sel = Abierto(Of CatTes_SeleccionTitulo)()
+                          If caso(2) = "RURAL" Then
+                              ' Por dividendos: con el primero marcado se paga su mitad; al quitarlo,
+                              ' el interés es el del título (el recargo es otro) y se vuelve al modo inicial.
+                              Dim inicial = If(Ctl(Of RadioButton)(sel, "rbt_Anual").Checked, "rbt_Anual", "rbt_Dividendos")
+                              Pulsar(sel, "rbt_Dividendos")
+                              Pulsar(sel, "chk_Dividendo1")
+                              Assert.Equal(Ctl(sel, "lbl_TotalCobrado").Text, Ctl(sel, "lbl_TotalPagar").Text)
+                              Pulsar(sel, "chk_Dividendo1")
+                              Assert.Equal(Format(esperado._interes, "n2"), Ctl(sel, "lbl_Interes").Text)
+                              Pulsar(sel, inicial)
+                          End If
+                          Pulsar(sel, "btn_imprimir")
                       End Sub, DialogResult.Yes, DialogResult.OK)
             Dim fila = Titulo(caso(1))
             Dim total = Math.Round(caso(4) - esperado._descuento + esperado._recargo, 2)

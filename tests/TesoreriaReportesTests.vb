@@ -99,6 +99,14 @@ Public Class TesoreriaReportesTests
         Assert.Contains("2026-913007-PU", noCobrados)
         Assert.Contains("2026-913002-PU", noCobrados)
         Assert.DoesNotContain("2026-913001-PU", noCobrados)
+
+        ' Desde el 15/02 entran los cobrados el 02/03 (mes posterior, día menor), también en la
+        ' cartera (el asistente de cambio de año pasa a ella los títulos del año).
+        Consulta("insert into CARTERA_VENCIDA (Pre_CodigoCatastral, CarVe_NumTitulo, CarVe_Estado, CarVe_FechaRecaudacion) values ('170150913000010000', '2026-913011-PU', 'C', '2026-03-02')")
+        Dim desdeFebrero = ReporteFechas("NO_COBRADOS", #2/15/2026#, #2/15/2026#)
+        Consulta("delete from CARTERA_VENCIDA where CarVe_NumTitulo = '2026-913011-PU'")
+        Assert.Contains("2026-913001-PU", Columna(desdeFebrero.Tables("No cobrados U"), 0))
+        Assert.Contains("2026-913011-PU", Columna(desdeFebrero.Tables("Cartera no cobrada U"), 0))
     End Sub
 
     <Fact>
