@@ -279,7 +279,17 @@ Public Class UrbanoTests
         For Each par In {"txt_zonaDsd|01", "txt_sectorDsd|01", "txt_manzDsd|01", "txt_zonaHst|01", "txt_sectorHst|01", "txt_manzHst|01"}
             Ctl(Of TextBox)(rep, par.Split("|"c)(0)).Text = par.Split("|"c)(1)
         Next
-        Ctl(Of ListBox)(rep, "lst_existentes").SelectedItem = "01. Código Anterior"
+        ' Las dos de escritura, elegidas juntas, van y vuelven juntas; el tipo se lista una vez.
+        Assert.Equal(1, Ctl(Of ComboBox)(rep, "cmb_otros").Items.Cast(Of Object).Count(Function(o) CStr(o) = "PROPIEDAD HORIZONTAL"))
+        Dim existentes = Ctl(Of ListBox)(rep, "lst_existentes"), campos = Ctl(Of ListBox)(rep, "lst_camposreporte")
+        For Each par In {Tuple.Create(existentes, "btn_pasar"), Tuple.Create(campos, "btn_regresar")}
+            For Each campo In {"11. Escritura", "12. Detalle Escritura"}
+                par.Item1.SetSelected(par.Item1.Items.IndexOf(campo), True)
+            Next
+            Clic(rep, par.Item2)
+            Assert.Equal(2, If(par.Item1 Is existentes, campos, existentes).Items.Cast(Of Object).Count(Function(o) CStr(o).Contains("Escritura")))
+        Next
+        existentes.SelectedItem = "01. Código Anterior"
         Clic(rep, "btn_pasar")
         ConMensajes(Sub() Clic(rep, "btn_continuar"), DialogResult.Yes)
         Dim grilla = CType(Application.OpenForms.OfType(Of CatModG_Urbano)().First(), Form)
