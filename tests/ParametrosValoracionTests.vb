@@ -44,7 +44,7 @@ Public Class ParametrosValoracionTests
                          accion, "%" & texto & "%")
     End Function
 
-    ' Valoración urbana como la arma la ficha (Pesta_aUrbano.12.vb, Valoracion): precio base y
+    ' Valoración urbana como la arma la ficha (PestañaUrbano.OtrasInversionesValoración.vb, Valoracion): precio base y
     ' depreciación de Bdd_ValoracionUrb; un bloque de 100 m2 con una columna de hormigón y la
     ' edad dada.
     Private Function ValorarUrbano(ByVal clave As String, ByVal edad As Object) As Clas_ValoracionU
@@ -78,7 +78,7 @@ Public Class ParametrosValoracionTests
         Return objval
     End Function
 
-    ' Valoración rural como la arma la ficha (Pesta_a_Rural.2.vb): lotes (clase, uso, hectáreas),
+    ' Valoración rural como la arma la ficha (PestañaRural.ValidaciónValoración.vb): lotes (clase, uso, hectáreas),
     ' cultivos (código, conservación, edad, plantas por hectárea, hectáreas) y obras internas
     ' (código, conservación, cantidad).
     Private Function ValorarRural(ByVal clave As String, ByVal superficie As Double, ByVal lotes()() As Object, _
