@@ -353,12 +353,12 @@ Partial Public Class PestañaRural
     ''' El elemento es "apellidos - nombres": la fila de esos apellidos llena el representante.
     ''' </summary>
     Private Sub lst_RlapellidosSeleccion()
-        Dim cedula As String
+        Dim apellidos As String
         Try
-            cedula = lst_Rlapellidos.GetItemText(lst_Rlapellidos.SelectedItem)
-            cedula = cedula.Substring(0, cedula.IndexOf("-") - 1)
+            apellidos = lst_Rlapellidos.GetItemText(lst_Rlapellidos.SelectedItem)
+            apellidos = apellidos.Substring(0, apellidos.IndexOf("-") - 1)
             For Each fila As DataRow In dv_RLApellido.Table.Rows
-                If fila.Item(1) = cedula Then
+                If fila.Item(1) = apellidos Then
                     txt_RlRuc.Text = fila.Item(0)
                     txt_RlApellidos.Text = fila.Item(1)
                     txt_Rlnombres.Text = fila.Item(2)

@@ -31,9 +31,9 @@ Partial Public Class PestañaUrbano
         ' above were cleared.
         dv_RLApellido = LlenarDatosCiud.llenarlistaProCiudadano(txt_RlApellidos.Text, lst_Rlapellidos, txt_RlApellidos)
 
-        ' Down arrow (40) moves into the list and highlights the first suggestion, which Enter,
-        ' Tab, a click or leaving the list then confirms.
-        If e.KeyCode = 40 Then
+        ' Down arrow moves into the list and highlights the first suggestion, which Enter, Tab, a
+        ' click or leaving the list then confirms.
+        If e.KeyCode = Keys.Down Then
             lst_Rlapellidos.Focus()
             If lst_Rlapellidos.Items.Count > 0 Then lst_Rlapellidos.SelectedIndex = 0
             e.Handled = True
@@ -41,22 +41,22 @@ Partial Public Class PestañaUrbano
     End Sub
     Private Sub lst_RlapellidosSeleccion()
         Dim i, j As Short
-        Dim cedula As String
+        Dim apellidos As String
         Dim pos As Integer
         Try
             With lst_Rlapellidos
                 txt_RlApellidos.Text = .GetItemText(.Items.Item(.SelectedIndex))
-                cedula = txt_RlApellidos.Text
-                pos = cedula.IndexOf("-")
-                ' The item text is the ID followed by " -". Cutting at pos - 1 drops the space
-                ' before the hyphen, so "1234 - X" gives pos 5 and "1234". With no hyphen, pos is
-                ' -1, Substring throws, and the catch ends the fill after the box already holds
-                ' the item text.
-                cedula = cedula.Substring(0, pos - 1)
+                apellidos = txt_RlApellidos.Text
+                pos = apellidos.IndexOf("-")
+                ' The item text is the surnames followed by " -". Cutting at pos - 1 drops the
+                ' space before the hyphen, so "PÉREZ - X" gives pos 6 and "PÉREZ". With no
+                ' hyphen, pos is -1, Substring throws, and the catch ends the fill after the box
+                ' already holds the item text.
+                apellidos = apellidos.Substring(0, pos - 1)
                 For i = 0 To dv_RLApellido.Table.Rows.Count - 1
                     ' Column 1 is compared with the text before the hyphen, and the matching row
                     ' fills the fields.
-                    If dv_RLApellido.Table.Rows(i).Item(1) = cedula Then
+                    If dv_RLApellido.Table.Rows(i).Item(1) = apellidos Then
                         j = i
                         Exit For
                     End If
@@ -82,7 +82,7 @@ Partial Public Class PestañaUrbano
     End Sub
     Private Sub lst_Rlapellidos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_Rlapellidos.KeyUp
         Try
-            If e.KeyCode = 13 Or e.KeyCode = 9 Then
+            If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 lst_RlapellidosSeleccion()
             End If
         Catch ex As Exception
@@ -248,11 +248,11 @@ Partial Public Class PestañaUrbano
         End If
     End Sub
     ''' <summary>
-    ''' Tab (9), Left (37) and Right (39) are ignored, so moving through the box does not rebuild
-    ''' the block table. Any other key rebuilds it from the current count.
+    ''' Tab, Left and Right are ignored, so moving through the box does not rebuild the block
+    ''' table. Any other key rebuilds it from the current count.
     ''' </summary>
     Private Sub txt_NBloques_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_NBloques.KeyUp
-        If e.KeyCode <> 9 And e.KeyCode <> 37 And e.KeyCode <> 39 Then
+        If e.KeyCode <> Keys.Tab And e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Right Then
             If txt_NBloques.Text <> "" And txt_NBloques.Text <> "0" Then
                 ' numFilasAnt holds the count captured when the box got focus, so CrearBloque
                 ' receives the new count, the existing table and the previous count.
@@ -281,11 +281,11 @@ Partial Public Class PestañaUrbano
         End If
     End Sub
     ''' <summary>
-    ''' This handles txt_AreaConst despite its name. CompareTo returns 1 only when Tipopredio sorts
-    ''' after "RURAL", so "RURAL" itself does not pass. With exactly one block, the built area is
+    ''' CompareTo returns 1 only when Tipopredio sorts after "RURAL", so "RURAL" itself does not
+    ''' pass. With exactly one block, the built area is
     ''' copied to row 0, column 1 of dvTrasDominio.
     ''' </summary>
-    Private Sub txt_FrenteConst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaConst.LostFocus
+    Private Sub txt_AreaConst_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AreaConst.LostFocus
         If Tipopredio.CompareTo("RURAL") = 1 Then
             If txt_NBloques.Text = "1" Then
                 Me.dvTrasDominio.Table.Rows(0).Item(1) = txt_AreaConst.Text
@@ -359,7 +359,7 @@ Partial Public Class PestañaUrbano
         ValidarDecimales(e, txt_AreaTotal.Text)
     End Sub
 
-    Private Sub txt_FrenteConst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_AreaConst.KeyPress
+    Private Sub txt_AreaConst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_AreaConst.KeyPress
         ValidarDecimales(e, txt_AreaConst.Text)
     End Sub
 
