@@ -391,7 +391,7 @@ Partial Public Class PestañaRural
         VAL_RURAL.OtrasInver = Me.RdtOtrasInver
         VAL_RURAL.objedif.ClaveCatastral = Me.CodigoPredial
         VAL_RURAL.objedif.fnc_ConfigDTvaloresPredio()
-        VAL_RURAL.objedif.NumBloques = CStr(Me.txt_NBloques.Text)
+        VAL_RURAL.objedif.NumBloques = Me.txt_NBloques.Text
         VAL_RURAL.objedif.DTvalEdificacion = Me.DtEdificacion
         VAL_RURAL.objedif.DtEdBloque = Me.dtBloques
 

@@ -118,7 +118,7 @@ Partial Public Class PestañaUrbano
                 If CInt(txt.Text) < CInt(txt_EAños.Text) Then
                     Dim flag As String = ObjEd.años_pisos(EddtReparacion, DtEdificacion, txt, bloques)
                 Else
-                    MsgBox("La edad de reparación no puede ser mayor o igual a la de construcción", 64)
+                    MsgBox("La edad de reparación no puede ser mayor o igual a la de construcción", MsgBoxStyle.Information)
                     txt.Text = ""
                     txt.Focus()
                 End If
@@ -326,18 +326,18 @@ Partial Public Class PestañaUrbano
     ''' </summary>
     Private Function ValidaBloques(ByVal INDICE As Short, ByVal flag As Boolean) As Boolean
         Try
-            Dim CrubBoo As New Clas_Edificacion
+            Dim ObjEdifica As New Clas_Edificacion
             If Not IsNumeric(txt_NBloques.Text) Then
-                MsgBox("Ingrese un número de bloques válido", 64)
+                MsgBox("Ingrese un número de bloques válido", MsgBoxStyle.Information)
                 Return False
             End If
             If CDbl(txt_NBloques.Text) > 0 Then
                 Dim i As Short
                 For i = 0 To CDbl(txt_NBloques.Text) - 1
-                    If Not CrubBoo.ValidarRubrosBloque(DtEdificacion, dtBloques.Rows(i).Item(0)) Then
+                    If Not ObjEdifica.ValidarRubrosBloque(DtEdificacion, dtBloques.Rows(i).Item(0)) Then
                         indicePag = -1
                         TabControl1.SelectedIndex = 4
-                        MsgBox("Complete la información de edificación por Bloque", 64)
+                        MsgBox("Complete la información de edificación por Bloque", MsgBoxStyle.Information)
                         cmb_Edbloques.Text = dtBloques.Rows(0).Item(0)
                         Return False
 
@@ -430,7 +430,7 @@ Partial Public Class PestañaUrbano
             ' below is shown.
             Formu.ShowDialog()
         Catch ex As Exception
-            MsgBox("Error en el despliegue de la pantalla, Consulte con el administrador", 48)
+            MsgBox("Error en el despliegue de la pantalla, Consulte con el administrador", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -224,7 +224,7 @@ Partial Public Class PestañaUrbano
         If (PropHorizontal = True) Then
             ValidarTxtVacio(txt_ALUnidad, ErrorVacio)
         Else
-            ErrorVacio.SetError(CType(txt_ALUnidad, System.Windows.Forms.Control), "")
+            ErrorVacio.SetError(txt_ALUnidad, "")
         End If
     End Sub
 

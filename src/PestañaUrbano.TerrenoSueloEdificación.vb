@@ -225,7 +225,7 @@ Partial Public Class PestañaUrbano
             If (Ckl_USintercambio.GetItemChecked(.SelectedIndex)) Then
                 ' The variable numbers follow the category codes, not the order of the handlers:
                 ' intercambio uses USdt3 with "3", and consumo uses USdt2 with "2".
-                DtSuelo.Rows.Add(objDtSuelo.llenarDTSuelo(Ckl_USintercambio, USdt3, "3", CType(DtSuelo, DataTable)))
+                DtSuelo.Rows.Add(objDtSuelo.llenarDTSuelo(Ckl_USintercambio, USdt3, "3", DtSuelo))
             Else
                 DtSuelo = objDtSuelo.BorrarDT(Ckl_USintercambio, DtSuelo)
             End If
