@@ -219,7 +219,7 @@ Partial Public Class PestañaRural
                     mensaje = ObjEd.años_pisos(EddtReparacion, DtEdificacion, txt, bloques)
 
                 Else
-                    MsgBox("La edad de reparación no puede ser mayor o igual a la de construcción", 64)
+                    MsgBox("La edad de reparación no puede ser mayor o igual a la de construcción", MsgBoxStyle.Information)
                     txt.Text = ""
                     txt.Focus()
                 End If
@@ -447,7 +447,7 @@ Partial Public Class PestañaRural
             Dim Curindice As Short
             Dim ObjEdifica As New Clas_Edificacion
             If Not IsNumeric(txt_NBloques.Text) Then
-                MsgBox("Ingrese un número de bloques válido", 64)
+                MsgBox("Ingrese un número de bloques válido", MsgBoxStyle.Information)
                 Return False
             End If
 
@@ -459,7 +459,7 @@ Partial Public Class PestañaRural
                     If Not (ObjEdifica.ValidarRubrosBloque(DtEdificacion, dtBloques.Rows(Curindice).Item(0))) Then
                         indicePag = -1
                         TabControl1.SelectedIndex = 4
-                        MsgBox("Complete la información de edificación por Bloque", 64)
+                        MsgBox("Complete la información de edificación por Bloque", MsgBoxStyle.Information)
                         cmb_Edbloques.Text = dtBloques.Rows(0).Item(0)
                         Return False
                     End If
