@@ -4,7 +4,7 @@ Imports System.Text
 Partial Public Class Bdd_Tesoreria
 
     ''' <summary>
-    ''' ADODB parameters bind in placeholder order: the new state first, then the title number.
+    ''' Parameters bind in placeholder order: the new state first, then the title number.
     ''' </summary>
     Public Function sp_ActualizaTitDiv() As String
         sentencia = New StringBuilder(String.Empty)
