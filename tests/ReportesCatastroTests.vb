@@ -293,6 +293,15 @@ Public Class ReportesCatastroTests
             Consulta("delete from PARAMETROS_GENERALES where CoeDeE_Codigo = '0498'")
             frm.Close()
         End Try
+        ' Sistema solo rural: la primera carga ya cuenta como exentos los predios de hasta 15 RBU.
+        Modulo.tipoPredialArchivo = "R"
+        Dim rural As New CatRep_ResumenResultados
+        rural.Show()
+        Dim menores = Consulta("select count(*) from VALORES_PREDIO V, PREDIO P where V.Pre_CodigoCatastral = P.Pre_CodigoCatastral and P.Pre_Tipo = 'Rural' and P.Pre_Dominio = '2' " & _
+                               "and V.ValPr_ValComerPredio <= 15 * (select CoeDeE_Valor from PARAMETROS_GENERALES where CoeDeE_Codigo = '0205')").Rows(0)(0)
+        Assert.NotEqual(0, CInt(menores))
+        Assert.Equal(CStr(menores), Ctl(rural, "lbl_ExentosIP").Text)
+        rural.Close()
     End Sub
 
     ' Impuesto y valor emitido del predio, como los dejó la última liquidación.
