@@ -74,13 +74,9 @@ Partial Public Class CatRep_ResumenResultados
         Dim mybddD As Bdd_Determinacion
         If cmb_TipoPredio.Text.ToUpper = "RURAL" Then
             Predios = "Rural"
-            ' The exemption threshold is a multiple of RBU. For example, RBU 400 gives 6000 for
-            ' rural properties and 10000 otherwise.
-            auxRBU = 15 * RBU
             lbl_exentosRBU.Text = "Predios menores a 15 RBU :"
         Else
             Predios = "Urbano"
-            auxRBU = 25 * RBU
             lbl_exentosRBU.Text = "Exentos Urbano Marginales :"
         End If
 
@@ -96,6 +92,8 @@ Partial Public Class CatRep_ResumenResultados
         ' Parameters are read by row position. Row 4 holds RBU, row 2 the urban fee and row 8 the
         ' other fee. A result with fewer than nine rows throws on the non-urban path.
         RBU = CDbl(dt.Rows(4).Item(1))
+        ' The exemption threshold is a multiple of RBU, once RBU is read. For example, RBU 400
+        ' gives 6000 for rural properties and 10000 otherwise.
         If cmb_TipoPredio.Text.ToUpper = "RURAL" Then auxRBU = 15 * RBU Else auxRBU = 25 * RBU
 
         ' This comparison is case-sensitive, unlike the one above. Any text other than exactly
