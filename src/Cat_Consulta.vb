@@ -148,7 +148,6 @@ Public Class Cat_Consulta
         con.DataSource = Modulo.servidor
         dtT = New DataTable
         Me.cmb_dominioVal.SelectedIndex = 0
-        DOMINIO = DominioSeleccionado()
         ' Checking this fires rbt_Todas_CheckedChanged, which sets lbl_Parroq and runs a query
         ' right away.
         Me.rbt_Todas.Checked = True
@@ -538,12 +537,11 @@ Public Class Cat_Consulta
     ''' Index 0 refreshes the count through Predios_Contar and then requeries the grid for all domains.
     ''' </summary>
     Private Sub cmb_dominioVal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_dominioVal.SelectedIndexChanged
+        DOMINIO = DominioSeleccionado()
         If cmb_dominioVal.SelectedIndex = 0 Then
-            DOMINIO = cmb_dominioVal.Text
             Me.lbl_totalPredios.Text = Predios_Contar(tipoPredial)
             Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", , , , Me.lbl_Parroq.Text))
         Else
-            DOMINIO = cmb_dominioVal.SelectedIndex
             Consultar(sp_Consultar(Me.cmb_TipoPredio.Text, DOMINIO, "0", , , , Me.lbl_Parroq.Text))
 
         End If
