@@ -424,11 +424,8 @@ Partial Public Class PestañaUrbano
         End If
     End Function
 
-    Private valoracionFallida As Boolean
-
-    Private Sub Valoracion(Optional ByVal PH As Boolean = False)
+    Private Function Valoracion(Optional ByVal PH As Boolean = False) As Boolean
         Dim ObjBDD As Bdd_ValoracionUrb
-        valoracionFallida = False
         Try
             ' For horizontal property with TipoPH "1", no valuation is computed and Objval is not
             ' touched.
@@ -482,9 +479,10 @@ Partial Public Class PestañaUrbano
         Catch ex As Exception
             ' Any failure above lands here, and fields already assigned to Objval stay set.
             MsgBox("Valores no calculados correctamente, verifique los datos ingresados", MsgBoxStyle.Information)
-            valoracionFallida = True
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub btn_valoracion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_valoracion.Click
 
@@ -520,8 +518,7 @@ Partial Public Class PestañaUrbano
         HayCambios = ObjModi.ComparacionModificaciones(ArrOriginal, ArrCambios, "", CodigoPredial, dtEdifOrig, dtEdifCambios, dtOInvOrig, dtOInvCambios, dtbloqOrig, dtbloqCambios)
         ' The valuation runs whether or not HayCambios is True. The flag is only handed to the
         ' dialog.
-        Valoracion()
-        If valoracionFallida Then Return
+        If Not Valoracion() Then Return
 
         Dim ObjV As New CatU_valoracion(HayCambios)
         ObjV.VGlobValoracion = Objval
