@@ -83,6 +83,7 @@ Public Class Bdd_ReporteResumen
         sql.Append("  v.pre_codigoCatastral = vp.pre_codigoCatastral ")
         sql.Append("  and  leyA = 1  ")
         sql.Append("  and ValPr_ValComerPredio <= ?  ")
+        sql.Append("  and v.pre_codigoCatastral like '" & Escapar(codigo) & "%' ")
         sql.Append("  and pre_tipo = ?) ")
         sql.Append("  from ")
         sql.Append(" Valores_predio V, PREDIO P")
@@ -294,14 +295,14 @@ Public Class Bdd_ReporteResumen
             ' becomes ABCDEFGHIJKLMNO000.
             sql.Append(" SELECT DISTINCT Mid(p.Pre_codigoCatastral,1,15) + '000' as ph   ")
             sql.Append(" from ")
-            ' No join condition links p and t. A title matching the prefix lets every qualifying p
-            ' row through once per title, and DISTINCT removes the repeats. With no matching title
-            ' the result is empty.
+            ' Each p row is joined with its own titles, so only matrices with a title under the
+            ' prefix are listed, once each thanks to DISTINCT.
             sql.Append(" alicuota_predio p, solo_titulos t")
             sql.Append(" where ")
             ' Only rows whose code already equals its own 15-character prefix plus '000' pass this
             ' test.
             sql.Append(" Mid(p.Pre_codigoCatastral,1,15) + '000' = p.pre_codigoCatastral")
+            sql.Append(" AND T.pre_codigoCatastral = p.pre_codigoCatastral")
             sql.Append(" AND T.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
         ElseIf Nombrebdd.ToUpper = "SQL" Or Nombrebdd.ToUpper = "DBAME" Then
             sql.Append(" SELECT DISTINCT substring(p.Pre_codigoCatastral,1,15) + '000' as ph   ")
@@ -309,6 +310,7 @@ Public Class Bdd_ReporteResumen
             sql.Append(" alicuota_predio p, solo_titulos t")
             sql.Append(" where ")
             sql.Append(" substring(p.Pre_codigoCatastral,1,15) + '000' = p.pre_codigoCatastral")
+            sql.Append(" AND T.pre_codigoCatastral = p.pre_codigoCatastral")
             sql.Append(" AND T.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
 
         ElseIf Nombrebdd.ToUpper = "MYSQL" Then
@@ -317,6 +319,7 @@ Public Class Bdd_ReporteResumen
             sql.Append(" alicuota_predio p, solo_titulos t")
             sql.Append(" where ")
             sql.Append(" concat(substring(p.Pre_codigoCatastral,1,15), '000') = p.pre_codigoCatastral")
+            sql.Append(" AND T.pre_codigoCatastral = p.pre_codigoCatastral")
             sql.Append(" AND T.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
 
         End If
@@ -406,16 +409,17 @@ Public Class Bdd_ReporteResumen
         sql.Append(" v.pre_codigoCatastral = vp.pre_codigoCatastral ")
         sql.Append(" where")
         sql.Append(" leyA = 1 and ")
-        sql.Append(" TitPr_ValComerPredio <= ? AND ")
+        sql.Append(" TitPr_ValComerPredio <= ? ")
         If emis = "E" Then
-            sql.Append(" (Titpr_Estado = 'C' OR")
+            sql.Append(" AND (Titpr_Estado = 'C' OR")
             sql.Append(" Titpr_Estado = 'E' OR")
             sql.Append(" Titpr_Estado = 'B') ")
         ElseIf emis = "N" Then
-            sql.Append(" (Titpr_Estado = 'Q' OR")
+            sql.Append(" AND (Titpr_Estado = 'Q' OR")
             sql.Append(" Titpr_Estado = 'N' OR")
             sql.Append(" Titpr_Estado = 'J') ")
         End If
+        sql.Append("  and vp.pre_codigoCatastral like '" & Escapar(codigo) & "%' ")
         sql.Append("  and pre_tipo = ? ")
         If Nombrebdd = "ACCESS" Then
             sql.Append(" and mid$(TitPr_Numtitulo,1,4) = ?  ")
@@ -430,13 +434,13 @@ Public Class Bdd_ReporteResumen
         sql.Append(" where ")
         sql.Append(" V.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
         sql.Append(" and TitPr_ValComerPredio <= ? ")
-        sql.Append(" and p.Pre_dominio = '2' and ")
+        sql.Append(" and p.Pre_dominio = '2' ")
         If emis = "E" Then
-            sql.Append(" (Titpr_Estado = 'C' OR")
+            sql.Append(" and (Titpr_Estado = 'C' OR")
             sql.Append(" Titpr_Estado = 'E' OR")
             sql.Append(" Titpr_Estado = 'B') ")
         ElseIf emis = "N" Then
-            sql.Append(" (Titpr_Estado = 'Q' OR")
+            sql.Append(" and (Titpr_Estado = 'Q' OR")
             sql.Append(" Titpr_Estado = 'N' OR")
             sql.Append(" Titpr_Estado = 'J') ")
         End If
@@ -464,13 +468,13 @@ Public Class Bdd_ReporteResumen
         sql.Append(" V.pre_codigoCatastral  = p.pre_codigoCatastral ")
         sql.Append(" where ")
         sql.Append(" V.pre_codigoCatastral  like  '" & Escapar(codigo) & "%' ")
-        sql.Append(" and (TitPr_BaseImponible = 0 or TitPr_BaseImponible is null) and")
+        sql.Append(" and (TitPr_BaseImponible = 0 or TitPr_BaseImponible is null) ")
         If emis = "E" Then
-            sql.Append(" (Titpr_Estado = 'C' OR")
+            sql.Append(" and (Titpr_Estado = 'C' OR")
             sql.Append(" Titpr_Estado = 'E' OR")
             sql.Append(" Titpr_Estado = 'B') ")
         ElseIf emis = "N" Then
-            sql.Append(" (Titpr_Estado = 'Q' OR")
+            sql.Append(" and (Titpr_Estado = 'Q' OR")
             sql.Append(" Titpr_Estado = 'N' OR")
             sql.Append(" Titpr_Estado = 'J') ")
         End If
@@ -574,13 +578,12 @@ Public Class Bdd_ReporteResumen
             sql.Append(" SUBSTRING(TitPr_Numtitulo,14,1)= '" & Escapar(TIPO.Substring(0, 1)) & "'")
             sql.Append(" and SUBSTRING(TitPr_Numtitulo,1,4) = '" & Escapar(año) & "'")
         End If
-        sql.Append("  and")
         If emis = "E" Then
-            sql.Append(" (Titpr_Estado = 'C' OR")
+            sql.Append("  and (Titpr_Estado = 'C' OR")
             sql.Append(" Titpr_Estado = 'E' OR")
             sql.Append(" Titpr_Estado = 'B') ")
         ElseIf emis = "N" Then
-            sql.Append(" (Titpr_Estado = 'Q' OR")
+            sql.Append("  and (Titpr_Estado = 'Q' OR")
             sql.Append(" Titpr_Estado = 'N' OR")
             sql.Append(" Titpr_Estado = 'J') ")
         End If

@@ -301,7 +301,18 @@ Public Class ReportesCatastroTests
                                "and V.ValPr_ValComerPredio <= 15 * (select CoeDeE_Valor from PARAMETROS_GENERALES where CoeDeE_Codigo = '0205')").Rows(0)(0)
         Assert.NotEqual(0, CInt(menores))
         Assert.Equal(CStr(menores), Ctl(rural, "lbl_ExentosIP").Text)
-        rural.Close()
+        ' Los de la tercera edad que se restan son los de la parroquia, no los de otra.
+        Consulta("insert into PARAMETROS_DETERM_PREDIO (Pre_CodigoCatastral, ParDe_Codigo) values ('170154111001002000', '01')")
+        Try
+            CType(Ctl(rural, "rbt_Parroq"), RadioButton).Checked = True
+            Ctl(rural, "txt_parrq").Text = "170152"
+            CType(Ctl(rural, "CMB_AñoEmision"), ComboBox).SelectedIndex = 0
+            CType(Ctl(rural, "CMB_AñoEmision"), ComboBox).SelectedIndex = 1
+            Assert.Equal("0", Ctl(rural, "lbl_ExentosIP").Text)
+        Finally
+            Consulta("delete from PARAMETROS_DETERM_PREDIO where Pre_CodigoCatastral = '170154111001002000'")
+            rural.Close()
+        End Try
     End Sub
 
     ' Impuesto y valor emitido del predio, como los dejó la última liquidación.
