@@ -65,13 +65,6 @@ Partial Public Class Bdd_Tesoreria
                     sentencia.Append(" AND MONTH(CarVe_FechaRecaudacion)=?  ")
                     sentencia.Append(" AND YEAR(CarVe_FechaRecaudacion)=?  ")
                 End If
-                If Usuario <> "" Then
-                    ' The audit row is linked by title number and must be a 'COBRO TITULO' action.
-                    ' The cashier filter applies only under DIA.
-                    sentencia.Append(" and CarVe_NumTitulo = pisau_desc2 ")
-                    sentencia.Append("and usu_nombre='" & Replace(Usuario, "'", "''") & "' ")
-                    sentencia.Append("and PisAu_Acciones='COBRO TITULO' ")
-                End If
             Case "BDIA"
                 sentencia.Append(" where CarVe_Estado=? ")
                 sentencia.Append(" and DAY(CarVe_FechaRecaudacion)=?  ")
@@ -83,6 +76,12 @@ Partial Public Class Bdd_Tesoreria
             Case "SAL"
                 sentencia.Append(" where CarVe_Estado=? ")
         End Select
+        If Usuario <> "" Then
+            ' The audit row is linked by title number and must be a 'COBRO TITULO' action.
+            sentencia.Append(" and CarVe_NumTitulo = pisau_desc2 ")
+            sentencia.Append("and usu_nombre='" & Replace(Usuario, "'", "''") & "' ")
+            sentencia.Append("and PisAu_Acciones='COBRO TITULO' ")
+        End If
         ' The final mark is always the last character of the title number.
         sentencia.Append(" AND RIGHT(CarVe_NumTitulo,1)=? ")
         ' This is a prefix match, so codDivPo "01" selects every cadastral code starting with 01.
@@ -148,20 +147,6 @@ Partial Public Class Bdd_Tesoreria
                     sentencia.Append(" AND MONTH(TitPr_FechaRecaudacion)=?  ")
                     sentencia.Append(" AND YEAR(TitPr_FechaRecaudacion)=?  ")
                 End If
-                If Usuario <> "" Then
-                    ' With Rural set, the audit row is matched by the general title. Otherwise it
-                    ' is matched by title number, and rural titles are further limited to those
-                    ' with no general title or one ending in 'DU'.
-                    If Rural Then
-                        sentencia.Append(" and TitPr_TituloGral = pisau_desc2 ")
-                    Else
-                        sentencia.Append(" and TitPr_NumTitulo = pisau_desc2 ")
-                        If UCase(tipoUR) = "RURAL" Then sentencia.Append(" and (TitPr_TituloGral is null or TitPr_TituloGral  = '' or right(TitPr_TituloGral,2) = 'DU')")
-                    End If
-
-                    sentencia.Append("and usu_nombre='" & Replace(Usuario, "'", "''") & "' ")
-                    sentencia.Append("and PisAu_Acciones='COBRO TITULO' ")
-                End If
             Case "BDIA", "NBD"
                 sentencia.Append(" and TitPr_Estado=? ")
                 sentencia.Append(" and DAY(TitPr_FechaRecaudacion)=?  ")
@@ -173,6 +158,20 @@ Partial Public Class Bdd_Tesoreria
             Case "SAL", "NSAL"
                 sentencia.Append(" and TitPr_Estado=? ")
         End Select
+        If Usuario <> "" Then
+            ' With Rural set, the audit row is matched by the general title. Otherwise it is
+            ' matched by title number, and rural titles are further limited to those with no
+            ' general title or one ending in 'DU'.
+            If Rural Then
+                sentencia.Append(" and TitPr_TituloGral = pisau_desc2 ")
+            Else
+                sentencia.Append(" and TitPr_NumTitulo = pisau_desc2 ")
+                If UCase(tipoUR) = "RURAL" Then sentencia.Append(" and (TitPr_TituloGral is null or TitPr_TituloGral  = '' or right(TitPr_TituloGral,2) = 'DU')")
+            End If
+
+            sentencia.Append("and usu_nombre='" & Replace(Usuario, "'", "''") & "' ")
+            sentencia.Append("and PisAu_Acciones='COBRO TITULO' ")
+        End If
         sentencia.Append("AND Pre_CodigoCatastral like '" & Replace(codDivPo, "'", "''") & "%' ")
         sentencia.Append(" GROUP BY LEFT(TitpR_NumTitulo,4) ")
         If Usuario <> "" Then sentencia.Append(" ,usu_nombre ")
