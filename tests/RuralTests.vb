@@ -175,11 +175,13 @@ Public Class RuralTests
             Assert.Equal(1, CType(CType(Ctl(frm, "dtg_RTerreno"), DataGrid).DataSource, DataTable).Rows.Count)
             Assert.Equal("2", Ctl(frm, "txt_MCTotalSup").Text)
             Ctl(frm, "txt_LNorte").Text = "QUEBRADA"
+            Ctl(frm, "txt_ProCiudad").Text = "QUITO"
             Grabar(frm)
         Finally
             CerrarVentanas()
         End Try
         Assert.Equal(1, Consulta("select * from LOCALIZACION_PREDIO where Pre_CodigoCatastral = ? and LocPr_ColindNorte = 'QUEBRADA'", Clave).Rows.Count)
+        Assert.Equal(1, Consulta("select * from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA RURAL' and PisAu_Desc2 = ?", Clave & " Ciudad Dom. Prop: QUITO").Rows.Count)
         Dim pista = Consulta("select PisAu_Desc from PISTA_AUDITORIA where PisAu_Acciones = 'MODIFICACION FICHA RURAL' and PisAu_Desc2 = ?", Clave & " Colin N: QUEBRADA")
         Assert.Equal(Clave & " Colin N: RIO", pista.Rows(pista.Rows.Count - 1)(0))
         Borrar()
