@@ -2,8 +2,8 @@ Partial Public Class PestañaRural
     Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Each failure below sets indicePag to -1, selects the tab holding the faulty data and shows a
-    ''' message. An empty or non-numeric field makes CDbl throw, and the outer Catch passes that on
-    ''' to the caller.
+    ''' message. An empty ground-floor occupation counts as 0. Any other empty or non-numeric field
+    ''' makes CDbl throw, and the outer Catch passes that on to the caller.
     ''' </summary>
     Public Function validarDatosII() As Boolean
         Dim indicefila As Short = -1
@@ -119,7 +119,7 @@ Partial Public Class PestañaRural
                 End If
                 ' This runs whatever the deed checks decided and can override a True result, so a
                 ' second message box may follow an earlier one.
-                If CDbl(Me.txt_NBloques.Text) <> 0 And CDbl(Me.txt_OcupacionPB.Text) = 0 Then
+                If CDbl(Me.txt_NBloques.Text) <> 0 And CDbl(DatoACero(Me.txt_OcupacionPB.Text)) = 0 Then
                     valido = False
                     indicePag = -1
                     TabControl1.SelectedIndex = 1

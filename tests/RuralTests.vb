@@ -306,8 +306,8 @@ Public Class RuralTests
         End Try
     End Sub
 
-    ' Sin linderos ni servicios básicos la ficha no se graba; una otra inversión sin área no se
-    ' agrega.
+    ' Sin linderos ni servicios básicos, ni ocupación en planta baja con bloques, la ficha no se
+    ' graba; una otra inversión sin área no se agrega.
     <Fact>
     Public Sub Obligatorios_SinLinderosNiServiciosNoSeGraba()
         Dim frm = Abrir("Ing")
@@ -315,6 +315,7 @@ Public Class RuralTests
             Llenar(frm)
             Ctl(frm, "txt_LSur").Text = ""
             CType(Ctl(frm, "ckl_ServBasicos"), CheckedListBox).SetItemChecked(0, False)
+            LlenarBloques(frm, "12")
             Dim avisos = ConMensajes(Sub() Assert.False(frm.ValidarFicha()), DialogResult.OK)
             Assert.Contains(avisos, Function(a) a.Contains("Datos Incompletos"))
             Dim errores = CType(GetType(PestañaRural).GetProperty("ErrorVacio", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frm), ErrorProvider)
