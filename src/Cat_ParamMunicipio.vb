@@ -59,7 +59,7 @@ Public Class Cat_ParamMunicipio
             Txt_Telefono.Text = dtruc.Rows(0).Item(4)
             Txt_Fax.Text = dtruc.Rows(0).Item(5)
             Txt_email.Text = dtruc.Rows(0).Item(6)
-            Txt_icono.Text = dtruc.Rows(0).Item(7)
+            Txt_icono.Text = DatoNulo(dtruc.Rows(0).Item(7))
             ' Failing to load the image only shows a message. The text fields are already filled.
             Try
                 If Txt_icono.Text.Trim <> "" Then

@@ -444,7 +444,7 @@ Partial Public Class padre
 
                     'traer path del logo si en ficha municipio se tiene seleccionada la foto
 
-                    If Not dtlista.Rows(0).Item(1) = "" And Not dtlista.Rows(0).Item(1) Is DBNull.Value Then
+                    If Not dtlista.Rows(0).Item(1) Is DBNull.Value AndAlso Not dtlista.Rows(0).Item(1) = "" Then
                         path_img = dtlista.Rows(0).Item(1)
                         Me.Pbx_logoMunic.Size = New System.Drawing.Size(70, 61)
                     End If

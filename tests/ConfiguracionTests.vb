@@ -133,9 +133,12 @@ Public Class ConfiguracionTests
     Public Sub Municipio_PadreYLaFichaMuestranElLogo()
         Dim foto = IO.Path.Combine(IO.Path.GetTempPath, "escudo.jpg")
         Assert.True(New Frm_Ingreso().Ingresar("catastro", "catastro"))
+        ' Sin ruta de logo grabada, padre muestra el de omisión y el nombre del municipio.
+        Consulta("update FICHA_MUNICIPAL set FicMu_Path = null")
         Dim ventana As New padre
         ventana.Show()
         Assert.Equal(1, Ctl(Of PictureBox)(ventana, "Pbx_logoMunic").Image.Width)
+        Assert.Equal("MUNICIPIO DE QUITO", Ctl(ventana, "lbl_nombreMunicipio").Text)
         Try
             Opcion(ventana, "mnu_FichaReg").PerformClick()
             ' La segunda foto se copia como Logo0, sea cual sea la carpeta del programa.
