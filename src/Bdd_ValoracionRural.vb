@@ -230,9 +230,10 @@ Public Class Bdd_ValoracionRural
         sentencia.Append("SET ValPr_AlicuotaTerr=?,  ")
         sentencia.Append("ValPr_AlicuotaEdif=?,  ")
         sentencia.Append("ValPr_ValComerPredio=? ")
-        ' The filter uses the cadastral code alone, so every period stored for that parcel
-        ' receives the same values.
+        ' The three values come first, then the cadastral code and the period, so only that
+        ' period's row is updated.
         sentencia.Append("WHERE Pre_CodigoCatastral=? ")
+        sentencia.Append("and PerCa_Codigo=? ")
         Return sentencia.ToString()
     End Function
 
