@@ -74,9 +74,9 @@ Public Class cApp
     ''' Returns the Module's Handle
     ''' </summary>
     ''' <remarks>HINSTANCE</remarks>
-    Public ReadOnly Property HInstance() As Integer
+    Public ReadOnly Property HInstance() As IntPtr
         Get
-            Return Runtime.InteropServices.Marshal.GetHINSTANCE(mAssembly.GetModules()(0)).ToInt32()
+            Return Runtime.InteropServices.Marshal.GetHINSTANCE(mAssembly.GetModules()(0))
         End Get
     End Property
 
