@@ -172,8 +172,8 @@ Public Class prueba
 
 
         With Me.DataGrid1
-            ' A DBNull cell is left as it is; any other value is read as Boolean and flipped.
-            If (Me.DataGrid1.Item(.CurrentCell) IsNot System.DBNull.Value) Then
+            ' Only the tick column flips; a DBNull cell is left as it is.
+            If .CurrentCell.ColumnNumber = 0 AndAlso (Me.DataGrid1.Item(.CurrentCell) IsNot System.DBNull.Value) Then
                 If CBool((.Item(.CurrentCell))) Then
                     .Item(.CurrentCell) = False
                 Else
