@@ -520,8 +520,8 @@ Public Class Cat_SelecParroquia
     End Sub
 
     ''' <summary>
-    ''' Builds the report directly with no confirmation prompt. Any exception is discarded, so the
-    ''' caller still writes the audit entry.
+    ''' Builds the report directly with no confirmation prompt. Any exception goes back to the
+    ''' caller, which shows its message and writes no audit entry.
     ''' </summary>
     Private Function RepDigitacion()
         Try
@@ -539,7 +539,7 @@ Public Class Cat_SelecParroquia
             Me.Close()
             rep.Show()
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
